@@ -1,0 +1,62 @@
+Partial Friend Class FrmEditionLigne
+	Inherits System.Windows.Forms.Form
+#Region "Windows Form Designer generated code "
+	Public WithEvents TxtTaches26 As System.Windows.Forms.TextBox
+	Public WithEvents TxtTaches27 As System.Windows.Forms.TextBox
+	Public WithEvents TxtTaches28 As System.Windows.Forms.TextBox
+	Public WithEvents lblTaches38 As System.Windows.Forms.Label
+	Public WithEvents lblTaches37 As System.Windows.Forms.Label
+	Public WithEvents lblTaches36 As System.Windows.Forms.Label
+	Public WithEvents lblTaches35 As System.Windows.Forms.Label
+	Public WithEvents lblTaches34 As System.Windows.Forms.Label
+	Public WithEvents lblTaches33 As System.Windows.Forms.Label
+	Public WithEvents lblTaches32 As System.Windows.Forms.Label
+	Public WithEvents lblTaches31 As System.Windows.Forms.Label
+	Public WithEvents FraEdition6 As System.Windows.Forms.GroupBox
+	Public WithEvents TxtTaches22 As System.Windows.Forms.TextBox
+	Public WithEvents TxtTaches21 As System.Windows.Forms.TextBox
+	Public WithEvents TxtTaches20 As System.Windows.Forms.TextBox
+	Public WithEvents TxtTaches19 As System.Windows.Forms.TextBox
+	Public WithEvents TxtTaches18 As System.Windows.Forms.TextBox
+	Public WithEvents TxtTaches17 As System.Windows.Forms.TextBox
+	Public WithEvents TxtTaches16 As System.Windows.Forms.TextBox
+	Public WithEvents TxtTaches15 As System.Windows.Forms.TextBox
+	Public WithEvents CboFK3 As System.Windows.Forms.ComboBox
+	Public WithEvents CboFK2 As System.Windows.Forms.ComboBox
+	Public WithEvents lblTaches27 As System.Windows.Forms.Label
+	Public WithEvents lblTaches26 As System.Windows.Forms.Label
+	Public WithEvents lblTaches25 As System.Windows.Forms.Label
+	Public WithEvents lblTaches24 As System.Windows.Forms.Label
+	Public WithEvents lblTaches23 As System.Windows.Forms.Label
+	Public WithEvents lblTaches22 As System.Windows.Forms.Label
+	Public WithEvents lblTaches21 As System.Windows.Forms.Label
+	Public WithEvents lblTaches20 As System.Windows.Forms.Label
+	Public WithEvents lblTaches19 As System.Windows.Forms.Label
+	Public WithEvents lblTaches18 As System.Windows.Forms.Label
+	Public WithEvents FraEdition4 As System.Windows.Forms.GroupBox
+	Public WithEvents TxtTaches38 As System.Windows.Forms.TextBox
+	Public WithEvents CmdMag0 As System.Windows.Forms.Button
+	Public WithEvents TxtMag1 As System.Windows.Forms.TextBox
+	Public WithEvents TxtMag0 As System.Windows.Forms.TextBox
+	Public WithEvents FraMag As System.Windows.Forms.GroupBox
+	Public WithEvents TxtTaches36 As System.Windows.Forms.TextBox
+	Public WithEvents TxtTaches35 As System.Windows.Forms.TextBox
+	Public WithEvents TxtTaches34 As System.Windows.Forms.TextBox
+	Public WithEvents CmdPiece0 As System.Windows.Forms.Button
+	Public WithEvents TxtTaches37 As System.Windows.Forms.TextBox
+	Public WithEvents lblTaches43 As System.Windows.Forms.Label
+	Public WithEvents lblTaches44 As System.Windows.Forms.Label
+	Public WithEvents lblTaches42 As System.Windows.Forms.Label
+	Public WithEvents lblTaches41 As System.Windows.Forms.Label
+	Public WithEvents lblTaches40 As System.Windows.Forms.Label
+	Public WithEvents lblTaches39 As System.Windows.Forms.Label
+	Public WithEvents FraEdition7 As System.Windows.Forms.GroupBox
+	Public WithEvents TxtTaches25 As System.Windows.Forms.TextBox
+	Public WithEvents TxtTaches24 As System.Windows.Forms.TextBox
+	Public WithEvents TxtTaches23 As System.Windows.Forms.TextBox
+	Public WithEvents lblTaches30 As System.Windows.Forms.Label
+	Public WithEvents lblTaches29 As System.Windows.Forms.Label
+	Public WithEvents lblTaches28 As System.Windows.Forms.Label
+	Public WithEvents FraEdition5 As System.Windows.Forms.GroupBox
+#End Region
+End Class

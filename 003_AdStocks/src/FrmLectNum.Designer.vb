@@ -1,0 +1,112 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class FrmLectNum
+#Region "Windows Form Designer generated code "
+	<System.Diagnostics.DebuggerNonUserCode()> Public Sub New()
+		MyBase.New()
+		'This call is required by the Windows Form Designer.
+		InitializeComponent()
+	End Sub
+	'Form overrides dispose to clean up the component list.
+	<System.Diagnostics.DebuggerNonUserCode()> Protected Overloads Overrides Sub Dispose(ByVal Disposing As Boolean)
+		If Disposing Then
+			If Not components Is Nothing Then
+				components.Dispose()
+			End If
+		End If
+		MyBase.Dispose(Disposing)
+	End Sub
+	'Required by the Windows Form Designer
+	Private components As System.ComponentModel.IContainer
+	'NOTE: The following procedure is required by the Windows Form Designer
+	'It can be modified using the Windows Form Designer.
+	'Do not modify it using the code editor.
+    Public WithEvents CmdVA1 As System.Windows.Forms.Button
+    Public WithEvents CmdVA0 As System.Windows.Forms.Button
+    Public WithEvents TxtVNum As System.Windows.Forms.TextBox
+	Public WithEvents LblVNum As System.Windows.Forms.Label
+	<System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponent()
+        Me.CmdVA1 = New System.Windows.Forms.Button
+        Me.CmdVA0 = New System.Windows.Forms.Button
+        Me.TxtVNum = New System.Windows.Forms.TextBox
+        Me.LblVNum = New System.Windows.Forms.Label
+        Me.SuspendLayout()
+        '
+        'CmdVA1
+        '
+        Me.CmdVA1.BackColor = System.Drawing.SystemColors.Control
+        Me.CmdVA1.Cursor = System.Windows.Forms.Cursors.Default
+        Me.CmdVA1.DialogResult = System.Windows.Forms.DialogResult.Cancel
+        Me.CmdVA1.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.CmdVA1.Location = New System.Drawing.Point(208, 72)
+        Me.CmdVA1.Name = "CmdVA1"
+        Me.CmdVA1.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.CmdVA1.Size = New System.Drawing.Size(49, 41)
+        Me.CmdVA1.TabIndex = 2
+        Me.CmdVA1.UseVisualStyleBackColor = False
+        '
+        'CmdVA0
+        '
+        Me.CmdVA0.BackColor = System.Drawing.SystemColors.Control
+        Me.CmdVA0.Cursor = System.Windows.Forms.Cursors.Default
+        Me.CmdVA0.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.CmdVA0.Location = New System.Drawing.Point(96, 72)
+        Me.CmdVA0.Name = "CmdVA0"
+        Me.CmdVA0.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.CmdVA0.Size = New System.Drawing.Size(49, 41)
+        Me.CmdVA0.TabIndex = 1
+        Me.CmdVA0.UseVisualStyleBackColor = False
+        '
+        'TxtVNum
+        '
+        Me.TxtVNum.AcceptsReturn = True
+        Me.TxtVNum.BackColor = System.Drawing.SystemColors.Window
+        Me.TxtVNum.Cursor = System.Windows.Forms.Cursors.IBeam
+        Me.TxtVNum.ForeColor = System.Drawing.SystemColors.WindowText
+        Me.TxtVNum.Location = New System.Drawing.Point(136, 32)
+        Me.TxtVNum.MaxLength = 80
+        Me.TxtVNum.Name = "TxtVNum"
+        Me.TxtVNum.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.TxtVNum.Size = New System.Drawing.Size(81, 19)
+        Me.TxtVNum.TabIndex = 0
+        Me.TxtVNum.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        'LblVNum
+        '
+        Me.LblVNum.BackColor = System.Drawing.Color.Transparent
+        Me.LblVNum.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.LblVNum.Cursor = System.Windows.Forms.Cursors.Default
+        Me.LblVNum.ForeColor = System.Drawing.SystemColors.WindowText
+        Me.LblVNum.Location = New System.Drawing.Point(8, 8)
+        Me.LblVNum.Name = "LblVNum"
+        Me.LblVNum.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.LblVNum.Size = New System.Drawing.Size(337, 17)
+        Me.LblVNum.TabIndex = 3
+        Me.LblVNum.TextAlign = System.Drawing.ContentAlignment.TopCenter
+        '
+        'FrmLectNum
+        '
+        Me.AcceptButton = Me.CmdVA0
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.BackColor = System.Drawing.SystemColors.Control
+        Me.CancelButton = Me.CmdVA1
+        Me.ClientSize = New System.Drawing.Size(355, 118)
+        Me.ControlBox = False
+        Me.Controls.Add(Me.CmdVA1)
+        Me.Controls.Add(Me.CmdVA0)
+        Me.Controls.Add(Me.TxtVNum)
+        Me.Controls.Add(Me.LblVNum)
+        Me.Cursor = System.Windows.Forms.Cursors.Default
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedToolWindow
+        Me.Location = New System.Drawing.Point(127, 272)
+        Me.MaximizeBox = False
+        Me.MinimizeBox = False
+        Me.Name = "FrmLectNum"
+        Me.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.ShowInTaskbar = False
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        Me.ResumeLayout(False)
+
+    End Sub
+#End Region 
+End Class
