@@ -170,5 +170,7 @@ Module DeclResAdStocks
     Public ValidDialogue     As Boolean
     Public FormatDesDates    As String
     Public FormatDesHeures   As String
+    Public Const ValeurVrai  As Boolean = True
+    Public Const ValeurFaux  As Boolean = False
 
 End Module
