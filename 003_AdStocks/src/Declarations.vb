@@ -1,8 +1,8 @@
 Imports DortaDor
 Imports System.Data.OleDb
 Imports C1.Win.C1FlexGrid
-Imports Avetech_ObjImpression64
-Imports Avetech_ObjGraphique64
+Imports Melnotra_ObjImpression64
+Imports Melnotra_ObjGraphique64
 
 Module Declarations
     Public MdPStr1, MdPStr2, MdPStr3, MdPStr4 As String
@@ -511,7 +511,7 @@ Erreur:
         End Try
     End Sub
 
-    Public Function DonneesSeriesEnLigne(ByVal iColDebut As Short, ByVal Ecart As Short, ByRef C1FlexGrid As C1.Win.C1FlexGrid.C1FlexGrid, ByRef ObjGraphe As Avetech_ObjGraphique64.Avetech_ObjGraphique, Optional ByVal IncHorizontal As Integer = -1) As Boolean
+    Public Function DonneesSeriesEnLigne(ByVal iColDebut As Short, ByVal Ecart As Short, ByRef C1FlexGrid As C1.Win.C1FlexGrid.C1FlexGrid, ByRef ObjGraphe As Melnotra_ObjGraphique64.Melnotra_ObjGraphique, Optional ByVal IncHorizontal As Integer = -1) As Boolean
         Dim i, j As Short
         Dim DateRef As Date
         On Error GoTo Erreur
@@ -540,7 +540,7 @@ Erreur:
         Return False
     End Function
 
-    Public Function DonneesSeriesEnColonne(ByVal iColDebut As Short, ByVal Ecart As Short, ByRef C1FlexGrid As C1.Win.C1FlexGrid.C1FlexGrid, ByRef ObjGraphe As Avetech_ObjGraphique64.Avetech_ObjGraphique) As Boolean
+    Public Function DonneesSeriesEnColonne(ByVal iColDebut As Short, ByVal Ecart As Short, ByRef C1FlexGrid As C1.Win.C1FlexGrid.C1FlexGrid, ByRef ObjGraphe As Melnotra_ObjGraphique64.Melnotra_ObjGraphique) As Boolean
         Dim i, j As Short
         Dim conv As Decimal
         On Error GoTo Erreur
