@@ -10,11 +10,11 @@ Public Class DortaDorTests
         Dim res As New ClRAdStocks
         Try
             res.Langage = 0
-            Assert.Equal("Information", res.LireResChaine(2))
             Assert.Equal("Erreur", res.LireResChaine(3))
+            Assert.Equal("Environnement", res.LireResChaine(4))
             res.Langage = 1
-            Assert.Equal("Information", res.LireResChaine(2))
             Assert.Equal("Error", res.LireResChaine(3))
+            Assert.Equal("Environment", res.LireResChaine(4))
         Finally
             res.Langage = 0
         End Try
@@ -47,7 +47,7 @@ Public Class DortaDorTests
         Next
     End Sub
 
-    ' D3: a message shows its text (and what follows it) under the title Information; an error under the title Erreur.
+    ' D3: a message shows its text (and what follows it) under the title Message; an error under the title Erreur.
     <Fact>
     Public Sub MessageAndMessageErreur_ShowTextUnderTheirTitle()
         Dim res As New ClRAdStocks
