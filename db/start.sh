@@ -16,8 +16,9 @@ if ! pg_isready -q -h "$host" -p "$port"; then
         cluster=$(pg_lsclusters -h | awk -v p="$port" '$3 == p {print $1 " " $2; exit}')
         if [ -z "$cluster" ]; then
             ver=$(ls /usr/lib/postgresql | sort -n | tail -1)
-            pg_createcluster -p "$port" "$ver" main >/dev/null
-            cluster="$ver main"
+            name=main; [ -d "/etc/postgresql/$ver/main" ] && name=adstocks$port
+            pg_createcluster -p "$port" "$ver" "$name" >/dev/null
+            cluster="$ver $name"
         fi
         pg_ctlcluster $cluster start 2>/dev/null || true
     else
@@ -37,6 +38,6 @@ select format('create role %I login password %L', :'u', :'p')
 SQL
 psql_su -v d="$db" -v u="$user" <<'SQL'
 select format('drop database if exists %I with (force)', :'d') \gexec
-select format('create database %I owner %I', :'d', :'u') \gexec
+select format('create database %I owner %I encoding ''UTF8'' template template0 locale ''C.UTF-8''', :'d', :'u') \gexec
 SQL
-PGPASSWORD=$pass psql -X -q -v ON_ERROR_STOP=1 -h "$host" -p "$port" -U "$user" -d "$db" -f db/schema.sql -f db/seed.sql
+PGPASSWORD=$pass PGCLIENTENCODING=UTF8 psql -X -q -v ON_ERROR_STOP=1 -h "$host" -p "$port" -U "$user" -d "$db" -f db/schema.sql -f db/seed.sql
