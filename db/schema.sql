@@ -7,12 +7,12 @@
 -- Oracle's TO_DATE gives a DATE with its time part; PostgreSQL's to_date drops the time. The
 -- schema "ora" comes before pg_catalog in the database's search_path, so its to_date wins.
 create schema ora;
+-- (Read in UTC so that no wall-clock time is shifted by a daylight-saving change.)
 create function ora.to_date(text, text) returns timestamp(0) language sql stable strict
-  as 'select pg_catalog.to_timestamp($1, $2)::timestamp(0)';
+  set timezone = 'UTC' as 'select pg_catalog.to_timestamp($1, $2)::timestamp(0)';
 do $$ begin
   execute format('alter database %I set search_path = ora, pg_catalog, public', current_database());
 end $$;
-set search_path = ora, pg_catalog, public;
 
 -- ===================== single-row parameter tables =====================
 create table configuration (

@@ -1,6 +1,7 @@
 ' Stand-in for the COM object Scripting.FileSystemObject (Windows Script Runtime), made by
 ' CreateObject("Scripting.FileSystemObject"): with its TextStream and File, only the members the
-' programs call. Text is read and written in the system's default encoding.
+' programs call. Text is read and written as UTF-8 (this system's encoding), or UTF-16 where
+' CreateTextFile is asked for Unicode.
 Option Strict On
 Imports System.IO
 Imports System.Runtime.InteropServices
@@ -13,12 +14,12 @@ Namespace Global.Scripting
         ' IOMode 1 = ForReading, the only mode the programs open with.
         Public Function OpenTextFile(FileName As String, Optional IOMode As Integer = 1, Optional Create As Boolean = False, Optional Format As Integer = 0) As TextStream
             If IOMode <> 1 Then Throw New NotSupportedException("OpenTextFile: only ForReading (1)")
-            Return New TextStream(New StreamReader(FileName, Text.Encoding.Default))
+            Return New TextStream(New StreamReader(FileName))
         End Function
 
         Public Function CreateTextFile(FileName As String, Optional Overwrite As Boolean = True, Optional Unicode As Boolean = False) As TextStream
             If Not Overwrite AndAlso File.Exists(FileName) Then Throw New IOException("File already exists: " & FileName)
-            Return New TextStream(New StreamWriter(FileName, False, If(Unicode, Text.Encoding.Unicode, Text.Encoding.Default)))
+            Return New TextStream(If(Unicode, New StreamWriter(FileName, False, Text.Encoding.Unicode), New StreamWriter(FileName, False)))
         End Function
 
         Public Function GetFile(FilePath As String) As FileObject
