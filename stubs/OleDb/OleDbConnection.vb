@@ -8,7 +8,6 @@ Namespace Global.System.Data.OleDb
     Friend Class OleDbConnection
         Implements IDisposable
 
-        Private strConnexion As String
         Friend ReadOnly Npg As New NpgsqlConnection()
 
         Public Sub New()
@@ -18,42 +17,36 @@ Namespace Global.System.Data.OleDb
             Me.ConnectionString = connectionString
         End Sub
 
-        ' "provider=OraOLEDB.Oracle;Data Source=host[:port][/dbname];User ID=..;Password=..;OLEDB.NET=True;"
-        ' The Data Source in Oracle easy-connect form gives Npgsql's Host, Port and Database.
         Public Property ConnectionString As String
-            Get
-                Return strConnexion
-            End Get
-            Set(value As String)
-                strConnexion = value
-                Dim ole As New Common.DbConnectionStringBuilder()
-                ole.ConnectionString = value
-                Dim npgB As New NpgsqlConnectionStringBuilder()
-                Dim o As Object = Nothing
-                If Not ole.TryGetValue("provider", o) OrElse Not CStr(o).StartsWith("OraOLEDB", StringComparison.OrdinalIgnoreCase) Then
-                    Throw New NotSupportedException("No OLE DB provider here but OraOLEDB.Oracle (PostgreSQL): " & CStr(o))
-                End If
-                If ole.TryGetValue("data source", o) Then
-                    Dim source As String = CStr(o)
-                    Dim slash As Integer = source.IndexOf("/"c)
-                    If slash >= 0 Then
-                        npgB.Database = source.Substring(slash + 1)
-                        source = source.Substring(0, slash)
-                    End If
-                    Dim colon As Integer = source.LastIndexOf(":"c)
-                    If colon >= 0 Then
-                        npgB.Port = CInt(source.Substring(colon + 1))
-                        source = source.Substring(0, colon)
-                    End If
-                    npgB.Host = source
-                End If
-                If ole.TryGetValue("user id", o) Then npgB.Username = CStr(o)
-                If ole.TryGetValue("password", o) Then npgB.Password = CStr(o)
-                Npg.ConnectionString = npgB.ConnectionString
-            End Set
-        End Property
 
+        ' "provider=OraOLEDB.Oracle;Data Source=host[:port][/dbname];User ID=..;Password=..;OLEDB.NET=True;"
+        ' The Data Source in Oracle easy-connect form gives Npgsql's Host, Port and Database. As
+        ' with OLE DB, a provider that isn't there fails when the connection opens.
         Public Sub Open()
+            Dim ole As New Common.DbConnectionStringBuilder()
+            ole.ConnectionString = ConnectionString
+            Dim npgB As New NpgsqlConnectionStringBuilder()
+            Dim o As Object = Nothing
+            If Not ole.TryGetValue("provider", o) OrElse Not CStr(o).StartsWith("OraOLEDB", StringComparison.OrdinalIgnoreCase) Then
+                Throw New InvalidOperationException("The '" & CStr(o) & "' provider is not registered on the local machine.")
+            End If
+            If ole.TryGetValue("data source", o) Then
+                Dim source As String = CStr(o)
+                Dim slash As Integer = source.IndexOf("/"c)
+                If slash >= 0 Then
+                    npgB.Database = source.Substring(slash + 1)
+                    source = source.Substring(0, slash)
+                End If
+                Dim colon As Integer = source.LastIndexOf(":"c)
+                If colon >= 0 Then
+                    npgB.Port = CInt(source.Substring(colon + 1))
+                    source = source.Substring(0, colon)
+                End If
+                npgB.Host = source
+            End If
+            If ole.TryGetValue("user id", o) Then npgB.Username = CStr(o)
+            If ole.TryGetValue("password", o) Then npgB.Password = CStr(o)
+            Npg.ConnectionString = npgB.ConnectionString
             Npg.Open()
         End Sub
 

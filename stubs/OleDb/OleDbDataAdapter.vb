@@ -20,8 +20,8 @@ Namespace Global.System.Data.OleDb
         End Function
 
         Public Function Fill(dataSet As DataSet, srcTable As String) As Integer
-            Dim cnx As NpgsqlConnection = SelectCommand.Connection.Npg
-            Dim opened As Boolean = (cnx.State = ConnectionState.Closed)
+            Dim cnx As OleDbConnection = SelectCommand.Connection
+            Dim opened As Boolean = (cnx.Npg.State = ConnectionState.Closed)
             If opened Then cnx.Open()
             Try
                 Using cmd As NpgsqlCommand = SelectCommand.ToNpgsql()
