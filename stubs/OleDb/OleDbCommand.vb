@@ -31,12 +31,16 @@ Namespace Global.System.Data.OleDb
         Friend Shared Function RunStatement(Of T)(cmd As NpgsqlCommand, run As Func(Of T)) As T
             If cmd.Transaction Is Nothing Then Return run()
             cmd.Transaction.Save("ole_stmt")
+            Dim result As T
             Try
-                Return run()
+                result = run()
             Catch
                 cmd.Transaction.Rollback("ole_stmt")
+                cmd.Transaction.Release("ole_stmt")
                 Throw
             End Try
+            cmd.Transaction.Release("ole_stmt")
+            Return result
         End Function
 
         Public Function ExecuteNonQuery() As Integer
