@@ -14,17 +14,24 @@ Namespace Global.Scripting
         ' IOMode 1 = ForReading, the only mode the programs open with.
         Public Function OpenTextFile(FileName As String, Optional IOMode As Integer = 1, Optional Create As Boolean = False, Optional Format As Integer = 0) As TextStream
             If IOMode <> 1 Then Throw New NotSupportedException("OpenTextFile: only ForReading (1)")
-            Return New TextStream(New StreamReader(FileName))
+            Return New TextStream(New StreamReader(Chemin(FileName)))
         End Function
 
         Public Function CreateTextFile(FileName As String, Optional Overwrite As Boolean = True, Optional Unicode As Boolean = False) As TextStream
+            FileName = Chemin(FileName)
             If Not Overwrite AndAlso File.Exists(FileName) Then Throw New IOException("File already exists: " & FileName)
             Return New TextStream(If(Unicode, New StreamWriter(FileName, False, Text.Encoding.Unicode), New StreamWriter(FileName, False)))
         End Function
 
         Public Function GetFile(FilePath As String) As FileObject
+            FilePath = Chemin(FilePath)
             If Not File.Exists(FilePath) Then Throw New FileNotFoundException("File not found", FilePath)
             Return New FileObject(Path.GetFullPath(FilePath))
+        End Function
+
+        ' The real object takes "\" as a folder separator, as Windows does.
+        Friend Shared Function Chemin(path As String) As String
+            Return path.Replace("\"c, IO.Path.DirectorySeparatorChar)
         End Function
 
     End Class
@@ -77,10 +84,11 @@ Namespace Global.Scripting
         End Sub
 
         Public Sub Copy(Destination As String, Optional OverWriteFiles As Boolean = True)
-            File.Copy(fullName, Destination, OverWriteFiles)
+            File.Copy(fullName, FileSystemObject.Chemin(Destination), OverWriteFiles)
         End Sub
 
         Public Sub Move(Destination As String)
+            Destination = FileSystemObject.Chemin(Destination)
             File.Move(fullName, Destination)
             fullName = Path.GetFullPath(Destination)
         End Sub
