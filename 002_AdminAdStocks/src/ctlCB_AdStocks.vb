@@ -719,4 +719,27 @@
         UserControl_Initialize()
         AddHandler Redessiner, AddressOf Pic_ObjCBPaint
     End Sub
+
+    ' Draws the label: text above, bars (odd digits of str_CB, in modules across the width less the quiet zones), text below.
+    Private Sub Pic_ObjCBPaint()
+        Dim bmp As New Bitmap(Math.Max(Pic_ObjCB.Width, 1), Math.Max(Pic_ObjCB.Height, 1))
+        Dim g As Graphics = Graphics.FromImage(bmp)
+        Dim strSup As String = RetourneTexteSup(), strInf As String = RetourneTexteInf()
+        Dim y As Single = NbLignesTexteAuDessus * Font.GetHeight(g), x As Single = iQuietZone
+        Dim i, iModules As Integer
+        g.Clear(Color.White)
+        g.DrawString(strSup, Font, Brushes.Black, New RectangleF(iQuietZone, 0, bmp.Width - 2 * iQuietZone, y))
+        If iVoirBarres > 0 Then
+            For i = 1 To Len(str_CB) : iModules += Val(Mid(str_CB, i, 1)) : Next
+            Dim sModule As Single = (bmp.Width - 2 * iQuietZone) / Math.Max(iModules, 1)
+            For i = 1 To Len(str_CB)
+                If i Mod 2 = 1 Then g.FillRectangle(Brushes.Black, x, y, CSng(Val(Mid(str_CB, i, 1)) * sModule), HteurBarrespixels)
+                x += Val(Mid(str_CB, i, 1)) * sModule
+            Next
+            y += HteurBarrespixels
+        End If
+        g.DrawString(strInf, Font, Brushes.Black, New RectangleF(iQuietZone, y, bmp.Width - 2 * iQuietZone, bmp.Height - y))
+        g.Dispose()
+        Pic_ObjCB.Image = bmp
+    End Sub
 End Class
