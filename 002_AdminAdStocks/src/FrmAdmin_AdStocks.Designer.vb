@@ -924,182 +924,182 @@ Partial Class FrmAdmin_AdStocks
         Me.FraParam0.TabIndex = 0
         Me.TabPage1.Controls.Add(Me.FraParam0)
         Me.LblVocab0.Location = New System.Drawing.Point(10, 23)
-        Me.LblVocab0.Size = New System.Drawing.Size(140, 16)
+        Me.LblVocab0.Size = New System.Drawing.Size(170, 16)
         Me.LblVocab0.Name = "LblVocab0"
         Me.LblVocab0.TabIndex = 0
         Me.FraParam0.Controls.Add(Me.LblVocab0)
-        Me.TxtVocab0.Location = New System.Drawing.Point(156, 20)
-        Me.TxtVocab0.Size = New System.Drawing.Size(160, 20)
+        Me.TxtVocab0.Location = New System.Drawing.Point(186, 20)
+        Me.TxtVocab0.Size = New System.Drawing.Size(130, 20)
         Me.TxtVocab0.Name = "TxtVocab0"
         Me.TxtVocab0.TabIndex = 1
         Me.FraParam0.Controls.Add(Me.TxtVocab0)
         Me.LblVocab1.Location = New System.Drawing.Point(10, 53)
-        Me.LblVocab1.Size = New System.Drawing.Size(140, 16)
+        Me.LblVocab1.Size = New System.Drawing.Size(170, 16)
         Me.LblVocab1.Name = "LblVocab1"
         Me.LblVocab1.TabIndex = 2
         Me.FraParam0.Controls.Add(Me.LblVocab1)
-        Me.TxtVocab1.Location = New System.Drawing.Point(156, 50)
-        Me.TxtVocab1.Size = New System.Drawing.Size(160, 20)
+        Me.TxtVocab1.Location = New System.Drawing.Point(186, 50)
+        Me.TxtVocab1.Size = New System.Drawing.Size(130, 20)
         Me.TxtVocab1.Name = "TxtVocab1"
         Me.TxtVocab1.TabIndex = 3
         Me.FraParam0.Controls.Add(Me.TxtVocab1)
         Me.LblVocab2.Location = New System.Drawing.Point(10, 83)
-        Me.LblVocab2.Size = New System.Drawing.Size(140, 16)
+        Me.LblVocab2.Size = New System.Drawing.Size(170, 16)
         Me.LblVocab2.Name = "LblVocab2"
         Me.LblVocab2.TabIndex = 4
         Me.FraParam0.Controls.Add(Me.LblVocab2)
-        Me.TxtVocab2.Location = New System.Drawing.Point(156, 80)
-        Me.TxtVocab2.Size = New System.Drawing.Size(160, 20)
+        Me.TxtVocab2.Location = New System.Drawing.Point(186, 80)
+        Me.TxtVocab2.Size = New System.Drawing.Size(130, 20)
         Me.TxtVocab2.Name = "TxtVocab2"
         Me.TxtVocab2.TabIndex = 5
         Me.FraParam0.Controls.Add(Me.TxtVocab2)
         Me.LblVocab3.Location = New System.Drawing.Point(10, 113)
-        Me.LblVocab3.Size = New System.Drawing.Size(140, 16)
+        Me.LblVocab3.Size = New System.Drawing.Size(170, 16)
         Me.LblVocab3.Name = "LblVocab3"
         Me.LblVocab3.TabIndex = 6
         Me.FraParam0.Controls.Add(Me.LblVocab3)
-        Me.TxtVocab3.Location = New System.Drawing.Point(156, 110)
-        Me.TxtVocab3.Size = New System.Drawing.Size(160, 20)
+        Me.TxtVocab3.Location = New System.Drawing.Point(186, 110)
+        Me.TxtVocab3.Size = New System.Drawing.Size(130, 20)
         Me.TxtVocab3.Name = "TxtVocab3"
         Me.TxtVocab3.TabIndex = 7
         Me.FraParam0.Controls.Add(Me.TxtVocab3)
         Me.LblVocab4.Location = New System.Drawing.Point(10, 143)
-        Me.LblVocab4.Size = New System.Drawing.Size(140, 16)
+        Me.LblVocab4.Size = New System.Drawing.Size(170, 16)
         Me.LblVocab4.Name = "LblVocab4"
         Me.LblVocab4.TabIndex = 8
         Me.FraParam0.Controls.Add(Me.LblVocab4)
-        Me.TxtVocab4.Location = New System.Drawing.Point(156, 140)
-        Me.TxtVocab4.Size = New System.Drawing.Size(160, 20)
+        Me.TxtVocab4.Location = New System.Drawing.Point(186, 140)
+        Me.TxtVocab4.Size = New System.Drawing.Size(130, 20)
         Me.TxtVocab4.Name = "TxtVocab4"
         Me.TxtVocab4.TabIndex = 9
         Me.FraParam0.Controls.Add(Me.TxtVocab4)
         Me.LblVocab5.Location = New System.Drawing.Point(10, 173)
-        Me.LblVocab5.Size = New System.Drawing.Size(140, 16)
+        Me.LblVocab5.Size = New System.Drawing.Size(170, 16)
         Me.LblVocab5.Name = "LblVocab5"
         Me.LblVocab5.TabIndex = 10
         Me.FraParam0.Controls.Add(Me.LblVocab5)
-        Me.TxtVocab5.Location = New System.Drawing.Point(156, 170)
-        Me.TxtVocab5.Size = New System.Drawing.Size(160, 20)
+        Me.TxtVocab5.Location = New System.Drawing.Point(186, 170)
+        Me.TxtVocab5.Size = New System.Drawing.Size(130, 20)
         Me.TxtVocab5.Name = "TxtVocab5"
         Me.TxtVocab5.TabIndex = 11
         Me.FraParam0.Controls.Add(Me.TxtVocab5)
         Me.LblVocab6.Location = New System.Drawing.Point(10, 203)
-        Me.LblVocab6.Size = New System.Drawing.Size(140, 16)
+        Me.LblVocab6.Size = New System.Drawing.Size(170, 16)
         Me.LblVocab6.Name = "LblVocab6"
         Me.LblVocab6.TabIndex = 12
         Me.FraParam0.Controls.Add(Me.LblVocab6)
-        Me.TxtVocab6.Location = New System.Drawing.Point(156, 200)
-        Me.TxtVocab6.Size = New System.Drawing.Size(160, 20)
+        Me.TxtVocab6.Location = New System.Drawing.Point(186, 200)
+        Me.TxtVocab6.Size = New System.Drawing.Size(130, 20)
         Me.TxtVocab6.Name = "TxtVocab6"
         Me.TxtVocab6.TabIndex = 13
         Me.FraParam0.Controls.Add(Me.TxtVocab6)
         Me.LblVocab7.Location = New System.Drawing.Point(10, 233)
-        Me.LblVocab7.Size = New System.Drawing.Size(140, 16)
+        Me.LblVocab7.Size = New System.Drawing.Size(170, 16)
         Me.LblVocab7.Name = "LblVocab7"
         Me.LblVocab7.TabIndex = 14
         Me.FraParam0.Controls.Add(Me.LblVocab7)
-        Me.TxtVocab7.Location = New System.Drawing.Point(156, 230)
-        Me.TxtVocab7.Size = New System.Drawing.Size(160, 20)
+        Me.TxtVocab7.Location = New System.Drawing.Point(186, 230)
+        Me.TxtVocab7.Size = New System.Drawing.Size(130, 20)
         Me.TxtVocab7.Name = "TxtVocab7"
         Me.TxtVocab7.TabIndex = 15
         Me.FraParam0.Controls.Add(Me.TxtVocab7)
         Me.LblVocab8.Location = New System.Drawing.Point(10, 263)
-        Me.LblVocab8.Size = New System.Drawing.Size(140, 16)
+        Me.LblVocab8.Size = New System.Drawing.Size(170, 16)
         Me.LblVocab8.Name = "LblVocab8"
         Me.LblVocab8.TabIndex = 16
         Me.FraParam0.Controls.Add(Me.LblVocab8)
-        Me.TxtVocab8.Location = New System.Drawing.Point(156, 260)
-        Me.TxtVocab8.Size = New System.Drawing.Size(160, 20)
+        Me.TxtVocab8.Location = New System.Drawing.Point(186, 260)
+        Me.TxtVocab8.Size = New System.Drawing.Size(130, 20)
         Me.TxtVocab8.Name = "TxtVocab8"
         Me.TxtVocab8.TabIndex = 17
         Me.FraParam0.Controls.Add(Me.TxtVocab8)
         Me.LblVocab9.Location = New System.Drawing.Point(330, 23)
-        Me.LblVocab9.Size = New System.Drawing.Size(140, 16)
+        Me.LblVocab9.Size = New System.Drawing.Size(170, 16)
         Me.LblVocab9.Name = "LblVocab9"
         Me.LblVocab9.TabIndex = 18
         Me.FraParam0.Controls.Add(Me.LblVocab9)
-        Me.TxtVocab9.Location = New System.Drawing.Point(476, 20)
-        Me.TxtVocab9.Size = New System.Drawing.Size(160, 20)
+        Me.TxtVocab9.Location = New System.Drawing.Point(506, 20)
+        Me.TxtVocab9.Size = New System.Drawing.Size(130, 20)
         Me.TxtVocab9.Name = "TxtVocab9"
         Me.TxtVocab9.TabIndex = 19
         Me.FraParam0.Controls.Add(Me.TxtVocab9)
         Me.LblVocab10.Location = New System.Drawing.Point(330, 53)
-        Me.LblVocab10.Size = New System.Drawing.Size(140, 16)
+        Me.LblVocab10.Size = New System.Drawing.Size(170, 16)
         Me.LblVocab10.Name = "LblVocab10"
         Me.LblVocab10.TabIndex = 20
         Me.FraParam0.Controls.Add(Me.LblVocab10)
-        Me.TxtVocab10.Location = New System.Drawing.Point(476, 50)
-        Me.TxtVocab10.Size = New System.Drawing.Size(160, 20)
+        Me.TxtVocab10.Location = New System.Drawing.Point(506, 50)
+        Me.TxtVocab10.Size = New System.Drawing.Size(130, 20)
         Me.TxtVocab10.Name = "TxtVocab10"
         Me.TxtVocab10.TabIndex = 21
         Me.FraParam0.Controls.Add(Me.TxtVocab10)
         Me.LblVocab11.Location = New System.Drawing.Point(330, 83)
-        Me.LblVocab11.Size = New System.Drawing.Size(140, 16)
+        Me.LblVocab11.Size = New System.Drawing.Size(170, 16)
         Me.LblVocab11.Name = "LblVocab11"
         Me.LblVocab11.TabIndex = 22
         Me.FraParam0.Controls.Add(Me.LblVocab11)
-        Me.TxtVocab11.Location = New System.Drawing.Point(476, 80)
-        Me.TxtVocab11.Size = New System.Drawing.Size(160, 20)
+        Me.TxtVocab11.Location = New System.Drawing.Point(506, 80)
+        Me.TxtVocab11.Size = New System.Drawing.Size(130, 20)
         Me.TxtVocab11.Name = "TxtVocab11"
         Me.TxtVocab11.TabIndex = 23
         Me.FraParam0.Controls.Add(Me.TxtVocab11)
         Me.LblVocab12.Location = New System.Drawing.Point(330, 113)
-        Me.LblVocab12.Size = New System.Drawing.Size(140, 16)
+        Me.LblVocab12.Size = New System.Drawing.Size(170, 16)
         Me.LblVocab12.Name = "LblVocab12"
         Me.LblVocab12.TabIndex = 24
         Me.FraParam0.Controls.Add(Me.LblVocab12)
-        Me.TxtVocab12.Location = New System.Drawing.Point(476, 110)
-        Me.TxtVocab12.Size = New System.Drawing.Size(160, 20)
+        Me.TxtVocab12.Location = New System.Drawing.Point(506, 110)
+        Me.TxtVocab12.Size = New System.Drawing.Size(130, 20)
         Me.TxtVocab12.Name = "TxtVocab12"
         Me.TxtVocab12.TabIndex = 25
         Me.FraParam0.Controls.Add(Me.TxtVocab12)
         Me.LblVocab13.Location = New System.Drawing.Point(330, 143)
-        Me.LblVocab13.Size = New System.Drawing.Size(140, 16)
+        Me.LblVocab13.Size = New System.Drawing.Size(170, 16)
         Me.LblVocab13.Name = "LblVocab13"
         Me.LblVocab13.TabIndex = 26
         Me.FraParam0.Controls.Add(Me.LblVocab13)
-        Me.TxtVocab13.Location = New System.Drawing.Point(476, 140)
-        Me.TxtVocab13.Size = New System.Drawing.Size(160, 20)
+        Me.TxtVocab13.Location = New System.Drawing.Point(506, 140)
+        Me.TxtVocab13.Size = New System.Drawing.Size(130, 20)
         Me.TxtVocab13.Name = "TxtVocab13"
         Me.TxtVocab13.TabIndex = 27
         Me.FraParam0.Controls.Add(Me.TxtVocab13)
         Me.LblVocab14.Location = New System.Drawing.Point(330, 173)
-        Me.LblVocab14.Size = New System.Drawing.Size(140, 16)
+        Me.LblVocab14.Size = New System.Drawing.Size(170, 16)
         Me.LblVocab14.Name = "LblVocab14"
         Me.LblVocab14.TabIndex = 28
         Me.FraParam0.Controls.Add(Me.LblVocab14)
-        Me.TxtVocab14.Location = New System.Drawing.Point(476, 170)
-        Me.TxtVocab14.Size = New System.Drawing.Size(160, 20)
+        Me.TxtVocab14.Location = New System.Drawing.Point(506, 170)
+        Me.TxtVocab14.Size = New System.Drawing.Size(130, 20)
         Me.TxtVocab14.Name = "TxtVocab14"
         Me.TxtVocab14.TabIndex = 29
         Me.FraParam0.Controls.Add(Me.TxtVocab14)
         Me.LblVocab15.Location = New System.Drawing.Point(330, 203)
-        Me.LblVocab15.Size = New System.Drawing.Size(140, 16)
+        Me.LblVocab15.Size = New System.Drawing.Size(170, 16)
         Me.LblVocab15.Name = "LblVocab15"
         Me.LblVocab15.TabIndex = 30
         Me.FraParam0.Controls.Add(Me.LblVocab15)
-        Me.TxtVocab15.Location = New System.Drawing.Point(476, 200)
-        Me.TxtVocab15.Size = New System.Drawing.Size(160, 20)
+        Me.TxtVocab15.Location = New System.Drawing.Point(506, 200)
+        Me.TxtVocab15.Size = New System.Drawing.Size(130, 20)
         Me.TxtVocab15.Name = "TxtVocab15"
         Me.TxtVocab15.TabIndex = 31
         Me.FraParam0.Controls.Add(Me.TxtVocab15)
         Me.LblVocab16.Location = New System.Drawing.Point(330, 233)
-        Me.LblVocab16.Size = New System.Drawing.Size(140, 16)
+        Me.LblVocab16.Size = New System.Drawing.Size(170, 16)
         Me.LblVocab16.Name = "LblVocab16"
         Me.LblVocab16.TabIndex = 32
         Me.FraParam0.Controls.Add(Me.LblVocab16)
-        Me.TxtVocab16.Location = New System.Drawing.Point(476, 230)
-        Me.TxtVocab16.Size = New System.Drawing.Size(160, 20)
+        Me.TxtVocab16.Location = New System.Drawing.Point(506, 230)
+        Me.TxtVocab16.Size = New System.Drawing.Size(130, 20)
         Me.TxtVocab16.Name = "TxtVocab16"
         Me.TxtVocab16.TabIndex = 33
         Me.FraParam0.Controls.Add(Me.TxtVocab16)
         Me.LblVocab17.Location = New System.Drawing.Point(330, 263)
-        Me.LblVocab17.Size = New System.Drawing.Size(140, 16)
+        Me.LblVocab17.Size = New System.Drawing.Size(170, 16)
         Me.LblVocab17.Name = "LblVocab17"
         Me.LblVocab17.TabIndex = 34
         Me.FraParam0.Controls.Add(Me.LblVocab17)
-        Me.TxtVocab17.Location = New System.Drawing.Point(476, 260)
-        Me.TxtVocab17.Size = New System.Drawing.Size(160, 20)
+        Me.TxtVocab17.Location = New System.Drawing.Point(506, 260)
+        Me.TxtVocab17.Size = New System.Drawing.Size(130, 20)
         Me.TxtVocab17.Name = "TxtVocab17"
         Me.TxtVocab17.TabIndex = 35
         Me.FraParam0.Controls.Add(Me.TxtVocab17)
@@ -1759,7 +1759,6 @@ Partial Class FrmAdmin_AdStocks
         Me.ResumeLayout(False)
         Me.PerformLayout()
     End Sub
-
 
     Public WithEvents TxtVocab16 As TextBox
     Public WithEvents TxtVocab15 As TextBox
