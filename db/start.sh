@@ -1,7 +1,8 @@
 #!/usr/bin/env bash
 # Starts PostgreSQL if it isn't running, creates the role named in AdStocks.ini if missing, then
 # drops and recreates database $1 (default adstocks) owned by that role and loads schema + seed.
-# Usage: bash db/start.sh [dbname]
+# With "keep" as $2 (the start commands), a database that already exists is kept as it is.
+# Usage: bash db/start.sh [dbname] [keep]
 set -euo pipefail
 cd "$(dirname "$0")/.."
 db=${1:-adstocks}
@@ -36,6 +37,9 @@ psql_su -v u="$user" -v p="$pass" <<'SQL'
 select format('create role %I login password %L', :'u', :'p')
  where not exists (select 1 from pg_roles where rolname = :'u') \gexec
 SQL
+if [ "${2:-}" = keep ] && [ "$(psql_su -tAc "select 1 from pg_database where datname = '$db'")" = 1 ]; then
+    exit 0
+fi
 psql_su -v d="$db" -v u="$user" <<'SQL'
 select format('drop database if exists %I with (force)', :'d') \gexec
 select format('create database %I owner %I encoding ''UTF8'' template template0 locale ''C.UTF-8''', :'d', :'u') \gexec
