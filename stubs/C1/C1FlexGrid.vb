@@ -44,6 +44,7 @@ Namespace C1.Win.C1FlexGrid
         Private m_colX() As Integer = {}
         Private m_colW() As Integer = {}
         Private m_totalWidth As Integer
+        Private m_naturalWidth As Integer
         Private m_top As Integer
         Private m_xOff As Integer
         Private m_redraw As Boolean = True
@@ -563,11 +564,17 @@ Namespace C1.Win.C1FlexGrid
                             w = Math.Max(w, CInt(Math.Ceiling(g.MeasureString(line.TrimEnd(ControlChars.Cr), f).Width)) + extra)
                         Next
                     Next
+                    If m_showSortPosition <> 0 Then w = Math.Max(w, HeaderTextWidth(g, c) + 12)
                     ColList(c).m_width = w + 8
                 Next
             End Using
             StructureChanged()
         End Sub
+
+        Private Function HeaderTextWidth(g As Graphics, c As Integer) As Integer
+            If RowList.Count = 0 Then Return 0
+            Return CInt(Math.Ceiling(g.MeasureString(CellText(RowList(0).GetCell(c), c), Font).Width))
+        End Function
 
         ''' <summary>Makes rows tall enough for their lines of text.</summary>
         Public Sub AutoSizeRows()
@@ -756,7 +763,7 @@ Namespace C1.Win.C1FlexGrid
         End Function
 
         Private Sub StartEditing(r As Integer, c As Integer, typed As String, dropDown As Boolean)
-            If Not CanEdit(r, c) Then Return
+            If Not CanEdit(r, c) OrElse (m_editor IsNot Nothing AndAlso m_editRow = r AndAlso m_editCol = c) Then Return
             FinishEditing()
             If m_editor IsNot Nothing Then Return
             ShowCell(r, c)
@@ -866,7 +873,16 @@ Namespace C1.Win.C1FlexGrid
         End Sub
 
         Private Sub OnEditorLostFocus(sender As Object, e As EventArgs)
-            If sender Is m_editor AndAlso Not (TypeOf sender Is ComboBox AndAlso DirectCast(sender, ComboBox).DroppedDown) Then FinishEditing()
+            If sender IsNot m_editor Then Return
+            If TypeOf sender Is ComboBox Then
+                ' the drop-down list may take the focus while open: look again once it has settled
+                BeginInvoke(New MethodInvoker(Sub()
+                                                  Dim cb As ComboBox = DirectCast(sender, ComboBox)
+                                                  If m_editor Is cb AndAlso Not cb.DroppedDown AndAlso Not cb.ContainsFocus Then FinishEditing()
+                                              End Sub))
+            Else
+                FinishEditing()
+            End If
         End Sub
 
         Private Sub OnComboClosed(sender As Object, e As EventArgs)
@@ -956,6 +972,7 @@ Namespace C1.Win.C1FlexGrid
                 If ColList(c).Visible Then lastVisible = c
             Next
             m_totalWidth = x
+            m_naturalWidth = x
             If m_extendLastCol AndAlso lastVisible >= 0 Then
                 Dim avail As Integer = ClientSize.Width - If(m_vScroll.Visible, m_vScroll.Width, 0)
                 If x < avail Then m_colW(lastVisible) += avail - x : m_totalWidth = avail
@@ -991,7 +1008,7 @@ Namespace C1.Win.C1FlexGrid
                 Dim w As Integer = ClientSize.Width - If(needV, sbW, 0)
                 Dim h As Integer = ClientSize.Height - HeaderHeight() - If(needH, sbH, 0)
                 needV = m_vis.Count > Math.Max(1, h \ Math.Max(1, m_rows.DefaultSize))
-                needH = m_totalWidth > w AndAlso Not m_extendLastCol OrElse m_totalWidth > w + 1
+                needH = m_naturalWidth > w
             Next
             If m_vScroll.Visible <> needV Then m_vScroll.Visible = needV : m_dirty = True : EnsureLayout()
             m_hScroll.Visible = needH
