@@ -86,7 +86,12 @@ Namespace C1.Win.C1FlexGrid
             m_cols = New ColumnCollection(Me)
             m_styles = New CellStyleCollection(Me)
             m_tree = New GridTree(Me)
-            RowList.Add(New Row(Me))
+            ' a new grid has 50 rows (row 0 the header) and the cursor on row 1; the designer then
+            ' sets Rows.Count, which brings the cursor back within the rows (to 0 for Count = 1)
+            For i As Integer = 1 To 50
+                RowList.Add(New Row(Me))
+            Next
+            m_row = 1 : m_rowSel = 1
             m_vScroll.Visible = False
             m_hScroll.Visible = False
             m_vScroll.TabStop = False
@@ -344,7 +349,7 @@ Namespace C1.Win.C1FlexGrid
                 RowList.Add(New Row(Me))
             End While
             If RowList.Count > n Then RowList.RemoveRange(n, RowList.Count - n)
-            If m_row >= n Then m_row = If(n > 1, n - 1, -1)
+            If m_row >= n Then m_row = n - 1
             If m_rowSel >= n Then m_rowSel = m_row
             StructureChanged()
         End Sub
@@ -359,7 +364,7 @@ Namespace C1.Win.C1FlexGrid
             ElseIf m_row >= index Then
                 m_row = Math.Min(index, RowList.Count - 1)
             End If
-            If RowList.Count <= 1 Then m_row = -1
+            If m_row >= RowList.Count Then m_row = RowList.Count - 1
             m_rowSel = m_row
             StructureChanged()
         End Sub
@@ -436,7 +441,7 @@ Namespace C1.Win.C1FlexGrid
 #End Region
 
 #Region "Selection"
-        ''' <summary>Cursor row; -1 when there is none, 0 is the header row.</summary>
+        ''' <summary>Cursor row: 0 (the header row) when no data row is chosen, -1 when set so.</summary>
         Public Property Row As Integer
             Get
                 Return m_row
