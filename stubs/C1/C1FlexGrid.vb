@@ -902,12 +902,10 @@ Namespace C1.Win.C1FlexGrid
             If m_redraw AndAlso Not m_inInit Then Invalidate()
         End Sub
 
+        ''' <summary>Rows, columns or the outline changed: the layout is redone at the next paint.</summary>
         Friend Sub StructureChanged()
             m_dirty = True
-            If m_redraw AndAlso Not m_inInit Then
-                UpdateScrollBars()
-                Invalidate()
-            End If
+            If m_redraw AndAlso Not m_inInit Then Invalidate()
         End Sub
 
         Private Sub EnsureLayout()
@@ -1152,7 +1150,7 @@ Namespace C1.Win.C1FlexGrid
 
         Protected Overrides Sub OnPaint(e As PaintEventArgs)
             If Not m_redraw Then Return
-            EnsureLayout()
+            If m_dirty Then UpdateScrollBars()
             Dim g As Graphics = e.Graphics
             Dim empty As Color = m_styles.EmptyArea.BackColor
             If empty.IsEmpty OrElse empty.A < 255 Then empty = If(Parent IsNot Nothing, Parent.BackColor, SystemColors.Control)
@@ -1416,8 +1414,6 @@ Namespace C1.Win.C1FlexGrid
                 Case Keys.Home : If e.Control Then MoveCursor(-m_vis.Count, 0, ext) Else MoveCursor(0, -ColList.Count, ext)
                 Case Keys.End : If e.Control Then MoveCursor(m_vis.Count, 0, ext) Else MoveCursor(0, ColList.Count, ext)
                 Case Keys.F2 : StartEditing(m_row, m_col, Nothing, True)
-                Case Keys.Enter
-                    If KeyActionEnter <> KeyActionEnum.None Then MoveCursor(1, 0, False)
                 Case Keys.Delete
                     If AllowDelete AndAlso m_row > 0 AndAlso m_selectionMode = SelectionModeEnum.Row Then
                         RemoveRows(Math.Min(m_row, m_rowSel), Math.Abs(m_row - m_rowSel) + 1)
@@ -1430,8 +1426,15 @@ Namespace C1.Win.C1FlexGrid
 
         Protected Overrides Sub OnKeyPress(e As KeyPressEventArgs)
             MyBase.OnKeyPress(e)
-            If e.Handled OrElse m_editor IsNot Nothing OrElse Char.IsControl(e.KeyChar) Then Return
-            If CanEdit(m_row, m_col) AndAlso Not HasCellButton(m_col) Then
+            If e.Handled OrElse m_editor IsNot Nothing Then Return
+            If e.KeyChar = ControlChars.Cr Then
+                ' Enter moves down after the program's KeyPress handlers saw the row it was pressed on
+                If KeyActionEnter <> KeyActionEnum.None Then MoveCursor(1, 0, False)
+                Return
+            End If
+            If Char.IsControl(e.KeyChar) Then Return
+            ' typing searches the column when AutoSearch is on, otherwise it edits the cell
+            If AutoSearch = AutoSearchEnum.None AndAlso CanEdit(m_row, m_col) AndAlso Not HasCellButton(m_col) Then
                 e.Handled = True
                 StartEditing(m_row, m_col, If(HasDropList(m_col), Nothing, e.KeyChar.ToString()), HasDropList(m_col))
             ElseIf AutoSearch <> AutoSearchEnum.None AndAlso m_col >= 0 AndAlso m_col < ColList.Count Then
