@@ -465,6 +465,7 @@ Namespace C1.Win.C1FlexGrid
                 FinishEditing()
                 m_col = value
                 m_colSel = value
+                m_colRangeActive = True
                 Repaint()
             End Set
         End Property
@@ -490,7 +491,7 @@ Namespace C1.Win.C1FlexGrid
                     If m_row < 1 Then Return False
                     Return r >= Math.Min(m_row, m_rowSel) AndAlso r <= Math.Max(m_row, m_rowSel)
                 Case SelectionModeEnum.ColumnRange
-                    If m_row < 0 AndAlso m_rowSel < 0 AndAlso Not m_colRangeActive Then Return False
+                    If Not m_colRangeActive Then Return False
                     Return c >= Math.Min(m_col, m_colSel) AndAlso c <= Math.Max(m_col, m_colSel)
                 Case Else
                     Return r = m_row AndAlso c = m_col AndAlso r > 0
