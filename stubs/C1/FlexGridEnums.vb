@@ -90,17 +90,13 @@ Namespace C1.Win.C1FlexGrid
         Office2010Silver = 2
     End Enum
 
+    ''' <summary>Cell of an edit, cell-button or drop-down event (the code reads Col).</summary>
     Public Class RowColEventArgs
         Inherits EventArgs
-        Private ReadOnly m_row, m_col As Integer
+        Private ReadOnly m_col As Integer
         Public Sub New(row As Integer, col As Integer)
-            m_row = row : m_col = col
+            m_col = col
         End Sub
-        Public ReadOnly Property Row As Integer
-            Get
-                Return m_row
-            End Get
-        End Property
         Public ReadOnly Property Col As Integer
             Get
                 Return m_col

@@ -241,16 +241,12 @@ Namespace C1.Win.C1FlexGrid
             End Get
         End Property
 
-        ''' <summary>Width in pixels.</summary>
-        Public Property Width As Integer
+        ''' <summary>Width in pixels (from ColumnInfo or AutoSizeCols).</summary>
+        Public ReadOnly Property Width As Integer
             Get
                 If m_width >= 0 Then Return m_width
                 Return C1FlexGrid.DefaultColWidth
             End Get
-            Set(value As Integer)
-                m_width = value
-                Grid.StructureChanged()
-            End Set
         End Property
 
         Public Property TextAlign As TextAlignEnum
