@@ -298,26 +298,52 @@ Namespace C1.Win.C1FlexGrid
             If row < 0 OrElse row >= RowList.Count Then Throw New ArgumentOutOfRangeException("row", "Invalid row index " & row)
         End Sub
 
-        ''' <summary>A string set in a column with a DataType other than String becomes that type ("" becomes Nothing); a string that does not convert stays a string.</summary>
+        ''' <summary>
+        ''' A value set in a column with a DataType is converted to it: "" becomes Nothing, a Boolean
+        ''' column takes True/False or a number (not 0 = True); a value that does not convert is kept.
+        ''' </summary>
         Private Function ConvertForColumn(row As Integer, col As Integer, value As Object) As Object
             If row = 0 OrElse col >= ColList.Count Then Return value
             Dim t As Type = ColList(col).DataType
-            If t Is Nothing OrElse value Is Nothing OrElse TypeOf value Is DBNull Then Return value
-            If t Is GetType(String) Then
-                If TypeOf value Is String Then Return value
-                Return value.ToString()
+            If t Is Nothing OrElse value Is Nothing OrElse TypeOf value Is DBNull OrElse value.GetType() Is t Then Return value
+            If t Is GetType(String) Then Return value.ToString()
+            If TypeOf value Is String AndAlso CStr(value).Trim() = "" Then Return Nothing
+            If t Is GetType(Boolean) Then
+                Dim b As Boolean, d As Double
+                If TypeOf value Is String Then
+                    If Boolean.TryParse(CStr(value).Trim(), b) Then Return b
+                    If Double.TryParse(CStr(value), NumberStyles.Any, CultureInfo.CurrentCulture, d) Then Return d <> 0
+                    Return value
+                End If
+                If IsNumber(value) Then Return Convert.ToDouble(value) <> 0
+                Return value
             End If
-            If TypeOf value Is String Then
-                Dim s As String = CStr(value)
-                If s.Trim() = "" Then Return Nothing
+            If TypeOf value Is String OrElse IsNumber(value) Then
                 Try
-                    Return Convert.ChangeType(s, t, CultureInfo.CurrentCulture)
+                    Return Convert.ChangeType(value, t, CultureInfo.CurrentCulture)
                 Catch
                     Return value
                 End Try
             End If
             Return value
         End Function
+
+        Private Function IsBoolCell(r As Integer, c As Integer) As Boolean
+            If r < 1 OrElse c < 0 OrElse c >= ColList.Count Then Return False
+            Return ColList(c).DataType Is GetType(Boolean) OrElse TypeOf RowList(r).GetCell(c) Is Boolean
+        End Function
+
+        Private Shared Function CheckBoxRect(cell As Rectangle) As Rectangle
+            Return New Rectangle(cell.X + (cell.Width - 13) \ 2, cell.Y + (cell.Height - 13) \ 2, 13, 13)
+        End Function
+
+        ''' <summary>Flips a check box cell of an editable grid (click on the box, or space).</summary>
+        Private Sub ToggleCheck(r As Integer, c As Integer)
+            Dim v As Object = RowList(r).GetCell(c)
+            RowList(r).SetCellRaw(c, Not (TypeOf v Is Boolean AndAlso CBool(v)))
+            Repaint()
+            RaiseEvent AfterEdit(Me, New RowColEventArgs(r, c))
+        End Sub
 
         Friend Sub EnsureCols(n As Integer)
             If ColList.Count < n Then SetColCount(n)
@@ -769,7 +795,7 @@ Namespace C1.Win.C1FlexGrid
         End Function
 
         Private Sub StartEditing(r As Integer, c As Integer, typed As String, dropDown As Boolean)
-            If Not CanEdit(r, c) OrElse (m_editor IsNot Nothing AndAlso m_editRow = r AndAlso m_editCol = c) Then Return
+            If Not CanEdit(r, c) OrElse IsBoolCell(r, c) OrElse (m_editor IsNot Nothing AndAlso m_editRow = r AndAlso m_editCol = c) Then Return
             FinishEditing()
             If m_editor IsNot Nothing Then Return
             ShowCell(r, c)
@@ -1200,11 +1226,20 @@ Namespace C1.Win.C1FlexGrid
                             TextRenderer.DrawText(g, "...", Font, br, SystemColors.ControlText, TextFormatFlags.HorizontalCenter Or TextFormatFlags.VerticalCenter)
                             textRc.Width = Math.Max(0, textRc.Width - ButtonWidth)
                         End If
-                        sf.Alignment = CellAlignment(r, c)
-                        If rh > m_rows.DefaultSize Then sf.FormatFlags = 0 Else sf.FormatFlags = StringFormatFlags.NoWrap
-                        Using b As New SolidBrush(fore)
-                            g.DrawString(CellText(RowList(r).GetCell(c), c), CellFont(r, c), b, textRc, sf)
-                        End Using
+                        If IsBoolCell(r, c) Then
+                            Dim v As Object = RowList(r).GetCell(c)
+                            If v Is Nothing OrElse TypeOf v Is Boolean Then
+                                ControlPaint.DrawCheckBox(g, CheckBoxRect(rc), If(TypeOf v Is Boolean AndAlso CBool(v), ButtonState.Checked, ButtonState.Normal) Or ButtonState.Flat)
+                                textRc = Rectangle.Empty
+                            End If
+                        End If
+                        If Not textRc.IsEmpty Then
+                            sf.Alignment = CellAlignment(r, c)
+                            If rh > m_rows.DefaultSize Then sf.FormatFlags = 0 Else sf.FormatFlags = StringFormatFlags.NoWrap
+                            Using b As New SolidBrush(fore)
+                                g.DrawString(CellText(RowList(r).GetCell(c), c), CellFont(r, c), b, textRc, sf)
+                            End Using
+                        End If
                         g.DrawLine(linePen, rc.Right - 1, rc.Top, rc.Right - 1, rc.Bottom - 1)
                         g.DrawLine(linePen, rc.Left, rc.Bottom - 1, rc.Right - 1, rc.Bottom - 1)
                     Next
@@ -1313,6 +1348,7 @@ Namespace C1.Win.C1FlexGrid
             m_sortDown = -1
             Dim buttonClick As Boolean = False
             Dim comboClick As Boolean = False
+            Dim toggle As Boolean = False
             If e.Button = MouseButtons.Left AndAlso h.Col >= 0 Then
                 Dim shift As Boolean = (ModifierKeys And Keys.Shift) <> 0
                 If h.Row = 0 Then
@@ -1328,6 +1364,10 @@ Namespace C1.Win.C1FlexGrid
                     Dim wasCursor As Boolean = h.Row = m_row AndAlso h.Col = m_col
                     buttonClick = wasCursor AndAlso HasCellButton(h.Col) AndAlso e.X >= h.Cell.Right - ButtonWidth
                     comboClick = wasCursor AndAlso HasDropList(h.Col) AndAlso CanEdit(h.Row, h.Col)
+                    If IsBoolCell(h.Row, h.Col) AndAlso CanEdit(h.Row, h.Col) AndAlso CheckBoxRect(h.Cell).Contains(e.Location) Then
+                        toggle = True
+                        comboClick = False
+                    End If
                     If InTreeBox(h.Row, h.Col, h.Cell, e.X) Then
                         Dim nd As Node = RowList(h.Row).m_node
                         nd.Collapsed = Not nd.Collapsed
@@ -1346,6 +1386,7 @@ Namespace C1.Win.C1FlexGrid
             MyBase.OnMouseDown(e)
             If buttonClick Then RaiseEvent CellButtonClick(Me, New RowColEventArgs(h.Row, h.Col))
             If comboClick Then StartEditing(h.Row, h.Col, Nothing, True)
+            If toggle Then ToggleCheck(h.Row, h.Col)
         End Sub
 
         Protected Overrides Sub OnMouseMove(e As MouseEventArgs)
@@ -1434,6 +1475,11 @@ Namespace C1.Win.C1FlexGrid
                 Return
             End If
             If Char.IsControl(e.KeyChar) Then Return
+            If IsBoolCell(m_row, m_col) AndAlso CanEdit(m_row, m_col) AndAlso AutoSearch = AutoSearchEnum.None Then
+                e.Handled = True
+                If e.KeyChar = " "c Then ToggleCheck(m_row, m_col)
+                Return
+            End If
             ' typing searches the column when AutoSearch is on, otherwise it edits the cell
             If AutoSearch = AutoSearchEnum.None AndAlso CanEdit(m_row, m_col) AndAlso Not HasCellButton(m_col) Then
                 e.Handled = True
