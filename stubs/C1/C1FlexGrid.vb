@@ -1053,6 +1053,7 @@ Namespace C1.Win.C1FlexGrid
             Try
                 If needV Then
                     m_vScroll.Minimum = 0
+                    m_vScroll.Value = 0
                     m_vScroll.Maximum = Math.Max(0, m_vis.Count - 1)
                     m_vScroll.LargeChange = page
                     m_vScroll.SmallChange = 1
@@ -1060,6 +1061,7 @@ Namespace C1.Win.C1FlexGrid
                 End If
                 If needH Then
                     m_hScroll.Minimum = 0
+                    m_hScroll.Value = 0
                     m_hScroll.Maximum = Math.Max(0, m_totalWidth - 1)
                     m_hScroll.LargeChange = Math.Max(1, DataWidth())
                     m_hScroll.SmallChange = 20
