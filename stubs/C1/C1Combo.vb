@@ -154,6 +154,7 @@ Namespace C1.Win.C1List
         Public Property DataMode As DataModeEnum
         Public Property AddItemCols As Integer
         Public Property ColumnHeaders As Boolean
+        ''' <summary>True: on leaving, text that is in no row gives way to the chosen row.</summary>
         Public Property LimitToList As Boolean
         Public Property ExtendRightColumn As Boolean
         ''' <summary>True: on leaving, typed text picks the first item it begins.</summary>
@@ -334,7 +335,15 @@ Namespace C1.Win.C1List
                     Next
                 End If
                 If idx < 0 AndAlso AutoCompletion Then idx = FindItem(t, False)
-                If idx >= 0 Then SelectedIndex = idx
+                If idx >= 0 Then
+                    SelectedIndex = idx
+                ElseIf LimitToList AndAlso SelectedIndex >= 0 Then
+                    ' text that is in no row gives way to the chosen row
+                    MyBase.Text = Items(SelectedIndex).ToString()
+                ElseIf SelectedIndex >= 0 Then
+                    SelectedIndex = -1
+                    MyBase.Text = t
+                End If
             End If
             MyBase.OnLostFocus(e)
         End Sub
