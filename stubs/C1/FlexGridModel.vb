@@ -259,7 +259,7 @@ Namespace C1.Win.C1FlexGrid
             End Set
         End Property
 
-        ''' <summary>Type the cell values set from strings are converted to.</summary>
+        ''' <summary>Type the cell values are converted to when set (see C1FlexGrid.Item).</summary>
         Public Property DataType As Type
 
         Public Property Visible As Boolean
