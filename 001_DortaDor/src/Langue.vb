@@ -33,9 +33,9 @@ Public Class ClRAdStocks
     End Property
 
     Public Sub InitBouton(ByRef Bouton_Ref As System.Windows.Forms.Button,
-                          ByVal vIcone As Short,
-                          ByVal vCaption As Short,
-                          ByVal vInfoBulle As Short)
+                          Optional ByVal vIcone As Short = 0,
+                          Optional ByVal vCaption As Short = 0,
+                          Optional ByVal vInfoBulle As Short = 0)
 
         On Error Resume Next
 
