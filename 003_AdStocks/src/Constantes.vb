@@ -1,4 +1,4 @@
-' Names that FrmChoixGrille, FrmRechDS, FrmChoixDArbo and FrmIntervenants use and that no file declared.
+' Names that the forms use and that no file declared.
 Module Constantes
     ' DortaDor resource string ids read through LireChaine: RAdStocks_N is string N.
     Public Enum LC_AdStocks
@@ -63,4 +63,32 @@ Module Constantes
         Equipement = 1
         Intervenant = 2
     End Enum
+    ' FrmEditionLigne's kinds (vgTypeChoixG): each Case of PreChargement shows the group whose fields
+    ' the same number's Case in CmdVa0_Click checks.
+    Public Enum enumTypeCh
+        avivassistant = 1 ' FraEdition0
+        avibs = 2 ' FraEdition13
+        avilots = 3 ' FraEdition3
+        artrapide = 4 ' FraEdition1
+        tach = 5 ' FraEdition4
+        tacheFollowTask = 6 ' FraEdition5
+        tachInEvt = 7 ' FraEdition8
+        act = 8 ' FraEdition6
+        mailing = 9
+        aff = 10 ' FraEdition7
+        avipiece = 11 ' FraEdition10
+        artid = 12
+        evt = 14
+        travaux = 16 ' FraEdition9
+        evtFollowTask = 17
+    End Enum
+
+    ' strTabVocab indexes of the element group and family (vocab nom_grfamel, nom_famel), as FrmChercheEquip reads them.
+    Public Enum TVoc
+        Famille = 5
+        Groupe = 6
+    End Enum
+
+    ' DroitsTLBPieces position of the part requests right (FrmPrincipale enables CmdPiec4 from it).
+    Public Const App1 As Short = 5
 End Module
