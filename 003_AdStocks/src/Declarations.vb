@@ -322,7 +322,7 @@ Erreur:
         objDataSet.Dispose()
     End Sub
     Public Sub RemplirC1Combo(ByRef C1vCombo As C1.Win.C1List.C1Combo, ByVal strTitre As String, ByVal vNomTable As String, ByVal NbChamp As Short, _
-                          ByVal strTitreCols As String, ByVal strListeChamps As String, ByVal ClauseWhere As String, ByVal strOrderBy As String, ByVal Rien As Boolean, ByVal Tout As Boolean, ByVal Nouveau As Boolean, ByVal Chercher As Boolean)
+                          ByVal strTitreCols As String, ByVal strListeChamps As String, ByVal ClauseWhere As String, ByVal strOrderBy As String, ByVal Rien As Boolean, Optional ByVal Tout As Boolean = False, Optional ByVal Nouveau As Boolean = False, Optional ByVal Chercher As Boolean = False)
         Dim objDataSet As DataSet
         Dim strChaine As String
         Dim i As Integer

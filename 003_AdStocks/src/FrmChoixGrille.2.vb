@@ -17,9 +17,9 @@ Partial Friend Class FrmChoixGrille
 
         Obj_Res_AdStocks.InitBouton(CmdPiece, 46, 295)
 
-        Obj_Res_AdStocks.InitToolStrip(TlbChoixG, 1, New Short() {30}, New Short() {75}) 'refermer
+        Obj_Res_AdStocks.InitToolStrip(TlbChoixG, 1, New Short() {0}, New Short() {30}, New Short() {75}) 'refermer
         Obj_Res_AdStocks.InitToolStrip(TlbFonctions0, 2, New Short() {0, 2}, New Short() {39, 40}, New Short() {213, 214})
-        Obj_Res_AdStocks.InitToolStrip(TlbFonctions1, 1, New Short() {41}, New Short() {211})
+        Obj_Res_AdStocks.InitToolStrip(TlbFonctions1, 1, New Short() {0}, New Short() {41}, New Short() {211})
 
         LblPiece.Text = LireChaine(LC_AdStocks.RAdStocks_203) & strTabVocab(VA_Pieces)
 
@@ -59,7 +59,7 @@ Partial Friend Class FrmChoixGrille
                 OuvrirDataSet("select nl_ds,qte_ds,id_mag,id_adr,lignes_ds.id_piece,des_piece,objet from lignes_ds,pieces where lignes_ds.id_piece = pieces.id_piece and id_elem =" & FcStr(strElem) & " and num_ds=" & FcStr(strNumDS) & " order by nl_ds", DsObjet)
                 ' Seven source columns, taken in the select order nl_ds to objet. The index and
                 ' type arrays must stay the same length.
-                RemplirC1FG_DS(C1FGPDS, DsObjet, True, 0, 7, New Short() {0, 1, 2, 3, 4, 5, 6}, New Char() {"N"c, "S"c, "T"c, "T"c, "T"c, "T"c, "T"c})
+                RemplirC1FG_DS(C1FGPDS, DsObjet, 1, 0, 7, New Short() {0, 1, 2, 3, 4, 5, 6}, New Char() {"N"c, "S"c, "T"c, "T"c, "T"c, "T"c, "T"c}, True)
 
                 ' Mid returns an empty string when DroitsTLBPieces is shorter than one character,
                 ' so a missing right hides the toolbar. This check overrides any visibility set
@@ -99,7 +99,7 @@ Partial Friend Class FrmChoixGrille
                 Init_C1FG(C1FGPieces, 2)
 
                 OuvrirDataSet("select priorite,id_rech,des_piece,rechanges.commentaire from rechanges,pieces where rechanges.id_rech = pieces.id_piece and rechanges.id_piece=" & FcStr(strPiece), DsObjet)
-                RemplirC1FG_DS(C1FGPieces, DsObjet, True, 0, 4, New Short() {0, 1, 2, 3}, New Char() {"S"c, "T"c, "T"c, "T"c})
+                RemplirC1FG_DS(C1FGPieces, DsObjet, 1, 0, 4, New Short() {0, 1, 2, 3}, New Char() {"S"c, "T"c, "T"c, "T"c}, True)
 
                 If Mid(DroitsTLBPieces, 1, 1) <> "1" Then
                     TlbChoixG.Visible = False
@@ -140,7 +140,7 @@ Partial Friend Class FrmChoixGrille
                 OuvrirDataSet("select * from catalogues where id_piece=" & FcStr(strPiece), DsObjet)
                 ' Ten source indices for ten grid columns. Catalogue column 1 is skipped, and the
                 ' type codes line up one for one with the indices.
-                RemplirC1FG_DS(C1FGFoConnus, DsObjet, True, 0, 10, New Short() {0, 2, 3, 4, 5, 6, 7, 8, 9, 10}, New Char() {"T"c, "V"c, "N"c, "T"c, "S"c, "T"c, "T"c, "N"c, "N"c, "T"c})
+                RemplirC1FG_DS(C1FGFoConnus, DsObjet, 1, 0, 10, New Short() {0, 2, 3, 4, 5, 6, 7, 8, 9, 10}, New Char() {"T"c, "V"c, "N"c, "T"c, "S"c, "T"c, "T"c, "N"c, "N"c, "T"c}, True)
                 RemplirCboFiltre()
 
             Case VChoixGr_Tarif_Piece
@@ -159,7 +159,7 @@ Partial Friend Class FrmChoixGrille
                 Init_C1FG(C1FGPiEquip, 2)
 
                 OuvrirDataSet("select * from pieces_elem where id_piece = " & FcStr(strPiece) & " order by id_elem", DsObjet)
-                RemplirC1FG_DS(C1FGPiEquip, DsObjet, True, 0, 3, New Short() {1, 2, 3}, New Char() {"T"c, "N"c, "T"c})
+                RemplirC1FG_DS(C1FGPiEquip, DsObjet, 1, 0, 3, New Short() {1, 2, 3}, New Char() {"T"c, "N"c, "T"c}, True)
                 ' The element filter is set before RemplirGrelements fills the element grid.
                 TxtFiltre.Text = vgIdElem
 
@@ -223,7 +223,7 @@ Partial Friend Class FrmChoixGrille
                 Init_C1FG(C1FGPieces, 2)
 
                 OuvrirDataSet("select qte,pieces_elem.id_piece,des_piece,pieces_elem.commentaire from pieces_elem,pieces where pieces_elem.id_piece = pieces.id_piece and id_elem =" & FcStr(strElem), DsObjet)
-                RemplirC1FG_DS(C1FGPieces, DsObjet, True, 0, 4, New Short() {0, 1, 2, 3}, New Char() {"N"c, "T"c, "T"c, "T"c})
+                RemplirC1FG_DS(C1FGPieces, DsObjet, 1, 0, 4, New Short() {0, 1, 2, 3}, New Char() {"N"c, "T"c, "T"c, "T"c}, True)
                 If Mid(DroitsTLBPieces, 1, 1) <> "1" Then
                     TlbChoixG.Visible = False
                 Else
@@ -287,7 +287,7 @@ Partial Friend Class FrmChoixGrille
                 ' Index 12 is des_piece, which comes after every catalogue column in the select.
                 ' It therefore assumes catalogues has exactly 12 columns (0 to 11). The 11 indices
                 ' and 11 type codes must stay the same length, matching the grid's 11 columns.
-                RemplirC1FG_DS(C1FGPieces, DsObjet, True, 0, 11, New Short() {1, 12, 2, 3, 4, 5, 6, 7, 8, 9, 10}, New Char() {"T"c, "T"c, "V"c, "N"c, "T"c, "N"c, "T"c, "T"c, "N"c, "N"c, "T"c})
+                RemplirC1FG_DS(C1FGPieces, DsObjet, 1, 0, 11, New Short() {1, 12, 2, 3, 4, 5, 6, 7, 8, 9, 10}, New Char() {"T"c, "T"c, "V"c, "N"c, "T"c, "N"c, "T"c, "T"c, "N"c, "N"c, "T"c}, True)
 
                 TxtFam0.Text = "*"
                 RemplirGrPieces()

@@ -1,5 +1,6 @@
 Partial Class FrmEditionLigne
     Inherits System.Windows.Forms.Form
+    Private at As Boolean ' set once the form is disposed
 
     'REMARQUE : la procédure suivante est requise par le Concepteur Windows Form
     'Elle peut être modifiée à l'aide du Concepteur Windows Form.  

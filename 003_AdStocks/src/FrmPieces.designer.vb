@@ -1,5 +1,6 @@
 Partial Class FrmPieces
     Inherits System.Windows.Forms.Form
+    Private cb As Boolean ' set once the form is disposed
 
     <System.Diagnostics.DebuggerNonUserCode()>
     Public Sub New()

@@ -29,14 +29,14 @@ Friend Class FrmPlanning
             ' With no stored needs, the limit becomes three months after the start date and the
             ' needs are rebuilt. CalculPlanning then calls this method again with type 1.
             If IsDbNull(vrsDate.Tables(0).Rows(0).Item(0)) Then
-                vdDateLimite = DateAdd(Microsoft.VisualBasic.DateInterval.Month, 3, TxtDate0.Text)
+                vdDateLimite = DateAdd(Microsoft.VisualBasic.DateInterval.Month, 3, CDate(TxtDate0.Text))
                 TxtDate1.Text = AfficheDate(0, vdDateLimite)
                 CalculPlanning()
             Else
                 TxtDate1.Text = AfficheDate(0, vrsDate.Tables(0).Rows(0).Item(0))
                 ' A stored limit earlier than the start date would give a negative week span, so
                 ' it is pushed to three months after the start.
-                If DateTime.Compare(CDate(TxtDate0.Text), CDate(TxtDate1.Text)) > 0 Then TxtDate1.Text = DateAdd(Microsoft.VisualBasic.DateInterval.Month, 3, TxtDate0.Text)
+                If DateTime.Compare(CDate(TxtDate0.Text), CDate(TxtDate1.Text)) > 0 Then TxtDate1.Text = DateAdd(Microsoft.VisualBasic.DateInterval.Month, 3, CDate(TxtDate0.Text))
                 vdDateLimite = CDate(TxtDate1.Text)
             End If
             vrsDate.Dispose()

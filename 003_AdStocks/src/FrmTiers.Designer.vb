@@ -1,5 +1,6 @@
 Partial Class FrmTiers
     Inherits System.Windows.Forms.Form
+    Private ck As Boolean ' set once the form is disposed
 
     <System.Diagnostics.DebuggerNonUserCode()> _
     Public Sub New()
