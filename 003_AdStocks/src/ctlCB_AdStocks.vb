@@ -776,6 +776,59 @@ Public Class ctlCB_AdStocks
         Return strCodif
     End Function
 
+    'Image des barres : str_CB donne les largeurs (en modules) des barres et des espaces, alternés à partir d'une barre,
+    'entre deux zones blanches de iQuietZone modules.
+    Private Function DessinBarres(ByVal Largeur As Integer, ByVal Hauteur As Integer) As Bitmap
+        Dim Img As New Bitmap(Math.Max(Largeur, 1), Math.Max(Hauteur, 1))
+        Dim i As Integer, NbModules As Integer = 2 * iQuietZone, x As Single
+        For i = 1 To Len(str_CB)
+            NbModules = NbModules + Val(Mid(str_CB, i, 1))
+        Next
+        Dim LargModule As Single = Img.Width / NbModules
+        Using g As Graphics = Graphics.FromImage(Img)
+            g.Clear(Color.White)
+            x = iQuietZone * LargModule
+            For i = 1 To Len(str_CB)
+                If i Mod 2 = 1 Then g.FillRectangle(Brushes.Black, x, 0!, CSng(Val(Mid(str_CB, i, 1)) * LargModule), CSng(Img.Height))
+                x = x + Val(Mid(str_CB, i, 1)) * LargModule
+            Next
+        End Using
+        Return Img
+    End Function
+
+    'Composition de l'étiquette (ComposerImpr) : texte du dessus, barres, texte du dessous ; la hauteur laissée par les
+    'barres est partagée entre les deux textes selon leur nombre de lignes. Sans texte, les barres prennent tout.
+    Private Sub CompoEtiq()
+        Dim HautBarres, HautTexte As Integer
+        vEtiqImpr.TexteHaut = RetourneTexteSup()
+        vEtiqImpr.TexteBas = RetourneTexteInf()
+        PasDeTexte = (NbLignesTexteAuDessus + NbLignesTexteEnDessous = 0)
+        If PasDeTexte Then
+            HautBarres = Height
+        Else
+            HautBarres = Math.Min(CInt(HteurBarrespixels), Height)
+            HautTexte = (Height - HautBarres) * NbLignesTexteAuDessus \ (NbLignesTexteAuDessus + NbLignesTexteEnDessous)
+        End If
+        vEtiqImpr.RectangleTH = New Rectangle(0, 0, Width, HautTexte)
+        vEtiqImpr.RectangleImage = New Rectangle(0, HautTexte, Width, HautBarres)
+        vEtiqImpr.RectangleTB = New Rectangle(0, HautTexte + HautBarres, Width, Height - HautTexte - HautBarres)
+        vEtiqImpr.DessinCB = DessinBarres(Width, HautBarres)
+    End Sub
+
+    'Affichage (Redessiner) : l'étiquette composée est dessinée dans Pic_ObjCB.
+    Private Sub Pic_ObjCBPaint()
+        CompoEtiq()
+        Dim Img As New Bitmap(Math.Max(Pic_ObjCB.Width, 1), Math.Max(Pic_ObjCB.Height, 1))
+        Dim Centre As New StringFormat With {.Alignment = StringAlignment.Center, .LineAlignment = StringAlignment.Center}
+        Using g As Graphics = Graphics.FromImage(Img)
+            g.Clear(Color.White)
+            g.DrawString(vEtiqImpr.TexteHaut, Font, Brushes.Black, vEtiqImpr.RectangleTH, Centre)
+            g.DrawImage(vEtiqImpr.DessinCB, vEtiqImpr.RectangleImage)
+            g.DrawString(vEtiqImpr.TexteBas, Font, Brushes.Black, vEtiqImpr.RectangleTB, Centre)
+        End Using
+        Pic_ObjCB.Image = Img
+    End Sub
+
     'Initialisations des propriétés de l'objet
     Private Sub UserControl_Initialize()
         ' With these defaults the bars sit on slot 2 and the coded text on slot 1, so "AdStocks"
