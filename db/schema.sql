@@ -7,12 +7,12 @@
 -- Oracle's TO_DATE gives a DATE with its time part; PostgreSQL's to_date drops the time. The
 -- schema "ora" comes before pg_catalog in the database's search_path, so its to_date wins.
 create schema ora;
+-- (Read in UTC so that no wall-clock time is shifted by a daylight-saving change.)
 create function ora.to_date(text, text) returns timestamp(0) language sql stable strict
-  as 'select pg_catalog.to_timestamp($1, $2)::timestamp(0)';
+  set timezone = 'UTC' as 'select pg_catalog.to_timestamp($1, $2)::timestamp(0)';
 do $$ begin
   execute format('alter database %I set search_path = ora, pg_catalog, public', current_database());
 end $$;
-set search_path = ora, pg_catalog, public;
 
 -- ===================== single-row parameter tables =====================
 create table configuration (
@@ -193,8 +193,10 @@ create table pieces (
   aveclot smallint,                  -- 31
   col32 numeric                      -- 32 unknown (insert writes 0)
 );
+-- unique, not a primary key: a part created with an opening stock and no default store gets a
+-- row with a NULL store (FrmCreaPieces, FrmPieces.5).
 create table stock (id_piece varchar(50), id_mag varchar(20), id_adr varchar(20), qte_stockee numeric,
-                    primary key (id_piece, id_mag, id_adr));
+                    unique (id_piece, id_mag, id_adr));
 create table lots (numlotp varchar(30), id_piece varchar(50), id_mag varchar(20), id_adr varchar(20),
                    daterecept timestamp(0), dateperemp timestamp(0), qteinit numeric, qterest numeric,
                    primary key (numlotp, id_piece, id_mag, id_adr));

@@ -44,6 +44,7 @@ Namespace C1.Win.C1FlexGrid
         Private m_colX() As Integer = {}
         Private m_colW() As Integer = {}
         Private m_totalWidth As Integer
+        Private m_naturalWidth As Integer
         Private m_top As Integer
         Private m_xOff As Integer
         Private m_redraw As Boolean = True
@@ -85,7 +86,12 @@ Namespace C1.Win.C1FlexGrid
             m_cols = New ColumnCollection(Me)
             m_styles = New CellStyleCollection(Me)
             m_tree = New GridTree(Me)
-            RowList.Add(New Row(Me))
+            ' a new grid has 50 rows (row 0 the header) and the cursor on row 1; the designer then
+            ' sets Rows.Count, which brings the cursor back within the rows (to 0 for Count = 1)
+            For i As Integer = 1 To 50
+                RowList.Add(New Row(Me))
+            Next
+            m_row = 1 : m_rowSel = 1
             m_vScroll.Visible = False
             m_hScroll.Visible = False
             m_vScroll.TabStop = False
@@ -292,26 +298,52 @@ Namespace C1.Win.C1FlexGrid
             If row < 0 OrElse row >= RowList.Count Then Throw New ArgumentOutOfRangeException("row", "Invalid row index " & row)
         End Sub
 
-        ''' <summary>A string set in a column with a DataType other than String becomes that type ("" becomes Nothing); a string that does not convert stays a string.</summary>
+        ''' <summary>
+        ''' A value set in a column with a DataType is converted to it: "" becomes Nothing, a Boolean
+        ''' column takes True/False or a number (not 0 = True); a value that does not convert is kept.
+        ''' </summary>
         Private Function ConvertForColumn(row As Integer, col As Integer, value As Object) As Object
             If row = 0 OrElse col >= ColList.Count Then Return value
             Dim t As Type = ColList(col).DataType
-            If t Is Nothing OrElse value Is Nothing OrElse TypeOf value Is DBNull Then Return value
-            If t Is GetType(String) Then
-                If TypeOf value Is String Then Return value
-                Return value.ToString()
+            If t Is Nothing OrElse value Is Nothing OrElse TypeOf value Is DBNull OrElse value.GetType() Is t Then Return value
+            If t Is GetType(String) Then Return value.ToString()
+            If TypeOf value Is String AndAlso CStr(value).Trim() = "" Then Return Nothing
+            If t Is GetType(Boolean) Then
+                Dim b As Boolean, d As Double
+                If TypeOf value Is String Then
+                    If Boolean.TryParse(CStr(value).Trim(), b) Then Return b
+                    If Double.TryParse(CStr(value), NumberStyles.Any, CultureInfo.CurrentCulture, d) Then Return d <> 0
+                    Return value
+                End If
+                If IsNumber(value) Then Return Convert.ToDouble(value) <> 0
+                Return value
             End If
-            If TypeOf value Is String Then
-                Dim s As String = CStr(value)
-                If s.Trim() = "" Then Return Nothing
+            If TypeOf value Is String OrElse IsNumber(value) Then
                 Try
-                    Return Convert.ChangeType(s, t, CultureInfo.CurrentCulture)
+                    Return Convert.ChangeType(value, t, CultureInfo.CurrentCulture)
                 Catch
                     Return value
                 End Try
             End If
             Return value
         End Function
+
+        Private Function IsBoolCell(r As Integer, c As Integer) As Boolean
+            If r < 1 OrElse c < 0 OrElse c >= ColList.Count Then Return False
+            Return ColList(c).DataType Is GetType(Boolean) OrElse TypeOf RowList(r).GetCell(c) Is Boolean
+        End Function
+
+        Private Shared Function CheckBoxRect(cell As Rectangle) As Rectangle
+            Return New Rectangle(cell.X + (cell.Width - 13) \ 2, cell.Y + (cell.Height - 13) \ 2, 13, 13)
+        End Function
+
+        ''' <summary>Flips a check box cell of an editable grid (click on the box, or space).</summary>
+        Private Sub ToggleCheck(r As Integer, c As Integer)
+            Dim v As Object = RowList(r).GetCell(c)
+            RowList(r).SetCellRaw(c, Not (TypeOf v Is Boolean AndAlso CBool(v)))
+            Repaint()
+            RaiseEvent AfterEdit(Me, New RowColEventArgs(r, c))
+        End Sub
 
         Friend Sub EnsureCols(n As Integer)
             If ColList.Count < n Then SetColCount(n)
@@ -343,7 +375,7 @@ Namespace C1.Win.C1FlexGrid
                 RowList.Add(New Row(Me))
             End While
             If RowList.Count > n Then RowList.RemoveRange(n, RowList.Count - n)
-            If m_row >= n Then m_row = If(n > 1, n - 1, -1)
+            If m_row >= n Then m_row = n - 1
             If m_rowSel >= n Then m_rowSel = m_row
             StructureChanged()
         End Sub
@@ -358,7 +390,7 @@ Namespace C1.Win.C1FlexGrid
             ElseIf m_row >= index Then
                 m_row = Math.Min(index, RowList.Count - 1)
             End If
-            If RowList.Count <= 1 Then m_row = -1
+            If m_row >= RowList.Count Then m_row = RowList.Count - 1
             m_rowSel = m_row
             StructureChanged()
         End Sub
@@ -435,7 +467,7 @@ Namespace C1.Win.C1FlexGrid
 #End Region
 
 #Region "Selection"
-        ''' <summary>Cursor row; -1 when there is none, 0 is the header row.</summary>
+        ''' <summary>Cursor row: 0 (the header row) when no data row is chosen, -1 when set so.</summary>
         Public Property Row As Integer
             Get
                 Return m_row
@@ -459,6 +491,7 @@ Namespace C1.Win.C1FlexGrid
                 FinishEditing()
                 m_col = value
                 m_colSel = value
+                m_colRangeActive = True
                 Repaint()
             End Set
         End Property
@@ -484,7 +517,7 @@ Namespace C1.Win.C1FlexGrid
                     If m_row < 1 Then Return False
                     Return r >= Math.Min(m_row, m_rowSel) AndAlso r <= Math.Max(m_row, m_rowSel)
                 Case SelectionModeEnum.ColumnRange
-                    If m_row < 0 AndAlso m_rowSel < 0 AndAlso Not m_colRangeActive Then Return False
+                    If Not m_colRangeActive Then Return False
                     Return c >= Math.Min(m_col, m_colSel) AndAlso c <= Math.Max(m_col, m_colSel)
                 Case Else
                     Return r = m_row AndAlso c = m_col AndAlso r > 0
@@ -563,11 +596,17 @@ Namespace C1.Win.C1FlexGrid
                             w = Math.Max(w, CInt(Math.Ceiling(g.MeasureString(line.TrimEnd(ControlChars.Cr), f).Width)) + extra)
                         Next
                     Next
+                    If m_showSortPosition <> 0 Then w = Math.Max(w, HeaderTextWidth(g, c) + 12)
                     ColList(c).m_width = w + 8
                 Next
             End Using
             StructureChanged()
         End Sub
+
+        Private Function HeaderTextWidth(g As Graphics, c As Integer) As Integer
+            If RowList.Count = 0 Then Return 0
+            Return CInt(Math.Ceiling(g.MeasureString(CellText(RowList(0).GetCell(c), c), Font).Width))
+        End Function
 
         ''' <summary>Makes rows tall enough for their lines of text.</summary>
         Public Sub AutoSizeRows()
@@ -756,7 +795,7 @@ Namespace C1.Win.C1FlexGrid
         End Function
 
         Private Sub StartEditing(r As Integer, c As Integer, typed As String, dropDown As Boolean)
-            If Not CanEdit(r, c) Then Return
+            If Not CanEdit(r, c) OrElse IsBoolCell(r, c) OrElse (m_editor IsNot Nothing AndAlso m_editRow = r AndAlso m_editCol = c) Then Return
             FinishEditing()
             If m_editor IsNot Nothing Then Return
             ShowCell(r, c)
@@ -866,7 +905,16 @@ Namespace C1.Win.C1FlexGrid
         End Sub
 
         Private Sub OnEditorLostFocus(sender As Object, e As EventArgs)
-            If sender Is m_editor AndAlso Not (TypeOf sender Is ComboBox AndAlso DirectCast(sender, ComboBox).DroppedDown) Then FinishEditing()
+            If sender IsNot m_editor Then Return
+            If TypeOf sender Is ComboBox Then
+                ' the drop-down list may take the focus while open: look again once it has settled
+                BeginInvoke(New MethodInvoker(Sub()
+                                                  Dim cb As ComboBox = DirectCast(sender, ComboBox)
+                                                  If m_editor Is cb AndAlso Not cb.DroppedDown AndAlso Not cb.ContainsFocus Then FinishEditing()
+                                              End Sub))
+            Else
+                FinishEditing()
+            End If
         End Sub
 
         Private Sub OnComboClosed(sender As Object, e As EventArgs)
@@ -881,12 +929,10 @@ Namespace C1.Win.C1FlexGrid
             If m_redraw AndAlso Not m_inInit Then Invalidate()
         End Sub
 
+        ''' <summary>Rows, columns or the outline changed: the layout is redone at the next paint.</summary>
         Friend Sub StructureChanged()
             m_dirty = True
-            If m_redraw AndAlso Not m_inInit Then
-                UpdateScrollBars()
-                Invalidate()
-            End If
+            If m_redraw AndAlso Not m_inInit Then Invalidate()
         End Sub
 
         Private Sub EnsureLayout()
@@ -956,6 +1002,7 @@ Namespace C1.Win.C1FlexGrid
                 If ColList(c).Visible Then lastVisible = c
             Next
             m_totalWidth = x
+            m_naturalWidth = x
             If m_extendLastCol AndAlso lastVisible >= 0 Then
                 Dim avail As Integer = ClientSize.Width - If(m_vScroll.Visible, m_vScroll.Width, 0)
                 If x < avail Then m_colW(lastVisible) += avail - x : m_totalWidth = avail
@@ -991,7 +1038,7 @@ Namespace C1.Win.C1FlexGrid
                 Dim w As Integer = ClientSize.Width - If(needV, sbW, 0)
                 Dim h As Integer = ClientSize.Height - HeaderHeight() - If(needH, sbH, 0)
                 needV = m_vis.Count > Math.Max(1, h \ Math.Max(1, m_rows.DefaultSize))
-                needH = m_totalWidth > w AndAlso Not m_extendLastCol OrElse m_totalWidth > w + 1
+                needH = m_naturalWidth > w
             Next
             If m_vScroll.Visible <> needV Then m_vScroll.Visible = needV : m_dirty = True : EnsureLayout()
             m_hScroll.Visible = needH
@@ -1006,6 +1053,7 @@ Namespace C1.Win.C1FlexGrid
             Try
                 If needV Then
                     m_vScroll.Minimum = 0
+                    m_vScroll.Value = 0
                     m_vScroll.Maximum = Math.Max(0, m_vis.Count - 1)
                     m_vScroll.LargeChange = page
                     m_vScroll.SmallChange = 1
@@ -1013,6 +1061,7 @@ Namespace C1.Win.C1FlexGrid
                 End If
                 If needH Then
                     m_hScroll.Minimum = 0
+                    m_hScroll.Value = 0
                     m_hScroll.Maximum = Math.Max(0, m_totalWidth - 1)
                     m_hScroll.LargeChange = Math.Max(1, DataWidth())
                     m_hScroll.SmallChange = 20
@@ -1130,7 +1179,7 @@ Namespace C1.Win.C1FlexGrid
 
         Protected Overrides Sub OnPaint(e As PaintEventArgs)
             If Not m_redraw Then Return
-            EnsureLayout()
+            If m_dirty Then UpdateScrollBars()
             Dim g As Graphics = e.Graphics
             Dim empty As Color = m_styles.EmptyArea.BackColor
             If empty.IsEmpty OrElse empty.A < 255 Then empty = If(Parent IsNot Nothing, Parent.BackColor, SystemColors.Control)
@@ -1179,11 +1228,20 @@ Namespace C1.Win.C1FlexGrid
                             TextRenderer.DrawText(g, "...", Font, br, SystemColors.ControlText, TextFormatFlags.HorizontalCenter Or TextFormatFlags.VerticalCenter)
                             textRc.Width = Math.Max(0, textRc.Width - ButtonWidth)
                         End If
-                        sf.Alignment = CellAlignment(r, c)
-                        If rh > m_rows.DefaultSize Then sf.FormatFlags = 0 Else sf.FormatFlags = StringFormatFlags.NoWrap
-                        Using b As New SolidBrush(fore)
-                            g.DrawString(CellText(RowList(r).GetCell(c), c), CellFont(r, c), b, textRc, sf)
-                        End Using
+                        If IsBoolCell(r, c) Then
+                            Dim v As Object = RowList(r).GetCell(c)
+                            If v Is Nothing OrElse TypeOf v Is Boolean Then
+                                ControlPaint.DrawCheckBox(g, CheckBoxRect(rc), If(TypeOf v Is Boolean AndAlso CBool(v), ButtonState.Checked, ButtonState.Normal) Or ButtonState.Flat)
+                                textRc = Rectangle.Empty
+                            End If
+                        End If
+                        If Not textRc.IsEmpty Then
+                            sf.Alignment = CellAlignment(r, c)
+                            If rh > m_rows.DefaultSize Then sf.FormatFlags = 0 Else sf.FormatFlags = StringFormatFlags.NoWrap
+                            Using b As New SolidBrush(fore)
+                                g.DrawString(CellText(RowList(r).GetCell(c), c), CellFont(r, c), b, textRc, sf)
+                            End Using
+                        End If
                         g.DrawLine(linePen, rc.Right - 1, rc.Top, rc.Right - 1, rc.Bottom - 1)
                         g.DrawLine(linePen, rc.Left, rc.Bottom - 1, rc.Right - 1, rc.Bottom - 1)
                     Next
@@ -1292,6 +1350,7 @@ Namespace C1.Win.C1FlexGrid
             m_sortDown = -1
             Dim buttonClick As Boolean = False
             Dim comboClick As Boolean = False
+            Dim toggle As Boolean = False
             If e.Button = MouseButtons.Left AndAlso h.Col >= 0 Then
                 Dim shift As Boolean = (ModifierKeys And Keys.Shift) <> 0
                 If h.Row = 0 Then
@@ -1307,6 +1366,10 @@ Namespace C1.Win.C1FlexGrid
                     Dim wasCursor As Boolean = h.Row = m_row AndAlso h.Col = m_col
                     buttonClick = wasCursor AndAlso HasCellButton(h.Col) AndAlso e.X >= h.Cell.Right - ButtonWidth
                     comboClick = wasCursor AndAlso HasDropList(h.Col) AndAlso CanEdit(h.Row, h.Col)
+                    If IsBoolCell(h.Row, h.Col) AndAlso CanEdit(h.Row, h.Col) AndAlso CheckBoxRect(h.Cell).Contains(e.Location) Then
+                        toggle = True
+                        comboClick = False
+                    End If
                     If InTreeBox(h.Row, h.Col, h.Cell, e.X) Then
                         Dim nd As Node = RowList(h.Row).m_node
                         nd.Collapsed = Not nd.Collapsed
@@ -1325,6 +1388,7 @@ Namespace C1.Win.C1FlexGrid
             MyBase.OnMouseDown(e)
             If buttonClick Then RaiseEvent CellButtonClick(Me, New RowColEventArgs(h.Row, h.Col))
             If comboClick Then StartEditing(h.Row, h.Col, Nothing, True)
+            If toggle Then ToggleCheck(h.Row, h.Col)
         End Sub
 
         Protected Overrides Sub OnMouseMove(e As MouseEventArgs)
@@ -1394,8 +1458,6 @@ Namespace C1.Win.C1FlexGrid
                 Case Keys.Home : If e.Control Then MoveCursor(-m_vis.Count, 0, ext) Else MoveCursor(0, -ColList.Count, ext)
                 Case Keys.End : If e.Control Then MoveCursor(m_vis.Count, 0, ext) Else MoveCursor(0, ColList.Count, ext)
                 Case Keys.F2 : StartEditing(m_row, m_col, Nothing, True)
-                Case Keys.Enter
-                    If KeyActionEnter <> KeyActionEnum.None Then MoveCursor(1, 0, False)
                 Case Keys.Delete
                     If AllowDelete AndAlso m_row > 0 AndAlso m_selectionMode = SelectionModeEnum.Row Then
                         RemoveRows(Math.Min(m_row, m_rowSel), Math.Abs(m_row - m_rowSel) + 1)
@@ -1408,8 +1470,20 @@ Namespace C1.Win.C1FlexGrid
 
         Protected Overrides Sub OnKeyPress(e As KeyPressEventArgs)
             MyBase.OnKeyPress(e)
-            If e.Handled OrElse m_editor IsNot Nothing OrElse Char.IsControl(e.KeyChar) Then Return
-            If CanEdit(m_row, m_col) AndAlso Not HasCellButton(m_col) Then
+            If e.Handled OrElse m_editor IsNot Nothing Then Return
+            If e.KeyChar = ControlChars.Cr Then
+                ' Enter moves down after the program's KeyPress handlers saw the row it was pressed on
+                If KeyActionEnter <> KeyActionEnum.None Then MoveCursor(1, 0, False)
+                Return
+            End If
+            If Char.IsControl(e.KeyChar) Then Return
+            If IsBoolCell(m_row, m_col) AndAlso CanEdit(m_row, m_col) AndAlso AutoSearch = AutoSearchEnum.None Then
+                e.Handled = True
+                If e.KeyChar = " "c Then ToggleCheck(m_row, m_col)
+                Return
+            End If
+            ' typing searches the column when AutoSearch is on, otherwise it edits the cell
+            If AutoSearch = AutoSearchEnum.None AndAlso CanEdit(m_row, m_col) AndAlso Not HasCellButton(m_col) Then
                 e.Handled = True
                 StartEditing(m_row, m_col, If(HasDropList(m_col), Nothing, e.KeyChar.ToString()), HasDropList(m_col))
             ElseIf AutoSearch <> AutoSearchEnum.None AndAlso m_col >= 0 AndAlso m_col < ColList.Count Then
