@@ -1,26 +1,6 @@
 Imports System.IO
 Imports AdStocks
 
-''' <summary>A database of its own (first-launch rows from db/start.sh) and a working folder whose AdStocks.ini points at it.</summary>
-Public Class BaseDeTest
-    Public ReadOnly Dossier As String
-
-    Public Sub New()
-        Dim racine = Path.GetDirectoryName(GetType(BaseDeTest).Assembly.Location)
-        Do Until File.Exists(Path.Combine(racine, "db", "start.sh"))
-            racine = Path.GetDirectoryName(racine)
-        Loop
-        Const Nom = "adstocks_tests_login"
-        Dim p = Process.Start(New ProcessStartInfo("bash", "db/start.sh " & Nom) With {.WorkingDirectory = racine, .UseShellExecute = False})
-        p.WaitForExit()
-        Assert.Equal(0, p.ExitCode)
-        Dossier = Path.Combine(Path.GetTempPath(), Nom)
-        Directory.CreateDirectory(Dossier)
-        Dim ini = File.ReadAllText(Path.Combine(racine, "AdStocks.ini"))
-        File.WriteAllText(Path.Combine(Dossier, "AdStocks.ini"), Text.RegularExpressions.Regex.Replace(ini, "(SERVEURBDD = [^/\r\n]*/)\w+", "${1}" & Nom))
-    End Sub
-End Class
-
 Public Class AdStocksLoginTests
     Implements IClassFixture(Of BaseDeTest)
 
