@@ -13,6 +13,12 @@ Public Class BasePartages
         Valeur("insert into ad_stockage values ('M1', 'A1', 'Allee 1')")
         Valeur("insert into pieces values ('P-100', null, null, null, null, null, 'Roulement 6204', '1234567890128', null, null, null, '6204-2RS', 12.5, 4, 0, 1, 0, 0, 0, 0, 0, 0, now(), null, 'M1', 'A1', 0, 0, 1, 1, null, 0, 0)")
         Valeur("insert into stock values ('P-100', 'M1', 'A1', 4)")
+        Valeur("insert into elements values ('E1', 'E1', null, null, null, null, null, null, null, null, 'SEC-1', 'Pompe 1', 1, 'Pompe de relevage', 0, 1, '2020-05-01', 'RC-7', null, null)")
+        Valeur("insert into elements values ('E2', 'E1', 'E2', null, null, null, null, null, null, null, null, 'Moteur pompe 1', 2, null, 0, 1, null, null, null, null)")
+        Valeur("insert into pieces_elem values ('P-100', 'E1', 2, 'palier')")
+        Valeur("insert into bs values ('E1', 'BS-1', 'EXT-9', 'Remplacement roulement', 'urgent', now(), now() + interval '7 days', null, 1, 0, 'DUPONT', 0, null, 0, 0, null)")
+        Valeur("insert into lignes_bs values ('E1', 'BS-1', 1, 'P-100', 2, 'cote moteur', 1, 0, null, 'M1', 'A1', 0, null)")
+        Valeur("insert into mvts_pieces values ('P-100', 'Sortie BS', now() - interval '1 day', -1, 4, 12.5, 'E1', null, null, 'M1', 'A1', 'ADS', null, 'BS-1', 2, null, null, null)")
     End Sub
 End Class
 
@@ -61,6 +67,31 @@ Public Class PartagesTests
             Next
         Next
     End Function
+
+    ''' <summary>Runs action while a timer answers the first modal form of type T that shows (another modal may be under it).</summary>
+    Private Shared Sub Repondre(Of T As Form)(answer As Action(Of T), action As Action)
+        Dim minuterie As New Timer With {.Interval = 50}
+        AddHandler minuterie.Tick, Sub()
+                                       For Each f In Application.OpenForms.OfType(Of T)()
+                                           If f.Modal And f.Visible Then
+                                               minuterie.Stop()
+                                               answer(f)
+                                               Exit For
+                                           End If
+                                       Next
+                                   End Sub
+        minuterie.Start()
+        Try
+            action()
+        Finally
+            minuterie.Dispose()
+        End Try
+    End Sub
+
+    ''' <summary>Clicks the item of the right-click menu the program attached to a form.</summary>
+    Private Shared Sub Menu(f As Form, item As ToolStripItem)
+        f.ContextMenuStrip.Items(f.ContextMenuStrip.Items.IndexOf(item)).PerformClick()
+    End Sub
 
     ''' <summary>Logs in and opens the parts form from the STOCKS ACHATS menu.</summary>
     Private Function OuvrirPieces(ByRef p As FrmPrincipale) As FrmPieces
@@ -113,6 +144,87 @@ Public Class PartagesTests
             Assert.Equal(f.Text, titre)
             Assert.Equal(1, pages.Count)
             Assert.InRange(Encre(pages(0), New Rectangle(100, 100, 650, 100)), 50, 5000)
+        Finally
+            Fermer(p, f)
+        End Try
+    End Sub
+
+    ' S69: the parts grid's right-click menu shows the part's info sheet: its fields, stock, planned BS exit and movements.
+    <Fact>
+    Public Sub FichePiece_ChampsStockSortiesPrevuesEtMouvements()
+        Dim p As FrmPrincipale = Nothing
+        Dim f = OuvrirPieces(p)
+        Try
+            Dim titre = "", designation = "", stock = "", prevu = "", histo = ""
+            ClicDroit(f.C1FGPieces)
+            Repondre(Of FrmInformationPiece)(Sub(fi)
+                                                 titre = fi.Text
+                                                 designation = fi.TxtPieces1.Text
+                                                 stock = fi.C1FGStocks(1, 1) & "/" & fi.C1FGStocks(1, 2) & "=" & fi.C1FGStocks(1, 0)
+                                                 prevu = fi.C1FGPrevi(1, 4) & " " & fi.C1FGPrevi(1, 3) & " " & fi.C1FGPrevi(1, 1)
+                                                 histo = fi.C1FGHisto(1, 4) & " " & fi.C1FGHisto(1, 1)
+                                                 fi.TlbPieces.Items(2).PerformClick()
+                                             End Sub, Sub() Menu(f, p.MnuPiecesF1))
+            Assert.Equal(LireChaine(302) & " P-100", titre)
+            Assert.Equal("Roulement 6204", designation)
+            Assert.Equal("M1/A1=4", stock)
+            Assert.Equal("BS-1 E1 2", prevu)
+            Assert.Equal("BS-1 -1", histo)
+        Finally
+            Fermer(p, f)
+        End Try
+    End Sub
+
+    ''' <summary>Logs in and opens the BS form from the SORTIES menu, on every open slip.</summary>
+    Private Function OuvrirBS(ByRef p As FrmPrincipale) As FrmGestionBS
+        p = Base.Connecter()
+        p.CmdPrinci2.PerformClick()
+        p.CmdAcqui2.PerformClick()
+        Application.DoEvents()
+        Return Application.OpenForms.OfType(Of FrmGestionBS)().Last()
+    End Function
+
+    ' S70: the BS grid's right-click menu shows the slip's equipment sheet: its fields, parts and slips.
+    <Fact>
+    Public Sub FicheEquipement_ChampsPiecesEtBS()
+        Dim p As FrmPrincipale = Nothing
+        Dim f = OuvrirBS(p)
+        Try
+            Dim titre = "", champs = "", piece = "", bs = ""
+            ClicDroit(f.C1FGBS)
+            Repondre(Of FrmInformationEquip)(Sub(fe)
+                                                 titre = fe.Text
+                                                 champs = fe.TxtChEquip1.Text & "|" & fe.TxtChEquip2.Text & "|" & fe.TxtChEquip3.Text & "|" & fe.TxtChEquip8.Text
+                                                 piece = fe.C1FGPieces(1, 0) & " " & fe.C1FGPieces(1, 1)
+                                                 bs = fe.C1FGBS(1, 0) & " " & fe.C1FGBS(1, 2)
+                                                 fe.TlbEquip.Items(2).PerformClick()
+                                             End Sub, Sub() Menu(f, p.MnuBSF1))
+            Assert.Equal(LireChaine(785) & " E1", titre)
+            Assert.Equal("Pompe 1|SEC-1|Pompe de relevage|RC-7", champs)
+            Assert.Equal("P-100 2", piece)
+            Assert.Equal("BS-1 Remplacement roulement", bs)
+        Finally
+            Fermer(p, f)
+        End Try
+    End Sub
+
+    ' S71: the BS grid's right-click menu shows the slip's sheet: header, state, lines and movements.
+    <Fact>
+    Public Sub FicheBS_EnteteLignesEtMouvements()
+        Dim p As FrmPrincipale = Nothing
+        Dim f = OuvrirBS(p)
+        Try
+            Dim entete = "", ligne = "", histo = ""
+            ClicDroit(f.C1FGBS)
+            Repondre(Of FrmInfoBS)(Sub(fb)
+                                       entete = fb.TxtModop0.Text & "|" & fb.TxtModop1.Text & "|" & fb.TxtModop2.Text & "|" & fb.TxtModop3.Text & "|" & fb.TxtModop4.Text & "|" & fb.TxtModop10.Text
+                                       ligne = fb.C1FGLignes(1, 1) & " " & fb.C1FGLignes(1, 2) & " " & fb.C1FGLignes(1, 3) & " " & fb.C1FGLignes(1, 4)
+                                       histo = fb.C1FGHisto(1, 1) & " " & fb.C1FGHisto(1, 2)
+                                       fb.TlbBS.Items(0).PerformClick()
+                                   End Sub, Sub() Menu(f, p.MnuBSF3))
+            Assert.Equal("BS-1|E1|EXT-9|Remplacement roulement|DUPONT|" & LireChaine(171), entete)
+            Assert.Equal("P-100 Roulement 6204 2 1", ligne)
+            Assert.Equal("P-100 -1", histo)
         Finally
             Fermer(p, f)
         End Try
