@@ -1,0 +1,434 @@
+Imports System.Drawing
+Imports System.Reflection
+Imports Npgsql
+Imports Adm = Admin_AdStocks
+
+''' <summary>Admin jobs A2–A13 driven from the admin window's own controls, checked in the database.</summary>
+Public Class AdminJobsTests
+    Implements IClassFixture(Of AdminDb), IDisposable
+
+    Private ReadOnly mdp As Adm.frmMdP
+    Private ReadOnly admin As Adm.FrmAdmin_AdStocks
+
+    ' Each test starts behind the login: the pre-filled administrator (ADS/ADS) and OK, as the user does.
+    Public Sub New(db As AdminDb)
+        Adm.vgFrmPrincipale = Nothing
+        mdp = New Adm.frmMdP
+        mdp.Show()
+        mdp.CmdVA0.PerformClick()
+        admin = Adm.vgFrmPrincipale
+        Assert.NotNull(admin)
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        admin.Close()
+        mdp.Close()
+    End Sub
+
+#Region "Helpers"
+
+    Private Function Cnx() As NpgsqlConnection
+        ' The server the login read from AdStocks.ini: host:port/base.
+        Dim hote() As String = Adm.NomServeur.Split("/"c)(0).Split(":"c)
+        Dim c As New NpgsqlConnection("Host=" & hote(0) & ";Port=" & hote(1) & ";Database=" & AdminDb.Nom &
+                                      ";Username=" & Adm.NomUser & ";Password=" & Adm.PasswordUser)
+        c.Open()
+        Return c
+    End Function
+
+    ''' <summary>Runs sql with @p0, @p1... bound to args; returns the first column of the first row (or Nothing).</summary>
+    Private Function Sql(requete As String, ParamArray args() As Object) As Object
+        Using c As NpgsqlConnection = Cnx(), cmd As New NpgsqlCommand(requete, c)
+            For i As Integer = 0 To args.Length - 1
+                cmd.Parameters.AddWithValue("p" & i, If(args(i), DBNull.Value))
+            Next
+            Dim r As Object = cmd.ExecuteScalar()
+            Return If(TypeOf r Is DBNull, Nothing, r)
+        End Using
+    End Function
+
+    Private Function Nombre(requete As String, ParamArray args() As Object) As Long
+        Return CLng(Sql(requete, args))
+    End Function
+
+    ''' <summary>Runs action while each modal form that opens is answered in turn by clicking the next button of boutons;
+    ''' returns the texts the forms showed.</summary>
+    Private Function Repondre(action As Action, ParamArray boutons() As String) As List(Of String)
+        Dim textes As New List(Of String)
+        Dim t As New System.Windows.Forms.Timer With {.Interval = 50}
+        AddHandler t.Tick, Sub()
+                               If textes.Count >= boutons.Length Then Return
+                               For Each f As Form In Application.OpenForms
+                                   If f.Modal AndAlso f.Visible Then
+                                       textes.Add(f.Controls.Find("lblTexte", True)(0).Text)
+                                       Ui.Click(f, boutons(textes.Count - 1))
+                                       Exit For
+                                   End If
+                               Next
+                           End Sub
+        t.Start()
+        Try
+            action()
+        Finally
+            t.Stop()
+            t.Dispose()
+        End Try
+        Return textes
+    End Function
+
+    Private Sub Menu(i As Integer)
+        admin.TlbPrincipale.Items(i).PerformClick()
+    End Sub
+
+    ''' <summary>A click on a label, as the mouse gives it (labels have no PerformClick).</summary>
+    Private Shared Sub Cliquer(c As Control)
+        GetType(Control).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(c, {EventArgs.Empty})
+    End Sub
+
+    ''' <summary>Picks a user in the list as a click does: focus and selection.</summary>
+    Private Sub ChoisirUtil(nom As String, prenom As String)
+        For Each it As ListViewItem In admin.LstvUtil.Items
+            If it.Text = nom AndAlso it.SubItems(1).Text = prenom Then
+                it.Focused = True
+                it.Selected = True
+                Return
+            End If
+        Next
+        Assert.Fail("user " & nom & " " & prenom & " not listed")
+    End Sub
+
+    Private Sub AjouterUtil(id As String, nom As String, prenom As String, mdpUtil As String, droits As String)
+        Sql("insert into utilisateurs values(@p0,@p1,@p2,@p3,0,0,@p4,0,'0102','0607','x@y.z',1,0,2500,1)", id, nom, prenom, mdpUtil, droits)
+    End Sub
+
+    Private Function Jour(d As Date) As String
+        Return d.ToString(Adm.FormatDateEcr)
+    End Function
+
+#End Region
+
+#Region "A2, A3: quit, connection settings"
+
+    ' A2: Cancel on the login closes it without opening the admin window.
+    <Fact>
+    Public Sub Quitter_AnnulerLogin_FermeSansAdmin()
+        Adm.vgFrmPrincipale = Nothing
+        Dim login As New Adm.frmMdP
+        login.Show()
+        login.CmdVA1.PerformClick()
+        Assert.True(login.IsDisposed)
+        Assert.Null(Adm.vgFrmPrincipale)
+    End Sub
+
+    ' A3: the database frame shows the INI's settings; Validate only says so (message 205), Cancel puts typed text back.
+    <Fact>
+    Public Sub Connexion_AfficheLesReglagesDeLIni()
+        admin.TlbPrincipale.Items(2).PerformClick()
+        Menu(0)
+        Assert.True(admin.FraMenu0.Visible)
+        Assert.Equal(AdminDb.Nom, admin.TxtBdd0.Text)
+        Assert.EndsWith("/" & AdminDb.Nom, admin.TxtBdd1.Text)
+        Assert.Equal(Adm.NomUser, admin.TxtBdd2.Text)
+        Assert.False(admin.CmdBdd.Visible)
+        admin.TxtBdd2.Text = "autre"
+        Dim textes As List(Of String) = Repondre(Sub() admin.CmdVA0.PerformClick(), "CmdOK")
+        Assert.Equal({Adm.LireChaine(205)}, textes)
+        admin.CmdVA1.PerformClick()
+        Assert.Equal(Adm.NomUser, admin.TxtBdd2.Text)
+    End Sub
+
+#End Region
+
+#Region "A4, A5: purges"
+
+    ' A4: stock history before the date goes (movements, part requests, closed exit slips), in one transaction with the new limit.
+    <Fact>
+    Public Sub PurgeHistorique_SupprimeAvantLaDate()
+        Sql("update configuration set limsuprhisto=@p0", #1/1/2001#)
+        Sql("insert into mvts_pieces (id_piece,date_ev) values ('A4',@p0),('A4',@p1)", #3/1/2001#, #3/1/2003#)
+        Sql("insert into dempieces (id_piece,d_besoin,qt_cde,qte_recue) values ('A4',@p0,0,0),('A4',@p1,0,0)", #3/1/2001#, #3/1/2003#)
+        Sql("insert into bs (id_elem,num_bs,dldem,etat) values ('A4','1',@p0,2),('A4','2',@p0,1),('A4','3',@p1,2)", #3/1/2001#, #3/1/2003#)
+        Menu(2)
+        Assert.Equal(Jour(#1/1/2001#), admin.TxtPurge0.Text)
+        admin.ChkPurge0.Checked = True
+        admin.TxtPurge2.Text = Jour(#1/1/2002#)
+        Dim textes As List(Of String) = Repondre(Sub() admin.CmdVA0.PerformClick(), "CmdOuiNon0", "CmdOK")
+        Assert.Equal({Adm.LireChaine(107), Adm.LireChaine(110)}, textes)
+        Assert.Equal(1, Nombre("select count(*) from mvts_pieces where id_piece='A4'"))
+        Assert.Equal(#3/1/2003#, Sql("select date_ev from mvts_pieces where id_piece='A4'"))
+        Assert.Equal(#3/1/2003#, Sql("select d_besoin from dempieces where id_piece='A4'"))
+        Assert.Equal("2,3", Sql("select string_agg(num_bs,',' order by num_bs) from bs where id_elem='A4'"))
+        Assert.Equal(#1/1/2002#, Sql("select limsuprhisto from configuration"))
+        Assert.Equal(Jour(#1/1/2002#), admin.TxtPurge0.Text)
+        Assert.False(admin.ChkPurge0.Checked)
+    End Sub
+
+    ' A5: closed orders, budgets and audits before the date go, with the new limit.
+    <Fact>
+    Public Sub PurgeCommandes_SupprimeAvantLaDate()
+        Sql("update configuration set limsuprcde=@p0", #1/1/2001#)
+        Sql("insert into commandes (n_cde,dcde,etat_cde) values ('A5-1',@p0,5),('A5-2',@p0,4),('A5-3',@p1,6)", #3/1/2001#, #3/1/2003#)
+        Sql("insert into budgets_cdes (id_cptimp,date_inf,date_sup) values ('A5',@p0,@p0),('A5',@p0,@p1)", #3/1/2001#, #3/1/2003#)
+        Sql("insert into audits (id_tiers,dh_audit) values ('A5',@p0),('A5',@p1)", #3/1/2001#, #3/1/2003#)
+        Menu(2)
+        Assert.Equal(Jour(#1/1/2001#), admin.TxtPurge1.Text)
+        admin.ChkPurge1.Checked = True
+        admin.TxtPurge3.Text = Jour(#1/1/2002#)
+        Dim textes As List(Of String) = Repondre(Sub() admin.CmdVA0.PerformClick(), "CmdOuiNon0", "CmdOK")
+        Assert.Equal({Adm.LireChaine(109), Adm.LireChaine(111)}, textes)
+        Assert.Equal("A5-2,A5-3", Sql("select string_agg(n_cde,',' order by n_cde) from commandes where n_cde like 'A5%'"))
+        Assert.Equal(#3/1/2003#, Sql("select date_sup from budgets_cdes where id_cptimp='A5'"))
+        Assert.Equal(#3/1/2003#, Sql("select dh_audit from audits where id_tiers='A5'"))
+        Assert.Equal(#1/1/2002#, Sql("select limsuprcde from configuration"))
+    End Sub
+
+    ' A purge runs only with its box ticked and a date later than the current limit; answering No changes nothing.
+    <Fact>
+    Public Sub Purge_SeulementCocheeApresLaLimiteEtConfirmee()
+        Sql("update configuration set limsuprhisto=@p0, limsuprcde=@p0", #1/1/2010#)
+        Sql("insert into mvts_pieces (id_piece,date_ev) values ('R4',@p0)", #3/1/2009#)
+        Sql("insert into audits (id_tiers,dh_audit) values ('R5',@p0)", #3/1/2009#)
+        Menu(2)
+        ' Box unticked, later date: no dialogue, nothing deleted.
+        admin.TxtPurge2.Text = Jour(#1/1/2011#)
+        ' Box ticked, date not later than the limit.
+        admin.ChkPurge1.Checked = True
+        admin.TxtPurge3.Text = Jour(#1/1/2010#)
+        Assert.Empty(Repondre(Sub() admin.CmdVA0.PerformClick(), "CmdOK"))
+        ' Box ticked, later date, but No to the confirmation.
+        admin.ChkPurge0.Checked = True
+        admin.ChkPurge1.Checked = False
+        Assert.Equal({Adm.LireChaine(107)}, Repondre(Sub() admin.CmdVA0.PerformClick(), "CmdOuiNon1"))
+        Assert.Equal(1, Nombre("select count(*) from mvts_pieces where id_piece='R4'"))
+        Assert.Equal(1, Nombre("select count(*) from audits where id_tiers='R5'"))
+        Assert.Equal(#1/1/2010#, Sql("select limsuprhisto from configuration"))
+        Assert.Equal(#1/1/2010#, Sql("select limsuprcde from configuration"))
+        ' Cancel clears the entries and the boxes.
+        admin.CmdVA1.PerformClick()
+        Assert.Equal("", admin.TxtPurge2.Text)
+        Assert.False(admin.ChkPurge0.Checked)
+    End Sub
+
+#End Region
+
+#Region "A6: e-mail method"
+
+    ' A6: the external command method (2) with its phrases is written to conf_email.
+    <Fact>
+    Public Sub MethodeMessage_LigneDeCommande()
+        Sql("update conf_email set typeenvoi=0, server_smtp=@p0", "127.0.0.1")
+        Menu(4)
+        Assert.True(admin.RdbMethMess0.Checked)
+        Assert.Equal("127.0.0.1", admin.TxtEmail0.Text)
+        admin.RdbMethMess2.PerformClick()
+        Assert.True(admin.FraMethMess1.Visible)
+        Assert.True(admin.TxtEmail4.Visible)
+        admin.TxtEmail4.Text = "mailer"
+        admin.TxtEmail5.Text = "-to"
+        admin.TxtEmail6.Text = "-cc"
+        admin.TxtEmail7.Text = "-s"
+        admin.TxtEmail8.Text = "-b"
+        admin.TxtEmail9.Text = "-a"
+        admin.TxtEmail10.Text = "-x"
+        admin.TxtEmail11.Text = ";"
+        admin.CmdVA0.PerformClick()
+        Assert.Equal("2|mailer|-to|-cc|-s|-b|-a|-x|;", Sql("select concat_ws('|',typeenvoi,phrase_cde,phrase_desti,phrase_cc,phrase_sujet,phrase_corps,phrase_pj,phrase_fin,sep_desti) from conf_email"))
+    End Sub
+
+    ' SMTP with authentication keeps server, port, user and password; a non-numeric port is stored as 25; Cancel reloads.
+    <Fact>
+    Public Sub MethodeMessage_SmtpAuthentifie()
+        Menu(4)
+        admin.RdbMethMess0.PerformClick()
+        Assert.True(admin.FraMethMess0.Visible)
+        admin.TxtEmail0.Text = "smtp.test"
+        admin.TxtEmail3.Text = "port"
+        admin.ChkAuth.Checked = True
+        admin.TxtEmail1.Text = "moi"
+        admin.TxtEmail2.Text = "secret"
+        admin.CmdVA0.PerformClick()
+        Assert.Equal("0|smtp.test|25|1|moi|secret", Sql("select concat_ws('|',typeenvoi,server_smtp,numportsmtp,auth,user_smtp,passw_smtp) from conf_email"))
+        admin.TxtEmail0.Text = "autre"
+        admin.CmdVA1.PerformClick()
+        Assert.Equal("smtp.test", admin.TxtEmail0.Text)
+        Assert.True(admin.ChkAuth.Checked)
+    End Sub
+
+#End Region
+
+#Region "A7–A10: users"
+
+    ' A7: picking a user shows its fields and its rights as colours (0 red, 1 green, 2 blue).
+    <Fact>
+    Public Sub Utilisateurs_Consulter()
+        AjouterUtil("PWA7NOM", "A7NOM", "Luc", "PW", "012" & New String("0"c, 57))
+        Menu(5)
+        Assert.True(admin.FraMenu4.Visible)
+        ChoisirUtil("A7NOM", "Luc")
+        Assert.Equal("A7NOM", admin.TxtUtil0.Text)
+        Assert.Equal("Luc", admin.TxtUtil1.Text)
+        Assert.Equal("PW", admin.TxtUtil2.Text)
+        Assert.Equal("0102", admin.TxtUtil3.Text)
+        Assert.Equal("x@y.z", admin.TxtUtil5.Text)
+        Assert.True(admin.ChkIdUtil0.Checked)
+        Assert.False(admin.ChkIdUtil3.Checked)
+        Assert.Equal("2500", admin.TxtUtil6.Text)
+        Assert.Equal(Color.Red, admin.LblDroitsM1_0.ForeColor)
+        Assert.Equal(Color.Green, admin.LblDroitsM1_1.ForeColor)
+        Assert.Equal(Color.Blue, admin.LblDroitsM1_2.ForeColor)
+        ' Rights can't be changed while only consulting.
+        Cliquer(admin.LblDroitsM1_0)
+        Assert.Equal(Color.Red, admin.LblDroitsM1_0.ForeColor)
+    End Sub
+
+    ' A8: a new user with options and rights is inserted with id password+name and its 60-character rights string.
+    <Fact>
+    Public Sub Utilisateurs_Creer()
+        Menu(5)
+        admin.TlbUtil.Items(0).PerformClick()
+        Assert.True(admin.FraUtil.Enabled)
+        admin.TxtUtil0.Text = "a8nom"
+        admin.TxtUtil1.Text = "Anne"
+        admin.TxtUtil2.Text = "pw8"
+        admin.TxtUtil5.Text = "anne@ici"
+        admin.OptBLangue1.Checked = True
+        admin.ChkIdUtil1.Checked = True
+        admin.ChkIdUtil2.Checked = True
+        admin.TxtUtil6.Text = "1500"
+        ' Green -> red on one right, green -> red -> blue on another, and the whole menu-5 group to red.
+        Cliquer(admin.LblDroitsM1_1)
+        Cliquer(admin.LblDroitsM2_0)
+        Cliquer(admin.LblDroitsM2_0)
+        Cliquer(admin.LblTitreDroit4)
+        admin.CmdVA0.PerformClick()
+        Assert.Equal("PW8A8NOM|A8NOM|Anne|PW8|1|0|0|anne@ici|0|1|1500|1",
+                     Sql("select concat_ws('|',id_util,nom,prenom,mdp,langage,col5,dr_admin,email,logi,imprime,ca_sign,col14) from utilisateurs where nom='A8NOM'"))
+        Assert.Equal("1011000000" & "2111100000" & "1110000000" & "1100000000" & "0000000000" & "0000000000",
+                     Sql("select droits from utilisateurs where nom='A8NOM'"))
+        Assert.False(admin.FraUtil.Enabled)
+        Assert.True(admin.TlbPrincipale.Enabled)
+    End Sub
+
+    ' A9: modifying a user rewrites its row; a new password gives a new id_util.
+    <Fact>
+    Public Sub Utilisateurs_Modifier()
+        AjouterUtil("PWA9NOM", "A9NOM", "Paul", "PW", New String("1"c, 60))
+        Menu(5)
+        ChoisirUtil("A9NOM", "Paul")
+        admin.TlbUtil.Items(2).PerformClick()
+        admin.TxtUtil2.Text = "neuf"
+        admin.TxtUtil3.Text = "0999"
+        admin.ChkIdUtil3.Checked = True
+        admin.ChkIdUtil2.Checked = False
+        Cliquer(admin.LblDroitsM3_2)
+        admin.CmdVA0.PerformClick()
+        Assert.Equal(0, Nombre("select count(*) from utilisateurs where id_util='PWA9NOM'"))
+        Assert.Equal("NEUFA9NOM|NEUF|0999|1|-1",
+                     Sql("select concat_ws('|',id_util,mdp,numtel,dr_admin,ca_sign) from utilisateurs where nom='A9NOM'"))
+        Assert.Equal("1111000000" & "1111100000" & "1100000000", Left(CStr(Sql("select droits from utilisateurs where nom='A9NOM'")), 30))
+    End Sub
+
+    ' A10: deleting a user, after Yes, removes that row only (a namesake with another first name stays).
+    <Fact>
+    Public Sub Utilisateurs_Supprimer()
+        AjouterUtil("PWA10", "A10NOM", "Eve", "PW", New String("1"c, 60))
+        AjouterUtil("QWA10", "A10NOM", "Ida", "QW", New String("1"c, 60))
+        Menu(5)
+        Dim avant As Long = Nombre("select count(*) from utilisateurs")
+        ChoisirUtil("A10NOM", "Eve")
+        Assert.Equal({Adm.LireChaine(83)}, Repondre(Sub() admin.TlbUtil.Items(4).PerformClick(), "CmdOuiNon0"))
+        Assert.Equal(0, Nombre("select count(*) from utilisateurs where id_util='PWA10'"))
+        Assert.Equal(avant - 1, Nombre("select count(*) from utilisateurs"))
+        Assert.Equal(avant - 1, admin.LstvUtil.Items.Count)
+    End Sub
+
+    ' The user rules: missing name/first name/password gives 84, a taken name + first name gives 85 (create and modify),
+    ' No to the delete keeps the row, and the last user can't be deleted (81).
+    <Fact>
+    Public Sub Utilisateurs_Regles()
+        AjouterUtil("PWR1", "R1NOM", "Zoe", "PW", New String("1"c, 60))
+        AjouterUtil("PWR2", "R2NOM", "Zoe", "PW", New String("1"c, 60))
+        Menu(5)
+        Dim avant As Long = Nombre("select count(*) from utilisateurs")
+        admin.TlbUtil.Items(0).PerformClick()
+        admin.TxtUtil0.Text = "r1nom"
+        admin.TxtUtil1.Text = "Zoe"
+        Assert.Equal({Adm.LireChaine(84)}, Repondre(Sub() admin.CmdVA0.PerformClick(), "CmdOK"))
+        admin.TxtUtil2.Text = "autre"
+        Assert.Equal({Adm.LireChaine(85)}, Repondre(Sub() admin.CmdVA0.PerformClick(), "CmdOK"))
+        Assert.Equal(avant, Nombre("select count(*) from utilisateurs"))
+        admin.CmdVA1.PerformClick()
+        ChoisirUtil("R2NOM", "Zoe")
+        admin.TlbUtil.Items(2).PerformClick()
+        admin.TxtUtil0.Text = "R1NOM"
+        Assert.Equal({Adm.LireChaine(85)}, Repondre(Sub() admin.CmdVA0.PerformClick(), "CmdOK"))
+        admin.CmdVA1.PerformClick()
+        Assert.Equal("R2NOM", Sql("select nom from utilisateurs where id_util='PWR2'"))
+        ChoisirUtil("R2NOM", "Zoe")
+        Repondre(Sub() admin.TlbUtil.Items(4).PerformClick(), "CmdOuiNon1")
+        Assert.Equal(avant, Nombre("select count(*) from utilisateurs"))
+        ' Down to one user: deleting is refused.
+        Sql("delete from utilisateurs where id_util<>'ADSADS'")
+        Menu(5)
+        Assert.Equal({Adm.LireChaine(81)}, Repondre(Sub() admin.TlbUtil.Items(4).PerformClick(), "CmdOK"))
+        Assert.Equal(1, Nombre("select count(*) from utilisateurs"))
+    End Sub
+
+#End Region
+
+#Region "A11–A13: parameters"
+
+    ' A11: the 18 vocabulary terms are written back in box order by the one Validate.
+    <Fact>
+    Public Sub Parametres_Vocabulaire()
+        Menu(6)
+        Assert.True(admin.FraMenu5.Visible)
+        Assert.Equal("Equipement", admin.TxtVocab0.Text)
+        admin.TxtVocab0.Text = "Machine"
+        admin.TxtVocab17.Text = "Retours"
+        admin.CmdVA0.PerformClick()
+        Assert.Equal("Machine|Zone|Retours", Sql("select concat_ws('|',nom_elem,nom_zone,nom_cc_bs) from vocab"))
+    End Sub
+
+    ' A12: the general options go to configuration (and the signature to conf_email when it is used).
+    <Fact>
+    Public Sub Parametres_Options()
+        Menu(6)
+        admin.TxtParam12.Text = "Commande"
+        admin.TxtParam1.Text = "Cordialement"
+        admin.ChkParam2.Checked = True
+        admin.TxtParam13.Text = "Le magasin"
+        admin.ChkParam0.Checked = True
+        admin.TxtParam2.Text = "9"
+        admin.TxtParam8.Text = "echange"
+        admin.ChkParam4.Checked = True
+        admin.ChkParam5.Checked = True
+        admin.TxtParam9.Text = "x"
+        admin.CmdVA0.PerformClick()
+        Assert.Equal("Commande|Cordialement|1|1|0|3|echange|2|1|1",
+                     Sql("select concat_ws('|',tit_em_cde,sign_mail,util_sign,rspplages,ireserv1,gest_acha,modele_pj,util_cb,util_bl,gest_rech) from configuration"))
+        Assert.Equal("Le magasin", Sql("select email_sign from conf_email"))
+    End Sub
+
+    ' A13: the supplier-rating rules; a bonus with a non-numeric note is stored as none.
+    <Fact>
+    Public Sub Parametres_ReglesNotes()
+        Menu(6)
+        Assert.Equal("10", admin.TxtParam3.Text)
+        admin.TxtParam3.Text = "12"
+        admin.CboParam0.SelectedIndex = 1
+        admin.TxtParam4.Text = "15"
+        admin.CboParam1.SelectedIndex = 0
+        admin.TxtParam5.Text = "2"
+        admin.TxtParam6.Text = "?"
+        admin.CboParam2.SelectedIndex = 1
+        admin.TxtParam7.Text = "3"
+        admin.CboParam3.SelectedIndex = 2
+        admin.CmdVA0.PerformClick()
+        Assert.Equal("12|1|15|0|2|||||2",
+                     Sql("select concat_ws('|',note_inti,gestion_note_glob,note_bonus,loi_bonus,point_bonus,coalesce(note_malus::text,''),coalesce(loi_malus::text,''),coalesce(point_malus::text,''),'',g_audit_tiers) from reglesnotes"))
+    End Sub
+
+#End Region
+
+End Class
