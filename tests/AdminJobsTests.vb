@@ -12,6 +12,8 @@ Public Class AdminJobsTests
 
     ' Each test starts behind the login: the pre-filled administrator (ADS/ADS) and OK, as the user does.
     Public Sub New(db As AdminDb)
+        ' As in a freshly started program, the shared yes/no dialogue hasn't been shown yet.
+        Adm.My.MyProject.Forms.FrmDialogue = Nothing
         Adm.vgFrmPrincipale = Nothing
         mdp = New Adm.frmMdP
         mdp.Show()
@@ -154,6 +156,8 @@ Public Class AdminJobsTests
         admin.TxtPurge2.Text = Jour(#1/1/2002#)
         Dim textes As List(Of String) = Repondre(Sub() admin.CmdVA0.PerformClick(), "CmdOuiNon0", "CmdOK")
         Assert.Equal({Adm.LireChaine(107), Adm.LireChaine(110)}, textes)
+        ' The window is usable again once both boxes are closed.
+        Assert.True(admin.Enabled)
         Assert.Equal(1, Nombre("select count(*) from mvts_pieces where id_piece='A4'"))
         Assert.Equal(#3/1/2003#, Sql("select date_ev from mvts_pieces where id_piece='A4'"))
         Assert.Equal(#3/1/2003#, Sql("select d_besoin from dempieces where id_piece='A4'"))
@@ -337,6 +341,7 @@ Public Class AdminJobsTests
         Dim avant As Long = Nombre("select count(*) from utilisateurs")
         ChoisirUtil("A10NOM", "Eve")
         Assert.Equal({Adm.LireChaine(83)}, Repondre(Sub() admin.TlbUtil.Items(4).PerformClick(), "CmdOuiNon0"))
+        Assert.True(admin.Enabled)
         Assert.Equal(0, Nombre("select count(*) from utilisateurs where id_util='PWA10'"))
         Assert.Equal(avant - 1, Nombre("select count(*) from utilisateurs"))
         Assert.Equal(avant - 1, admin.LstvUtil.Items.Count)

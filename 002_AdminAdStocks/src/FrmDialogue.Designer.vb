@@ -28,6 +28,7 @@
 		'CmdOuiNon0
 		'
 		Me.CmdOuiNon0.BackColor = System.Drawing.SystemColors.Control
+		Me.CmdOuiNon0.DialogResult = System.Windows.Forms.DialogResult.OK
 		Me.CmdOuiNon0.ForeColor = System.Drawing.SystemColors.ControlText
 		Me.CmdOuiNon0.Location = New System.Drawing.Point(184, 88)
 		Me.CmdOuiNon0.Name = "CmdOuiNon0"
