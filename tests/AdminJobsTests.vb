@@ -347,6 +347,20 @@ Public Class AdminJobsTests
         Assert.Equal(avant - 1, admin.LstvUtil.Items.Count)
     End Sub
 
+    ' A signing limit is an amount: it is stored as typed, above 32767 and with decimals.
+    <Fact>
+    Public Sub Utilisateurs_MontantDeSignatureGardeSaValeur()
+        Menu(5)
+        admin.TlbUtil.Items(0).PerformClick()
+        admin.TxtUtil0.Text = "SIGNE"
+        admin.TxtUtil1.Text = "Max"
+        admin.TxtUtil2.Text = "PW"
+        admin.ChkIdUtil2.Checked = True
+        admin.TxtUtil6.Text = (45000.5).ToString()
+        admin.CmdVA0.PerformClick()
+        Assert.Equal(45000.5D, Sql("select ca_sign from utilisateurs where nom='SIGNE'"))
+    End Sub
+
     ' The user rules: missing name/first name/password gives 84, a taken name + first name gives 85 (create and modify),
     ' No to the delete keeps the row, and the last user can't be deleted (81).
     <Fact>

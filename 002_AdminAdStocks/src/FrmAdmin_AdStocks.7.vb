@@ -6,7 +6,8 @@ Partial Friend Class FrmAdmin_AdStocks
     Private Sub CmdVA0_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles CmdVA0.Click
         Dim numModele As Single
         Dim ds As DataSet
-        Dim langue, drAdmin, logi, imprime, caSign, utilCB, gestRech, rspPlages, utilSign As Short
+        Dim langue, drAdmin, logi, imprime, utilCB, gestRech, rspPlages, utilSign As Short
+        Dim caSign As Single
         Dim noeud As TreeNode
         Dim ancienIdUtil, nomNoeud, noteBonus, loiBonus, pointBonus, noteMalus, loiMalus, pointMalus As String
         Dim reserv1 As Integer
