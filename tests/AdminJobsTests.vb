@@ -213,6 +213,30 @@ Public Class AdminJobsTests
         Assert.False(admin.ChkPurge0.Checked)
     End Sub
 
+    ' The deletes and the new limit are one transaction: when one statement fails, the earlier deletes come back.
+    <Fact>
+    Public Sub Purge_EchecAnnuleToutLaTransaction()
+        Sql("update configuration set limsuprhisto=@p0", #1/1/2012#)
+        Sql("insert into mvts_pieces (id_piece,date_ev) values ('T4',@p0)", #3/1/2012#)
+        Sql("insert into bs (id_elem,num_bs,dldem,etat) values ('T4','1',@p0,2)", #3/1/2012#)
+        Sql("create function t4_refus() returns trigger language plpgsql as $$ begin raise exception 'bs locked'; end $$")
+        Sql("create trigger t4_refus before delete on bs for each row execute function t4_refus()")
+        Try
+            Menu(2)
+            admin.ChkPurge0.Checked = True
+            admin.TxtPurge2.Text = Jour(#1/1/2013#)
+            Dim textes As List(Of String) = Repondre(Sub() admin.CmdVA0.PerformClick(), "CmdOuiNon0", "CmdOK")
+            Assert.Equal(2, textes.Count)
+            Assert.Contains("bs locked", textes(1))
+        Finally
+            Sql("drop trigger t4_refus on bs")
+            Sql("drop function t4_refus()")
+        End Try
+        Assert.Equal(1, Nombre("select count(*) from mvts_pieces where id_piece='T4'"))
+        Assert.Equal(#1/1/2012#, Sql("select limsuprhisto from configuration"))
+        Assert.Equal(Jour(#1/1/2012#), admin.TxtPurge0.Text)
+    End Sub
+
 #End Region
 
 #Region "A6: e-mail method"
@@ -256,6 +280,23 @@ Public Class AdminJobsTests
         admin.CmdVA1.PerformClick()
         Assert.Equal("smtp.test", admin.TxtEmail0.Text)
         Assert.True(admin.ChkAuth.Checked)
+    End Sub
+
+    ' Methods 1 (mail program) and 3 (Outlook) share the phrase frame; 1 stores an empty command, 3 Outlook's, and 3 hides both frames.
+    <Fact>
+    Public Sub MethodeMessage_LogicielEtOutlook()
+        Menu(4)
+        admin.RdbMethMess1.PerformClick()
+        Assert.True(admin.FraMethMess1.Visible)
+        Assert.False(admin.TxtEmail4.Visible)
+        admin.TxtEmail5.Text = "mailto:"
+        admin.CmdVA0.PerformClick()
+        Assert.Equal("1||mailto:", Sql("select concat_ws('|',typeenvoi,phrase_cde,phrase_desti) from conf_email"))
+        admin.RdbMethMess3.PerformClick()
+        Assert.False(admin.FraMethMess0.Visible)
+        Assert.False(admin.FraMethMess1.Visible)
+        admin.CmdVA0.PerformClick()
+        Assert.Equal("3|Outlook.Application", Sql("select concat_ws('|',typeenvoi,phrase_cde) from conf_email"))
     End Sub
 
 #End Region
@@ -362,10 +403,11 @@ Public Class AdminJobsTests
     End Sub
 
     ' The user rules: missing name/first name/password gives 84, a taken name + first name gives 85 (create and modify),
+    ' a taken password + name gives 86,
     ' No to the delete keeps the row, and the last user can't be deleted (81).
     <Fact>
     Public Sub Utilisateurs_Regles()
-        AjouterUtil("PWR1", "R1NOM", "Zoe", "PW", New String("1"c, 60))
+        AjouterUtil("PWR1NOM", "R1NOM", "Zoe", "PW", New String("1"c, 60))
         AjouterUtil("PWR2", "R2NOM", "Zoe", "PW", New String("1"c, 60))
         Menu(5)
         Dim avant As Long = Nombre("select count(*) from utilisateurs")
@@ -375,6 +417,11 @@ Public Class AdminJobsTests
         Assert.Equal({Adm.LireChaine(84)}, Repondre(Sub() admin.CmdVA0.PerformClick(), "CmdOK"))
         admin.TxtUtil2.Text = "autre"
         Assert.Equal({Adm.LireChaine(85)}, Repondre(Sub() admin.CmdVA0.PerformClick(), "CmdOK"))
+        Assert.Equal(avant, Nombre("select count(*) from utilisateurs"))
+        ' Same name and password with another first name: same id_util (86).
+        admin.TxtUtil1.Text = "Yan"
+        admin.TxtUtil2.Text = "pw"
+        Assert.Equal({Adm.LireChaine(86)}, Repondre(Sub() admin.CmdVA0.PerformClick(), "CmdOK"))
         Assert.Equal(avant, Nombre("select count(*) from utilisateurs"))
         admin.CmdVA1.PerformClick()
         ChoisirUtil("R2NOM", "Zoe")
