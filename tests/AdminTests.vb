@@ -17,6 +17,8 @@ Public Class AdminDb
         Dim p As Process = Process.Start(New ProcessStartInfo("bash", "db/start.sh " & Nom) With {.WorkingDirectory = racine, .UseShellExecute = False})
         p.WaitForExit()
         Assert.Equal(0, p.ExitCode)
+        ' Connections pooled by an earlier test class against the database just dropped are dead.
+        Npgsql.NpgsqlConnection.ClearAllPools()
         ' The repository's INI with this database in place of the shipped one.
         Directory.CreateDirectory(Dossier)
         Dim ini As String = File.ReadAllText(Path.Combine(racine, "AdStocks.ini"))
