@@ -17,13 +17,13 @@ Public Class AdminJobsTests
         Adm.vgFrmPrincipale = Nothing
         mdp = New Adm.frmMdP
         mdp.Show()
-        mdp.CmdVA0.PerformClick()
+        ' A failed login shows a message: answered here, so the test fails instead of waiting on it.
+        Assert.Empty(Repondre(Sub() mdp.CmdVA0.PerformClick(), "CmdOK"))
         admin = Adm.vgFrmPrincipale
-        Assert.NotNull(admin)
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        admin.Close()
+        If admin IsNot Nothing Then admin.Close()
         mdp.Close()
     End Sub
 
@@ -125,7 +125,7 @@ Public Class AdminJobsTests
     ' A3: the database frame shows the INI's settings; Validate only says so (message 205), Cancel puts typed text back.
     <Fact>
     Public Sub Connexion_AfficheLesReglagesDeLIni()
-        admin.TlbPrincipale.Items(2).PerformClick()
+        Menu(2)
         Menu(0)
         Assert.True(admin.FraMenu0.Visible)
         Assert.Equal(AdminDb.Nom, admin.TxtBdd0.Text)
