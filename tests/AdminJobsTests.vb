@@ -384,6 +384,7 @@ Public Class AdminJobsTests
         Assert.Equal({Adm.LireChaine(83)}, Repondre(Sub() admin.TlbUtil.Items(4).PerformClick(), "CmdOuiNon0"))
         Assert.True(admin.Enabled)
         Assert.Equal(0, Nombre("select count(*) from utilisateurs where id_util='PWA10'"))
+        Assert.Equal("Ida", Sql("select prenom from utilisateurs where nom='A10NOM'"))
         Assert.Equal(avant - 1, Nombre("select count(*) from utilisateurs"))
         Assert.Equal(avant - 1, admin.LstvUtil.Items.Count)
     End Sub
