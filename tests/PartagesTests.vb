@@ -19,6 +19,11 @@ Public Class BasePartages
         Valeur("insert into bs values ('E1', 'BS-1', 'EXT-9', 'Remplacement roulement', 'urgent', now(), now() + interval '7 days', null, 1, 0, 'DUPONT', 0, null, 0, 0, null)")
         Valeur("insert into lignes_bs values ('E1', 'BS-1', 1, 'P-100', 2, 'cote moteur', 1, 0, null, 'M1', 'A1', 0, null)")
         Valeur("insert into mvts_pieces values ('P-100', 'Sortie BS', now() - interval '1 day', -1, 4, 12.5, 'E1', null, null, 'M1', 'A1', 'ADS', null, 'BS-1', 2, null, null, null)")
+        ' Barcodes in use, and one label model: Code 128B, A4 portrait, 4 rows of 1 label 180 x 50 mm,
+        ' margins 10 mm, rows 5 mm apart, bars 20 mm high, bars on slot 2 between the coded text (1) and
+        ' the id (3), designation (4) and address (5).
+        Valeur("update configuration set util_cb = 1")
+        Valeur("insert into mod_cb values ('LARGE', 1, 1, 1, 0, 4, 1, 180, 50, 10, 10, 0, 5, 20, 2, 1, 3, 4, 0, 5, 0)")
     End Sub
 End Class
 
@@ -36,6 +41,11 @@ Public Class PartagesTests
     Private Shared Sub ClicDroit(grille As Control)
         Dim m = GetType(Control).GetMethod("OnMouseDown", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
         m.Invoke(grille, {New MouseEventArgs(MouseButtons.Right, 1, 10, 30, 0)})
+    End Sub
+
+    ''' <summary>The window becomes the active one, as when the user clicks it (Xvfb has no window manager to do it).</summary>
+    Private Shared Sub Activer(f As Form)
+        GetType(Form).GetMethod("OnActivated", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(f, {EventArgs.Empty})
     End Sub
 
     ''' <summary>The pages a print document draws, each on a white 850x1100 sheet (letter at 100 dots an
@@ -171,6 +181,70 @@ Public Class PartagesTests
             Assert.Equal("BS-1 E1 2", prevu)
             Assert.Equal("BS-1 -1", histo)
         Finally
+            Fermer(p, f)
+        End Try
+    End Sub
+
+    ''' <summary>The bar and space widths, in modules, of the first row of a page that holds one barcode of
+    ''' nbBarres bars and totalModules modules ("" when no row does).</summary>
+    Private Shared Function Barres(page As Bitmap, nbBarres As Integer, totalModules As Integer) As String
+        For y = 0 To page.Height - 1
+            Dim runs As New List(Of Integer), noir = False
+            For x = 0 To page.Width - 1
+                Dim n = page.GetPixel(x, y).GetBrightness() < 0.5
+                If n <> noir And (n Or runs.Count > 0) Then runs.Add(0)
+                If runs.Count > 0 Then runs(runs.Count - 1) += 1
+                noir = n
+            Next
+            If noir = False And runs.Count > 0 Then runs.RemoveAt(runs.Count - 1)
+            If runs.Count <> 2 * nbBarres - 1 Then Continue For
+            Dim module_ = runs.Sum() / totalModules
+            Return String.Concat(runs.Select(Function(r) CStr(Math.Round(r / module_))))
+        Next
+        Return ""
+    End Function
+
+    ' S68: from the parts form, the barcode form prints the part's labels (one a copy, the copies being
+    ' its stock) on the chosen printer, after the slots the user skips: each label's bars are Code 128B.
+    <Fact>
+    Public Sub EtiquettesCodesBarres_ImprimeesApresLesEmplacementsSautes()
+        Dim p As FrmPrincipale = Nothing
+        Dim f = OuvrirPieces(p)
+        Dim apercu As New PreviewPrintController, pages As New List(Of Bitmap)
+        Dim copie As PrintEventHandler = Sub(s, e)
+                                             For Each pi In apercu.GetPreviewPageInfo()
+                                                 pages.Add(New Bitmap(pi.Image))
+                                             Next
+                                         End Sub
+        Try
+            Dim copies = "", imprimantes As New List(Of String)
+            Imprimante.PrintController = apercu
+            AddHandler Imprimante.EndPrint, copie
+            Repondre(Of FrmCBarres)(Sub(cb)
+                                        Activer(cb)
+                                        copies = cb.C1FGPieces(1, 0) & " " & cb.C1FGPieces(1, 3)
+                                        Repondre(Of FrmCBImprime)(Sub(imp)
+                                                                      imprimantes.AddRange(imp.CboPrinter.Items.Cast(Of String)())
+                                                                      imp.TxtVNum.Text = "1"
+                                                                      imp.CmdVA0.PerformClick()
+                                                                  End Sub, Sub() cb.TlbPieces.Items(2).PerformClick())
+                                        cb.TlbPieces.Items(4).PerformClick()
+                                    End Sub, Sub() f.TlbPieces.Items(12).PerformClick())
+            Assert.Equal("P-100 4.00", copies)
+            Assert.Contains("PDF", imprimantes)
+            ' 4 labels after 1 skipped slot: rows 2 to 4 of the first sheet, row 1 of the second.
+            Assert.Equal(2, pages.Count)
+            Dim rangee = Function(page As Bitmap, r As Integer) Encre(page, New Rectangle(40, 40 + CInt((r - 1) * (50 + 5) * 3.937), 700, 190))
+            Assert.Equal(0, rangee(pages(0), 1))
+            Assert.True(rangee(pages(0), 2) > 500 And rangee(pages(0), 4) > 500)
+            Assert.True(rangee(pages(1), 1) > 500)
+            Assert.Equal(0, rangee(pages(1), 2))
+            ' The demonstration label codes "AdStocks": start B, A d S t o c k s, check value 70, stop.
+            Assert.Equal("211214" & "111323" & "141221" & "213113" & "124112" & "134111" & "141122" & "241211" & "114212" & "112412" & "2331112",
+                         Barres(pages(1), 34, 123))
+        Finally
+            RemoveHandler Imprimante.EndPrint, copie
+            Imprimante.PrintController = Nothing
             Fermer(p, f)
         End Try
     End Sub

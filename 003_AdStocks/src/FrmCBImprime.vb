@@ -18,8 +18,8 @@ Friend Class FrmCBImprime
 
         RetourValide = True
 
-        ' Hide, not Close, keeps the form alive so the caller can read TxtVNum and RetourValide.
-        Me.Hide()
+        ' Ending the dialog through its result keeps the form alive so the caller can read TxtVNum and RetourValide.
+        Me.DialogResult = DialogResult.OK
 
     End Sub
 
@@ -96,7 +96,7 @@ Friend Class FrmCBImprime
 
     Private Sub CmdVA1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdVA1.Click
         RetourValide = False
-        Me.Hide()
+        Me.DialogResult = DialogResult.Cancel
     End Sub
 
     Private Sub CboPrinter_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CboPrinter.SelectedIndexChanged
