@@ -249,6 +249,46 @@ Public Class PartagesTests
         End Try
     End Sub
 
+    ' S72: the BS grid's right-click menu opens the picture window of the slip's equipment, titled with its id, its
+    ' browser sent to the picture (Mono's WebBrowser has no engine here: the window stays blank).
+    <Fact>
+    Public Sub ImageEquipement_FenetreDeLImage()
+        Dim p As FrmPrincipale = Nothing
+        Dim f = OuvrirBS(p)
+        Dim fi As FrmImageEquip = Nothing
+        Try
+            Base.Valeur("update elements set f_image = @p0 where id_elem = 'E1'", New Uri(Path.Combine(Base.Dossier, "pompe.png")).AbsoluteUri)
+            ClicDroit(f.C1FGBS)
+            Menu(f, p.MnuBSF2)
+            Application.DoEvents()
+            fi = Application.OpenForms.OfType(Of FrmImageEquip)().Single()
+            Assert.Equal("E1", fi.Text)
+            Assert.True(fi.ObjWeb.Visible)
+        Finally
+            Base.Valeur("update elements set f_image = null where id_elem = 'E1'")
+            Fermer(p, fi, f)
+        End Try
+    End Sub
+
+    ' S72: a part with no picture gives message 302 instead of the picture window.
+    <Fact>
+    Public Sub ImagePiece_SansImageDonneLeMessage302()
+        Dim p As FrmPrincipale = Nothing
+        Dim f = OuvrirPieces(p)
+        Try
+            Dim texte = ""
+            ClicDroit(f.C1FGPieces)
+            Ui.Answer(Sub(m)
+                          texte = m.Controls.Find("TxtMessage", True)(0).Text
+                          Ui.Click(m, "CmdOK")
+                      End Sub, Sub() Menu(f, p.MnuPiecesF2))
+            Assert.Equal(LireChaine(302), texte)
+            Assert.Empty(Application.OpenForms.OfType(Of FrmImageEquip)())
+        Finally
+            Fermer(p, f)
+        End Try
+    End Sub
+
     ''' <summary>Logs in and opens the BS form from the SORTIES menu, on every open slip.</summary>
     Private Function OuvrirBS(ByRef p As FrmPrincipale) As FrmGestionBS
         p = Base.Connecter()
