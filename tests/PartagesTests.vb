@@ -24,6 +24,8 @@ Public Class BasePartages
         ' the id (3), designation (4) and address (5).
         Valeur("update configuration set util_cb = 1")
         Valeur("insert into mod_cb values ('LARGE', 1, 1, 1, 0, 4, 1, 180, 50, 10, 10, 0, 5, 20, 2, 1, 3, 4, 0, 5, 0)")
+        ' A second model, two such labels a row: wider than an A4 sheet.
+        Valeur("insert into mod_cb values ('TROP-LARGE', 2, 1, 1, 0, 1, 2, 180, 50, 10, 10, 5, 0, 20, 2, 1, 3, 4, 0, 5, 0)")
     End Sub
 End Class
 
@@ -80,10 +82,15 @@ Public Class PartagesTests
 
     ''' <summary>Runs action while a timer answers the first modal form of type T that shows (another modal may be under it).</summary>
     Private Shared Sub Repondre(Of T As Form)(answer As Action(Of T), action As Action)
+        Repondre(Function(f) TypeOf f Is T, Sub(f) answer(CType(f, T)), action)
+    End Sub
+
+    ''' <summary>The same for the first modal form matching quelle that shows, no other modal form over it.</summary>
+    Private Shared Sub Repondre(quelle As Func(Of Form, Boolean), answer As Action(Of Form), action As Action)
         Dim minuterie As New Timer With {.Interval = 50}
         AddHandler minuterie.Tick, Sub()
-                                       For Each f In Application.OpenForms.OfType(Of T)()
-                                           If f.Modal And f.Visible Then
+                                       For Each f In Application.OpenForms.Cast(Of Form)().ToList()
+                                           If quelle(f) And f.Modal And f.Visible And f.Enabled Then
                                                minuterie.Stop()
                                                answer(f)
                                                Exit For
@@ -284,6 +291,34 @@ Public Class PartagesTests
                       End Sub, Sub() Menu(f, p.MnuPiecesF2))
             Assert.Equal(LireChaine(302), texte)
             Assert.Empty(Application.OpenForms.OfType(Of FrmImageEquip)())
+        Finally
+            Fermer(p, f)
+        End Try
+    End Sub
+
+    ' S68: a label model wider than the printer's paper gives message 568 in the print dialog, whose OK stays off.
+    <Fact>
+    Public Sub EtiquettesCodesBarres_ModeleTropLargePourLePapier()
+        Dim p As FrmPrincipale = Nothing
+        Dim f = OuvrirPieces(p)
+        Try
+            Dim texte = "", ok = True
+            Repondre(Of FrmCBarres)(Sub(cb)
+                                        Activer(cb)
+                                        cb.CboModeles.SelectedIndex = cb.CboModeles.Items.IndexOf("TROP-LARGE")
+                                        Repondre(Of FrmCBImprime)(Sub(imp)
+                                                                      ok = imp.CmdVA0.Enabled
+                                                                      imp.CmdVA1.PerformClick()
+                                                                  End Sub,
+                                                                  Sub() Repondre(Function(m) m.Name = "FrmMessageRes",
+                                                                                 Sub(m)
+                                                                                     texte = m.Controls.Find("TxtMessage", True)(0).Text
+                                                                                     Ui.Click(m, "CmdOK")
+                                                                                 End Sub, Sub() cb.TlbPieces.Items(2).PerformClick()))
+                                        cb.TlbPieces.Items(4).PerformClick()
+                                    End Sub, Sub() f.TlbPieces.Items(12).PerformClick())
+            Assert.Equal(LireChaine(568), texte)
+            Assert.False(ok)
         Finally
             Fermer(p, f)
         End Try
