@@ -357,6 +357,32 @@ Public Class PartagesTests
         End Try
     End Sub
 
+    ' S70: the sheet's search button switches it to the equipment chosen in the search window, and the sheet stays usable.
+    <Fact>
+    Public Sub FicheEquipement_RechercheChangeDEquipement()
+        Dim p As FrmPrincipale = Nothing
+        Dim f = OuvrirBS(p)
+        Try
+            Dim titre = "", designation = "", utilisable = False
+            ClicDroit(f.C1FGBS)
+            Repondre(Of FrmInformationEquip)(Sub(fe)
+                                                 Repondre(Of FrmChercheEquip)(Sub(ch)
+                                                                                  ch.C1FGDesti.Row = 2
+                                                                                  ch.CmdVA0.PerformClick()
+                                                                              End Sub, Sub() fe.TlbEquip.Items(0).PerformClick())
+                                                 titre = fe.Text
+                                                 designation = fe.TxtChEquip1.Text
+                                                 utilisable = fe.Enabled
+                                                 fe.TlbEquip.Items(2).PerformClick()
+                                             End Sub, Sub() Menu(f, p.MnuBSF1))
+            Assert.Equal(LireChaine(785) & " E2", titre)
+            Assert.Equal("Moteur pompe 1", designation)
+            Assert.True(utilisable)
+        Finally
+            Fermer(p, f)
+        End Try
+    End Sub
+
     ' S71: the BS grid's right-click menu shows the slip's sheet: header, state, lines and movements.
     <Fact>
     Public Sub FicheBS_EnteteLignesEtMouvements()

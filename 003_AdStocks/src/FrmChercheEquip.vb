@@ -139,7 +139,7 @@ Friend Class FrmChercheEquip
             RetourValide = False
         End If
 
-        Me.Hide()
+        Me.DialogResult = DialogResult.OK
     End Sub
     Private Sub RdbFiltre_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles RdbFiltre1.Click, RdbFiltre0.Click
         ' The grid is refilled only when the clicked button ends up checked.
@@ -184,7 +184,7 @@ Friend Class FrmChercheEquip
 
     Private Sub CmdVA1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdVA1.Click
         RetourValide = False
-        Me.Hide()
+        Me.DialogResult = DialogResult.Cancel
     End Sub
 
     Private Sub C1FGDesti_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles C1FGDesti.DoubleClick
