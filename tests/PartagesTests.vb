@@ -296,6 +296,64 @@ Public Class PartagesTests
         End Try
     End Sub
 
+    ' S68: from the staff form, staff badges print one a person (id above the bars, name below), from the first slot.
+    <Fact>
+    Public Sub BadgesIntervenants_UnParPersonneDesLePremierEmplacement()
+        Base.Valeur("insert into intervenants values ('T01', 'DUPONT', 'Jean', null, 1, null, null, null) on conflict do nothing")
+        Dim p = Base.Connecter()
+        Dim apercu As New PreviewPrintController, pages As New List(Of Bitmap), fi As Form = Nothing
+        Dim copie As PrintEventHandler = Sub(s, e)
+                                             For Each pi In apercu.GetPreviewPageInfo()
+                                                 pages.Add(New Bitmap(pi.Image))
+                                             Next
+                                         End Sub
+        Try
+            p.CmdPrinci0.PerformClick()
+            p.CmdEnvi1.PerformClick()
+            Application.DoEvents()
+            Dim fInt = Application.OpenForms.OfType(Of FrmIntervenants)().Last()
+            fi = fInt
+            Dim ligne = ""
+            Imprimante.PrintController = apercu
+            AddHandler Imprimante.EndPrint, copie
+            Repondre(Of FrmCBarres)(Sub(cb)
+                                        Activer(cb)
+                                        ligne = cb.C1FGPieces(1, 0) & "|" & cb.C1FGPieces(1, 2) & "|" & cb.C1FGPieces(1, 3)
+                                        Repondre(Of FrmCBImprime)(Sub(imp) imp.CmdVA0.PerformClick(), Sub() cb.TlbPieces.Items(2).PerformClick())
+                                        cb.TlbPieces.Items(4).PerformClick()
+                                    End Sub, Sub() fInt.TlbInterv.Items(6).PerformClick())
+            Assert.Equal("T01|DUPONT Jean|1", ligne)
+            Assert.Equal(1, pages.Count)
+            Assert.True(Encre(pages(0), New Rectangle(40, 40, 700, 190)) > 500)
+            Assert.Equal(0, Encre(pages(0), New Rectangle(40, 40 + CInt(55 * 3.937), 700, 190)))
+            Assert.NotEqual("", Barres(pages(0), 34, 123))
+        Finally
+            RemoveHandler Imprimante.EndPrint, copie
+            Imprimante.PrintController = Nothing
+            Fermer(p, fi)
+        End Try
+    End Sub
+
+    ' S68: with no label model, the barcode button gives message 559 and no barcode form opens.
+    <Fact>
+    Public Sub EtiquettesCodesBarres_SansModeleDonneLeMessage559()
+        Dim p As FrmPrincipale = Nothing
+        Dim f = OuvrirPieces(p)
+        Base.Valeur("create table mod_cb_garde as select * from mod_cb; delete from mod_cb")
+        Try
+            Dim texte = ""
+            Ui.Answer(Sub(m)
+                          texte = m.Controls.Find("TxtMessage", True)(0).Text
+                          Ui.Click(m, "CmdOK")
+                      End Sub, Sub() f.TlbPieces.Items(12).PerformClick())
+            Assert.Equal(LireChaine(559), texte)
+            Assert.Empty(Application.OpenForms.OfType(Of FrmCBarres)().Where(Function(cb) cb.Visible))
+        Finally
+            Base.Valeur("insert into mod_cb select * from mod_cb_garde; drop table mod_cb_garde")
+            Fermer(p, f)
+        End Try
+    End Sub
+
     ' S68: a label model wider than the printer's paper gives message 568 in the print dialog, whose OK stays off.
     <Fact>
     Public Sub EtiquettesCodesBarres_ModeleTropLargePourLePapier()
