@@ -13,6 +13,9 @@ Public Class BasePartages
         Valeur("insert into ad_stockage values ('M1', 'A1', 'Allee 1')")
         Valeur("insert into pieces values ('P-100', null, null, null, null, null, 'Roulement 6204', '1234567890128', null, null, null, '6204-2RS', 12.5, 4, 0, 1, 0, 0, 0, 0, 0, 0, now(), null, 'M1', 'A1', 0, 0, 1, 1, null, 0, 0)")
         Valeur("insert into stock values ('P-100', 'M1', 'A1', 4)")
+        ' A lot-tracked part, out of stock, whose last lot went out.
+        Valeur("insert into pieces values ('P-200', null, null, null, null, null, 'Joint torique', null, null, null, null, null, 2, 0, 0, 1, 0, 0, 0, 0, 0, 0, now(), null, 'M1', 'A1', 0, 0, 1, 1, null, 1, 0)")
+        Valeur("insert into mvts_pieces values ('P-200', 'Sortie', now() - interval '2 days', -3, 0, 2, 'E1', null, null, 'M1', 'A1', 'ADS', null, null, 2, null, 'L-7', '2027-06-30')")
         Valeur("insert into elements values ('E1', 'E1', null, null, null, null, null, null, null, null, 'SEC-1', 'Pompe 1', 1, 'Pompe de relevage', 0, 1, '2020-05-01', 'RC-7', null, null)")
         Valeur("insert into elements values ('E2', 'E1', 'E2', null, null, null, null, null, null, null, null, 'Moteur pompe 1', 2, null, 0, 1, null, null, null, null)")
         Valeur("insert into pieces_elem values ('P-100', 'E1', 2, 'palier')")
@@ -179,14 +182,14 @@ Public Class PartagesTests
                                                  designation = fi.TxtPieces1.Text
                                                  stock = fi.C1FGStocks(1, 1) & "/" & fi.C1FGStocks(1, 2) & "=" & fi.C1FGStocks(1, 0)
                                                  prevu = fi.C1FGPrevi(1, 4) & " " & fi.C1FGPrevi(1, 3) & " " & fi.C1FGPrevi(1, 1)
-                                                 histo = fi.C1FGHisto(1, 4) & " " & fi.C1FGHisto(1, 1)
+                                                 histo = fi.C1FGHisto(1, 4) & " " & fi.C1FGHisto(1, 1) & " " & fi.C1FGHisto.Cols.Count
                                                  fi.TlbPieces.Items(2).PerformClick()
                                              End Sub, Sub() Menu(f, p.MnuPiecesF1))
             Assert.Equal(LireChaine(302) & " P-100", titre)
             Assert.Equal("Roulement 6204", designation)
             Assert.Equal("M1/A1=4", stock)
             Assert.Equal("BS-1 E1 2", prevu)
-            Assert.Equal("BS-1 -1", histo)
+            Assert.Equal("BS-1 -1 8", histo)
         Finally
             Fermer(p, f)
         End Try
@@ -377,6 +380,28 @@ Public Class PartagesTests
                                     End Sub, Sub() f.TlbPieces.Items(12).PerformClick())
             Assert.Equal(LireChaine(568), texte)
             Assert.False(ok)
+        Finally
+            Fermer(p, f)
+        End Try
+    End Sub
+
+    ' S69: a lot-tracked part's sheet ticks its lots box and adds the lot number and expiry to each movement.
+    <Fact>
+    Public Sub FichePiece_PieceALotsMouvementsAvecLeurLot()
+        Dim p As FrmPrincipale = Nothing
+        Dim f = OuvrirPieces(p)
+        Try
+            Dim lots = False, histo = ""
+            f.C1FGPieces.Row = 2
+            ClicDroit(f.C1FGPieces)
+            Repondre(Of FrmInformationPiece)(Sub(fi)
+                                                 lots = fi.chkLots.Checked
+                                                 histo = fi.C1FGHisto.Cols.Count & " " & fi.C1FGHisto(1, 1) & " " & fi.C1FGHisto(1, 8) & " " & fi.C1FGHisto(1, 9)
+                                                 fi.TlbPieces.Items(2).PerformClick()
+                                             End Sub, Sub() Menu(f, p.MnuPiecesF1))
+            Assert.Equal("P-200", vgIdPiece_Info)
+            Assert.True(lots)
+            Assert.Equal("10 -3 L-7 " & AfficheDate(0, New Date(2027, 6, 30)), histo)
         Finally
             Fermer(p, f)
         End Try
