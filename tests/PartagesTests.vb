@@ -299,6 +299,33 @@ Public Class PartagesTests
         End Try
     End Sub
 
+    ' S68: the barcode form's layout button shows the model's sheet, then its label drawn on screen with Code 128B bars.
+    <Fact>
+    Public Sub EtiquettesCodesBarres_ApercuDuModele()
+        Dim p As FrmPrincipale = Nothing
+        Dim f = OuvrirPieces(p)
+        Try
+            Dim titre = "", etiquette As Bitmap = Nothing
+            Repondre(Of FrmCBarres)(Sub(cb)
+                                        Activer(cb)
+                                        Repondre(Of FrmCBAperPap)(Sub(pap)
+                                                                      titre = pap.Text
+                                                                      pap.Close()
+                                                                  End Sub,
+                                                                  Sub() Repondre(Of FrmCBAperCodeBarres)(Sub(ap)
+                                                                                                             etiquette = New Bitmap(ap.ctlCB.ImageCB)
+                                                                                                             ap.Close()
+                                                                                                         End Sub, Sub() cb.TlbPieces.Items(0).PerformClick()))
+                                        cb.TlbPieces.Items(4).PerformClick()
+                                    End Sub, Sub() f.TlbPieces.Items(12).PerformClick())
+            Assert.Equal("LARGE", titre)
+            Assert.Equal("211214" & "111323" & "141221" & "213113" & "124112" & "134111" & "141122" & "241211" & "114212" & "112412" & "2331112",
+                         Barres(etiquette, 34, 123))
+        Finally
+            Fermer(p, f)
+        End Try
+    End Sub
+
     ' S68: from the staff form, staff badges print one a person (id above the bars, name below), from the first slot.
     <Fact>
     Public Sub BadgesIntervenants_UnParPersonneDesLePremierEmplacement()
