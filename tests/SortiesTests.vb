@@ -16,6 +16,13 @@ Public Class BaseSorties
         Valeur("insert into stock values(@p0,'M','A',@p1)", "P" & suffixe, qte)
         Valeur("insert into pieces_elem values(@p0,@p1,1,'')", "P" & suffixe, "E" & suffixe)
     End Sub
+
+    ''' <summary>Prepare, then an open BS "BS"+suffixe created today on E with line 1 asking qteBS of P, qsBS of them already issued.</summary>
+    Public Sub PreparerBS(suffixe As String, stock As Decimal, qteBS As Decimal, qsBS As Decimal)
+        Preparer(suffixe, stock)
+        Valeur("insert into bs values(@p0,@p1,null,'Objet',null,current_date,current_date,null,0,@p2,null,1,null,0,0,null)", "E" & suffixe, "BS" & suffixe, If(qsBS > 0, 1, 0))
+        Valeur("insert into lignes_bs values(@p0,@p1,1,@p2,@p3,'Objet',@p4,@p5,current_date,null,null,@p6,null)", "E" & suffixe, "BS" & suffixe, "P" & suffixe, qteBS, qsBS, If(qsBS > 0, 1, 0), qsBS * 2)
+    End Sub
 End Class
 
 Public Class SortiesTests
@@ -121,8 +128,31 @@ Public Class SortiesTests
         Return Application.OpenForms.OfType(Of FrmGestionBS)().Last()
     End Function
 
+    ''' <summary>Selects the BS row of the list whose number is num (as a user clicks it).</summary>
+    Private Shared Sub Choisir(g As FrmGestionBS, num As String)
+        For r = 1 To g.C1FGBS.Rows.Count - 1
+            If CStr(g.C1FGBS.Item(r, 4)) = num Then g.C1FGBS.Row = r : Exit Sub
+        Next
+        Assert.Fail(num & " absent de la liste:" & String.Join(",", Enumerable.Range(1, g.C1FGBS.Rows.Count - 1).Select(Function(r) CStr(g.C1FGBS.Item(r, 4)))))
+    End Sub
+
+    ''' <summary>Ticks the BS rows whose numbers are given.</summary>
+    Private Shared Sub Cocher(g As FrmGestionBS, ParamArray nums() As String)
+        For r = 1 To g.C1FGBS.Rows.Count - 1
+            If nums.Contains(CStr(g.C1FGBS.Item(r, 4))) Then g.C1FGBS.Item(r, 0) = True
+        Next
+    End Sub
+
+    ''' <summary>A user's click on a check box (it toggles and raises Click).</summary>
+    Private Shared Sub Cliquer(c As CheckBox)
+        GetType(CheckBox).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
+    End Sub
+
     Private Sub Fermer(f As Form)
-        If f IsNot Nothing Then f.Close()
+        If f IsNot Nothing Then
+            f.Enabled = True ' Mono may leave it disabled after nested modals (see Apres)
+            f.Close()
+        End If
         If Principale IsNot Nothing Then Principale.Hide()
         Application.DoEvents()
         Directory.SetCurrentDirectory(DossierAvant)
@@ -170,6 +200,142 @@ Public Class SortiesTests
             Assert.StartsWith("IdFonction=14" & vbTab, lignes.Last())
             Assert.Contains("ParamCourt=({bs.num_bs}=""" & bs & """ and {bs.id_elem}=""E52"")", lignes.Last())
             Assert.Equal(bs, g.C1FGBS.Item(g.C1FGBS.Row, 4))
+        Finally
+            Fermer(g)
+        End Try
+    End Sub
+
+    ' S55: on the lines panel of a BS, a stock-managed line is issued by location (FrmCreaAdrBS, then FrmEditionAdrBS).
+    <Fact>
+    Public Sub S55_IssueALineByLocation()
+        Base.PreparerBS("55", 10, 4, 0)
+        Dim g = OuvrirBS()
+        Try
+            Choisir(g, "BS55")
+            g.CmdLigne.PerformClick()
+            g.C1FGPieces.Row = 1
+            Modaux(Sub() g._TlbFonctions_Button1.PerformClick(),
+                   Sub(f)
+                       Dim c = CType(f, FrmCreaAdrBS)
+                       Assert.Equal("4", c.TxtAdrBS5.Text)
+                       c._TlbFonctions_Button1.PerformClick()
+                       Apres(c, Sub()
+                                    Assert.Equal(2, c.C1FGAdrBS.Rows.Count)
+                                    c.CmdVa1.PerformClick()
+                                End Sub)
+                   End Sub,
+                   Sub(f)
+                       Dim e = CType(f, FrmEditionAdrBS)
+                       Assert.Equal("M", e.C1FGSortie.Item(e.C1FGSortie.Row, 1))
+                       e.TxtLigne0.Text = "4"
+                       e.CmdVa0.PerformClick()
+                   End Sub)
+            Assert.Equal(4D, Base.Valeur("select qs_bs from lignes_bs where num_bs='BS55'"))
+            Assert.Equal(8D, Base.Valeur("select cout from lignes_bs where num_bs='BS55'"))
+            Assert.Equal(6D, Base.Valeur("select qte_stockee from stock where id_piece='P55'"))
+            Assert.Equal(4D, Base.Valeur("select qte_sort from adr_bs where num_bs='BS55' and id_mag='M' and id_adr='A'"))
+            Assert.Equal(1S, Base.Valeur("select etat from bs where num_bs='BS55'"))
+            Assert.Equal(4D, CDec(g.C1FGPieces.Item(1, 4)))
+        Finally
+            Fermer(g)
+        End Try
+    End Sub
+
+    ' S54: the two ticked BS are modified in turn (FrmCreaBS, then FrmSortiePiecesBS for each).
+    <Fact>
+    Public Sub S54_ModifyTheTickedBS()
+        Base.PreparerBS("54a", 10, 1, 0)
+        Base.PreparerBS("54b", 10, 1, 0)
+        Dim g = OuvrirBS()
+        Try
+            Cocher(g, "BS54a", "BS54b")
+            Dim modifier As Action(Of Form) = Sub(f)
+                                                  Dim c = CType(f, FrmCreaBS)
+                                                  c.TxtMoDop3.Text = "Modifie " & c.TxtMoDop0.Text
+                                                  c.CmdVa0.PerformClick()
+                                              End Sub
+            Dim quitter As Action(Of Form) = Sub(f) CType(f, FrmSortiePiecesBS)._TlbLignes_Button1.PerformClick()
+            Modaux(Sub() g.TlbOTs.Items(4).PerformClick(), modifier, quitter, modifier, quitter)
+            Assert.Equal("Modifie BS54a", Base.Valeur("select objet from bs where num_bs='BS54a'"))
+            Assert.Equal("Modifie BS54b", Base.Valeur("select objet from bs where num_bs='BS54b'"))
+            Choisir(g, "BS54b")
+            Assert.Equal("Modifie BS54b", g.C1FGBS.Item(g.C1FGBS.Row, 6))
+        Finally
+            Fermer(g)
+        End Try
+    End Sub
+
+    ' S58: of two ticked BS, the one with nothing issued is deleted after confirmation; the one with issued parts gives message 189 and stays.
+    <Fact>
+    Public Sub S58_DeleteTickedBS_OneWithIssuedPartsIsKept()
+        Base.PreparerBS("58a", 10, 2, 0)
+        Base.PreparerBS("58b", 10, 2, 1)
+        Dim g = OuvrirBS()
+        Try
+            Cocher(g, "BS58a", "BS58b")
+            Modaux(Sub() g.TlbOTs.Items(10).PerformClick(), Oui, Msg(189))
+            Assert.Equal(0L, Base.Valeur("select count(*) from bs where num_bs='BS58a'"))
+            Assert.Equal(1L, Base.Valeur("select count(*) from bs where num_bs='BS58b'"))
+            Assert.Equal(-1, g.C1FGBS.FindRow("BS58a", 1, 4, True))
+        Finally
+            Fermer(g)
+        End Try
+    End Sub
+
+    ' S59: the current BS is closed (state 2, closing date from its lines, lines closed), then reactivated with the closed filter on.
+    <Fact>
+    Public Sub S59_CloseThenReactivateABS()
+        Base.PreparerBS("59", 10, 2, 2)
+        Base.Valeur("update lignes_bs set ddate=current_date-3 where num_bs='BS59'")
+        Dim g = OuvrirBS()
+        Try
+            Choisir(g, "BS59")
+            Modaux(Sub() g.TlbOTs.Items(12).PerformClick(), Oui)
+            Assert.Equal(2S, Base.Valeur("select etat from bs where num_bs='BS59'"))
+            Assert.Equal(Today.AddDays(-3), Base.Valeur("select dfin_bs from bs where num_bs='BS59'"))
+            Assert.Equal(2S, Base.Valeur("select etat from lignes_bs where num_bs='BS59'"))
+            Cliquer(g.ChkEtat2)
+            Choisir(g, "BS59")
+            Modaux(Sub() g.TlbOTs.Items(12).PerformClick(), Oui)
+            Assert.Equal(1S, Base.Valeur("select etat from bs where num_bs='BS59'"))
+            Assert.Equal(1S, Base.Valeur("select etat from lignes_bs where num_bs='BS59'"))
+        Finally
+            Fermer(g)
+        End Try
+    End Sub
+
+    ' S56: everything outstanding on the current BS is issued from the part's default location.
+    <Fact>
+    Public Sub S56_IssueAllOutstanding()
+        Base.PreparerBS("56", 10, 5, 1)
+        Dim g = OuvrirBS()
+        Try
+            Choisir(g, "BS56")
+            Modaux(Sub() g.TlbOTs.Items(6).PerformClick(), Oui)
+            Assert.Equal(5D, Base.Valeur("select qs_bs from lignes_bs where num_bs='BS56'"))
+            Assert.Equal(6D, Base.Valeur("select qte_stockee from stock where id_piece='P56'"))
+            Assert.Equal(-4D, Base.Valeur("select qte from mvts_pieces where numbs='BS56'"))
+            Assert.Equal(LireChaine(159), g.C1FGBS.Item(g.C1FGBS.Row, 3))
+        Finally
+            Fermer(g)
+        End Try
+    End Sub
+
+    ' S57: all the parts issued on the current BS go back to the location they came from; the BS returns to state 0.
+    <Fact>
+    Public Sub S57_ReturnAllToStock()
+        Base.PreparerBS("57", 6, 4, 4)
+        Base.Valeur("insert into adr_bs values('E57','BS57',1,'M','A',4,current_date,2)")
+        Dim g = OuvrirBS()
+        Try
+            Choisir(g, "BS57")
+            Modaux(Sub() g.TlbOTs.Items(8).PerformClick(), Oui)
+            Assert.Equal(0D, Base.Valeur("select qs_bs from lignes_bs where num_bs='BS57'"))
+            Assert.Equal(10D, Base.Valeur("select qte_stockee from stock where id_piece='P57'"))
+            Assert.Equal(10D, Base.Valeur("select qte_stock from pieces where id_piece='P57'"))
+            Assert.Equal(0L, Base.Valeur("select count(*) from adr_bs where num_bs='BS57'"))
+            Assert.Equal(0S, Base.Valeur("select etat from bs where num_bs='BS57'"))
+            Assert.Equal(4D, Base.Valeur("select qte from mvts_pieces where numbs='BS57' and typemouv=11"))
         Finally
             Fermer(g)
         End Try
