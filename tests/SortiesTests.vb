@@ -121,6 +121,7 @@ Public Class SortiesTests
 
     ''' <summary>Logs in and opens the BS list from the SORTIES menu.</summary>
     Private Function OuvrirBS() As FrmGestionBS
+        vgIdElem = "" ' no equipment chosen earlier: the list opens on all BS
         Principale = Base.Connecter()
         Principale.CmdPrinci2.PerformClick()
         Principale.CmdAcqui2.PerformClick()
@@ -143,9 +144,9 @@ Public Class SortiesTests
         Next
     End Sub
 
-    ''' <summary>A user's click on a check box (it toggles and raises Click).</summary>
-    Private Shared Sub Cliquer(c As CheckBox)
-        GetType(CheckBox).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
+    ''' <summary>A user's click on a control (a check box toggles; Click is raised).</summary>
+    Private Shared Sub Cliquer(c As Control)
+        GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
     End Sub
 
     Private Sub Fermer(f As Form)
@@ -338,6 +339,136 @@ Public Class SortiesTests
             Assert.Equal(4D, Base.Valeur("select qte from mvts_pieces where numbs='BS57' and typemouv=11"))
         Finally
             Fermer(g)
+        End Try
+    End Sub
+
+    ''' <summary>A request (DS) num on E+suffixe in state etat, due in 7 days, asking qte of P+suffixe.</summary>
+    Private Sub PreparerDS(suffixe As String, num As String, etat As Short, qte As Decimal)
+        Base.Valeur("insert into ds values(@p0,@p1,null,'Objet DS',null,current_date,current_date+7,null,null,2,null,@p2,null)", "E" & suffixe, num, etat)
+        Base.Valeur("insert into lignes_ds values(@p0,@p1,1,@p2,@p3,'Ligne DS',0,null,null)", "E" & suffixe, num, "P" & suffixe, qte)
+    End Sub
+
+    ' S51: a request is copied with its lines under a new number, printed, then deleted.
+    <Fact>
+    Public Sub S51_CopyPrintAndDeleteARequest()
+        Base.Preparer("51", 10)
+        PreparerDS("51", "DS51", 1, 3)
+        Dim avant = Impressions().Length
+        vgIdElem = ""
+        Principale = Base.Connecter()
+        Principale.CmdPrinci2.PerformClick()
+        Principale.CmdAcqui1.PerformClick()
+        Dim d = Application.OpenForms.OfType(Of FrmDS)().Last()
+        Try
+            d.C1FGDS.Row = d.C1FGDS.FindRow("DS51", 1, 1, True)
+            Cliquer(d.C1FGDS)
+            Assert.Equal("E51", d.TxtMoDop2.Text)
+            d.TlbMoDop.Items(4).PerformClick()
+            d.TxtMoDop0.Text = "ds51 copie"
+            d.CmdVA0.PerformClick()
+            Assert.Equal("Objet DS", Base.Valeur("select objet from ds where num_ds='DS51 COPIE' and id_elem='E51'"))
+            Assert.Equal(3D, Base.Valeur("select qte_ds from lignes_ds where num_ds='DS51 COPIE' and id_piece='P51'"))
+            Assert.Equal("DS51 COPIE", d.TxtMoDop0.Text)
+            Assert.Equal(2, d.C1FGPieces.Rows.Count)
+            d.TlbMoDop.Items(8).PerformClick()
+            Assert.Equal(avant + 1, Impressions().Length)
+            Assert.StartsWith("IdFonction=15" & vbTab, Impressions().Last())
+            Assert.Contains("ParamCourt=({ds.id_elem}=""E51"" AND {ds.num_ds}=""DS51 COPIE"")", Impressions().Last())
+            Modaux(Sub() d.TlbMoDop.Items(6).PerformClick(), Oui)
+            Assert.Equal(0L, Base.Valeur("select count(*) from ds where num_ds='DS51 COPIE'"))
+            Assert.Equal(1L, Base.Valeur("select count(*) from ds where num_ds='DS51'"))
+        Finally
+            Fermer(d)
+        End Try
+    End Sub
+
+    ' S53: a BS built from a ticked request: its lines are copied times the coefficient and the request is marked launched.
+    <Fact>
+    Public Sub S53_NewBSFromATickedRequest()
+        Base.Preparer("53", 10)
+        PreparerDS("53", "DS53", 1, 3)
+        Dim g = OuvrirBS()
+        Try
+            Modaux(Sub() g.TlbOTs.Items(2).PerformClick(),
+                   Sub(f)
+                       Dim r = CType(f, FrmRechDS)
+                       r.C1FGDS.Row = r.C1FGDS.FindRow("DS53", 1, 2, True)
+                       r.C1FGDS.Col = 0
+                       Cliquer(r.C1FGDS)
+                       Assert.True(CBool(r.C1FGDS.Item(r.C1FGDS.Row, 0)))
+                       r.CmdVA0.PerformClick()
+                   End Sub,
+                   Sub(f)
+                       Dim c = CType(f, FrmCreaBS)
+                       Assert.Equal("E53", c.TxtMoDop2.Text)
+                       Assert.Equal("Objet DS", c.TxtMoDop3.Text)
+                       c.CmdVa0.PerformClick()
+                   End Sub,
+                   Nombre("2"),
+                   Sub(f) CType(f, FrmSortiePiecesBS)._TlbLignes_Button1.PerformClick(),
+                   Non)
+            Assert.Equal("DS53", Base.Valeur("select numds from bs where id_elem='E53'"))
+            Assert.Equal(2S, Base.Valeur("select col11 from bs where id_elem='E53'"))
+            Assert.Equal(6D, Base.Valeur("select qte_bs from lignes_bs where id_elem='E53' and id_piece='P53'"))
+            Assert.Equal(2S, Base.Valeur("select etat from ds where num_ds='DS53'"))
+            Assert.Equal(Today, Base.Valeur("select dlanc from ds where num_ds='DS53'"))
+        Finally
+            Fermer(g)
+        End Try
+    End Sub
+
+    ' S62: the journal of the two ticked BS is printed with the screen's filters (open and accepted states, dates).
+    <Fact>
+    Public Sub S62_PrintTheJournalOfTickedBS()
+        Base.PreparerBS("62a", 10, 1, 0)
+        Base.PreparerBS("62b", 10, 1, 0)
+        Dim avant = Impressions().Length
+        Dim g = OuvrirBS()
+        Try
+            Cocher(g, "BS62a", "BS62b")
+            g.TlbOTs.Items(16).PerformClick()
+            Dim l = Impressions()
+            Assert.Equal(avant + 1, l.Length)
+            Assert.StartsWith("IdFonction=14" & vbTab, l.Last())
+            Assert.Contains("ParamCourt=({bs.num_bs}=""BS62a"" and {bs.id_elem}=""E62a"") Or ({bs.num_bs}=""BS62b"" and {bs.id_elem}=""E62b"") " & vbTab, l.Last())
+            Assert.Contains("ParamLong=({bs.etat}=0 or {bs.etat}=1) and ({bs.dcrea_bs} in date (" & Format(CDate(g.TxtDate0.Text), "yyyy,MM,dd") & ") to date (" & Format(CDate(g.TxtDate1.Text), "yyyy,MM,dd") & "))" & vbTab, l.Last())
+        Finally
+            Fermer(g)
+        End Try
+    End Sub
+
+    ' S50: the needs planning up to a date gathers the request and the BS still to issue, shows the part, and prints report 13.
+    <Fact>
+    Public Sub S50_PlanningUpToADate()
+        Base.PreparerBS("50", 10, 2, 0)
+        Base.Valeur("update bs set dldem=current_date+7 where num_bs='BS50'")
+        PreparerDS("50", "DS50", 1, 3)
+        Dim avant = Impressions().Length
+        Principale = Base.Connecter()
+        Principale.CmdPrinci2.PerformClick()
+        Principale.CmdAcqui0.PerformClick()
+        Dim p = Application.OpenForms.OfType(Of FrmPlanning)().Last()
+        Try
+            Modaux(Sub() p.TlbPlan.Items(0).PerformClick(),
+                   Sub(f)
+                       Dim d = CType(f, FrmLectDate)
+                       d.TxtVDate.Text = AfficheDate(0, Today.AddDays(14))
+                       d.CmdVA0.PerformClick()
+                   End Sub)
+            Assert.Equal(-3D, Base.Valeur("select qte_mvt from besoins where id_piece='P50' and type_bes=0 and num_doc='DS50'"))
+            Assert.Equal(-2D, Base.Valeur("select qte_mvt from besoins where id_piece='P50' and type_bes=1 and num_doc='BS50'"))
+            Dim limite = CDate(p.TxtDate1.Text)
+            Assert.Equal(DayOfWeek.Sunday, limite.DayOfWeek)
+            Assert.InRange(limite, Today.AddDays(14), Today.AddDays(20))
+            Dim r = p.C1FGBesoins.FindRow("P50", 1, 0, True)
+            Assert.True(r > 0)
+            p.C1FGBesoins.Row = r
+            p.TlbPlan.Items(4).PerformClick()
+            Assert.Equal(avant + 1, Impressions().Length)
+            Assert.StartsWith("IdFonction=13" & vbTab, Impressions().Last())
+            Assert.Contains("ParamLong=({besoins.dbes} in date (" & Format(Today, "yyyy,MM,dd") & ") to date (" & Format(limite, "yyyy,MM,dd") & "))" & vbTab, Impressions().Last())
+        Finally
+            Fermer(p)
         End Try
     End Sub
 

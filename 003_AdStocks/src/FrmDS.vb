@@ -300,6 +300,11 @@ Erreur:
                     EffaceEcran()
                     TxtMoDop2.Text = vgIdElem
                 End If
+                ' Keys of the displayed request before any change. The update's where clause needs
+                ' them. They are reassigned after a successful save so AfficheElement can find the
+                ' saved row.
+                ValCle1 = TxtMoDop0.Text
+                ValCle2 = TxtMoDop2.Text
                 ' Edit keeps the existing number and shows the type as text. Add and copy let the
                 ' type be chosen.
                 If _tlbmodop_Button_New.Owner.Items.IndexOf(_tlbmodop_Button_New) <> 2 Then
@@ -316,11 +321,6 @@ Erreur:
                 End If
                 TabCDS.SelectedIndex = 0
                 NumActionEnCours = _tlbmodop_Button_New.Owner.Items.IndexOf(_tlbmodop_Button_New)
-                ' Keys of the displayed request before any change. The update's where clause needs
-                ' them. They are reassigned after a successful save so AfficheElement can find the
-                ' saved row.
-                ValCle1 = TxtMoDop0.Text
-                ValCle2 = TxtMoDop2.Text
                 TxtMoDop0.Focus()
 
             Case 6 'supprimer

@@ -328,7 +328,7 @@ Friend Class FrmPlanning
                 ' Printing needs a selected part and a print licence.
                 If C1FGBesoins.Row > 0 And vgUtilImprime = 1 Then ' il y a licence d'impression
                     ObjImpression.IdFonction = 13 ' STOCKS DATE LIMITE
-                    ObjImpression.ParamLong = "({besoins.dbes} in date (" & String.Format(TxtDate0.Text, "yyyy,MM,dd") & ") to date (" & String.Format(TxtDate1.Text, "yyyy,MM,dd") & "))"
+                    ObjImpression.ParamLong = "({besoins.dbes} in date (" & Format(CDate(TxtDate0.Text), "yyyy,MM,dd") & ") to date (" & Format(CDate(TxtDate1.Text), "yyyy,MM,dd") & "))"
                     If TxtFam0.Text <> "*" Then
                         If TxtFam0.Text = "" Then
                             ObjImpression.ParamLong = ObjImpression.ParamLong & " and isnull({pieces.id_fp})"
