@@ -109,10 +109,10 @@ Public Class SortiesTests
     Private Shared ReadOnly Oui As Action(Of Form) = Bouton("FrmDialogueRes", "cmdVA")
     Private Shared ReadOnly Non As Action(Of Form) = Bouton("FrmDialogueRes", "CmdAN")
 
-    ''' <summary>Answers a message box after checking its text is message n.</summary>
+    ''' <summary>Answers a message box after checking its text is message n (followed by the detail the caller adds).</summary>
     Private Shared Function Msg(n As Short) As Action(Of Form)
         Return Sub(f)
-                   Assert.Equal(LireChaine(n), Ctl(Of Control)(f, "TxtMessage").Text)
+                   Assert.StartsWith(LireChaine(n), Ctl(Of Control)(f, "TxtMessage").Text)
                    Ctl(Of Button)(f, "CmdOK").PerformClick()
                End Sub
     End Function
@@ -191,11 +191,11 @@ Public Class SortiesTests
             Dim bs = CStr(Base.Valeur("select num_bs from bs where id_elem='E52'"))
             Assert.Equal(1, CInt(Base.Valeur("select etat from bs where id_elem='E52'")))
             Assert.Equal("Vidange", Base.Valeur("select objet from bs where id_elem='E52'"))
-            Assert.Equal(3D, Base.Valeur("select qs_bs from lignes_bs where id_elem='E52' and id_piece='P52'"))
-            Assert.Equal(7D, Base.Valeur("select qte_stockee from stock where id_piece='P52'"))
-            Assert.Equal(7D, Base.Valeur("select qte_stock from pieces where id_piece='P52'"))
-            Assert.Equal(-3D, Base.Valeur("select qte from mvts_pieces where id_piece='P52' and numbs=@p0", bs))
-            Assert.Equal(3D, Base.Valeur("select qte_sort from adr_bs where id_elem='E52'"))
+            Assert.Equal(3D, CDec(Base.Valeur("select qs_bs from lignes_bs where id_elem='E52' and id_piece='P52'")))
+            Assert.Equal(7D, CDec(Base.Valeur("select qte_stockee from stock where id_piece='P52'")))
+            Assert.Equal(7D, CDec(Base.Valeur("select qte_stock from pieces where id_piece='P52'")))
+            Assert.Equal(-3D, CDec(Base.Valeur("select qte from mvts_pieces where id_piece='P52' and numbs=@p0", bs)))
+            Assert.Equal(3D, CDec(Base.Valeur("select qte_sort from adr_bs where id_elem='E52'")))
             Dim lignes = Impressions()
             Assert.Equal(avant + 1, lignes.Length)
             Assert.StartsWith("IdFonction=14" & vbTab, lignes.Last())
@@ -231,10 +231,10 @@ Public Class SortiesTests
                        e.TxtLigne0.Text = "4"
                        e.CmdVa0.PerformClick()
                    End Sub)
-            Assert.Equal(4D, Base.Valeur("select qs_bs from lignes_bs where num_bs='BS55'"))
-            Assert.Equal(8D, Base.Valeur("select cout from lignes_bs where num_bs='BS55'"))
-            Assert.Equal(6D, Base.Valeur("select qte_stockee from stock where id_piece='P55'"))
-            Assert.Equal(4D, Base.Valeur("select qte_sort from adr_bs where num_bs='BS55' and id_mag='M' and id_adr='A'"))
+            Assert.Equal(4D, CDec(Base.Valeur("select qs_bs from lignes_bs where num_bs='BS55'")))
+            Assert.Equal(8D, CDec(Base.Valeur("select cout from lignes_bs where num_bs='BS55'")))
+            Assert.Equal(6D, CDec(Base.Valeur("select qte_stockee from stock where id_piece='P55'")))
+            Assert.Equal(4D, CDec(Base.Valeur("select qte_sort from adr_bs where num_bs='BS55' and id_mag='M' and id_adr='A'")))
             Assert.Equal(1S, Base.Valeur("select etat from bs where num_bs='BS55'"))
             Assert.Equal(4D, CDec(g.C1FGPieces.Item(1, 4)))
         Finally
@@ -313,9 +313,9 @@ Public Class SortiesTests
         Try
             Choisir(g, "BS56")
             Modaux(Sub() g.TlbOTs.Items(6).PerformClick(), Oui)
-            Assert.Equal(5D, Base.Valeur("select qs_bs from lignes_bs where num_bs='BS56'"))
-            Assert.Equal(6D, Base.Valeur("select qte_stockee from stock where id_piece='P56'"))
-            Assert.Equal(-4D, Base.Valeur("select qte from mvts_pieces where numbs='BS56'"))
+            Assert.Equal(5D, CDec(Base.Valeur("select qs_bs from lignes_bs where num_bs='BS56'")))
+            Assert.Equal(6D, CDec(Base.Valeur("select qte_stockee from stock where id_piece='P56'")))
+            Assert.Equal(-4D, CDec(Base.Valeur("select qte from mvts_pieces where numbs='BS56'")))
             Assert.Equal(LireChaine(159), g.C1FGBS.Item(g.C1FGBS.Row, 3))
         Finally
             Fermer(g)
@@ -331,12 +331,12 @@ Public Class SortiesTests
         Try
             Choisir(g, "BS57")
             Modaux(Sub() g.TlbOTs.Items(8).PerformClick(), Oui)
-            Assert.Equal(0D, Base.Valeur("select qs_bs from lignes_bs where num_bs='BS57'"))
-            Assert.Equal(10D, Base.Valeur("select qte_stockee from stock where id_piece='P57'"))
-            Assert.Equal(10D, Base.Valeur("select qte_stock from pieces where id_piece='P57'"))
+            Assert.Equal(0D, CDec(Base.Valeur("select qs_bs from lignes_bs where num_bs='BS57'")))
+            Assert.Equal(10D, CDec(Base.Valeur("select qte_stockee from stock where id_piece='P57'")))
+            Assert.Equal(10D, CDec(Base.Valeur("select qte_stock from pieces where id_piece='P57'")))
             Assert.Equal(0L, Base.Valeur("select count(*) from adr_bs where num_bs='BS57'"))
             Assert.Equal(0S, Base.Valeur("select etat from bs where num_bs='BS57'"))
-            Assert.Equal(4D, Base.Valeur("select qte from mvts_pieces where numbs='BS57' and typemouv=11"))
+            Assert.Equal(4D, CDec(Base.Valeur("select qte from mvts_pieces where numbs='BS57' and typemouv=11")))
         Finally
             Fermer(g)
         End Try
@@ -367,7 +367,7 @@ Public Class SortiesTests
             d.TxtMoDop0.Text = "ds51 copie"
             d.CmdVA0.PerformClick()
             Assert.Equal("Objet DS", Base.Valeur("select objet from ds where num_ds='DS51 COPIE' and id_elem='E51'"))
-            Assert.Equal(3D, Base.Valeur("select qte_ds from lignes_ds where num_ds='DS51 COPIE' and id_piece='P51'"))
+            Assert.Equal(3D, CDec(Base.Valeur("select qte_ds from lignes_ds where num_ds='DS51 COPIE' and id_piece='P51'")))
             Assert.Equal("DS51 COPIE", d.TxtMoDop0.Text)
             Assert.Equal(2, d.C1FGPieces.Rows.Count)
             d.TlbMoDop.Items(8).PerformClick()
@@ -409,7 +409,7 @@ Public Class SortiesTests
                    Non)
             Assert.Equal("DS53", Base.Valeur("select numds from bs where id_elem='E53'"))
             Assert.Equal(2S, Base.Valeur("select col11 from bs where id_elem='E53'"))
-            Assert.Equal(6D, Base.Valeur("select qte_bs from lignes_bs where id_elem='E53' and id_piece='P53'"))
+            Assert.Equal(6D, CDec(Base.Valeur("select qte_bs from lignes_bs where id_elem='E53' and id_piece='P53'")))
             Assert.Equal(2S, Base.Valeur("select etat from ds where num_ds='DS53'"))
             Assert.Equal(Today, Base.Valeur("select dlanc from ds where num_ds='DS53'"))
         Finally
@@ -455,8 +455,8 @@ Public Class SortiesTests
                        d.TxtVDate.Text = AfficheDate(0, Today.AddDays(14))
                        d.CmdVA0.PerformClick()
                    End Sub)
-            Assert.Equal(-3D, Base.Valeur("select qte_mvt from besoins where id_piece='P50' and type_bes=0 and num_doc='DS50'"))
-            Assert.Equal(-2D, Base.Valeur("select qte_mvt from besoins where id_piece='P50' and type_bes=1 and num_doc='BS50'"))
+            Assert.Equal(-3D, CDec(Base.Valeur("select qte_mvt from besoins where id_piece='P50' and type_bes=0 and num_doc='DS50'")))
+            Assert.Equal(-2D, CDec(Base.Valeur("select qte_mvt from besoins where id_piece='P50' and type_bes=1 and num_doc='BS50'")))
             Dim limite = CDate(p.TxtDate1.Text)
             Assert.Equal(DayOfWeek.Sunday, limite.DayOfWeek)
             Assert.InRange(limite, Today.AddDays(14), Today.AddDays(20))
@@ -469,6 +469,74 @@ Public Class SortiesTests
             Assert.Contains("ParamLong=({besoins.dbes} in date (" & Format(Today, "yyyy,MM,dd") & ") to date (" & Format(limite, "yyyy,MM,dd") & "))" & vbTab, Impressions().Last())
         Finally
             Fermer(p)
+        End Try
+    End Sub
+
+    ''' <summary>Opens the pending withdrawals (FrmImpPieces) from the BS list's toolbar; reponses answer the modals opening meanwhile.</summary>
+    Private Function OuvrirSorties(g As FrmGestionBS, ParamArray reponses() As Action(Of Form)) As FrmImpPieces
+        Modaux(Sub() g.TlbOTs.Items(14).PerformClick(), reponses)
+        Return Application.OpenForms.OfType(Of FrmImpPieces)().Last()
+    End Function
+
+    ' S60: a pending withdrawal, ticked, is posted to its BS: a new BS line issued from its location, and the withdrawal is gone.
+    <Fact>
+    Public Sub S60_PostATickedWithdrawalToItsBS()
+        Base.PreparerBS("60", 10, 1, 0)
+        Dim quand = Now.AddHours(-1)
+        quand = quand.AddTicks(-(quand.Ticks Mod TimeSpan.TicksPerSecond))
+        Base.Valeur("insert into pieces_sorties values('P60',@p0,'Retrait',2,null,'E60','M','A','BS60')", quand)
+        Dim g = OuvrirBS()
+        Dim s As FrmImpPieces = Nothing
+        Try
+            s = OuvrirSorties(g)
+            s.C1FGPieces.Row = s.C1FGPieces.FindRow("P60", 1, 1, True)
+            s.C1FGPieces.Col = 0
+            Cliquer(s.C1FGPieces)
+            Modaux(Sub() s.TlbPlan.Items(8).PerformClick(), Oui)
+            Assert.Equal(2D, CDec(Base.Valeur("select qs_bs from lignes_bs where num_bs='BS60' and nl_bs=2 and id_piece='P60'")))
+            Assert.Equal(8D, CDec(Base.Valeur("select qte_stockee from stock where id_piece='P60'")))
+            Assert.Equal(0L, Base.Valeur("select count(*) from pieces_sorties where id_piece='P60'"))
+            Assert.Equal(-1, s.C1FGPieces.FindRow("P60", 1, 1, True))
+        Finally
+            Fermer(s)
+            Fermer(g)
+        End Try
+    End Sub
+
+    ' S61: a scanner file is read into the pending withdrawals (part by barcode, equipment by its second id), then kept as AdStocks_CB_<date>.sav.
+    <Fact>
+    Public Sub S61_ImportAScannerFile()
+        Base.Preparer("61", 10)
+        Base.Valeur("update pieces set cbarres='CB61' where id_piece='P61'")
+        Base.Valeur("update elements set id_second='S61' where id_elem='E61'")
+        Base.Valeur("delete from pieces_sorties")
+        Dim fichier = Path.Combine(Base.Dossier, "AdS_SortiesPieces61.txt")
+        File.WriteAllLines(fichier, {"Export AdStocks", "PC_INT61" & vbTab & "S61" & vbTab & Today.ToShortDateString() & vbTab & "10:30:00", "CB61" & vbTab & "2"})
+        For Each f In Directory.GetFiles(Base.Dossier, "AdStocks_CB_*.sav")
+            File.Delete(f)
+        Next
+        Dim g = OuvrirBS()
+        Dim s As FrmImpPieces = Nothing
+        Try
+            s = OuvrirSorties(g, Msg(216))
+            Modaux(Sub() s.TlbPlan.Items(0).PerformClick(),
+                   Sub(f)
+                       Dim i = CType(f, FrmISCB_AdStocks)
+                       i.TxtFichier.Text = fichier
+                       i.CmdVA0.PerformClick()
+                       Apres(i, Sub() If i.Visible Then i.Close())
+                   End Sub,
+                   Msg(847))
+            Assert.Equal(2D, CDec(Base.Valeur("select qte from pieces_sorties where id_piece='P61'")))
+            Assert.Equal("INT61", Base.Valeur("select id_interv from pieces_sorties where id_piece='P61'"))
+            Assert.Equal("E61", Base.Valeur("select element from pieces_sorties where id_piece='P61'"))
+            Assert.Equal(Today.AddHours(10.5), Base.Valeur("select dh_sortie from pieces_sorties where id_piece='P61'"))
+            Assert.False(File.Exists(fichier))
+            Assert.Single(Directory.GetFiles(Base.Dossier, "AdStocks_CB_*.sav"))
+            Assert.True(s.C1FGPieces.FindRow("P61", 1, 1, True) > 0)
+        Finally
+            Fermer(s)
+            Fermer(g)
         End Try
     End Sub
 
