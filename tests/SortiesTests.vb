@@ -540,4 +540,103 @@ Public Class SortiesTests
         End Try
     End Sub
 
+    ' S52: an equipment that is not usable is refused (message 402) and, the entry cancelled, no BS is written.
+    <Fact>
+    Public Sub NewBS_UnusableEquipmentIsRefused()
+        Base.Preparer("X", 10)
+        Base.Valeur("update elements set utilisable=0 where id_elem='EX'")
+        Dim g = OuvrirBS()
+        Try
+            Modaux(Sub() g.TlbOTs.Items(0).PerformClick(),
+                   Sub(f)
+                       Dim c = CType(f, FrmCreaBS)
+                       c.TxtMoDop2.Text = "EX"
+                       c.CmdVa0.PerformClick()
+                       Apres(c, Sub() c.CmdVa1.PerformClick())
+                   End Sub,
+                   Msg(402))
+            Assert.Equal(0L, Base.Valeur("select count(*) from bs where id_elem='EX'"))
+        Finally
+            Fermer(g)
+        End Try
+    End Sub
+
+    ' S54, S56, S58: a closed BS can be neither issued, modified nor deleted (message 181 each time).
+    <Fact>
+    Public Sub ClosedBS_IssueModifyAndDeleteGiveMessage181()
+        Base.PreparerBS("C", 10, 2, 0)
+        Base.Valeur("update bs set etat=2 where num_bs='BSC'")
+        Dim g = OuvrirBS()
+        Try
+            Cliquer(g.ChkEtat2)
+            Choisir(g, "BSC")
+            Modaux(Sub() g.TlbOTs.Items(6).PerformClick(), Msg(181))
+            Modaux(Sub() g.TlbOTs.Items(4).PerformClick(), Msg(181))
+            Choisir(g, "BSC")
+            Modaux(Sub() g.TlbOTs.Items(10).PerformClick(), Msg(181))
+            Assert.Equal(2S, Base.Valeur("select etat from bs where num_bs='BSC'"))
+            Assert.Equal(0D, CDec(Base.Valeur("select qs_bs from lignes_bs where num_bs='BSC'")))
+        Finally
+            Fermer(g)
+        End Try
+    End Sub
+
+    ' S56: with less in stock than outstanding, what is there is issued, the stock row goes, and message 529 warns.
+    <Fact>
+    Public Sub IssueAll_ShortStockIssuesWhatIsThereAndWarns()
+        Base.PreparerBS("B", 3, 5, 0)
+        Dim g = OuvrirBS()
+        Try
+            Choisir(g, "BSB")
+            Modaux(Sub() g.TlbOTs.Items(6).PerformClick(), Oui, Msg(529))
+            Assert.Equal(3D, CDec(Base.Valeur("select qs_bs from lignes_bs where num_bs='BSB'")))
+            Assert.Equal(0L, Base.Valeur("select count(*) from stock where id_piece='PB'"))
+            Assert.Equal(0D, CDec(Base.Valeur("select qte_stock from pieces where id_piece='PB'")))
+        Finally
+            Fermer(g)
+        End Try
+    End Sub
+
+    ' S57: a stock-managed part issued with no location recorded and no default location cannot go back (message 528); the BS keeps its state.
+    <Fact>
+    Public Sub ReturnAll_WithoutAnyLocationWarns()
+        Base.PreparerBS("G", 10, 2, 2)
+        Base.Valeur("update pieces set defmag=null, defadr=null where id_piece='PG'")
+        Dim g = OuvrirBS()
+        Try
+            Choisir(g, "BSG")
+            Modaux(Sub() g.TlbOTs.Items(8).PerformClick(), Oui, Msg(528))
+            Assert.Equal(2D, CDec(Base.Valeur("select qs_bs from lignes_bs where num_bs='BSG'")))
+            Assert.Equal(1S, Base.Valeur("select etat from bs where num_bs='BSG'"))
+            Assert.Equal(10D, CDec(Base.Valeur("select qte_stockee from stock where id_piece='PG'")))
+        Finally
+            Fermer(g)
+        End Try
+    End Sub
+
+    ' S60, S61: with no pending withdrawal the list says so (216); posting with nothing ticked gives 768; a missing scanner file gives 848 and nothing is read.
+    <Fact>
+    Public Sub Withdrawals_EmptyListNothingTickedAndMissingFile()
+        Base.Valeur("delete from pieces_sorties")
+        Dim g = OuvrirBS()
+        Dim s As FrmImpPieces = Nothing
+        Try
+            s = OuvrirSorties(g, Msg(216))
+            Modaux(Sub() s.TlbPlan.Items(8).PerformClick(), Msg(768))
+            Modaux(Sub() s.TlbPlan.Items(0).PerformClick(),
+                   Sub(f)
+                       Dim i = CType(f, FrmISCB_AdStocks)
+                       i.TxtFichier.Text = Path.Combine(Base.Dossier, "absent.txt")
+                       i.CmdVA0.PerformClick()
+                       Apres(i, Sub() i.CmdVA1.PerformClick())
+                   End Sub,
+                   Msg(848))
+            Assert.Equal(0L, Base.Valeur("select count(*) from pieces_sorties"))
+            Assert.Equal(1, s.C1FGPieces.Rows.Count)
+        Finally
+            Fermer(s)
+            Fermer(g)
+        End Try
+    End Sub
+
 End Class
