@@ -639,4 +639,92 @@ Public Class SortiesTests
         End Try
     End Sub
 
+    ' S52/S54: asking more than the location holds records the line with nothing issued (message 604); the stock is untouched.
+    <Fact>
+    Public Sub IssuePart_MoreThanTheLocationHoldsIsRecordedUnissued()
+        Base.PreparerBS("D", 10, 1, 0)
+        Dim g = OuvrirBS()
+        Try
+            Choisir(g, "BSD")
+            Modaux(Sub() g.TlbOTs.Items(4).PerformClick(),
+                   Sub(f) CType(f, FrmCreaBS).CmdVa0.PerformClick(),
+                   Sub(f)
+                       Dim s = CType(f, FrmSortiePiecesBS)
+                       s.C1FGPGene.Row = s.C1FGPGene.FindRow("PD", 1, 0, True)
+                       s.__TlbFonctions_1_Button1.PerformClick()
+                       Apres(s, Sub() s._TlbLignes_Button1.PerformClick())
+                   End Sub,
+                   Nombre("15"),
+                   Msg(604))
+            Assert.Equal(15D, CDec(Base.Valeur("select qte_bs from lignes_bs where num_bs='BSD' and nl_bs=2")))
+            Assert.Equal(0D, CDec(Base.Valeur("select qs_bs from lignes_bs where num_bs='BSD' and nl_bs=2")))
+            Assert.Equal(0S, Base.Valeur("select etat from lignes_bs where num_bs='BSD' and nl_bs=2"))
+            Assert.Equal(10D, CDec(Base.Valeur("select qte_stockee from stock where id_piece='PD'")))
+        Finally
+            Fermer(g)
+        End Try
+    End Sub
+
+    ' S55: issuing more than the chosen location holds is refused (message 238); nothing moves.
+    <Fact>
+    Public Sub LocationIssue_MoreThanStockIsRefused()
+        Base.PreparerBS("E", 10, 20, 0)
+        Dim g = OuvrirBS()
+        Try
+            Choisir(g, "BSE")
+            g.CmdLigne.PerformClick()
+            g.C1FGPieces.Row = 1
+            Modaux(Sub() g._TlbFonctions_Button1.PerformClick(),
+                   Sub(f)
+                       Dim c = CType(f, FrmCreaAdrBS)
+                       c._TlbFonctions_Button1.PerformClick()
+                       Apres(c, Sub() c.CmdVa1.PerformClick())
+                   End Sub,
+                   Sub(f)
+                       Dim e = CType(f, FrmEditionAdrBS)
+                       e.TxtLigne0.Text = "20"
+                       e.CmdVa0.PerformClick()
+                       Apres(e, Sub() e.CmdVa1.PerformClick())
+                   End Sub,
+                   Msg(238))
+            Assert.Equal(0D, CDec(Base.Valeur("select qs_bs from lignes_bs where num_bs='BSE'")))
+            Assert.Equal(10D, CDec(Base.Valeur("select qte_stockee from stock where id_piece='PE'")))
+            Assert.Equal(0L, Base.Valeur("select count(*) from adr_bs where num_bs='BSE'"))
+        Finally
+            Fermer(g)
+        End Try
+    End Sub
+
+    ' S55: deleting a location row of a line returns its parts there; the line, back to nothing issued, returns to state 0 and so does the BS.
+    <Fact>
+    Public Sub LocationReturn_PutsThePartsBackAndReopensTheLine()
+        Base.PreparerBS("R", 6, 4, 4)
+        Base.Valeur("insert into adr_bs values('ER','BSR',1,'M','A',4,current_date,2)")
+        Dim g = OuvrirBS()
+        Try
+            Choisir(g, "BSR")
+            g.CmdLigne.PerformClick()
+            g.C1FGPieces.Row = 1
+            Modaux(Sub() g._TlbFonctions_Button1.PerformClick(),
+                   Sub(f)
+                       Dim c = CType(f, FrmCreaAdrBS)
+                       c.C1FGAdrBS.Row = 1
+                       c._TlbFonctions_Button5.PerformClick()
+                       Apres(c, Sub()
+                                    Assert.Equal(1, c.C1FGAdrBS.Rows.Count)
+                                    c.CmdVa1.PerformClick()
+                                End Sub)
+                   End Sub,
+                   Oui)
+            Assert.Equal(0D, CDec(Base.Valeur("select qs_bs from lignes_bs where num_bs='BSR'")))
+            Assert.Equal(0D, CDec(Base.Valeur("select cout from lignes_bs where num_bs='BSR'")))
+            Assert.Equal(0S, Base.Valeur("select etat from lignes_bs where num_bs='BSR'"))
+            Assert.Equal(0S, Base.Valeur("select etat from bs where num_bs='BSR'"))
+            Assert.Equal(10D, CDec(Base.Valeur("select qte_stockee from stock where id_piece='PR'")))
+            Assert.Equal(0L, Base.Valeur("select count(*) from adr_bs where num_bs='BSR'"))
+        Finally
+            Fermer(g)
+        End Try
+    End Sub
+
 End Class
