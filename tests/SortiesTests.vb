@@ -76,13 +76,9 @@ Public Class SortiesTests
         Assert.Equal(reponses.Length, n)
     End Sub
 
-    ''' <summary>Runs a step of a modal form after a nested modal it opened has ended. Mono leaves such a form disabled
-    ''' (its own buttons then ignore clicks, and Close does not end its ShowDialog), so it is enabled again first.</summary>
+    ''' <summary>Runs a step of a modal form on its queue, after a nested modal it opened has ended.</summary>
     Private Shared Sub Apres(f As Form, etape As Action)
-        f.BeginInvoke(New MethodInvoker(Sub()
-                                            f.Enabled = True
-                                            etape()
-                                        End Sub))
+        f.BeginInvoke(New MethodInvoker(Sub() etape()))
     End Sub
 
     Private Shared Function Ctl(Of T As Control)(f As Form, nom As String) As T
@@ -150,10 +146,7 @@ Public Class SortiesTests
     End Sub
 
     Private Sub Fermer(f As Form)
-        If f IsNot Nothing Then
-            f.Enabled = True ' Mono may leave it disabled after nested modals (see Apres)
-            f.Close()
-        End If
+        If f IsNot Nothing Then f.Close()
         If Principale IsNot Nothing Then Principale.Hide()
         Application.DoEvents()
         Directory.SetCurrentDirectory(DossierAvant)
@@ -407,6 +400,7 @@ Public Class SortiesTests
                    Nombre("2"),
                    Sub(f) CType(f, FrmSortiePiecesBS)._TlbLignes_Button1.PerformClick(),
                    Non)
+            Assert.True(g.Enabled) ' usable again once the dialogs it opened are gone
             Assert.Equal("DS53", Base.Valeur("select numds from bs where id_elem='E53'"))
             Assert.Equal(2S, Base.Valeur("select col11 from bs where id_elem='E53'"))
             Assert.Equal(6D, CDec(Base.Valeur("select qte_bs from lignes_bs where id_elem='E53' and id_piece='P53'")))
@@ -455,6 +449,7 @@ Public Class SortiesTests
                        d.TxtVDate.Text = AfficheDate(0, Today.AddDays(14))
                        d.CmdVA0.PerformClick()
                    End Sub)
+            Assert.True(p.Enabled)
             Assert.Equal(-3D, CDec(Base.Valeur("select qte_mvt from besoins where id_piece='P50' and type_bes=0 and num_doc='DS50'")))
             Assert.Equal(-2D, CDec(Base.Valeur("select qte_mvt from besoins where id_piece='P50' and type_bes=1 and num_doc='BS50'")))
             Dim limite = CDate(p.TxtDate1.Text)

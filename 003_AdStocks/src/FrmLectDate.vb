@@ -12,14 +12,14 @@ Friend Class FrmLectDate
             Exit Sub
         End If
         RetourValide = True
-        ' Hiding ends the modal wait while leaving the form and its text box in place for the
+        ' Closing ends the modal wait while leaving the form and its text box in place for the
         ' caller to read.
-        Me.Hide()
+        Me.Close()
 	End Sub
 	
     Private Sub CmdVA1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdVA1.Click
         RetourValide = False
-        Me.Hide()
+        Me.Close()
     End Sub
 
     Private Sub TxtVDate_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TxtVDate.DoubleClick

@@ -110,7 +110,7 @@ Friend Class FrmRechDS
         Else
             RetourValide = False
         End If
-        Me.Hide()
+        Me.Close()
     End Sub
 
     Private Sub CmdVA1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdVA1.Click
