@@ -722,4 +722,49 @@ Public Class SortiesTests
         End Try
     End Sub
 
+    ' S51: a copy given the number of an existing request is refused (message 26), nothing is written, and the entry stays open until cancelled.
+    <Fact>
+    Public Sub RequestCopy_ExistingNumberIsRefused()
+        Base.Preparer("K", 10)
+        PreparerDS("K", "DSK", 1, 3)
+        PreparerDS("K", "DSK2", 1, 1)
+        vgIdElem = ""
+        Principale = Base.Connecter()
+        Principale.CmdPrinci2.PerformClick()
+        Principale.CmdAcqui1.PerformClick()
+        Dim d = Application.OpenForms.OfType(Of FrmDS)().Last()
+        Try
+            d.C1FGDS.Row = d.C1FGDS.FindRow("DSK", 1, 1, True)
+            Cliquer(d.C1FGDS)
+            d.TlbMoDop.Items(4).PerformClick()
+            d.TxtMoDop0.Text = "DSK2"
+            Modaux(Sub() d.CmdVA0.PerformClick(), Msg(26))
+            Assert.True(d.CmdVA0.Visible)
+            Assert.Equal(1L, Base.Valeur("select count(*) from lignes_ds where num_ds='DSK2'"))
+            d.CmdVA1.PerformClick()
+            Assert.False(d.CmdVA0.Visible)
+            Assert.True(d.TlbMoDop.Enabled)
+        Finally
+            Fermer(d)
+        End Try
+    End Sub
+
+    ' S59: closing a BS launched from a request closes the request too (state 3).
+    <Fact>
+    Public Sub CloseBSFromARequest_ClosesTheRequest()
+        Base.PreparerBS("Q", 10, 1, 1)
+        PreparerDS("Q", "DSQ", 2, 1)
+        Base.Valeur("update bs set numds='DSQ', col11=2 where num_bs='BSQ'")
+        Dim g = OuvrirBS()
+        Try
+            Choisir(g, "BSQ")
+            Modaux(Sub() g.TlbOTs.Items(12).PerformClick(), Oui)
+            Assert.Equal(2S, Base.Valeur("select etat from bs where num_bs='BSQ'"))
+            Assert.Equal(3S, Base.Valeur("select etat from ds where num_ds='DSQ'"))
+            Assert.Equal(-1, g.C1FGBS.FindRow("BSQ", 1, 4, True))
+        Finally
+            Fermer(g)
+        End Try
+    End Sub
+
 End Class
