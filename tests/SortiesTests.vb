@@ -182,6 +182,7 @@ Public Class SortiesTests
                    Nombre("3"),
                    Oui)
             Dim bs = CStr(Base.Valeur("select num_bs from bs where id_elem='E52'"))
+            Assert.Equal("BS " & Format(Today, "dd/MM/yy") & "-" & CInt(Base.Valeur("select dnum_bs from configuration")), bs)
             Assert.Equal(1, CInt(Base.Valeur("select etat from bs where id_elem='E52'")))
             Assert.Equal("Vidange", Base.Valeur("select objet from bs where id_elem='E52'"))
             Assert.Equal(3D, CDec(Base.Valeur("select qs_bs from lignes_bs where id_elem='E52' and id_piece='P52'")))

@@ -746,10 +746,10 @@ Erreur:
         Dim objDataSet As DataSet
         OuvrirDataSet("select dd_bs,dnum_bs from configuration", objDataSet)
         If objDataSet.Tables(0).Rows(0).Item(0) < Today Then
-            ComposeNum = "BS " & String.Format(Today, "dd/MM/yy") & "-" & 1
+            ComposeNum = "BS " & Format(Today, "dd/MM/yy") & "-" & 1
             ExecuteSQL("update configuration set dd_bs = " & FcDate(1, Today) & ",dnum_bs = 1")
         Else
-            ComposeNum = "BS " & String.Format(objDataSet.Tables(0).Rows(0).Item(0), "dd/MM/yy") & "-" & objDataSet.Tables(0).Rows(0).Item(1) + 1
+            ComposeNum = "BS " & Format(objDataSet.Tables(0).Rows(0).Item(0), "dd/MM/yy") & "-" & objDataSet.Tables(0).Rows(0).Item(1) + 1
             ExecuteSQL("update configuration set dnum_bs = dnum_bs + 1")
         End If
         objDataSet.Dispose()
