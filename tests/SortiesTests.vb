@@ -768,4 +768,30 @@ Public Class SortiesTests
         End Try
     End Sub
 
+    ' S55: for a part without stock management the new total issued is typed: more issues the difference at the part's price, less returns it at the line's unit cost.
+    <Fact>
+    Public Sub LineWithoutStockManagement_TotalTypedIssuesOrReturnsTheDifference()
+        Base.PreparerBS("N", 0, 5, 0)
+        Base.Valeur("update pieces set gest_stock=0 where id_piece='PN'")
+        Dim g = OuvrirBS()
+        Try
+            Choisir(g, "BSN")
+            g.CmdLigne.PerformClick()
+            g.C1FGPieces.Row = 1
+            Modaux(Sub() g._TlbFonctions_Button1.PerformClick(), Nombre("3"))
+            Assert.Equal(3D, CDec(Base.Valeur("select qs_bs from lignes_bs where num_bs='BSN'")))
+            Assert.Equal(6D, CDec(Base.Valeur("select cout from lignes_bs where num_bs='BSN'")))
+            Assert.Equal(-3D, CDec(Base.Valeur("select qte from mvts_pieces where numbs='BSN' and typemouv=10")))
+            g.C1FGPieces.Row = 1
+            Modaux(Sub() g._TlbFonctions_Button1.PerformClick(), Nombre("1"))
+            Assert.Equal(1D, CDec(Base.Valeur("select qs_bs from lignes_bs where num_bs='BSN'")))
+            Assert.Equal(2D, CDec(Base.Valeur("select cout from lignes_bs where num_bs='BSN'")))
+            Assert.Equal(2D, CDec(Base.Valeur("select qte from mvts_pieces where numbs='BSN' and typemouv=11")))
+            Assert.Equal(1D, CDec(g.C1FGPieces.Item(1, 4)))
+            Assert.True(g.Enabled)
+        Finally
+            Fermer(g)
+        End Try
+    End Sub
+
 End Class
