@@ -364,6 +364,33 @@ Public Class PartagesTests
         End Try
     End Sub
 
+    ' S68: from the equipment form, the barcode form lists the chosen equipment and those under it, one label each.
+    <Fact>
+    Public Sub EtiquettesEquipements_EquipementChoisiEtSesSousEnsembles()
+        Dim p = Base.Connecter()
+        Dim fd As FrmDestinations = Nothing
+        Try
+            p.CmdPrinci0.PerformClick()
+            p.CmdEnvi2.PerformClick()
+            Application.DoEvents()
+            fd = Application.OpenForms.OfType(Of FrmDestinations)().Last()
+            Dim filtre = "", lignes As New List(Of String)
+            Repondre(Of FrmCBarres)(Sub(cb)
+                                        Activer(cb)
+                                        filtre = cb.TxtFiltreVisible.Text
+                                        For r = 1 To cb.C1FGPieces.Rows.Count - 1
+                                            lignes.Add(cb.C1FGPieces(r, 0) & "|" & cb.C1FGPieces(r, 2) & "|" & cb.C1FGPieces(r, 3))
+                                        Next
+                                        cb.TlbPieces.Items(4).PerformClick()
+                                    End Sub, Sub() fd.TlbMenuElements.Items(12).PerformClick())
+            Assert.StartsWith("E1 - ", filtre)
+            Assert.Equal({"E1|Pompe 1|1", "E2|Moteur pompe 1|1"}, lignes)
+        Finally
+            vgIdElem = ""
+            Fermer(p, fd)
+        End Try
+    End Sub
+
     ' S68: with no label model, the barcode button gives message 559 and no barcode form opens.
     <Fact>
     Public Sub EtiquettesCodesBarres_SansModeleDonneLeMessage559()
