@@ -22,10 +22,10 @@ Public Class PiecesTests
         Principale.CmdPrinci1.PerformClick()
     End Sub
 
-    ' Closing FrmPrincipale ends the program: hide it, close the forms the test opened.
+    ' Closing a FrmPrincipale ends the program: hide it, close the forms the test opened.
     Public Sub Dispose() Implements IDisposable.Dispose
         For Each f In Application.OpenForms.Cast(Of Form).ToList()
-            If f IsNot Principale Then f.Close()
+            If TypeOf f IsNot FrmPrincipale Then f.Close()
         Next
         Principale.Hide()
         Application.DoEvents()
@@ -47,6 +47,178 @@ Public Class PiecesTests
                   End Sub, action)
         Return texte
     End Function
+
+    ' A part as its sheet saves it (stock-managed when qte > 0); its stock, when given, at mag/adr.
+    Private Sub Piece(id As String, des As String, Optional grfp As String = Nothing, Optional fp As String = Nothing,
+                      Optional qte As Decimal = 0, Optional mag As String = Nothing, Optional adr As String = Nothing,
+                      Optional lots As Integer = 0, Optional prix As Decimal = 0, Optional seuil As Decimal = 0)
+        Base.Valeur("insert into pieces (id_piece,id_grfp,id_fp,des_piece,cbarres,prix,qte_stock,col14,gest_stock,politique,seuil,qt_achat,qt_da,qt_pcde,qt_cde,defmag,defadr,deg_criti,v_tva,col28,immo,aveclot,col32) " &
+                    "values (@p0,@p1,@p2,@p3,@p0,@p4,@p5,0,@p6,0,@p7,0,0,0,0,@p8,@p9,0,0,1,1,@p10,0)",
+                    id, If(grfp, DBNull.Value), If(fp, DBNull.Value), des, prix, qte, If(qte > 0 Or seuil > 0, 1, 0), seuil,
+                    If(mag, DBNull.Value), If(adr, DBNull.Value), lots)
+        If qte > 0 Then Base.Valeur("insert into stock values (@p0,@p1,@p2,@p3)", id, mag, adr, qte)
+    End Sub
+
+    ' A store with its locations.
+    Private Sub Magasin(mag As String, ParamArray adrs() As String)
+        Base.Valeur("insert into magasins values (@p0,null,@p0)", mag)
+        For Each a In adrs
+            Base.Valeur("insert into ad_stockage values (@p0,@p1,@p1)", mag, a)
+        Next
+    End Sub
+
+    ' S19: a family chosen in the tree filters the list, a part found by its description is shown, and the list prints with the family filter.
+    <Fact>
+    Public Sub Pieces_FilterSearchPrint()
+        Base.Valeur("insert into grf_pieces values ('G19','Roulements')")
+        Base.Valeur("insert into fpieces values ('G19','F19','Billes',null)")
+        Piece("R19A", "Roulement 6204", "G19", "F19")
+        Piece("R19B", "Roulement 6205", "G19", "F19")
+        Piece("B19", "Boulon")
+        Dim f = OuvrirPieces()
+        Ui.Answer(Sub(d)
+                      Dim c = CType(d, FrmChoixDArbo)
+                      c.TRVDArbo.SelectedNode = c.TRVDArbo.Nodes.Find("K1G19F19", True)(0)
+                      c.RdbChoix0.Checked = True
+                      c.CmdVA0.PerformClick()
+                  End Sub, Sub() f.CmdGrFam0.PerformClick())
+        Assert.Equal("G19", f.TxtFam0.Text)
+        Assert.Equal(3, f.C1FGPieces.Rows.Count)
+
+        Ui.Answer(Sub(d)
+                      Dim c = CType(d, FrmCherchePiece)
+                      c.TxtChamp.Text = "6205"
+                      c.RdbFiltre1.PerformClick()
+                      c.C1FGPieces.Row = 1
+                      c.CmdVA0.PerformClick()
+                  End Sub, Sub() f.CmdPiece.PerformClick())
+        Assert.Equal("R19B", f.TxtPieces0.Text)
+        Assert.True(f.Enabled)
+        Assert.Equal("Roulement 6205", f.TxtPieces1.Text)
+
+        Dim avant = Impressions().Length
+        f.TlbPieces_Button17.PerformClick()
+        Dim ligne = Impressions()(avant)
+        Assert.Contains("IdFonction=7" & vbTab, ligne)
+        Assert.Contains("ParamCourt=({pieces.id_piece} = ""R19B"")" & vbTab, ligne)
+        Assert.Contains("ParamLong=({pieces.id_grfp} = ""G19"" AND {pieces.id_fp} = ""F19"")" & vbTab, ligne)
+    End Sub
+
+    ' Runs action and answers, in turn, each new modal form that shows while it runs.
+    Private Sub Repondre(action As Action, ParamArray reponses() As Action(Of Form))
+        Dim i = 0
+        Dim vus As New List(Of Form)
+        Dim t As New System.Windows.Forms.Timer With {.Interval = 50}
+        AddHandler t.Tick, Sub()
+                               For Each f In Application.OpenForms.Cast(Of Form).ToList()
+                                   If i < reponses.Length AndAlso f.Modal AndAlso f.Visible AndAlso Not vus.Contains(f) Then
+                                       vus.Add(f)
+                                       i += 1
+                                       reponses(i - 1)(f)
+                                       Exit For
+                                   End If
+                               Next
+                           End Sub
+        t.Start()
+        Try
+            action()
+        Finally
+            t.Stop()
+            t.Dispose()
+        End Try
+        Assert.Equal(reponses.Length, i)
+    End Sub
+
+    ' Opens the stores form on a location (its tree node is store & location).
+    Private Function MagasinSur(mag As String, adr As String) As FrmMagasins
+        Dim f = OuvrirMagasins()
+        f.TRVMagasins.SelectedNode = f.TRVMagasins.Nodes.Find(mag & adr, True)(0)
+        Return f
+    End Function
+
+    ' Picks a location in FrmChoixAdrMag and confirms.
+    Private Shared Sub ChoisirAdresse(d As Form, mag As String, adr As String)
+        Dim c = CType(d, FrmChoixAdrMag)
+        c.TRVMagasins.SelectedNode = c.TRVMagasins.Nodes.Find(mag & adr, True)(0)
+        c.CmdVA0.PerformClick()
+    End Sub
+
+    ' S28: a part missing from its default location is put there with a quantity: stock row, part total and movement.
+    <Fact>
+    Public Sub AjoutPiece_EntersOnePartIntoLocation()
+        Magasin("M28", "A")
+        Piece("P28", "Filtre a huile", mag:="M28", adr:="A", seuil:=2)
+        Dim f = MagasinSur("M28", "A")
+        f._TlbFonctions_Button1.PerformClick()
+        Assert.Equal("P28", f.C1FGAbsents(1, 0))
+        f.C1FGAbsents.Row = 1
+        Repondre(Sub() f._TlbFonctions_Button5.PerformClick(),
+                 Sub(d)
+                     Dim c = CType(d, FrmAjoutPiece)
+                     c.TxtPieces2.Text = "5"
+                     c.CmdVA0.PerformClick()
+                 End Sub)
+        Assert.Equal(5D, Base.Valeur("select qte_stockee from stock where id_piece='P28' and id_mag='M28' and id_adr='A'"))
+        Assert.Equal(5D, Base.Valeur("select qte_stock from pieces where id_piece='P28'"))
+        Assert.Equal(5D, Base.Valeur("select qte from mvts_pieces where id_piece='P28' and idmag='M28'"))
+        Assert.Equal("P28", f.C1FGStocks(1, 0))
+    End Sub
+
+    ' S23: the stock of a part at a location is corrected with an explanation; the part total and a signed movement follow.
+    <Fact>
+    Public Sub CorrectionStock_FromStores()
+        Magasin("M23", "A")
+        Piece("P23", "Courroie", qte:=10, mag:="M23", adr:="A")
+        Dim f = MagasinSur("M23", "A")
+        f.C1FGStocks.Row = 1
+        Repondre(Sub() f._TlbFonctions_Button3.PerformClick(),
+                 Sub(d)
+                     Dim c = CType(d, FrmLectNumExplic)
+                     c.TxtVNum.Text = "7"
+                     c.TxtExplic.Text = "casse"
+                     c.CmdVA0.PerformClick()
+                 End Sub)
+        Assert.Equal(7D, Base.Valeur("select qte_stockee from stock where id_piece='P23'"))
+        Assert.Equal(7D, Base.Valeur("select qte_stock from pieces where id_piece='P23'"))
+        Assert.Equal(-3D, Base.Valeur("select qte from mvts_pieces where id_piece='P23'"))
+        Assert.EndsWith(" : casse", CStr(Base.Valeur("select objet from mvts_pieces where id_piece='P23'")))
+    End Sub
+
+    ' S24: part of a location's stock is transferred to another location; the part total does not move.
+    <Fact>
+    Public Sub Transfert_MovesQuantityToAnotherLocation()
+        Magasin("M24", "A", "B")
+        Piece("P24", "Joint", qte:=10, mag:="M24", adr:="A")
+        Dim f = MagasinSur("M24", "A")
+        f.C1FGStocks.Row = 1
+        Repondre(Sub() f._TlbFonctions_Button9.PerformClick(),
+                 Sub(d)
+                     Dim c = CType(d, FrmLectNum)
+                     c.TxtVNum.Text = "4"
+                     c.CmdVA0.PerformClick()
+                 End Sub,
+                 Sub(d) ChoisirAdresse(d, "M24", "B"))
+        Assert.Equal(6D, Base.Valeur("select qte_stockee from stock where id_piece='P24' and id_adr='A'"))
+        Assert.Equal(4D, Base.Valeur("select qte_stockee from stock where id_piece='P24' and id_adr='B'"))
+        Assert.Equal(10D, Base.Valeur("select qte_stock from pieces where id_piece='P24'"))
+    End Sub
+
+    ' S31: a location's whole content moves to another location once the user confirms.
+    <Fact>
+    Public Sub DeplacerContenu_MovesEveryPart()
+        Magasin("M31", "A", "B")
+        Piece("P31A", "Vis", qte:=3, mag:="M31", adr:="A")
+        Piece("P31B", "Ecrou", qte:=8, mag:="M31", adr:="A")
+        Base.Valeur("insert into stock values ('P31B','M31','B',2)")
+        Dim f = MagasinSur("M31", "A")
+        Repondre(Sub() f._TlbFonctions_Button11.PerformClick(),
+                 Sub(d) ChoisirAdresse(d, "M31", "B"),
+                 Sub(d) Ui.Click(d, "cmdVA"))
+        Assert.Equal(0L, Base.Valeur("select count(*) from stock where id_mag='M31' and id_adr='A'"))
+        Assert.Equal(3D, Base.Valeur("select qte_stockee from stock where id_piece='P31A' and id_adr='B'"))
+        Assert.Equal(10D, Base.Valeur("select qte_stockee from stock where id_piece='P31B' and id_adr='B'"))
+        Assert.Equal(1, f.C1FGStocks.Rows.Count)
+    End Sub
 
     ' S18: a new part is saved from the sheet, modified, copied under another code, then deleted.
     <Fact>
@@ -74,6 +246,54 @@ Public Class PiecesTests
         Ui.Answer(Sub(d) Ui.Click(d, "cmdVA"), Sub() f.TlbPieces_Button11.PerformClick())
         Assert.Equal(0L, Base.Valeur("select count(*) from pieces where id_piece='VIS-M6B'"))
         Assert.Equal(1L, Base.Valeur("select count(*) from pieces where id_piece='VIS-M6'"))
+    End Sub
+
+    Private Function OuvrirMagasins() As FrmMagasins
+        Principale.CmdPiec1.PerformClick()
+        Application.DoEvents()
+        Return Application.OpenForms.OfType(Of FrmMagasins)().Last()
+    End Function
+
+    ' Lines the print stand-in recorded in the working folder since the test started.
+    Private Function Impressions() As String()
+        Dim f = Path.Combine(Base.Dossier, "Impressions.txt")
+        Return If(File.Exists(f), File.ReadAllLines(f), New String() {})
+    End Function
+
+    ' S27: a store and a location are added, the location renamed, the store printed, then the location deleted.
+    <Fact>
+    Public Sub Magasins_AddStoreAndLocationPrintDelete()
+        Dim f = OuvrirMagasins()
+        f._TlbMagasins_Button1.PerformClick()
+        f.TxtMag0.Text = "mg1"
+        f.TxtMag1.Text = "Magasin central"
+        f.CmdVA0.PerformClick()
+        Assert.Equal("Magasin central", Base.Valeur("select lib_mag from magasins where id_mag='MG1'"))
+
+        f.TRVMagasins.SelectedNode = f.TRVMagasins.Nodes("MG1")
+        f._TlbMagasins_Button3.PerformClick()
+        f.TxtMag0.Text = "a01"
+        f.TxtMag1.Text = "Etagere 1"
+        f.CmdVA0.PerformClick()
+        f.CmdVA1.PerformClick()
+        Assert.Equal("Etagere 1", Base.Valeur("select des_adr from ad_stockage where id_mag='MG1' and id_adr='A01'"))
+
+        f.TRVMagasins.SelectedNode = f.TRVMagasins.Nodes.Find("MG1A01", True)(0)
+        f._TlbMagasins_Button5.PerformClick()
+        f.TxtMag1.Text = "Etagere haute"
+        f.CmdVA0.PerformClick()
+        Assert.Equal("Etagere haute", Base.Valeur("select des_adr from ad_stockage where id_mag='MG1' and id_adr='A01'"))
+
+        Dim avant = Impressions().Length
+        f.TRVMagasins.SelectedNode = f.TRVMagasins.Nodes("MG1")
+        f._TlbMagasins_Button11.PerformClick()
+        Dim ligne = Impressions()(avant)
+        Assert.Contains("IdFonction=8" & vbTab, ligne)
+        Assert.Contains("ParamCourt=({magasins.id_mag}=""MG1"")" & vbTab, ligne)
+
+        f.TRVMagasins.SelectedNode = f.TRVMagasins.Nodes.Find("MG1A01", True)(0)
+        Ui.Answer(Sub(d) Ui.Click(d, "cmdVA"), Sub() f._TlbMagasins_Button7.PerformClick())
+        Assert.Equal(0L, Base.Valeur("select count(*) from ad_stockage where id_mag='MG1'"))
     End Sub
 
 End Class

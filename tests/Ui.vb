@@ -5,12 +5,12 @@ Imports System.Threading
 
 Public Module Ui
 
-    ''' <summary>Runs action while a timer answers the first modal form that opens with answer(form).</summary>
+    ''' <summary>Runs action while a timer answers the first modal form that opens with answer(form), once it shows (answered earlier, Mono leaves the other forms disabled).</summary>
     Public Sub Answer(answer As Action(Of Form), action As Action)
         Dim t As New System.Windows.Forms.Timer With {.Interval = 50}
         AddHandler t.Tick, Sub()
                                For Each f As Form In Application.OpenForms
-                                   If f.Modal Then
+                                   If f.Modal AndAlso f.Visible Then
                                        t.Stop()
                                        answer(f)
                                        Exit For

@@ -46,7 +46,7 @@ Friend Class FrmAjoutPiece
 		RetourValide = True
 		' Hide, not close, so the caller can still read this form and the result flag before
 		' disposing it.
-		Me.Hide()
+		Me.DialogResult = DialogResult.OK
 	End Sub
 	
 	Private Sub TxtPieces0_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles TxtPieces0.Leave
@@ -71,6 +71,6 @@ Friend Class FrmAjoutPiece
 	
     Private Sub CmdVA1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdVA1.Click
         RetourValide = False
-        Me.Hide()
+        Me.DialogResult = DialogResult.Cancel
     End Sub
 End Class

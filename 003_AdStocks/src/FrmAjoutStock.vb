@@ -32,11 +32,11 @@ Friend Class FrmAjoutStock
 
         ' Hide keeps the form and its values for the caller; RetourValide marks the entry as
         ' confirmed.
-        RetourValide = True : Me.Hide()
+        RetourValide = True : Me.DialogResult = DialogResult.OK
     End Sub
 
 
     Private Sub CmdVA1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdVA1.Click
-        RetourValide = False : Me.Hide()
+        RetourValide = False : Me.DialogResult = DialogResult.Cancel
     End Sub
 End Class

@@ -306,7 +306,7 @@ Friend Class FrmCherchePiece
 	Private Sub CmdVA1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdVA1.Click
 		RetourValide = False
 		' Hide keeps the instance and its filters, and the caller reads RetourValide.
-		Hide()
+		DialogResult = DialogResult.Cancel
 	End Sub
 
 	Private Sub CmdVA0_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdVA0.Click
@@ -320,7 +320,7 @@ Friend Class FrmCherchePiece
             RetourValide = False
         End If
 
-		Hide()
+		DialogResult = DialogResult.OK
 	End Sub
 
 	Private Sub C1FGPieces_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles C1FGPieces.DoubleClick

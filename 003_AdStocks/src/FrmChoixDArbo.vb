@@ -175,12 +175,12 @@ Friend Class FrmChoixDArbo
     ''' </summary>
     Private Sub CmdVA0_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdVA0.Click
         RetourValide = True
-        Me.Hide()
+        Me.DialogResult = DialogResult.OK
     End Sub
 
     Private Sub CmdVA1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdVA1.Click
         RetourValide = False
-        Me.Hide()
+        Me.DialogResult = DialogResult.Cancel
     End Sub
 
 End Class

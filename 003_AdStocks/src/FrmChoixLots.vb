@@ -93,7 +93,7 @@ Friend Class FrmChoixLots
 
         ' The form is hidden, not closed, so the grid's quantities can still be read once
         ' ShowDialog returns.
-        Me.Hide()
+        Me.DialogResult = DialogResult.OK
 
     End Sub
 

@@ -297,7 +297,7 @@ Friend Class FrmDArboElem
 				
 			Case 8 'Retour
 				RetourValide = FraChoix.Visible
-				Me.Hide()
+				Me.DialogResult = DialogResult.Cancel
 		End Select
 		Exit Sub
 		

@@ -20,7 +20,7 @@ Friend Class FrmLectNum
         End If
         ' Reached only after RetourValide is set True; every rejected entry exits before this
         ' point.
-        Me.Hide()
+        Me.DialogResult = DialogResult.OK
     End Sub
 
     Private Sub FrmLectNum_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
@@ -40,6 +40,6 @@ Friend Class FrmLectNum
 
     Private Sub CmdVA1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdVA1.Click
         RetourValide = False
-        Me.Hide()
+        Me.DialogResult = DialogResult.Cancel
     End Sub
 End Class

@@ -21,7 +21,7 @@ Friend Class FrmLectNumExplic
         End If
 
         ' Hidden, not closed, so the caller can still read the fields.
-        Me.Hide()
+        Me.DialogResult = DialogResult.OK
 
     End Sub
 
@@ -46,7 +46,7 @@ Friend Class FrmLectNumExplic
 
         ' Abandon de la saisie, valeur non valide
         RetourValide = False
-        Me.Hide()
+        Me.DialogResult = DialogResult.Cancel
 
     End Sub
 
