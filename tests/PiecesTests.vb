@@ -6,6 +6,8 @@ Public Class BasePieces
     Inherits BaseDeTest
     Public Sub New()
         MyBase.New("adstocks_tests_pieces")
+        ' The shipped user is also a technician, as the login finds him, so issues name him.
+        Valeur("insert into intervenants values ('ADS1','ADS','ADS',null,1,null,null,null)")
     End Sub
 End Class
 
@@ -114,7 +116,9 @@ Public Class PiecesTests
                                    If i < reponses.Length AndAlso f.Modal AndAlso f.Visible AndAlso Not vus.Contains(f) Then
                                        vus.Add(f)
                                        i += 1
-                                       reponses(i - 1)(f)
+                                       ' Answered outside the tick, so a dialog the answer opens is answered in its turn.
+                                       Dim r = reponses(i - 1)
+                                       f.BeginInvoke(New Action(Sub() r(f)))
                                        Exit For
                                    End If
                                Next
@@ -218,6 +222,56 @@ Public Class PiecesTests
         Assert.Equal(3D, Base.Valeur("select qte_stockee from stock where id_piece='P31A' and id_adr='B'"))
         Assert.Equal(10D, Base.Valeur("select qte_stockee from stock where id_piece='P31B' and id_adr='B'"))
         Assert.Equal(1, f.C1FGStocks.Rows.Count)
+    End Sub
+
+    ' S29: several parts are entered into a location with their unit price; the part's price becomes the weighted average.
+    <Fact>
+    Public Sub EntrerPieces_WeightedAveragePrice()
+        Magasin("M29", "A")
+        Piece("P29", "Graisse", qte:=10, mag:="M29", adr:="A", prix:=2)
+        Dim f = MagasinSur("M29", "A")
+        Repondre(Sub() f._TlbFonctions_Button7.PerformClick(),
+                 Sub(d)
+                     Dim c = CType(d, FrmEntrerPieces)
+                     c.RdbFiltre1.PerformClick()
+                     c.C1FGPieces.Row = c.C1FGPieces.FindRow("P29", 1, 0, True, True, False)
+                     c.__TlbFonctions_1_Button1.PerformClick()
+                     Assert.Equal("P29", c.C1FGChoix(1, 1))
+                     c.CmdVA0.PerformClick()
+                 End Sub,
+                 Sub(d)
+                     Dim c = CType(d, FrmAjoutStock)
+                     c.TxtPieces0.Text = "10"
+                     c.TxtPieces1.Text = "5"
+                     c.CmdVA0.PerformClick()
+                 End Sub)
+        Assert.Equal(20D, Base.Valeur("select qte_stockee from stock where id_piece='P29'"))
+        Assert.Equal(20D, Base.Valeur("select qte_stock from pieces where id_piece='P29'"))
+        Assert.Equal(3.5D, Base.Valeur("select prix from pieces where id_piece='P29'"))
+        Assert.Equal(10D, Base.Valeur("select qte from mvts_pieces where id_piece='P29' and typemouv = 5"))
+    End Sub
+
+    ' S30: one part is issued from a location to an equipment: a new BS with its line, stock and part total down.
+    <Fact>
+    Public Sub SortieUnePiece_IssuesToEquipment()
+        Magasin("M30", "A")
+        Piece("P30", "Roulement", qte:=6, mag:="M30", adr:="A", prix:=2)
+        Base.Valeur("insert into elements (id_elem, des_elem, niv, utilisable) values ('E30','Pompe',1,1)")
+        Dim f = MagasinSur("M30", "A")
+        f.C1FGStocks.Row = 1
+        Repondre(Sub() f._TlbFonctions_Button13.PerformClick(),
+                 Sub(d)
+                     Dim c = CType(d, FrmSortieUnePiece)
+                     c.TxtPieces0.Text = "2"
+                     c.TxtPieces4.Text = "E30"
+                     c.CmdVA0.PerformClick()
+                 End Sub)
+        Assert.Equal(4D, Base.Valeur("select qte_stockee from stock where id_piece='P30'"))
+        Assert.Equal(4D, Base.Valeur("select qte_stock from pieces where id_piece='P30'"))
+        Dim bs = CStr(Base.Valeur("select num_bs from bs where id_elem='E30'"))
+        Assert.Equal("ADS1", Base.Valeur("select demandeur from bs where num_bs=@p0", bs))
+        Assert.Equal(2D, Base.Valeur("select qs_bs from lignes_bs where num_bs=@p0 and id_piece='P30'", bs))
+        Assert.Equal(1L, Base.Valeur("select count(*) from pieces_elem where id_piece='P30' and id_elem='E30'"))
     End Sub
 
     ' S18: a new part is saved from the sheet, modified, copied under another code, then deleted.
