@@ -274,6 +274,70 @@ Public Class PiecesTests
         Assert.Equal(1L, Base.Valeur("select count(*) from pieces_elem where id_piece='P30' and id_elem='E30'"))
     End Sub
 
+    ' S26: a lot-tracked part put into a location opens the lot sheet; a lot with its number and expiry takes the quantity.
+    <Fact>
+    Public Sub Lots_AssignedAfterEntry()
+        Magasin("M26", "A")
+        Piece("P26", "Colle", mag:="M26", adr:="A", seuil:=1, lots:=1)
+        Dim f = MagasinSur("M26", "A")
+        f._TlbFonctions_Button1.PerformClick()
+        f.C1FGAbsents.Row = 1
+        Dim lignes = 0
+        Repondre(Sub() f._TlbFonctions_Button5.PerformClick(),
+                 Sub(d)
+                     Dim c = CType(d, FrmAjoutPiece)
+                     c.TxtPieces2.Text = "5"
+                     c.CmdVA0.PerformClick()
+                 End Sub,
+                 Sub(d)
+                     Dim c = CType(d, FrmGestionLots)
+                     c._TlbFonctions_Button1.PerformClick()
+                     lignes = c.C1FGLots.Rows.Count
+                     c._TlbLignes_Button1.PerformClick()
+                 End Sub,
+                 Sub(d)
+                     Dim c = CType(d, FrmEditionLigne)
+                     c.txtLot1.Text = "l26 "
+                     c.txtLot2.Text = AfficheDate(0, #12/31/2030#)
+                     c.txtLot3.Focus()
+                     c.txtLot3.Text = "5"
+                     c.txtLot2.Focus()
+                     c.CmdVA0.PerformClick()
+                 End Sub)
+        Assert.Equal(2, lignes)
+        Assert.Equal(5D, Base.Valeur("select qterest from lots where numlotp='L26' and id_piece='P26' and id_mag='M26' and id_adr='A'"))
+        Assert.Equal(#12/31/2030#, Base.Valeur("select dateperemp from lots where numlotp='L26'"))
+        Assert.False(Application.OpenForms.OfType(Of FrmGestionLots).Any(Function(g) g.Visible))
+    End Sub
+
+    ' S20: several parts typed in the multi-creation grid are saved at once, with the opening stock of the one that has one.
+    <Fact>
+    Public Sub CreaMultiPieces_SavesEveryLine()
+        Magasin("M20", "A")
+        Dim f = OuvrirPieces()
+        Repondre(Sub() f.TlbPieces_Button3.PerformClick(),
+                 Sub(d)
+                     Dim c = CType(d, FrmCreaMultiPieces)
+                     c.C1FGPieces(1, 0) = "MP20A"
+                     c.C1FGPieces(1, 1) = "Tuyau"
+                     c.C1FGPieces(2, 0) = "MP20B"
+                     c.C1FGPieces(2, 1) = "Raccord"
+                     c.C1FGPieces(2, 5) = "3"
+                     c.C1FGPieces(2, 6) = "M20"
+                     c.C1FGPieces(2, 7) = "A"
+                     c.C1FGPieces(2, 8) = "1.5"
+                     c.CmdVA0.PerformClick()
+                 End Sub,
+                 Sub(d) Ui.Click(d, "cmdVA"))
+        Assert.Equal("Tuyau", Base.Valeur("select des_piece from pieces where id_piece='MP20A'"))
+        Assert.Equal(0L, Base.Valeur("select count(*) from stock where id_piece='MP20A'"))
+        Assert.Equal(3D, Base.Valeur("select qte_stock from pieces where id_piece='MP20B'"))
+        Assert.Equal(3D, Base.Valeur("select qte_stockee from stock where id_piece='MP20B' and id_mag='M20' and id_adr='A'"))
+        Assert.Equal(1.5D, Base.Valeur("select prix from pieces where id_piece='MP20B'"))
+        Assert.False(Application.OpenForms.OfType(Of FrmCreaMultiPieces).Any())
+        Assert.NotEqual(-1, f.C1FGPieces.FindRow("MP20B", 1, 0, True, True, False))
+    End Sub
+
     ' S18: a new part is saved from the sheet, modified, copied under another code, then deleted.
     <Fact>
     Public Sub Piece_CreateModifyCopyDelete()
