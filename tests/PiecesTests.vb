@@ -162,9 +162,9 @@ Public Class PiecesTests
                      c.TxtPieces2.Text = "5"
                      c.CmdVA0.PerformClick()
                  End Sub)
-        Assert.Equal(5D, Base.Valeur("select qte_stockee from stock where id_piece='P28' and id_mag='M28' and id_adr='A'"))
-        Assert.Equal(5D, Base.Valeur("select qte_stock from pieces where id_piece='P28'"))
-        Assert.Equal(5D, Base.Valeur("select qte from mvts_pieces where id_piece='P28' and idmag='M28'"))
+        Assert.Equal(5D, CDec(Base.Valeur("select qte_stockee from stock where id_piece='P28' and id_mag='M28' and id_adr='A'")))
+        Assert.Equal(5D, CDec(Base.Valeur("select qte_stock from pieces where id_piece='P28'")))
+        Assert.Equal(5D, CDec(Base.Valeur("select qte from mvts_pieces where id_piece='P28' and idmag='M28'")))
         Assert.Equal("P28", f.C1FGStocks(1, 0))
     End Sub
 
@@ -182,9 +182,9 @@ Public Class PiecesTests
                      c.TxtExplic.Text = "casse"
                      c.CmdVA0.PerformClick()
                  End Sub)
-        Assert.Equal(7D, Base.Valeur("select qte_stockee from stock where id_piece='P23'"))
-        Assert.Equal(7D, Base.Valeur("select qte_stock from pieces where id_piece='P23'"))
-        Assert.Equal(-3D, Base.Valeur("select qte from mvts_pieces where id_piece='P23'"))
+        Assert.Equal(7D, CDec(Base.Valeur("select qte_stockee from stock where id_piece='P23'")))
+        Assert.Equal(7D, CDec(Base.Valeur("select qte_stock from pieces where id_piece='P23'")))
+        Assert.Equal(-3D, CDec(Base.Valeur("select qte from mvts_pieces where id_piece='P23'")))
         Assert.EndsWith(" : casse", CStr(Base.Valeur("select objet from mvts_pieces where id_piece='P23'")))
     End Sub
 
@@ -202,9 +202,9 @@ Public Class PiecesTests
                      c.CmdVA0.PerformClick()
                  End Sub,
                  Sub(d) ChoisirAdresse(d, "M24", "B"))
-        Assert.Equal(6D, Base.Valeur("select qte_stockee from stock where id_piece='P24' and id_adr='A'"))
-        Assert.Equal(4D, Base.Valeur("select qte_stockee from stock where id_piece='P24' and id_adr='B'"))
-        Assert.Equal(10D, Base.Valeur("select qte_stock from pieces where id_piece='P24'"))
+        Assert.Equal(6D, CDec(Base.Valeur("select qte_stockee from stock where id_piece='P24' and id_adr='A'")))
+        Assert.Equal(4D, CDec(Base.Valeur("select qte_stockee from stock where id_piece='P24' and id_adr='B'")))
+        Assert.Equal(10D, CDec(Base.Valeur("select qte_stock from pieces where id_piece='P24'")))
     End Sub
 
     ' S31: a location's whole content moves to another location once the user confirms.
@@ -219,8 +219,8 @@ Public Class PiecesTests
                  Sub(d) ChoisirAdresse(d, "M31", "B"),
                  Sub(d) Ui.Click(d, "cmdVA"))
         Assert.Equal(0L, Base.Valeur("select count(*) from stock where id_mag='M31' and id_adr='A'"))
-        Assert.Equal(3D, Base.Valeur("select qte_stockee from stock where id_piece='P31A' and id_adr='B'"))
-        Assert.Equal(10D, Base.Valeur("select qte_stockee from stock where id_piece='P31B' and id_adr='B'"))
+        Assert.Equal(3D, CDec(Base.Valeur("select qte_stockee from stock where id_piece='P31A' and id_adr='B'")))
+        Assert.Equal(10D, CDec(Base.Valeur("select qte_stockee from stock where id_piece='P31B' and id_adr='B'")))
         Assert.Equal(1, f.C1FGStocks.Rows.Count)
     End Sub
 
@@ -245,10 +245,10 @@ Public Class PiecesTests
                      c.TxtPieces1.Text = "5"
                      c.CmdVA0.PerformClick()
                  End Sub)
-        Assert.Equal(20D, Base.Valeur("select qte_stockee from stock where id_piece='P29'"))
-        Assert.Equal(20D, Base.Valeur("select qte_stock from pieces where id_piece='P29'"))
-        Assert.Equal(3.5D, Base.Valeur("select prix from pieces where id_piece='P29'"))
-        Assert.Equal(10D, Base.Valeur("select qte from mvts_pieces where id_piece='P29' and typemouv = 5"))
+        Assert.Equal(20D, CDec(Base.Valeur("select qte_stockee from stock where id_piece='P29'")))
+        Assert.Equal(20D, CDec(Base.Valeur("select qte_stock from pieces where id_piece='P29'")))
+        Assert.Equal(3.5D, CDec(Base.Valeur("select prix from pieces where id_piece='P29'")))
+        Assert.Equal(10D, CDec(Base.Valeur("select qte from mvts_pieces where id_piece='P29' and typemouv = 5")))
     End Sub
 
     ' S30: one part is issued from a location to an equipment: a new BS with its line, stock and part total down.
@@ -266,11 +266,11 @@ Public Class PiecesTests
                      c.TxtPieces4.Text = "E30"
                      c.CmdVA0.PerformClick()
                  End Sub)
-        Assert.Equal(4D, Base.Valeur("select qte_stockee from stock where id_piece='P30'"))
-        Assert.Equal(4D, Base.Valeur("select qte_stock from pieces where id_piece='P30'"))
+        Assert.Equal(4D, CDec(Base.Valeur("select qte_stockee from stock where id_piece='P30'")))
+        Assert.Equal(4D, CDec(Base.Valeur("select qte_stock from pieces where id_piece='P30'")))
         Dim bs = CStr(Base.Valeur("select num_bs from bs where id_elem='E30'"))
         Assert.Equal("ADS1", Base.Valeur("select demandeur from bs where num_bs=@p0", bs))
-        Assert.Equal(2D, Base.Valeur("select qs_bs from lignes_bs where num_bs=@p0 and id_piece='P30'", bs))
+        Assert.Equal(2D, CDec(Base.Valeur("select qs_bs from lignes_bs where num_bs=@p0 and id_piece='P30'", bs)))
         Assert.Equal(1L, Base.Valeur("select count(*) from pieces_elem where id_piece='P30' and id_elem='E30'"))
     End Sub
 
@@ -305,7 +305,7 @@ Public Class PiecesTests
                      c.CmdVA0.PerformClick()
                  End Sub)
         Assert.Equal(2, lignes)
-        Assert.Equal(5D, Base.Valeur("select qterest from lots where numlotp='L26' and id_piece='P26' and id_mag='M26' and id_adr='A'"))
+        Assert.Equal(5D, CDec(Base.Valeur("select qterest from lots where numlotp='L26' and id_piece='P26' and id_mag='M26' and id_adr='A'")))
         Assert.Equal(#12/31/2030#, Base.Valeur("select dateperemp from lots where numlotp='L26'"))
         Assert.False(Application.OpenForms.OfType(Of FrmGestionLots).Any(Function(g) g.Visible))
     End Sub
@@ -331,11 +331,70 @@ Public Class PiecesTests
                  Sub(d) Ui.Click(d, "cmdVA"))
         Assert.Equal("Tuyau", Base.Valeur("select des_piece from pieces where id_piece='MP20A'"))
         Assert.Equal(0L, Base.Valeur("select count(*) from stock where id_piece='MP20A'"))
-        Assert.Equal(3D, Base.Valeur("select qte_stock from pieces where id_piece='MP20B'"))
-        Assert.Equal(3D, Base.Valeur("select qte_stockee from stock where id_piece='MP20B' and id_mag='M20' and id_adr='A'"))
-        Assert.Equal(1.5D, Base.Valeur("select prix from pieces where id_piece='MP20B'"))
+        Assert.Equal(3D, CDec(Base.Valeur("select qte_stock from pieces where id_piece='MP20B'")))
+        Assert.Equal(3D, CDec(Base.Valeur("select qte_stockee from stock where id_piece='MP20B' and id_mag='M20' and id_adr='A'")))
+        Assert.Equal(1.5D, CDec(Base.Valeur("select prix from pieces where id_piece='MP20B'")))
         Assert.False(Application.OpenForms.OfType(Of FrmCreaMultiPieces).Any())
         Assert.NotEqual(-1, f.C1FGPieces.FindRow("MP20B", 1, 0, True, True, False))
+    End Sub
+
+    ' Shows a part in FrmPieces through the part search, as the user does.
+    Private Sub ChercherPiece(f As FrmPieces, id As String)
+        Repondre(Sub() f.CmdPiece.PerformClick(),
+                 Sub(d)
+                     Dim c = CType(d, FrmCherchePiece)
+                     c.C1FGPieces.Row = c.C1FGPieces.FindRow(id, 1, 0, True, True, False)
+                     c.CmdVA0.PerformClick()
+                 End Sub)
+        Assert.Equal(id, f.TxtPieces0.Text)
+    End Sub
+
+    ' S22: an equivalent part chosen in the replacement-parts grid is saved with priority 1 and listed on the sheet.
+    <Fact>
+    Public Sub Rechanges_AddReplacementPart()
+        Piece("R22", "Courroie")
+        Piece("R22B", "Courroie equivalente")
+        Dim f = OuvrirPieces()
+        ChercherPiece(f, "R22")
+        Repondre(Sub() f.TlbFct0_Button1.PerformClick(),
+                 Sub(d)
+                     Dim c = CType(d, FrmChoixGrille)
+                     c.C1FGPGene.Row = c.C1FGPGene.FindRow("R22B", 1, 0, True, True, False)
+                     c.__TlbFonctions_1_Button1.PerformClick()
+                     c.CmdVA0.PerformClick()
+                 End Sub)
+        Assert.Equal(1, CInt(Base.Valeur("select priorite from rechanges where id_piece='R22' and id_rech='R22B'")))
+        Assert.Equal("R22B", f.C1FGRech(1, 0))
+    End Sub
+
+    ' S25: 48 issued over 24 months with a 30-day lead time propose a threshold of 2; saved, it sets the part's threshold and quantity to request; printed as report 25.
+    <Fact>
+    Public Sub CalculSeuil_SaveAndPrint()
+        Magasin("M25", "A")
+        Piece("S25", "Bougie", qte:=1, mag:="M25", adr:="A")
+        Base.Valeur("insert into mvts_pieces (id_piece, objet, date_ev, qte, vstock_res, typemouv) values ('S25','sortie',now() - interval '30 days',-48,1,2)")
+        Base.Valeur("insert into catalogues (id_tiers, id_piece, delai) values ('F25','S25',30)")
+        Dim f = OuvrirPieces()
+        ChercherPiece(f, "S25")
+        Dim propose = ""
+        Dim avant = Impressions().Length
+        Repondre(Sub() f.TlbPieces_Button15.PerformClick(),
+                 Sub(d)
+                     Dim c = CType(d, FrmCalCSeuil)
+                     propose = c.C1FGSeuil(1, 11)
+                     c._TlbPlan_Button1.PerformClick()
+                     c.C1FGSeuil.Row = 1
+                     c._TlbPlan_Button3.PerformClick()
+                     c._TlbPlan_Button5.PerformClick()
+                 End Sub,
+                 Sub(d) Ui.Click(d, "cmdVA"),
+                 Sub(d) Ui.Click(d, "CmdOK"))
+        Assert.Equal("2", propose)
+        Assert.Equal(2D, CDec(Base.Valeur("select seuil from pieces where id_piece='S25'")))
+        Assert.Equal(1D, CDec(Base.Valeur("select qt_da from pieces where id_piece='S25'")))
+        Dim ligne = Impressions()(avant)
+        Assert.Contains("IdFonction=25" & vbTab, ligne)
+        Assert.Contains(" and ({pieces.id_piece} = ""S25"")", ligne)
     End Sub
 
     ' S18: a new part is saved from the sheet, modified, copied under another code, then deleted.
