@@ -8,6 +8,8 @@ Public Class BasePieces
         MyBase.New("adstocks_tests_pieces")
         ' The shipped user is also a technician, as the login finds him, so issues name him.
         Valeur("insert into intervenants values ('ADS1','ADS','ADS',null,1,null,null,null)")
+        ' The exchange folder (where the parts import file is looked for) is the working folder.
+        Valeur("update configuration set modele_pj = @p0", Dossier)
     End Sub
 End Class
 
@@ -395,6 +397,128 @@ Public Class PiecesTests
         Dim ligne = Impressions()(avant)
         Assert.Contains("IdFonction=25" & vbTab, ligne)
         Assert.Contains(" and ({pieces.id_piece} = ""S25"")", ligne)
+    End Sub
+
+    ' S21: the tab-separated file in the exchange folder is imported: a bare line and a full one (manufacturer, store and location created, opening stock).
+    <Fact>
+    Public Sub ImportPieces_FromExchangeFolder()
+        File.WriteAllLines(Path.Combine(Base.Dossier, "Pieces_AdStocks.txt"), {
+            "IMP21A" & vbTab & "Pompe a huile",
+            "imp21b" & vbTab & "Joint torique" & vbTab & "FR" & vbTab & "G21" & vbTab & "F21" & vbTab & "FAB21" & vbTab & "ref-21" & vbTab & "" & vbTab & "4" & vbTab & "M21" & vbTab & "A",
+            "IMP21A" & vbTab & "deja la"})
+        Dim f = OuvrirPieces()
+        Dim texte = ""
+        Repondre(Sub() f.TlbPieces_Button9.PerformClick(),
+                 Sub(d) CType(d, FrmLireImportFichier).CmdVA0.PerformClick(),
+                 Sub(m)
+                     texte = m.Controls.Find("TxtMessage", True)(0).Text
+                     Ui.Click(m, "CmdOK")
+                 End Sub)
+        Assert.Equal(LireChaine(885) & "2", texte)
+        Assert.Equal("Pompe a huile", Base.Valeur("select des_piece from pieces where id_piece='IMP21A'"))
+        Assert.Equal("FAB21", Base.Valeur("select nom_fab from pieces where id_piece='IMP21B'"))
+        Assert.Equal(1L, Base.Valeur("select count(*) from tiers where id_tiers='FAB21'"))
+        Assert.Equal(1L, Base.Valeur("select count(*) from ad_stockage where id_mag='M21' and id_adr='A'"))
+        Assert.Equal(4D, CDec(Base.Valeur("select qte_stockee from stock where id_piece='IMP21B' and id_mag='M21' and id_adr='A'")))
+        Assert.NotEqual(-1, f.C1FGPieces.FindRow("IMP21B", 1, 0, True, True, False))
+    End Sub
+
+    ' Stores rules: a numeric store code is stored with a "*" prefix; adding a part on a store (not a location) gives message 533;
+    ' a transfer to the same location gives message 289 and one above the stored quantity moves nothing; a correction to 0 removes the stock row.
+    <Fact>
+    Public Sub Magasins_RulesAndMistakes()
+        Magasin("M32", "A")
+        Piece("P32", "Fusible", qte:=5, mag:="M32", adr:="A")
+        Dim f = OuvrirMagasins()
+        f.TRVMagasins.SelectedNode = f.TRVMagasins.Nodes("M32")
+        f._TlbMagasins_Button1.PerformClick()
+        f.TxtMag0.Text = "732"
+        f.TxtMag1.Text = "Magasin numerique"
+        f.CmdVA0.PerformClick()
+        Assert.Equal(1L, Base.Valeur("select count(*) from magasins where id_mag='*732'"))
+
+        f.TRVMagasins.SelectedNode = f.TRVMagasins.Nodes("M32")
+        Assert.Equal(LireChaine(533), Message(Sub() f._TlbFonctions_Button5.PerformClick()))
+
+        f.TRVMagasins.SelectedNode = f.TRVMagasins.Nodes.Find("M32A", True)(0)
+        f.C1FGStocks.Row = 1
+        Dim texte = ""
+        Repondre(Sub() f._TlbFonctions_Button9.PerformClick(),
+                 Sub(d)
+                     CType(d, FrmLectNum).TxtVNum.Text = "2"
+                     CType(d, FrmLectNum).CmdVA0.PerformClick()
+                 End Sub,
+                 Sub(d) ChoisirAdresse(d, "M32", "A"),
+                 Sub(m)
+                     texte = m.Controls.Find("TxtMessage", True)(0).Text
+                     Ui.Click(m, "CmdOK")
+                 End Sub)
+        Assert.Equal(LireChaine(289), texte)
+        Repondre(Sub() f._TlbFonctions_Button9.PerformClick(),
+                 Sub(d)
+                     CType(d, FrmLectNum).TxtVNum.Text = "6"
+                     CType(d, FrmLectNum).CmdVA0.PerformClick()
+                 End Sub)
+        Assert.Equal(5D, CDec(Base.Valeur("select qte_stockee from stock where id_piece='P32'")))
+
+        Repondre(Sub() f._TlbFonctions_Button3.PerformClick(),
+                 Sub(d)
+                     CType(d, FrmLectNumExplic).TxtVNum.Text = "0"
+                     CType(d, FrmLectNumExplic).CmdVA0.PerformClick()
+                 End Sub)
+        Assert.Equal(0L, Base.Valeur("select count(*) from stock where id_piece='P32'"))
+        Assert.Equal(0D, CDec(Base.Valeur("select qte_stock from pieces where id_piece='P32'")))
+        Assert.Equal(-5D, CDec(Base.Valeur("select qte from mvts_pieces where id_piece='P32'")))
+        Assert.Equal(1, f.C1FGStocks.Rows.Count)
+    End Sub
+
+    ' A part that is not stock-managed can't be put into a location: message 301, nothing written.
+    <Fact>
+    Public Sub AjoutPiece_PartNotStockManaged()
+        Magasin("M33", "A")
+        Piece("P33", "Prestation", mag:="M33", adr:="A")
+        Dim f = MagasinSur("M33", "A")
+        f._TlbFonctions_Button1.PerformClick()
+        f.C1FGAbsents.Row = 1
+        Dim texte = ""
+        Repondre(Sub() f._TlbFonctions_Button5.PerformClick(),
+                 Sub(d)
+                     CType(d, FrmAjoutPiece).TxtPieces2.Text = "5"
+                     CType(d, FrmAjoutPiece).CmdVA0.PerformClick()
+                 End Sub,
+                 Sub(m)
+                     texte = m.Controls.Find("TxtMessage", True)(0).Text
+                     Ui.Click(m, "CmdOK")
+                 End Sub)
+        Assert.Equal(LireChaine(301), texte)
+        Assert.Equal(0L, Base.Valeur("select count(*) from stock where id_piece='P33'"))
+        Assert.Equal(0L, Base.Valeur("select count(*) from mvts_pieces where id_piece='P33'"))
+    End Sub
+
+    ' Issuing more than the location holds gives message 11 and writes nothing.
+    <Fact>
+    Public Sub SortieUnePiece_MoreThanStored()
+        Magasin("M34", "A")
+        Piece("P34", "Roulement", qte:=2, mag:="M34", adr:="A")
+        Base.Valeur("insert into elements (id_elem, des_elem, niv, utilisable) values ('E34','Pompe',1,1)")
+        Dim f = MagasinSur("M34", "A")
+        f.C1FGStocks.Row = 1
+        Dim texte = ""
+        Repondre(Sub() f._TlbFonctions_Button13.PerformClick(),
+                 Sub(d)
+                     Dim c = CType(d, FrmSortieUnePiece)
+                     c.TxtPieces0.Text = "3"
+                     c.TxtPieces4.Text = "E34"
+                     c.CmdVA0.PerformClick()
+                     c.CmdVA1.PerformClick()
+                 End Sub,
+                 Sub(m)
+                     texte = m.Controls.Find("TxtMessage", True)(0).Text
+                     Ui.Click(m, "CmdOK")
+                 End Sub)
+        Assert.Equal(LireChaine(11), texte)
+        Assert.Equal(0L, Base.Valeur("select count(*) from bs where id_elem='E34'"))
+        Assert.Equal(2D, CDec(Base.Valeur("select qte_stockee from stock where id_piece='P34'")))
     End Sub
 
     ' S18: a new part is saved from the sheet, modified, copied under another code, then deleted.
