@@ -521,6 +521,107 @@ Public Class PiecesTests
         Assert.Equal(2D, CDec(Base.Valeur("select qte_stockee from stock where id_piece='P34'")))
     End Sub
 
+    ' Part sheet rules: a barcode another part already has gives message 854 and saves nothing (the sheet stays in edit);
+    ' an opening stock with a default location makes the part stock-managed, writes its stock row and a quantity to request of threshold - stock.
+    <Fact>
+    Public Sub Piece_DuplicateBarcodeAndOpeningStock()
+        Piece("X35", "Existante")
+        Dim f = OuvrirPieces()
+        f.TlbPieces_Button1.PerformClick()
+        f.TxtPieces0.Text = "Y35"
+        f.TxtPieces1.Text = "Nouvelle"
+        f.TxtPieces16.Text = "X35"
+        Assert.Equal(LireChaine(854), Message(Sub() f.CmdVA0.PerformClick()))
+        Assert.Equal(0L, Base.Valeur("select count(*) from pieces where id_piece='Y35'"))
+        Assert.True(f.CmdVA0.Visible)
+
+        f.TxtPieces16.Text = ""
+        f.RdbGStock0.Checked = True
+        f.TxtPieces18.Text = "M35"
+        f.TxtPieces19.Text = "A"
+        f.TxtPieces7.Text = "3"
+        f.TxtPieces11.Text = "10"
+        f.CmdVA0.PerformClick()
+        Assert.Equal(1, CInt(Base.Valeur("select gest_stock from pieces where id_piece='Y35'")))
+        Assert.Equal(7D, CDec(Base.Valeur("select qt_da from pieces where id_piece='Y35'")))
+        Assert.Equal(3D, CDec(Base.Valeur("select qte_stockee from stock where id_piece='Y35' and id_mag='M35' and id_adr='A'")))
+    End Sub
+
+    ' The lot sheet can't be closed while the lots don't hold the stock: message 890.
+    <Fact>
+    Public Sub Lots_QuantityNotAssigned()
+        Magasin("M37", "A")
+        Piece("P37", "Colle", mag:="M37", adr:="A", seuil:=1, lots:=1)
+        Dim f = MagasinSur("M37", "A")
+        f._TlbFonctions_Button1.PerformClick()
+        f.C1FGAbsents.Row = 1
+        Dim texte = ""
+        Repondre(Sub() f._TlbFonctions_Button5.PerformClick(),
+                 Sub(d)
+                     CType(d, FrmAjoutPiece).TxtPieces2.Text = "4"
+                     CType(d, FrmAjoutPiece).CmdVA0.PerformClick()
+                 End Sub,
+                 Sub(d)
+                     CType(d, FrmGestionLots)._TlbLignes_Button1.PerformClick()
+                     Assert.True(d.Visible)
+                     d.Close()
+                 End Sub,
+                 Sub(m)
+                     texte = m.Controls.Find("TxtMessage", True)(0).Text
+                     Ui.Click(m, "CmdOK")
+                 End Sub)
+        Assert.Equal(LireChaine(890), texte)
+        Assert.Equal(0L, Base.Valeur("select count(*) from lots where id_piece='P37'"))
+    End Sub
+
+    ' A multi-creation line whose code exists is marked (text 878), the others are saved, and message 876 keeps the grid open.
+    <Fact>
+    Public Sub CreaMultiPieces_ExistingCodeKept()
+        Piece("X36", "Existante")
+        Dim f = OuvrirPieces()
+        Dim note = ""
+        Dim texte = ""
+        Repondre(Sub() f.TlbPieces_Button3.PerformClick(),
+                 Sub(d)
+                     Dim c = CType(d, FrmCreaMultiPieces)
+                     c.C1FGPieces(1, 0) = "X36"
+                     c.C1FGPieces(1, 1) = "Doublon"
+                     c.C1FGPieces(2, 0) = "X36B"
+                     c.C1FGPieces(2, 1) = "Autre"
+                     c.CmdVA0.PerformClick()
+                     note = c.C1FGPieces(1, 9)
+                     c.CmdVA1.PerformClick()
+                 End Sub,
+                 Sub(d) Ui.Click(d, "cmdVA"),
+                 Sub(m)
+                     texte = m.Controls.Find("TxtMessage", True)(0).Text
+                     Ui.Click(m, "CmdOK")
+                 End Sub)
+        Assert.Equal(LireChaine(878), note)
+        Assert.Equal(LireChaine(876), texte)
+        Assert.Equal("Existante", Base.Valeur("select des_piece from pieces where id_piece='X36'"))
+        Assert.Equal("Autre", Base.Valeur("select des_piece from pieces where id_piece='X36B'"))
+    End Sub
+
+    ' An import file that isn't there gives message 848.
+    <Fact>
+    Public Sub ImportPieces_MissingFile()
+        Dim f = OuvrirPieces()
+        Dim texte = ""
+        Repondre(Sub() f.TlbPieces_Button9.PerformClick(),
+                 Sub(d)
+                     Dim c = CType(d, FrmLireImportFichier)
+                     c.TxtFichier.Text = Path.Combine(Base.Dossier, "absent.txt")
+                     c.CmdVA0.PerformClick()
+                     c.CmdVA1.PerformClick()
+                 End Sub,
+                 Sub(m)
+                     texte = m.Controls.Find("TxtMessage", True)(0).Text
+                     Ui.Click(m, "CmdOK")
+                 End Sub)
+        Assert.Equal(LireChaine(848), texte)
+    End Sub
+
     ' S18: a new part is saved from the sheet, modified, copied under another code, then deleted.
     <Fact>
     Public Sub Piece_CreateModifyCopyDelete()
