@@ -622,6 +622,96 @@ Public Class PiecesTests
         Assert.Equal(LireChaine(848), texte)
     End Sub
 
+    ' S23 from the part sheet's stock tab: the location's quantity is corrected, the sheet shows the new total, the movement is signed.
+    <Fact>
+    Public Sub CorrectionStock_FromPartSheet()
+        Magasin("M38", "A")
+        Piece("P38", "Filtre", qte:=10, mag:="M38", adr:="A")
+        Dim f = OuvrirPieces()
+        ChercherPiece(f, "P38")
+        f.C1FGStocks.Row = 1
+        Repondre(Sub() f._TlbStocks_Button1.PerformClick(),
+                 Sub(d)
+                     Dim c = CType(d, FrmLectNumExplic)
+                     c.TxtVNum.Text = "4"
+                     c.TxtExplic.Text = "inventaire"
+                     c.CmdVA0.PerformClick()
+                 End Sub)
+        Assert.Equal(4D, CDec(Base.Valeur("select qte_stockee from stock where id_piece='P38'")))
+        Assert.Equal(-6D, CDec(Base.Valeur("select qte from mvts_pieces where id_piece='P38' and typemouv=9")))
+        Assert.Equal("4", f.TxtPieces7.Text)
+    End Sub
+
+    ' S24 from the part sheet: with "default location" ticked, the transfer also moves the part's default store and location.
+    <Fact>
+    Public Sub Transfert_FromPartSheetSetsDefaultLocation()
+        Magasin("M39", "A", "B")
+        Piece("P39", "Chaine", qte:=10, mag:="M39", adr:="A")
+        Dim f = OuvrirPieces()
+        ChercherPiece(f, "P39")
+        f.C1FGStocks.Row = 1
+        Repondre(Sub() f._TlbStocks_Button3.PerformClick(),
+                 Sub(d)
+                     Dim c = CType(d, FrmLectNum)
+                     c.TxtVNum.Text = "10"
+                     c.CmdVA0.PerformClick()
+                 End Sub,
+                 Sub(d)
+                     CType(d, FrmChoixAdrMag).ChkEmplDef.Checked = True
+                     ChoisirAdresse(d, "M39", "B")
+                 End Sub)
+        Assert.Equal(0L, Base.Valeur("select count(*) from stock where id_piece='P39' and id_adr='A'"))
+        Assert.Equal(10D, CDec(Base.Valeur("select qte_stockee from stock where id_piece='P39' and id_adr='B'")))
+        Assert.Equal("B", Base.Valeur("select defadr from pieces where id_piece='P39'"))
+        Assert.Equal("B", f.TxtPieces19.Text)
+    End Sub
+
+    ' "No family" in the family chooser lists only the parts without one, and the print asks for the parts with no family.
+    <Fact>
+    Public Sub Pieces_NoFamilyFilterAndPrint()
+        Base.Valeur("insert into grf_pieces values ('G40','Groupe')")
+        Piece("N40", "Sans famille")
+        Piece("F40", "Avec famille", "G40", "F40")
+        Dim f = OuvrirPieces()
+        Ui.Answer(Sub(d)
+                      Dim c = CType(d, FrmChoixDArbo)
+                      c.RdbChoix2.Checked = True
+                      c.CmdVA0.PerformClick()
+                  End Sub, Sub() f.CmdGrFam0.PerformClick())
+        Assert.NotEqual(-1, f.C1FGPieces.FindRow("N40", 1, 0, True, True, False))
+        Assert.Equal(-1, f.C1FGPieces.FindRow("F40", 1, 0, True, True, False))
+        Dim avant = Impressions().Length
+        f.TlbPieces_Button17.PerformClick()
+        Assert.Contains("ParamLong=isnull({pieces.id_fp})" & vbTab, Impressions()(avant))
+    End Sub
+
+    ' Parts entered where the part's total stock is negative: the movement makes up the shortfall and the entry price becomes the part's price.
+    <Fact>
+    Public Sub EntrerPieces_NegativeStockTakesEntryPrice()
+        Magasin("M41", "A")
+        Piece("P41", "Huile", mag:="M41", adr:="A", prix:=2, seuil:=1)
+        Base.Valeur("update pieces set qte_stock=-3 where id_piece='P41'")
+        Dim f = MagasinSur("M41", "A")
+        Repondre(Sub() f._TlbFonctions_Button7.PerformClick(),
+                 Sub(d)
+                     Dim c = CType(d, FrmEntrerPieces)
+                     c.RdbFiltre1.PerformClick()
+                     c.C1FGPieces.Row = c.C1FGPieces.FindRow("P41", 1, 0, True, True, False)
+                     c.__TlbFonctions_1_Button1.PerformClick()
+                     c.CmdVA0.PerformClick()
+                 End Sub,
+                 Sub(d)
+                     Dim c = CType(d, FrmAjoutStock)
+                     c.TxtPieces0.Text = "5"
+                     c.TxtPieces1.Text = "4"
+                     c.CmdVA0.PerformClick()
+                 End Sub)
+        Assert.Equal(5D, CDec(Base.Valeur("select qte_stock from pieces where id_piece='P41'")))
+        Assert.Equal(4D, CDec(Base.Valeur("select prix from pieces where id_piece='P41'")))
+        Assert.Equal(8D, CDec(Base.Valeur("select qte from mvts_pieces where id_piece='P41'")))
+        Assert.Equal(5D, CDec(Base.Valeur("select qte_stockee from stock where id_piece='P41'")))
+    End Sub
+
     ' S18: a new part is saved from the sheet, modified, copied under another code, then deleted.
     <Fact>
     Public Sub Piece_CreateModifyCopyDelete()
