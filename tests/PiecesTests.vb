@@ -712,6 +712,44 @@ Public Class PiecesTests
         Assert.Equal(5D, CDec(Base.Valeur("select qte_stockee from stock where id_piece='P41'")))
     End Sub
 
+    ' S18 quick creation from the parts entry: with automatic barcodes, the new part takes the next number and the counter in configuration follows.
+    <Fact>
+    Public Sub CreaPieces_QuickCreateTakesNextBarcode()
+        Magasin("M42", "A")
+        Base.Valeur("update configuration set util_cb=2, ack_mail=41")
+        Dim seconde As FrmPrincipale = Nothing
+        Try
+            seconde = Base.Connecter()
+            Dim f = MagasinSur("M42", "A")
+            Dim code = ""
+            Dim liste = -1
+            Repondre(Sub() f._TlbFonctions_Button7.PerformClick(),
+                     Sub(d)
+                         Dim c = CType(d, FrmEntrerPieces)
+                         c.__TlbFonctions_2_Button1.PerformClick()
+                         c.RdbFiltre1.PerformClick()
+                         liste = c.C1FGPieces.FindRow("QC42", 1, 0, True, True, False)
+                         c.CmdVA1.PerformClick()
+                     End Sub,
+                     Sub(d)
+                         Dim c = CType(d, FrmCreaPieces)
+                         c._TlbPieces_Button1.PerformClick()
+                         code = c.TxtPieces16.Text
+                         c.TxtPieces0.Text = "qc42"
+                         c.TxtPieces1.Text = "Vite fait"
+                         c.CmdVA0.PerformClick()
+                         c._TlbPieces_Button9.PerformClick()
+                     End Sub)
+            Assert.Equal("000042", code)
+            Assert.Equal("000042", Base.Valeur("select cbarres from pieces where id_piece='QC42'"))
+            Assert.Equal(42D, CDec(Base.Valeur("select ack_mail from configuration")))
+            Assert.NotEqual(-1, liste)
+        Finally
+            Base.Valeur("update configuration set util_cb=0")
+            If seconde IsNot Nothing Then seconde.Hide()
+        End Try
+    End Sub
+
     ' S18: a new part is saved from the sheet, modified, copied under another code, then deleted.
     <Fact>
     Public Sub Piece_CreateModifyCopyDelete()
