@@ -10,6 +10,8 @@ Public Class BasePieces
         Valeur("insert into intervenants values ('ADS1','ADS','ADS',null,1,null,null,null)")
         ' The exchange folder (where the parts import file is looked for) is the working folder.
         Valeur("update configuration set modele_pj = @p0", Dossier)
+        ' An equipment the login's preloaded equipment picker lists.
+        Valeur("insert into elements (id_elem, des_elem, niv, utilisable) values ('E43','Compresseur',1,1)")
     End Sub
 End Class
 
@@ -748,6 +750,29 @@ Public Class PiecesTests
             Base.Valeur("update configuration set util_cb=0")
             If seconde IsNot Nothing Then seconde.Hide()
         End Try
+    End Sub
+
+    ' S30 with the equipment picked in the equipment search (the issue form stays usable after it): the BS goes to that equipment.
+    <Fact>
+    Public Sub SortieUnePiece_EquipmentFromSearch()
+        Magasin("M43", "A")
+        Piece("P43", "Clapet", qte:=3, mag:="M43", adr:="A")
+        Dim f = MagasinSur("M43", "A")
+        f.C1FGStocks.Row = 1
+        Repondre(Sub() f._TlbFonctions_Button13.PerformClick(),
+                 Sub(d)
+                     Dim c = CType(d, FrmSortieUnePiece)
+                     c.CmdFiltre.PerformClick()
+                     c.CmdVA0.PerformClick()
+                     If c.Visible Then c.Close()
+                 End Sub,
+                 Sub(d)
+                     Dim c = CType(d, FrmRechElem)
+                     c.C1FGEquip.Row = c.C1FGEquip.FindRow("E43", 1, 0, True, True, False)
+                     c.CmdVA0.PerformClick()
+                 End Sub)
+        Assert.Equal(1D, CDec(Base.Valeur("select qs_bs from lignes_bs where id_elem='E43' and id_piece='P43'")))
+        Assert.Equal(2D, CDec(Base.Valeur("select qte_stockee from stock where id_piece='P43'")))
     End Sub
 
     ' S18: a new part is saved from the sheet, modified, copied under another code, then deleted.

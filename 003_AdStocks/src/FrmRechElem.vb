@@ -208,9 +208,9 @@ Friend Class FrmRechElem
             Call Obj_Res_AdStocks.Message(195, "")
             Exit Sub
         End If
-        ' Hide, not Close: callers read the result from the shared variables and can show the form
-        ' again.
-        Me.Hide()
+        ' DialogResult, not Close: callers read the result from the shared variables and can show the
+        ' form again.
+        Me.DialogResult = DialogResult.OK
     End Sub
 
     Private Function EquipUtilisable() As Boolean
@@ -336,7 +336,7 @@ Friend Class FrmRechElem
         ' False tells the caller the dialog was cancelled; the shared ids keep their earlier
         ' values.
         RetourValide = False
-        Me.Hide()
+        Me.DialogResult = DialogResult.Cancel
     End Sub
 
 End Class
