@@ -775,6 +775,35 @@ Public Class PiecesTests
         Assert.Equal(2D, CDec(Base.Valeur("select qte_stockee from stock where id_piece='P43'")))
     End Sub
 
+    ' A threshold proposal edited in its line editor is what gets saved (threshold and quantity to request follow it).
+    <Fact>
+    Public Sub CalculSeuil_EditedProposalSaved()
+        Magasin("M44", "A")
+        Piece("S44", "Durite", qte:=1, mag:="M44", adr:="A", seuil:=5)
+        Dim f = OuvrirPieces()
+        ChercherPiece(f, "S44")
+        Dim propose = ""
+        Repondre(Sub() f.TlbPieces_Button15.PerformClick(),
+                 Sub(d)
+                     Dim c = CType(d, FrmCalCSeuil)
+                     c.C1FGSeuil.Row = 1
+                     c._TlbFonctions_Button1.PerformClick()
+                     propose = c.C1FGSeuil(1, 11)
+                     c._TlbPlan_Button1.PerformClick()
+                     c._TlbPlan_Button5.PerformClick()
+                 End Sub,
+                 Sub(d)
+                     Dim c = CType(d, FrmEditionLigne)
+                     c.TxtPiece7.Text = "3"
+                     c.CmdVA0.PerformClick()
+                 End Sub,
+                 Sub(d) Ui.Click(d, "cmdVA"),
+                 Sub(d) Ui.Click(d, "CmdOK"))
+        Assert.Equal("3", propose)
+        Assert.Equal(3D, CDec(Base.Valeur("select seuil from pieces where id_piece='S44'")))
+        Assert.Equal(2D, CDec(Base.Valeur("select qt_da from pieces where id_piece='S44'")))
+    End Sub
+
     ' S18: a new part is saved from the sheet, modified, copied under another code, then deleted.
     <Fact>
     Public Sub Piece_CreateModifyCopyDelete()
