@@ -1,0 +1,172 @@
+Imports System.IO
+Imports Admin_AdStocks
+Imports Npgsql
+
+''' <summary>Admin jobs A14-A22: barcode label models (FraMenu6, mod_cb) and print templates (FraMenu7, modeles_imp).</summary>
+Public Class AdminModelTests
+    Implements IDisposable
+
+    Private Const Base As String = "adstocks_tests_models"
+    Private Shared prete As Boolean
+    Private Shared cnx As String
+    Private ReadOnly frm As FrmAdmin_AdStocks
+
+    ' Behind the login: a fresh database, the globals frmMdP sets, then the admin window as it hands on to it.
+    Public Sub New()
+        Dim racine = Path.GetDirectoryName(GetType(AdminModelTests).Assembly.Location)
+        Do Until File.Exists(Path.Combine(racine, "db", "start.sh"))
+            racine = Path.GetDirectoryName(racine)
+        Loop
+        Dim ini = File.ReadAllLines(Path.Combine(racine, "AdStocks.ini"))
+        Dim cle = Function(c As String) ini.First(Function(l) l.StartsWith(c)).Split("="c)(1).Trim()
+        If Not prete Then
+            Dim p = Process.Start(New ProcessStartInfo("bash", "db/start.sh " & Base) With {.WorkingDirectory = racine, .UseShellExecute = False})
+            p.WaitForExit()
+            Assert.Equal(0, p.ExitCode)
+            prete = True
+        End If
+        Dim serveur = cle("SERVEURBDD").Split("/"c)(0) & "/" & Base
+        cnx = "Host=" & serveur.Split(":"c)(0) & ";Port=" & serveur.Split(":"c, "/"c)(1) & ";Database=" & Base &
+              ";Username=" & cle("USERN") & ";Password=" & cle("PASSW")
+        Sql("delete from mod_cb")
+        Sql("delete from modeles_imp")
+        iLangage = 0
+        StrLineFeed = vbCrLf
+        RepertoireApplication = racine
+        TypeBaseDeDonnees = 2
+        NomBaseDeDonnees = Base
+        NomServeur = serveur
+        NomUser = cle("USERN")
+        PasswordUser = cle("PASSW")
+        vgstrConnexionBdd = "provider=OraOLEDB.Oracle;Data Source=" & NomServeur & ";User ID=" & NomUser & ";Password=" & PasswordUser & ";OLEDB.NET=True;"
+        frm = New FrmAdmin_AdStocks
+        vgFrmPrincipale = frm
+        frm.Show()
+        Application.DoEvents()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        frm.Dispose()
+        vgFrmPrincipale = Nothing
+    End Sub
+
+    Private Shared Sub Sql(ordre As String, ParamArray valeurs As Object())
+        Using c As New NpgsqlConnection(cnx)
+            c.Open()
+            Using cmd As New NpgsqlCommand(ordre, c)
+                For i = 0 To valeurs.Length - 1
+                    cmd.Parameters.AddWithValue("p" & i, valeurs(i))
+                Next
+                cmd.ExecuteNonQuery()
+            End Using
+        End Using
+    End Sub
+
+    ''' <summary>Rows of a query, each as an array of its values (numbers as Decimal/Short, as PostgreSQL returns them).</summary>
+    Private Shared Function Lignes(ordre As String, ParamArray valeurs As Object()) As List(Of Object())
+        Dim res As New List(Of Object())
+        Using c As New NpgsqlConnection(cnx)
+            c.Open()
+            Using cmd As New NpgsqlCommand(ordre, c)
+                For i = 0 To valeurs.Length - 1
+                    cmd.Parameters.AddWithValue("p" & i, valeurs(i))
+                Next
+                Using r = cmd.ExecuteReader()
+                    While r.Read()
+                        Dim v(r.FieldCount - 1) As Object
+                        r.GetValues(v)
+                        res.Add(v)
+                    End While
+                End Using
+            End Using
+        End Using
+        Return res
+    End Function
+
+    ' A model row in mod_cb's column order: id, rg_mod, codif, t_pap, o_pap, nblignes, nbcol, larg_etiq, ht_etiq,
+    ' marge_sup, marge_gau, esp_hz, esp_vert, ht_barres, then the seven positions (bars, coded text, id, designation,
+    ' reference, address, free field).
+    Private Shared Sub Modele(id As String, codif As Short, tPap As Short, oPap As Short, lignes As Short, cols As Short,
+                              larg As Decimal, ht As Decimal, Optional positions As Short() = Nothing)
+        If positions Is Nothing Then positions = {2, 1, 3, 0, 0, 0, 0}
+        Sql("insert into mod_cb values(@p0,1,@p1,@p2,@p3,@p4,@p5,@p6,@p7,10,5,2,3,15,@p8,@p9,@p10,@p11,@p12,@p13,@p14)",
+            id, codif, tPap, oPap, lignes, cols, larg, ht, positions(0), positions(1), positions(2), positions(3), positions(4), positions(5), positions(6))
+    End Sub
+
+    ''' <summary>Runs action while a timer answers, in turn, each modal form that opens (one answer each).</summary>
+    Private Shared Sub Repondre(action As Action, ParamArray reponses As Action(Of Form)())
+        Dim n = 0
+        Dim vus As New List(Of Form)
+        Dim t As New Timer With {.Interval = 50}
+        AddHandler t.Tick, Sub()
+                               For Each f As Form In Application.OpenForms
+                                   If f.Modal AndAlso f.Visible AndAlso Not vus.Contains(f) AndAlso n < reponses.Length Then
+                                       vus.Add(f)
+                                       n += 1
+                                       reponses(n - 1)(f)
+                                       Exit For
+                                   End If
+                               Next
+                           End Sub
+        t.Start()
+        Try
+            action()
+        Finally
+            t.Stop()
+            t.Dispose()
+        End Try
+        Assert.Equal(reponses.Length, n)
+    End Sub
+
+    ''' <summary>Answers a Message box after reading its text.</summary>
+    Private Shared Function Lire(textes As List(Of String)) As Action(Of Form)
+        Return Sub(f As Form)
+                   textes.Add(f.Controls.Find("lblTexte", True)(0).Text)
+                   Ui.Click(f, "CmdOK")
+               End Sub
+    End Function
+
+    ''' <summary>Answers the yes/no Dialogue (button 0 yes, 1 no).</summary>
+    Private Shared Function Repondre(oui As Boolean) As Action(Of Form)
+        Return Sub(f As Form) Ui.Click(f, If(oui, "CmdOuiNon0", "CmdOuiNon1"))
+    End Function
+
+    Private Sub OuvrirModelesCB()
+        frm.TlbPrincipale.Items(8).PerformClick()
+        Assert.True(frm.FraMenu6.Visible)
+    End Sub
+
+    Private Sub Choisir(liste As ListView, i As Integer)
+        liste.Items(i).Focused = True
+        liste.Items(i).Selected = True
+    End Sub
+
+    ' ===================== A14-A17: barcode label models =====================
+
+    ' A14: the list holds the models in id order; the first one's fields are shown, picking another shows its own.
+    <Fact>
+    Public Sub A14_ConsultModels_ListAndFieldsFromMod_cb()
+        Modele("ETIQ B", 1, 2, 1, 4, 2, 70, 30.5D)
+        Modele("ETIQ A", 0, 1, 0, 8, 3, 63.5D, 33.9D, {1, 0, 2, 3, 0, 0, 4})
+        OuvrirModelesCB()
+        Assert.Equal({"ETIQ A", "ETIQ B"}, frm.LstvCB.Items.Cast(Of ListViewItem).Select(Function(i) i.Text))
+        Assert.Equal("ETIQ A", frm.TxtCB0.Text)
+        Assert.Equal({"8", "3", "10", "5", "33.9", "63.5", "3", "2", "15"}, {frm.TxtCB2.Text, frm.TxtCB3.Text, frm.TxtCB4.Text, frm.TxtCB5.Text,
+                     frm.TxtCB6.Text, frm.TxtCB7.Text, frm.TxtCB8.Text, frm.TxtCB9.Text, frm.TxtCB10.Text})
+        Assert.True(frm.RdbCodif0.Checked)
+        Assert.True(frm.RdbOrient0.Checked)
+        Assert.Equal(1, frm.CboPapier.SelectedIndex)
+        Assert.Equal({True, False, True, True, False, False, True}, {frm.ChkVoir0.Checked, frm.ChkVoir1.Checked, frm.ChkVoir2.Checked,
+                     frm.ChkVoir3.Checked, frm.ChkVoir4.Checked, frm.ChkVoir5.Checked, frm.ChkVoir6.Checked})
+        Assert.Equal({"1", "", "2", "3", "", "", "4"}, {frm.TxtPosition0.Text, frm.TxtPosition1.Text, frm.TxtPosition2.Text,
+                     frm.TxtPosition3.Text, frm.TxtPosition4.Text, frm.TxtPosition5.Text, frm.TxtPosition6.Text})
+        Choisir(frm.LstvCB, 1)
+        Assert.Equal("ETIQ B", frm.TxtCB0.Text)
+        Assert.Equal("30.5", frm.TxtCB6.Text)
+        Assert.True(frm.RdbCodif1.Checked)
+        Assert.True(frm.RdbOrient1.Checked)
+        Assert.Equal(2, frm.CboPapier.SelectedIndex)
+        Assert.True(frm._TlbCB_Button3.Enabled And frm._TlbCB_Button5.Enabled And frm._TlbCB_Button7.Enabled)
+    End Sub
+
+End Class
