@@ -1,4 +1,5 @@
 Imports System.IO
+Imports System.Drawing
 Imports Admin_AdStocks
 Imports Npgsql
 
@@ -167,6 +168,143 @@ Public Class AdminModelTests
         Assert.True(frm.RdbOrient1.Checked)
         Assert.Equal(2, frm.CboPapier.SelectedIndex)
         Assert.True(frm._TlbCB_Button3.Enabled And frm._TlbCB_Button5.Enabled And frm._TlbCB_Button7.Enabled)
+    End Sub
+
+    ''' <summary>Fills the model form as a user types it: the eleven boxes, paper, orientation, symbology and positions (0 unticks).</summary>
+    Private Sub Saisir(valeurs As String(), papier As Integer, paysage As Boolean, code39 As Boolean, positions As Integer())
+        Dim boites = {frm.TxtCB0, frm.TxtCB1, frm.TxtCB2, frm.TxtCB3, frm.TxtCB4, frm.TxtCB5, frm.TxtCB6, frm.TxtCB7, frm.TxtCB8, frm.TxtCB9, frm.TxtCB10}
+        For i = 0 To 10
+            boites(i).Text = valeurs(i)
+        Next
+        frm.CboPapier.SelectedIndex = papier
+        If paysage Then frm.RdbOrient1.Checked = True Else frm.RdbOrient0.Checked = True
+        If code39 Then frm.RdbCodif0.Checked = True Else frm.RdbCodif1.Checked = True
+        Dim coches = {frm.ChkVoir0, frm.ChkVoir1, frm.ChkVoir2, frm.ChkVoir3, frm.ChkVoir4, frm.ChkVoir5, frm.ChkVoir6}
+        Dim rangs = {frm.TxtPosition0, frm.TxtPosition1, frm.TxtPosition2, frm.TxtPosition3, frm.TxtPosition4, frm.TxtPosition5, frm.TxtPosition6}
+        For i = 0 To 6
+            coches(i).Checked = positions(i) > 0
+            rangs(i).Text = If(positions(i) > 0, CStr(positions(i)), "")
+        Next
+    End Sub
+
+    ' A15: Create empties the form; Validate writes the 21 columns (id trimmed and upper-cased) and lists the new model.
+    <Fact>
+    Public Sub A15_CreateModel_InsertsRowInMod_cb()
+        OuvrirModelesCB()
+        Assert.False(frm._TlbCB_Button3.Enabled)
+        frm._TlbCB_Button1.PerformClick()
+        Assert.True(frm.FraCB0.Enabled And frm.FraCB1.Enabled And frm.CmdVA0.Visible)
+        Assert.Equal("", frm.TxtCB0.Text)
+        Saisir({" etiq neuve ", "2", "7", "3", "12.5", "6", "35", "70", "1.5", "2.5", "18"}, 0, True, True, {3, 1, 2, 0, 4, 0, 0})
+        frm.CmdVA0.PerformClick()
+        Dim l = Lignes("select * from mod_cb")
+        Assert.Single(l)
+        Assert.Equal(New Object() {"ETIQ NEUVE", 2S, 0S, 0S, 1S, 7S, 3S, 70D, 35D, 12.5D, 6D, 2.5D, 1.5D, 18D, 3S, 1S, 2S, 0S, 4S, 0S, 0S}, l(0))
+        Assert.Equal("ETIQ NEUVE", frm.LstvCB.Items(0).Text)
+        Assert.False(frm.FraCB0.Enabled Or frm.CmdVA0.Visible)
+        Assert.True(frm.TlbPrincipale.Enabled And frm.TlbCB.Visible)
+    End Sub
+
+    ' A16: Modify keeps the old id to update the row, so the id itself can be renamed with the other fields.
+    <Fact>
+    Public Sub A16_ModifyModel_UpdatesRowUnderItsOldId()
+        Modele("ETIQ A", 1, 1, 0, 8, 3, 63.5D, 33.9D)
+        OuvrirModelesCB()
+        frm._TlbCB_Button3.PerformClick()
+        Assert.True(frm.FraCB0.Enabled)
+        frm.TxtCB0.Text = "etiq z"
+        frm.TxtCB7.Text = "99"
+        frm.RdbCodif0.Checked = True
+        frm.CboPapier.SelectedIndex = 3
+        frm.ChkVoir1.Checked = False
+        frm.CmdVA0.PerformClick()
+        Dim l = Lignes("select id_modcb, larg_etiq, codif, t_pap, v_cbarres, ht_etiq from mod_cb")
+        Assert.Single(l)
+        Assert.Equal(New Object() {"ETIQ Z", 99D, 0S, 3S, 0S, 33.9D}, l(0))
+        Assert.Equal("ETIQ Z", frm.LstvCB.Items(0).Text)
+    End Sub
+
+    ' A17: Delete asks first; yes removes the focused model and shows the first one left.
+    <Fact>
+    Public Sub A17_DeleteModel_RemovesFocusedRowAfterYes()
+        Modele("ETIQ A", 1, 1, 0, 8, 3, 63.5D, 33.9D)
+        Modele("ETIQ B", 1, 1, 0, 8, 3, 63.5D, 33.9D)
+        OuvrirModelesCB()
+        Choisir(frm.LstvCB, 1)
+        Repondre(Sub() frm._TlbCB_Button5.PerformClick(), Repondre(True))
+        Assert.Equal({"ETIQ A"}, Lignes("select id_modcb from mod_cb").Select(Function(r) r(0)))
+        Assert.Equal(1, frm.LstvCB.Items.Count)
+        Assert.Equal("ETIQ A", frm.TxtCB0.Text)
+    End Sub
+
+    ''' <summary>Counts the black runs along the row of bmp that has the most of them (the bars' row).</summary>
+    Private Shared Function Barres(bmp As Bitmap) As Integer
+        Dim meilleur = 0
+        For y = 0 To bmp.Height - 1
+            Dim runs = 0, noir = False
+            For x = 0 To bmp.Width - 1
+                Dim c = bmp.GetPixel(x, y)
+                Dim n = c.R < 100 And c.G < 100 And c.B < 100
+                If n And Not noir Then runs += 1
+                noir = n
+            Next
+            meilleur = Math.Max(meilleur, runs)
+        Next
+        Return meilleur
+    End Function
+
+    ''' <summary>What the screen shows of ctl once its window has painted.</summary>
+    Private Shared Function Ecran(ctl As Control) As Bitmap
+        For k = 1 To 10
+            Application.DoEvents()
+            Threading.Thread.Sleep(50)
+        Next
+        Dim bmp As New Bitmap(ctl.Width, ctl.Height)
+        Using g = Graphics.FromImage(bmp)
+            g.CopyFromScreen(ctl.PointToScreen(Point.Empty), Point.Empty, ctl.Size)
+        End Using
+        Return bmp
+    End Function
+
+    ''' <summary>How many pixels of bmp are colour c.</summary>
+    Private Shared Function Points(bmp As Bitmap, c As Color) As Integer
+        Dim n = 0
+        For x = 0 To bmp.Width - 1
+            For y = 0 To bmp.Height - 1
+                If bmp.GetPixel(x, y).ToArgb() = c.ToArgb() Then n += 1
+            Next
+        Next
+        Return n
+    End Function
+
+    ' A18: the preview shows the on-screen model as a label with its bars drawn, then the sheet with the saved model.
+    <Fact>
+    Public Sub A18_Preview_DrawsLabelBarsThenSheet()
+        Modele("ETIQ A", 1, 1, 0, 7, 3, 63.5D, 33.9D)
+        OuvrirModelesCB()
+        Dim bmp As Bitmap = Nothing, titre = "", titrePap = "", taille As Size, feuille As Bitmap = Nothing
+        Repondre(Sub() frm._TlbCB_Button7.PerformClick(),
+                 Sub(f As Form)
+                     Dim ctl = CType(f, FrmCBAperCodeBarres).CtlCB
+                     titre = f.Text
+                     bmp = Ecran(ctl)
+                     f.Close()
+                 End Sub,
+                 Sub(f As Form)
+                     titrePap = f.Text
+                     Dim pap = f.Controls.Find("PictPapier", True)(0)
+                     taille = pap.Size
+                     feuille = Ecran(pap)
+                     f.Close()
+                 End Sub)
+        Assert.Equal("ETIQ A", titre)
+        ' "ADStocks" in Code 128B: start, 8 characters, check and stop, 3 bars each plus the stop's fourth.
+        Assert.Equal(34, Barres(bmp))
+        Assert.Equal("ETIQ A", titrePap)
+        Assert.Equal(New Size(351, 496), taille)
+        ' The sheet: green label outlines and the red margin lines.
+        Assert.True(Points(feuille, Color.Green) > 1000)
+        Assert.True(Points(feuille, Color.Red) > 300)
     End Sub
 
 End Class
