@@ -307,4 +307,85 @@ Public Class AdminModelTests
         Assert.True(Points(feuille, Color.Red) > 300)
     End Sub
 
+    ' ===================== A19-A22: print templates =====================
+
+    Private Sub OuvrirModelesImp()
+        frm.TlbPrincipale.Items(9).PerformClick()
+        Assert.True(frm.FraMenu7.Visible)
+    End Sub
+
+    Private Function Noeud(nom As String) As TreeNode
+        Return frm.TrvModImp.Nodes.Find(nom, True)(0)
+    End Function
+
+    ' A19: the fixed tree of 5 menus and 16 categories; each template hangs under the category of |num_mod|,
+    ' and picking it shows its name, file and option (negative num_mod).
+    <Fact>
+    Public Sub A19_ConsultTemplates_TreeAndFieldsFromModeles_imp()
+        Sql("insert into modeles_imp values('Bon A','bon_a.rpt',3),('Relance','relance.rpt',-22)")
+        OuvrirModelesImp()
+        Assert.Equal(5, frm.TrvModImp.Nodes.Count)
+        Assert.Equal(16, frm.TrvModImp.Nodes.Cast(Of TreeNode).Sum(Function(n) n.Nodes.Count))
+        Assert.Same(frm.TrvModImp.Nodes(0), frm.TrvModImp.SelectedNode)
+        Assert.False(frm._TlbModeles_Button1.Enabled)
+        Assert.Equal("M1F1", Noeud("Bon A").Parent.Name)
+        Assert.Equal("M5F1", Noeud("Relance").Parent.Name)
+        frm.TrvModImp.SelectedNode = Noeud("Relance")
+        Assert.Equal({"Relance", "relance.rpt"}, {frm.TxtModImp0.Text, frm.TxtModImp1.Text})
+        Assert.True(frm.RdbModImp1.Checked)
+        Assert.True(frm._TlbModeles_Button1.Enabled And frm._TlbModeles_Button3.Enabled And frm._TlbModeles_Button5.Enabled)
+        frm.TrvModImp.SelectedNode = Noeud("Bon A")
+        Assert.Equal({"Bon A", "bon_a.rpt"}, {frm.TxtModImp0.Text, frm.TxtModImp1.Text})
+        Assert.True(frm.RdbModImp0.Checked)
+    End Sub
+
+    ' A20: on a category, Create empties the fields; Validate inserts the template with the category's number
+    ' (negated for the second option) and hangs it under the category.
+    <Fact>
+    Public Sub A20_AddTemplate_InsertsRowUnderSelectedCategory()
+        OuvrirModelesImp()
+        frm.TrvModImp.SelectedNode = Noeud("M2F4")
+        Assert.True(frm._TlbModeles_Button1.Enabled)
+        Assert.False(frm._TlbModeles_Button3.Enabled)
+        frm._TlbModeles_Button1.PerformClick()
+        Assert.True(frm.FraModImp.Enabled And frm.CmdVA0.Visible)
+        frm.TxtModImp0.Text = " Devis long "
+        frm.TxtModImp1.Text = "modeles/devis.rpt"
+        frm.RdbModImp1.Checked = True
+        frm.CmdVA0.PerformClick()
+        Assert.Equal(New Object() {"Devis long", "modeles/devis.rpt", -9D}, Lignes("select * from modeles_imp").Single())
+        Assert.Equal("M2F4", Noeud("Devis long").Parent.Name)
+        Assert.False(frm.FraModImp.Enabled Or frm.CmdVA0.Visible)
+        Assert.True(frm.TrvModImp.Enabled And frm.TlbModeles.Visible)
+    End Sub
+
+    ' A21: Modify updates the row found by its old name (name, file and option) and renames the node.
+    <Fact>
+    Public Sub A21_ModifyTemplate_UpdatesRowUnderItsOldName()
+        Sql("insert into modeles_imp values('Bon A','bon_a.rpt',3)")
+        OuvrirModelesImp()
+        frm.TrvModImp.SelectedNode = Noeud("Bon A")
+        frm._TlbModeles_Button3.PerformClick()
+        frm.TxtModImp0.Text = "Bon B"
+        frm.TxtModImp1.Text = "bon_b.rpt"
+        frm.RdbModImp1.Checked = True
+        frm.CmdVA0.PerformClick()
+        Assert.Equal(New Object() {"Bon B", "bon_b.rpt", -3D}, Lignes("select * from modeles_imp").Single())
+        Assert.Equal("Bon B", frm.TrvModImp.SelectedNode.Text)
+        Assert.Equal("M1F1", Noeud("Bon B").Parent.Name)
+    End Sub
+
+    ' A22: Delete on a template asks first; yes removes the row and the node, and selects its category.
+    <Fact>
+    Public Sub A22_DeleteTemplate_RemovesRowAndNodeAfterYes()
+        Sql("insert into modeles_imp values('Bon A','bon_a.rpt',3),('Bon C','bon_c.rpt',3)")
+        OuvrirModelesImp()
+        frm.TrvModImp.SelectedNode = Noeud("Bon A")
+        Repondre(Sub() frm._TlbModeles_Button5.PerformClick(), Repondre(True))
+        Assert.Equal({"Bon C"}, Lignes("select modele from modeles_imp").Select(Function(r) r(0)))
+        Assert.Empty(frm.TrvModImp.Nodes.Find("Bon A", True))
+        Assert.Equal("M1F1", frm.TrvModImp.SelectedNode.Name)
+        Assert.Equal("", frm.TxtModImp0.Text)
+    End Sub
+
 End Class

@@ -422,7 +422,7 @@ erreur:
                         ' The parent must be read before Remove, because a removed node no longer
                         ' has a parent.
                         MyNodeRetour = TrvModImp.SelectedNode.Parent '=== recupération du node parent pour le selectionner ensuite
-                        TrvModImp.Nodes.Remove(TrvModImp.SelectedNode)
+                        TrvModImp.SelectedNode.Remove() ' Mono's Nodes.Remove only removes a node of that collection itself
                         ' Selecting the parent keeps a valid selection before the fields are
                         ' refreshed.
                         TrvModImp.SelectedNode = MyNodeRetour
