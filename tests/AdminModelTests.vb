@@ -388,4 +388,61 @@ Public Class AdminModelTests
         Assert.Equal("", frm.TxtModImp0.Text)
     End Sub
 
+    ' ===================== rules: label models =====================
+
+    ' Validate checks every box and each ticked position is a number (Message 163) before writing anything.
+    <Fact>
+    Public Sub CreateModel_NonNumericBoxOrTickedEmptyPosition_Message163_NothingWritten()
+        OuvrirModelesCB()
+        frm._TlbCB_Button1.PerformClick()
+        Saisir({"ETIQ", "1", "7", "trois", "10", "5", "35", "70", "2", "3", "15"}, 1, False, False, {2, 1, 0, 0, 0, 0, 0})
+        Dim textes As New List(Of String)
+        Repondre(Sub() frm.CmdVA0.PerformClick(), Lire(textes))
+        frm.TxtCB3.Text = "3"
+        frm.ChkVoir4.Checked = True
+        Repondre(Sub() frm.CmdVA0.PerformClick(), Lire(textes))
+        Assert.Equal({LireChaine(163), LireChaine(163)}, textes)
+        Assert.Empty(Lignes("select * from mod_cb"))
+        Assert.True(frm.CmdVA0.Visible And frm.FraCB0.Enabled)
+    End Sub
+
+    ' A model id already used: the database refuses the insert, the error is shown and the form stays in edit;
+    ' Cancel then shows the saved model again (a paper code above 2 as the last entry).
+    <Fact>
+    Public Sub CreateModel_ExistingId_ErrorShown_CancelShowsSavedModel()
+        Modele("ETIQ A", 1, 5, 0, 7, 3, 63.5D, 33.9D)
+        OuvrirModelesCB()
+        Assert.Equal(3, frm.CboPapier.SelectedIndex)
+        frm._TlbCB_Button1.PerformClick()
+        Saisir({" etiq a ", "1", "2", "2", "10", "5", "35", "70", "2", "3", "15"}, 0, False, False, {2, 1, 0, 0, 0, 0, 0})
+        Dim titre = ""
+        Repondre(Sub() frm.CmdVA0.PerformClick(), Sub(f As Form)
+                                                      titre = f.Text
+                                                      Ui.Click(f, "CmdOK")
+                                                  End Sub)
+        Assert.Equal(LireChaine(3), titre)
+        Assert.Equal(New Object() {7S, 63.5D}, Lignes("select nblignes, larg_etiq from mod_cb").Single())
+        Assert.True(frm.CmdVA0.Visible)
+        frm.CmdVA1.PerformClick()
+        Assert.False(frm.CmdVA0.Visible Or frm.FraCB0.Enabled)
+        Assert.Equal({"ETIQ A", "7", "63.5"}, {frm.TxtCB0.Text, frm.TxtCB2.Text, frm.TxtCB7.Text})
+        Assert.Equal(3, frm.CboPapier.SelectedIndex)
+    End Sub
+
+    ' No keeps the model; deleting the last one empties the form and leaves only Create usable.
+    <Fact>
+    Public Sub DeleteModel_NoKeepsIt_LastOneGoneLeavesOnlyCreate()
+        Modele("ETIQ A", 1, 1, 0, 7, 3, 63.5D, 33.9D)
+        OuvrirModelesCB()
+        Repondre(Sub() frm._TlbCB_Button5.PerformClick(), Repondre(False))
+        Assert.Single(Lignes("select * from mod_cb"))
+        Repondre(Sub() frm._TlbCB_Button5.PerformClick(), Repondre(True))
+        Assert.Empty(Lignes("select * from mod_cb"))
+        Assert.Equal(0, frm.LstvCB.Items.Count)
+        Assert.Equal({"", ""}, {frm.TxtCB0.Text, frm.TxtCB7.Text})
+        Assert.Equal(1, frm.CboPapier.SelectedIndex)
+        Assert.True(frm._TlbCB_Button1.Enabled)
+        Assert.False(frm._TlbCB_Button3.Enabled Or frm._TlbCB_Button5.Enabled Or frm._TlbCB_Button7.Enabled)
+    End Sub
+
 End Class
