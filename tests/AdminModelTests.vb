@@ -100,14 +100,16 @@ Public Class AdminModelTests
         Dim vus As New List(Of Form)
         Dim t As New Timer With {.Interval = 50}
         AddHandler t.Tick, Sub()
-                               For Each f As Form In Application.OpenForms
-                                   If f.Modal AndAlso f.Visible AndAlso Not vus.Contains(f) AndAlso n < reponses.Length Then
-                                       vus.Add(f)
-                                       n += 1
-                                       reponses(n - 1)(f)
-                                       Exit For
-                                   End If
+                               ' The newest one: a window still loading may already count as shown under the box it opens.
+                               Dim f As Form = Nothing
+                               For Each g As Form In Application.OpenForms
+                                   If g.Modal AndAlso g.Visible AndAlso Not vus.Contains(g) Then f = g
                                Next
+                               If f Is Nothing Then Exit Sub
+                               vus.Add(f)
+                               n += 1
+                               ' A form no answer was planned for is closed (and fails the test below).
+                               If n <= reponses.Length Then reponses(n - 1)(f) Else f.Close()
                            End Sub
         t.Start()
         Try
@@ -443,6 +445,86 @@ Public Class AdminModelTests
         Assert.Equal(1, frm.CboPapier.SelectedIndex)
         Assert.True(frm._TlbCB_Button1.Enabled)
         Assert.False(frm._TlbCB_Button3.Enabled Or frm._TlbCB_Button5.Enabled Or frm._TlbCB_Button7.Enabled)
+    End Sub
+
+    ''' <summary>Previews the focused model, answering nbMessages messages on the way (their texts go to messages): returns
+    ''' the label as the screen shows it, and the sheet window's title and picture size.</summary>
+    Private Function Apercu(nbMessages As Integer, messages As List(Of String), ByRef titrePap As String, ByRef taille As Size) As Bitmap
+        Dim etiq As Bitmap = Nothing, t = "", z As Size
+        Dim reponses As New List(Of Action(Of Form)) From {
+            Sub(f As Form)
+                etiq = Ecran(CType(f, FrmCBAperCodeBarres).CtlCB)
+                f.Close()
+            End Sub}
+        messages.Clear()
+        For i = 1 To nbMessages
+            reponses.Add(Lire(messages))
+        Next
+        reponses.Add(Sub(f As Form)
+                         t = f.Text
+                         z = f.Controls.Find("PictPapier", True)(0).Size
+                         f.Close()
+                     End Sub)
+        Repondre(Sub() frm._TlbCB_Button7.PerformClick(), reponses.ToArray())
+        titrePap = t
+        taille = z
+        Return etiq
+    End Function
+
+    ''' <summary>The longest vertical run of dark pixels in bmp (a bar is as tall as its model says).</summary>
+    Private Shared Function TraitVertical(bmp As Bitmap) As Integer
+        Dim meilleur = 0
+        For x = 0 To bmp.Width - 1
+            Dim n = 0
+            For y = 0 To bmp.Height - 1
+                Dim c = bmp.GetPixel(x, y)
+                n = If(c.R < 100 And c.G < 100 And c.B < 100, n + 1, 0)
+                meilleur = Math.Max(meilleur, n)
+            Next
+        Next
+        Return meilleur
+    End Function
+
+    ' The sheet checks the labels against A5/A4/A3 in the model's orientation (width: Message 167, height: 166,
+    ' title left unset); a custom paper size is not checked.
+    <Fact>
+    Public Sub PreviewSheet_LabelsPastPaperWidthOrHeight_MessageShown_CustomPaperNotChecked()
+        Modele("LARGE", 1, 1, 0, 2, 4, 63.5D, 33.9D)
+        Modele("HAUTE", 1, 1, 1, 7, 3, 63.5D, 33.9D)
+        Modele("PERSO", 1, 3, 0, 20, 9, 63.5D, 33.9D)
+        OuvrirModelesCB()
+        Dim titre = "", taille As Size, messages As New List(Of String)
+        Choisir(frm.LstvCB, 1)
+        Apercu(1, messages, titre, taille)
+        Assert.Equal({LireChaine(167)}, messages)
+        Assert.NotEqual("LARGE", titre)
+        Assert.Equal(New Size(351, 496), taille)
+        Choisir(frm.LstvCB, 0)
+        Apercu(1, messages, titre, taille)
+        Assert.Equal({LireChaine(166)}, messages)
+        Assert.NotEqual("HAUTE", titre)
+        Assert.Equal(New Size(496, 351), taille)
+        Choisir(frm.LstvCB, 2)
+        Apercu(0, messages, titre, taille)
+        Assert.Empty(messages)
+        Assert.Equal("PERSO", titre)
+    End Sub
+
+    ' The label follows the model: Code 39 gives five bars a character (start and stop included); with the
+    ' bars unticked only the texts are drawn.
+    <Fact>
+    Public Sub PreviewLabel_Code39BarsOrNoBars_AsTheModelSays()
+        Modele("C39", 0, 1, 0, 7, 2, 80D, 33.9D)
+        Modele("SANS", 1, 1, 0, 7, 3, 63.5D, 33.9D, {0, 1, 2, 0, 0, 0, 0})
+        OuvrirModelesCB()
+        Dim titre = "", taille As Size, messages As New List(Of String)
+        Dim etiq = Apercu(0, messages, titre, taille)
+        Assert.Equal(50, Barres(etiq))
+        Assert.True(TraitVertical(etiq) >= 50)
+        Choisir(frm.LstvCB, 1)
+        etiq = Apercu(0, messages, titre, taille)
+        Assert.True(TraitVertical(etiq) < 20)
+        Assert.True(Barres(etiq) > 0)
     End Sub
 
 End Class
