@@ -527,4 +527,71 @@ Public Class AdminModelTests
         Assert.True(Barres(etiq) > 0)
     End Sub
 
+    ' ===================== rules: print templates =====================
+
+    ' A name or a file left empty (blanks count as empty) gives Message 84 and writes nothing.
+    <Fact>
+    Public Sub SaveTemplate_EmptyNameOrFile_Message84_NothingWritten()
+        OuvrirModelesImp()
+        frm.TrvModImp.SelectedNode = Noeud("M3F1")
+        frm._TlbModeles_Button1.PerformClick()
+        Dim textes As New List(Of String)
+        frm.TxtModImp0.Text = "   "
+        frm.TxtModImp1.Text = "a.rpt"
+        Repondre(Sub() frm.CmdVA0.PerformClick(), Lire(textes))
+        frm.TxtModImp0.Text = "Inventaire"
+        frm.TxtModImp1.Text = ""
+        Repondre(Sub() frm.CmdVA0.PerformClick(), Lire(textes))
+        Assert.Equal({LireChaine(84), LireChaine(84)}, textes)
+        Assert.Empty(Lignes("select * from modeles_imp"))
+        Assert.True(frm.FraModImp.Enabled And frm.CmdVA0.Visible)
+    End Sub
+
+    ' Created from a template node, the new one goes under that template's category; a name already used is
+    ' refused (Message 101) on create and on rename, while keeping one's own name needs no check.
+    <Fact>
+    Public Sub SaveTemplate_ExistingNameRefused_OwnNameKept_CreatedBesideSelectedTemplate()
+        Sql("insert into modeles_imp values('Bon A','bon_a.rpt',13),('Bon C','bon_c.rpt',-13)")
+        OuvrirModelesImp()
+        frm.TrvModImp.SelectedNode = Noeud("Bon A")
+        frm._TlbModeles_Button1.PerformClick()
+        Dim textes As New List(Of String)
+        frm.TxtModImp0.Text = "Bon C"
+        frm.TxtModImp1.Text = "x.rpt"
+        Repondre(Sub() frm.CmdVA0.PerformClick(), Lire(textes))
+        frm.TxtModImp0.Text = "Bon D"
+        frm.CmdVA0.PerformClick()
+        Assert.Equal(New Object() {"Bon D", "x.rpt", 13D}, Lignes("select * from modeles_imp where modele='Bon D'").Single())
+        Assert.Equal("M3F1", Noeud("Bon D").Parent.Name)
+
+        frm.TrvModImp.SelectedNode = Noeud("Bon D")
+        frm._TlbModeles_Button3.PerformClick()
+        frm.TxtModImp0.Text = "Bon A"
+        Repondre(Sub() frm.CmdVA0.PerformClick(), Lire(textes))
+        frm.TxtModImp0.Text = "Bon D"
+        frm.TxtModImp1.Text = "y.rpt"
+        frm.CmdVA0.PerformClick()
+        Assert.Equal({LireChaine(101), LireChaine(101)}, textes)
+        Assert.Equal({"Bon A|bon_a.rpt", "Bon C|bon_c.rpt", "Bon D|y.rpt"},
+                     Lignes("select modele, fichier from modeles_imp order by modele").Select(Function(r) r(0) & "|" & r(1)))
+    End Sub
+
+    ' No keeps the template; Cancel during a modify shows the saved values again and writes nothing.
+    <Fact>
+    Public Sub DeleteNoOrCancelModify_TemplateKept()
+        Sql("insert into modeles_imp values('Bon A','bon_a.rpt',21)")
+        OuvrirModelesImp()
+        frm.TrvModImp.SelectedNode = Noeud("Bon A")
+        Repondre(Sub() frm._TlbModeles_Button5.PerformClick(), Repondre(False))
+        frm._TlbModeles_Button3.PerformClick()
+        frm.TxtModImp0.Text = "Autre"
+        frm.RdbModImp1.Checked = True
+        frm.CmdVA1.PerformClick()
+        Assert.Equal(New Object() {"Bon A", "bon_a.rpt", 21D}, Lignes("select * from modeles_imp").Single())
+        Assert.Equal("Bon A", frm.TxtModImp0.Text)
+        Assert.True(frm.RdbModImp0.Checked)
+        Assert.False(frm.FraModImp.Enabled Or frm.CmdVA0.Visible)
+        Assert.NotEmpty(frm.TrvModImp.Nodes.Find("Bon A", True))
+    End Sub
+
 End Class
