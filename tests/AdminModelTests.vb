@@ -1,54 +1,35 @@
-Imports System.IO
 Imports System.Drawing
 Imports Admin_AdStocks
 Imports Npgsql
 
 ''' <summary>Admin jobs A14-A22: barcode label models (FraMenu6, mod_cb) and print templates (FraMenu7, modeles_imp).</summary>
 Public Class AdminModelTests
-    Implements IDisposable
+    Implements IClassFixture(Of AdminDb), IDisposable
 
-    Private Const Base As String = "adstocks_tests_models"
-    Private Shared prete As Boolean
     Private Shared cnx As String
+    Private ReadOnly mdp As frmMdP
     Private ReadOnly frm As FrmAdmin_AdStocks
 
-    ' Behind the login: a fresh database, the globals frmMdP sets, then the admin window as it hands on to it.
-    Public Sub New()
-        Dim racine = Path.GetDirectoryName(GetType(AdminModelTests).Assembly.Location)
-        Do Until File.Exists(Path.Combine(racine, "db", "start.sh"))
-            racine = Path.GetDirectoryName(racine)
-        Loop
-        Dim ini = File.ReadAllLines(Path.Combine(racine, "AdStocks.ini"))
-        Dim cle = Function(c As String) ini.First(Function(l) l.StartsWith(c)).Split("="c)(1).Trim()
-        If Not prete Then
-            Dim p = Process.Start(New ProcessStartInfo("bash", "db/start.sh " & Base) With {.WorkingDirectory = racine, .UseShellExecute = False})
-            p.WaitForExit()
-            Assert.Equal(0, p.ExitCode)
-            prete = True
-        End If
-        Dim serveur = cle("SERVEURBDD").Split("/"c)(0) & "/" & Base
-        cnx = "Host=" & serveur.Split(":"c)(0) & ";Port=" & serveur.Split(":"c, "/"c)(1) & ";Database=" & Base &
-              ";Username=" & cle("USERN") & ";Password=" & cle("PASSW")
+    ' Behind the login: the pre-filled administrator (ADS/ADS) and OK on the fixture's database, as the user does.
+    Public Sub New(db As AdminDb)
+        ' As in a freshly started program, the shared yes/no dialogue hasn't been shown yet.
+        Admin_AdStocks.My.MyProject.Forms.FrmDialogue = Nothing
+        vgFrmPrincipale = Nothing
+        mdp = New frmMdP
+        mdp.Show()
+        ' A failed login would show a message: closed by Repondre, and the test fails.
+        Repondre(Sub() mdp.CmdVA0.PerformClick())
+        frm = vgFrmPrincipale
+        Assert.NotNull(frm)
+        Dim hote = NomServeur.Split("/"c)(0).Split(":"c)
+        cnx = "Host=" & hote(0) & ";Port=" & hote(1) & ";Database=" & AdminDb.Nom & ";Username=" & NomUser & ";Password=" & PasswordUser
         Sql("delete from mod_cb")
         Sql("delete from modeles_imp")
-        iLangage = 0
-        StrLineFeed = vbCrLf
-        RepertoireApplication = racine
-        TypeBaseDeDonnees = 2
-        NomBaseDeDonnees = Base
-        NomServeur = serveur
-        NomUser = cle("USERN")
-        PasswordUser = cle("PASSW")
-        vgstrConnexionBdd = "provider=OraOLEDB.Oracle;Data Source=" & NomServeur & ";User ID=" & NomUser & ";Password=" & PasswordUser & ";OLEDB.NET=True;"
-        frm = New FrmAdmin_AdStocks
-        vgFrmPrincipale = frm
-        frm.Show()
-        Application.DoEvents()
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        frm.Dispose()
-        vgFrmPrincipale = Nothing
+        If frm IsNot Nothing Then frm.Close()
+        mdp.Close()
     End Sub
 
     Private Shared Sub Sql(ordre As String, ParamArray valeurs As Object())
