@@ -45,14 +45,11 @@ Public Class AdminModelTests
     End Sub
 
     ''' <summary>Rows of a query, each as an array of its values (numbers as Decimal/Short, as PostgreSQL returns them).</summary>
-    Private Shared Function Lignes(ordre As String, ParamArray valeurs As Object()) As List(Of Object())
+    Private Shared Function Lignes(ordre As String) As List(Of Object())
         Dim res As New List(Of Object())
         Using c As New NpgsqlConnection(cnx)
             c.Open()
             Using cmd As New NpgsqlCommand(ordre, c)
-                For i = 0 To valeurs.Length - 1
-                    cmd.Parameters.AddWithValue("p" & i, valeurs(i))
-                Next
                 Using r = cmd.ExecuteReader()
                     While r.Read()
                         Dim v(r.FieldCount - 1) As Object
@@ -120,6 +117,7 @@ Public Class AdminModelTests
         Assert.True(frm.FraMenu6.Visible)
     End Sub
 
+    ''' <summary>Picks a list item as a click does: focus and selection.</summary>
     Private Sub Choisir(liste As ListView, i As Integer)
         liste.Items(i).Focused = True
         liste.Items(i).Selected = True
