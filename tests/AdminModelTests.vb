@@ -1,3 +1,4 @@
+Imports System.IO
 Imports System.Drawing
 Imports Admin_AdStocks
 Imports Npgsql
@@ -295,6 +296,11 @@ Public Class AdminModelTests
         Assert.True(frm.FraMenu7.Visible)
     End Sub
 
+    ''' <summary>Every control inside c.</summary>
+    Private Shared Function Tous(c As Control) As IEnumerable(Of Control)
+        Return c.Controls.Cast(Of Control).SelectMany(Function(e) {e}.Concat(Tous(e)))
+    End Function
+
     Private Function Noeud(nom As String) As TreeNode
         Return frm.TrvModImp.Nodes.Find(nom, True)(0)
     End Function
@@ -331,10 +337,19 @@ Public Class AdminModelTests
         frm._TlbModeles_Button1.PerformClick()
         Assert.True(frm.FraModImp.Enabled And frm.CmdVA0.Visible)
         frm.TxtModImp0.Text = " Devis long "
-        frm.TxtModImp1.Text = "modeles/devis.rpt"
+        ' The file is picked with the "..." button: its open dialog, file name typed, Open.
+        Dim fichier = Path.Combine(Path.GetTempPath(), "devis.rpt")
+        File.WriteAllText(fichier, "")
+        Repondre(Sub() frm.CmdModImp.PerformClick(),
+                 Sub(f As Form)
+                     Dim nom = Tous(f).OfType(Of ComboBox).First(Function(c) c.GetType() Is GetType(ComboBox) And c.DropDownStyle = ComboBoxStyle.DropDown)
+                     nom.Text = fichier
+                     Tous(f).OfType(Of Button).First(Function(b) b.Text = "Open").PerformClick()
+                 End Sub)
+        Assert.Equal(fichier, frm.TxtModImp1.Text)
         frm.RdbModImp1.Checked = True
         frm.CmdVA0.PerformClick()
-        Assert.Equal(New Object() {"Devis long", "modeles/devis.rpt", -9D}, Lignes("select * from modeles_imp").Single())
+        Assert.Equal(New Object() {"Devis long", fichier, -9D}, Lignes("select * from modeles_imp").Single())
         Assert.Equal("M2F4", Noeud("Devis long").Parent.Name)
         Assert.False(frm.FraModImp.Enabled Or frm.CmdVA0.Visible)
         Assert.True(frm.TrvModImp.Enabled And frm.TlbModeles.Visible)
