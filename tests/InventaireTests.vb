@@ -103,7 +103,7 @@ Public Class InventaireTests
             Assert.Equal(0, CInt(Base.Valeur("select typ_inv from inventaires where id_inv='INV45'")))
             Assert.Equal("M45", Base.Valeur("select id_mag from inventaires where id_inv='INV45'"))
             Assert.Equal("P45A:A1:5;P45B:A2:3", Base.Valeur("select string_agg(id_piece || ':' || adr || ':' || qte_theo::int, ';' order by id_linv) from lignes_inv where id_inv='INV45'"))
-            Assert.Equal("INV45", f.C1FGInvent.Item(1, 1))
+            Assert.Contains(Enumerable.Range(1, f.C1FGInvent.Rows.Count - 1), Function(r) CStr(f.C1FGInvent.Item(r, 1)) = "INV45")
         Finally
             Fermer(f, p)
         End Try
@@ -139,6 +139,59 @@ Public Class InventaireTests
             Assert.Equal("3:8:INV47", Base.Valeur("select qte::int || ':' || vstock_res::int || ':' || col15 from mvts_pieces where id_piece='P47' and typemouv=7"))
             Assert.Equal(1, CInt(Base.Valeur("select etat_inv from inventaires where id_inv='INV47'")))
             Assert.Equal(8D, CDec(Base.Valeur("select qte_comptee from lignes_inv where id_inv='INV47' and etat_linv=1")))
+        Finally
+            Fermer(f, p)
+        End Try
+    End Sub
+
+    ' S48: the print button hands report 9 to the print object, filtered on the chosen inventory.
+    <Fact>
+    Public Sub S48_PrintCountSheetAsksReport9ForTheInventory()
+        Inventaire("INV48")
+        Dim p As FrmPrincipale = Nothing
+        Dim f = Ouvrir(Of FrmInventaire)(Function(x) x.CmdPiec3, p)
+        Dim fichier = Path.Combine(Base.Dossier, "Impressions.txt")
+        File.Delete(fichier)
+        Try
+            f.C1FGInvent.Row = Enumerable.Range(1, f.C1FGInvent.Rows.Count - 1).First(Function(r) CStr(f.C1FGInvent.Item(r, 1)) = "INV48")
+            f.TlbInventaire.Items(6).PerformClick()
+            Dim ligne = File.ReadAllLines(fichier).Single()
+            Assert.StartsWith("IdFonction=9" & vbTab & "Titre=" & LireChaine(578) & vbTab & "ParamCourt=({inventaires.id_inv} = ""INV48"")" & vbTab, ligne)
+        Finally
+            Fermer(f, p)
+        End Try
+    End Sub
+
+    ' S46: a scanner file (header line naming the program, then barcode/qty/store/location) becomes a type-3 inventory;
+    ' validating it sets the stock to the scanned count and the file is archived under INV_CB_*.sav.
+    <Fact>
+    Public Sub S46_ScannerFileImportedValidatedAndArchived()
+        Base.Piece("P46", 4, "M46", "A1")
+        Base.Valeur("update pieces set cbarres='CB46' where id_piece='P46'")
+        Dim fichier = Path.Combine(Base.Dossier, "AdS_Inv.txt")
+        File.WriteAllText(fichier, "AdStocks" & vbCrLf & "CB46" & vbTab & "9" & vbTab & "M46" & vbTab & "A1" & vbCrLf & "INCONNU" & vbTab & "1" & vbCrLf)
+        For Each sav In Directory.GetFiles(Base.Dossier, "INV_CB_*.sav") : File.Delete(sav) : Next
+        Dim p As FrmPrincipale = Nothing
+        Dim f = Ouvrir(Of FrmInventaire)(Function(x) x.CmdPiec3, p)
+        Dim theo As Object = Nothing, message As String = Nothing
+        Try
+            Modales.Repondre(Sub(c)
+                                 Dim cr = CType(c, FrmCreaInv)
+                                 cr.RdbType3.Checked = True
+                                 cr.TxtFI.Text = fichier
+                                 Modales.Repondre(Sub(g)
+                                                      Dim gi = CType(g, FrmGestionInventaire)
+                                                      Assert.Equal(2, gi.C1FGInv.Rows.Count)
+                                                      theo = gi.C1FGInv(1, 5)
+                                                      message = Modales.LireMessage(Sub() gi.CmdVA0.PerformClick())
+                                                  End Sub, Sub() cr.CmdVA0.PerformClick())
+                             End Sub, Sub() f.TlbInventaire.Items(0).PerformClick())
+            Assert.Equal(4D, CDec(theo))
+            Assert.Equal(LireChaine(597), message)
+            Assert.Equal("3:1:AdS_Inv.txt", Base.Valeur("select typ_inv || ':' || etat_inv || ':' || lib_inv from inventaires where typ_inv=3"))
+            Assert.Equal(9D, CDec(Base.Valeur("select qte_stockee from stock where id_piece='P46'")))
+            Assert.False(File.Exists(fichier))
+            Assert.Single(Directory.GetFiles(Base.Dossier, "INV_CB_*.sav"))
         Finally
             Fermer(f, p)
         End Try

@@ -228,10 +228,10 @@ Friend Class FrmGestionInventaire
 
             strCopie = vgNomFichierImport
             ' Keeps only the file name: "C:\scan\inv.txt" becomes "inv.txt".
-            intPos = InStr(1, strCopie, "\")
+            intPos = InStr(1, strCopie, IO.Path.DirectorySeparatorChar)
             While intPos <> 0
                 strCopie = Strings.Right(strCopie, Len(strCopie) - intPos)
-                intPos = InStr(1, strCopie, "\")
+                intPos = InStr(1, strCopie, IO.Path.DirectorySeparatorChar)
             End While
 
             ' The inventory row is written before any line is read, so a later failure leaves it
