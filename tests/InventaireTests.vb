@@ -15,26 +15,37 @@ Public Class BaseInventaire
     End Sub
 End Class
 
-''' <summary>Answers modal forms opened inside other modal forms: the timer waits for a modal newer than the one open when it starts.</summary>
+''' <summary>Answers modal forms, also those opened inside other modal forms.</summary>
 Public Module Modales
-    Private Function Derniere() As Form
-        Return Application.OpenForms.OfType(Of Form)().LastOrDefault(Function(f) f.Modal)
+    Private Function Ouvertes() As List(Of Form)
+        Return Application.OpenForms.OfType(Of Form)().Where(Function(f) f.Modal AndAlso f.Visible).ToList()
     End Function
 
-    ''' <summary>The form is answered on the second tick that sees it, so a DoEvents inside its Load doesn't answer it half-loaded.</summary>
+    ''' <summary>Answers the first modal form that shows after action starts, once its Shown event has come (or after
+    ''' a few ticks when it came before the form was seen), so a DoEvents inside its Load doesn't answer it half-loaded.</summary>
     Public Sub Repondre(answer As Action(Of Form), action As Action)
-        Dim avant = Derniere()
+        Dim avant = Ouvertes()
         Dim vue As Form = Nothing
+        Dim montree As Boolean = False
+        Dim tours As Integer = 0
+        Dim erreur As Exception = Nothing
         Dim t As New System.Windows.Forms.Timer With {.Interval = 50}
         AddHandler t.Tick, Sub()
-                               Dim f = Derniere()
-                               If f IsNot Nothing AndAlso f IsNot avant AndAlso f.Visible Then
-                                   If f IsNot vue Then
-                                       vue = f
-                                   Else
-                                       t.Stop()
-                                       answer(f)
-                                   End If
+                               If vue Is Nothing Then
+                                   vue = Ouvertes().FirstOrDefault(Function(x) Not avant.Contains(x))
+                                   If vue IsNot Nothing Then AddHandler vue.Shown, Sub() montree = True
+                                   Return
+                               End If
+                               tours += 1
+                               If montree OrElse tours >= 6 Then
+                                   t.Stop()
+                                   Try
+                                       answer(vue)
+                                   Catch ex As Exception
+                                       ' A failed check closes the form, so the test fails instead of waiting.
+                                       erreur = ex
+                                       vue.Close()
+                                   End Try
                                End If
                            End Sub
         t.Start()
@@ -44,6 +55,7 @@ Public Module Modales
             t.Stop()
             t.Dispose()
         End Try
+        If erreur IsNot Nothing Then Throw New Exception("Answering " & vue.Name, erreur)
     End Sub
 
     ''' <summary>Reads a DortaDor message box and closes it with OK.</summary>
@@ -192,6 +204,162 @@ Public Class InventaireTests
             Assert.Equal(9D, CDec(Base.Valeur("select qte_stockee from stock where id_piece='P46'")))
             Assert.False(File.Exists(fichier))
             Assert.Single(Directory.GetFiles(Base.Dossier, "INV_CB_*.sav"))
+        Finally
+            Fermer(f, p)
+        End Try
+    End Sub
+
+    ' S49: a part picked in the request grid (FrmChoixGrille type 7), quantity and object typed in FrmEditionLigne type 7,
+    ' is saved as a request from the user and shown in the requests list.
+    <Fact>
+    Public Sub S49_RequestRecordedThroughChoiceGrid()
+        Base.Piece("P49", 0, "M49", "A1")
+        Dim p As FrmPrincipale = Nothing
+        Dim f = Ouvrir(Of FrmDemandesPieces)(Function(x) x.CmdPiec4, p)
+        Try
+            Modales.Repondre(Sub(g)
+                                 Dim cg = CType(g, FrmChoixGrille)
+                                 cg.C1FGPG1.Row = Enumerable.Range(1, cg.C1FGPG1.Rows.Count - 1).First(Function(r) CStr(cg.C1FGPG1(r, 0)) = "P49")
+                                 Modales.Repondre(Sub(e)
+                                                      Dim el = CType(e, FrmEditionLigne)
+                                                      el.TxtTaches52.Text = "3"
+                                                      el.TxtTaches53.Text = "Pompe"
+                                                      el.CmdVA0.PerformClick()
+                                                  End Sub, Sub() cg.__TlbFonctions_1_Button1.PerformClick())
+                                 ' Under Mono the grid form is left disabled after the nested line dialog (a modal inside a modal
+                                 ' answered from a timer); the user's click on Valider is made on an enabled form.
+                                 cg.Enabled = True
+                                 Assert.Equal(2, cg.C1FGPDAM.Rows.Count)
+                                 cg.CmdVA0.PerformClick()
+                             End Sub, Sub() f.TlbDemande.Items(0).PerformClick())
+            Assert.Equal("3:Pompe:ADS ADS", Base.Valeur("select qte::int || ':' || objet || ':' || emetteur from dempieces where id_piece='P49'"))
+            Assert.Equal("P49", f.C1FGPieces.Item(1, 2))
+        Finally
+            Fermer(f, p)
+        End Try
+    End Sub
+
+    ' S45: a store count with no store, or a scanner count with no file, gives message 11 and writes nothing.
+    <Fact>
+    Public Sub S45_MissingStoreOrScannerFileGivesMessage11()
+        Dim p As FrmPrincipale = Nothing
+        Dim f = Ouvrir(Of FrmInventaire)(Function(x) x.CmdPiec3, p)
+        Dim sansMagasin As String = Nothing, sansFichier As String = Nothing
+        Try
+            Modales.Repondre(Sub(c)
+                                 Dim cr = CType(c, FrmCreaInv)
+                                 cr.TxtInv3.Text = "INVERR"
+                                 cr.RdbType0.Checked = True
+                                 cr.TxtMag0.Text = ""
+                                 sansMagasin = Modales.LireMessage(Sub() cr.CmdVA0.PerformClick())
+                                 cr.RdbType3.Checked = True
+                                 cr.TxtFI.Text = " "
+                                 sansFichier = Modales.LireMessage(Sub() cr.CmdVA0.PerformClick())
+                                 cr.CmdVA1.PerformClick()
+                             End Sub, Sub() f.TlbInventaire.Items(0).PerformClick())
+            Assert.Equal(LireChaine(11), sansMagasin)
+            Assert.Equal(LireChaine(11), sansFichier)
+            Assert.Null(Base.Valeur("select id_inv from inventaires where id_inv='INVERR'"))
+        Finally
+            Fermer(f, p)
+        End Try
+    End Sub
+
+    ' S45: a cyclic count takes the parts whose frequency makes them due (never counted, or last count older than
+    ' the frequency) and leaves the others; a due part with no stock gets one line at its default location.
+    <Fact>
+    Public Sub S45_CyclicCountTakesOnlyDueParts()
+        Base.Valeur("insert into frequences values ('HEBDO', 7, 0, null)")
+        Base.Piece("PCYC1", 2, "MC", "A1")
+        Base.Piece("PCYC2", 2, "MC", "A1")
+        Base.Piece("PCYC3", 0, "MC", "A2")
+        Base.Valeur("update pieces set id_freq='HEBDO', ddinv=now() - interval '10 days' where id_piece='PCYC1'")
+        Base.Valeur("update pieces set id_freq='HEBDO', ddinv=now() - interval '2 days' where id_piece='PCYC2'")
+        Base.Valeur("update pieces set id_freq='HEBDO' where id_piece='PCYC3'")
+        Dim p As FrmPrincipale = Nothing
+        Dim f = Ouvrir(Of FrmInventaire)(Function(x) x.CmdPiec3, p)
+        Try
+            Modales.Repondre(Sub(c)
+                                 Dim cr = CType(c, FrmCreaInv)
+                                 cr.RdbType1.Checked = True
+                                 cr.TxtInv3.Text = "INVCYC"
+                                 cr.CmdVA0.PerformClick()
+                             End Sub, Sub() f.TlbInventaire.Items(0).PerformClick())
+            Assert.Equal("PCYC1:MC:A1:2;PCYC3:MC:A2:0", Base.Valeur("select string_agg(id_piece || ':' || maga || ':' || adr || ':' || qte_theo::int, ';' order by id_piece) from lignes_inv where id_inv='INVCYC'"))
+            Assert.Equal(1, CInt(Base.Valeur("select typ_inv from inventaires where id_inv='INVCYC'")))
+        Finally
+            Fermer(f, p)
+        End Try
+    End Sub
+
+    ' S45 delete, S47 closed: a closed inventory can't be reopened (message 549); deleting it after confirming removes it.
+    <Fact>
+    Public Sub S47_ClosedInventoryRefusedThenDeleted()
+        Inventaire("INVCLOS")
+        Base.Valeur("update inventaires set etat_inv=1 where id_inv='INVCLOS'")
+        Dim p As FrmPrincipale = Nothing
+        Dim f = Ouvrir(Of FrmInventaire)(Function(x) x.CmdPiec3, p)
+        Try
+            f.C1FGInvent.Row = Enumerable.Range(1, f.C1FGInvent.Rows.Count - 1).First(Function(r) CStr(f.C1FGInvent.Item(r, 1)) = "INVCLOS")
+            Assert.Equal(LireChaine(549), Modales.LireMessage(Sub() f.TlbInventaire.Items(2).PerformClick()))
+            Modales.Repondre(Sub(d) Ui.Click(d, "cmdVA"), Sub() f.TlbInventaire.Items(4).PerformClick())
+            Assert.Null(Base.Valeur("select id_inv from inventaires where id_inv='INVCLOS'"))
+            Assert.DoesNotContain(Enumerable.Range(1, f.C1FGInvent.Rows.Count - 1), Function(r) CStr(f.C1FGInvent.Item(r, 1)) = "INVCLOS")
+        Finally
+            Fermer(f, p)
+        End Try
+    End Sub
+
+    ' S47: a counted line whose location is not a known store location is kept back with message 816, its stock untouched,
+    ' and the form stays open.
+    <Fact>
+    Public Sub S47_UnknownLocationKeptBackWithMessage816()
+        Base.Piece("P47X", 5, "M47X", "A9")
+        Base.Valeur("delete from ad_stockage where id_mag='M47X'")
+        Inventaire("INV47X", "P47X")
+        Dim p As FrmPrincipale = Nothing
+        Dim f = Ouvrir(Of FrmInventaire)(Function(x) x.CmdPiec3, p)
+        Dim message As String = Nothing, lignes As Integer
+        Try
+            f.C1FGInvent.Row = Enumerable.Range(1, f.C1FGInvent.Rows.Count - 1).First(Function(r) CStr(f.C1FGInvent.Item(r, 1)) = "INV47X")
+            Modales.Repondre(Sub(g)
+                                 Dim gi = CType(g, FrmGestionInventaire)
+                                 gi.C1FGInv(1, 6) = "2"
+                                 message = Modales.LireMessage(Sub() gi.CmdVA0.PerformClick())
+                                 lignes = gi.C1FGInv.Rows.Count
+                                 gi.CmdVA1.PerformClick()
+                             End Sub, Sub() f.TlbInventaire.Items(2).PerformClick())
+            Assert.Equal(LireChaine(816), message)
+            Assert.Equal(2, lignes)
+            Assert.Equal(5D, CDec(Base.Valeur("select qte_stockee from stock where id_piece='P47X'")))
+            Assert.Equal(0, CInt(Base.Valeur("select etat_inv from inventaires where id_inv='INV47X'")))
+        Finally
+            Fermer(f, p)
+        End Try
+    End Sub
+
+    ' S49: editing a request (FrmEditionLigne type 17) refuses a non-numeric quantity with message 26, then saves the new
+    ' quantity; deleting it after confirming removes it.
+    <Fact>
+    Public Sub S49_EditRequestChecksQuantityThenDelete()
+        Base.Piece("P49E", 0, "M49", "A1")
+        Base.Valeur("insert into dempieces values ('P49E', date_trunc('second', now()::timestamp), 2, 'Joint', 0, 'ADS ADS', null, null, null, 0, 0)")
+        Dim p As FrmPrincipale = Nothing
+        Dim f = Ouvrir(Of FrmDemandesPieces)(Function(x) x.CmdPiec4, p)
+        Dim refus As String = Nothing
+        Try
+            f.C1FGPieces.Row = Enumerable.Range(1, f.C1FGPieces.Rows.Count - 1).First(Function(r) CStr(f.C1FGPieces(r, 2)) = "P49E")
+            Modales.Repondre(Sub(e)
+                                 Dim el = CType(e, FrmEditionLigne)
+                                 el.TxtTaches52.Text = "abc"
+                                 refus = Modales.LireMessage(Sub() el.CmdVA0.PerformClick())
+                                 el.TxtTaches52.Text = "7"
+                                 el.CmdVA0.PerformClick()
+                             End Sub, Sub() f.TlbDemande.Items(2).PerformClick())
+            Assert.Equal(LireChaine(26), refus)
+            Assert.Equal(7D, CDec(Base.Valeur("select qte from dempieces where id_piece='P49E'")))
+            Modales.Repondre(Sub(d) Ui.Click(d, "cmdVA"), Sub() f.TlbDemande.Items(4).PerformClick())
+            Assert.Null(Base.Valeur("select id_piece from dempieces where id_piece='P49E'"))
         Finally
             Fermer(f, p)
         End Try

@@ -1,0 +1,219 @@
+Imports System.IO
+Imports AdStocks
+
+Public Class BaseInformations
+    Inherits BaseDeTest
+    Public Sub New()
+        MyBase.New("adstocks_tests_informations")
+    End Sub
+End Class
+
+Public Class InformationsTests
+    Implements IClassFixture(Of BaseInformations)
+
+    Private ReadOnly Base As BaseInformations
+    Private ReadOnly DossierAvant As String = Directory.GetCurrentDirectory()
+
+    Public Sub New(base As BaseInformations)
+        Me.Base = base
+    End Sub
+
+    ''' <summary>Logs in, opens the menu frame and clicks the menu button; returns the form it opened.</summary>
+    Private Function Ouvrir(Of T As Form)(cadre As Func(Of FrmPrincipale, Button), bouton As Func(Of FrmPrincipale, Button), ByRef principale As FrmPrincipale) As T
+        principale = Base.Connecter()
+        cadre(principale).PerformClick()
+        bouton(principale).PerformClick()
+        Application.DoEvents()
+        Return Application.OpenForms.OfType(Of T)().Last()
+    End Function
+
+    Private Sub Fermer(f As Form, principale As FrmPrincipale)
+        If f IsNot Nothing Then f.Close()
+        principale.Hide()
+        Application.DoEvents()
+        Directory.SetCurrentDirectory(DossierAvant)
+    End Sub
+
+    ' S64: an unread message shows the count on the main window; the messages form shows it read (and marks it),
+    ' and a message sent to the user through FrmCreaMess lands in both lists.
+    <Fact>
+    Public Sub S64_UnreadCountReadAndSendMessage()
+        Base.Valeur("delete from messages")
+        Base.Valeur("insert into messages values (date_trunc('second', now()::timestamp) - interval '1 hour', 'Bonjour', 'DUPONT Jean', 'ADS ADS', 0, 1)")
+        Dim p = Base.Connecter()
+        Dim f As FrmMessages = Nothing
+        Try
+            Assert.True(p.FraMessage.Visible)
+            Assert.Equal(LireChaine(819) & "1 " & LireChaine(820), p.Lblmessage.Text)
+            p.CmdMessage.PerformClick()
+            Application.DoEvents()
+            f = Application.OpenForms.OfType(Of FrmMessages)().Last()
+            Assert.Equal("Bonjour", f.TxtMess1.Text)
+            Assert.Equal(1, CInt(Base.Valeur("select etat_mess from messages where emetteur='DUPONT Jean'")))
+            Modales.Repondre(Sub(c)
+                                 Dim cm = CType(c, FrmCreaMess)
+                                 cm.LstvUtil.FocusedItem = cm.LstvUtil.Items(0)
+                                 cm.CmdSelect0.PerformClick()
+                                 cm.TxtMess1.Text = "Inventaire demain"
+                                 cm.CmdVA0.PerformClick()
+                             End Sub, Sub() f.TlbMess.Items(0).PerformClick())
+            ' Sent to oneself, the new message heads the received list on reload, so it is shown and marked read at once.
+            Assert.Equal("ADS ADS:1:1", Base.Valeur("select desti || ':' || etat_mess || ':' || priorite from messages where message='Inventaire demain' and emetteur='ADS ADS'"))
+            Assert.Equal(2, f.LstvRecus.Items.Count)
+            Assert.Equal(1, f.LstvEmis.Items.Count)
+        Finally
+            Fermer(f, p)
+        End Try
+    End Sub
+
+    ' S65: a new budget on account CPT65 for January-March (the account as the picker writes it) is saved with its months
+    ' and shows the order lines charged to it; renewing it chains April-June.
+    <Fact>
+    Public Sub S65_NewBudgetShowsSpendAndRenews()
+        Base.Valeur("insert into cptes_imp values ('CPT65', null, 'Entretien', null)")
+        Base.Valeur("insert into commandes (n_cde, etat_cde) values ('C65', 1)")
+        Base.Valeur("insert into lignes (n_cde, id_ligne, id_piece, id_cptimp, date_inf, date_sup, type_ligne, mt_prev, mt_actu) values ('C65', 1, 'P65', 'CPT65', '2026-01-01', '2026-03-31', 0, 100, 120)")
+        Dim p As FrmPrincipale = Nothing
+        Dim f = Ouvrir(Of FrmBudgets)(Function(x) x.CmdPrinci4, Function(x) x.CmdAnalyses0, p)
+        Try
+            f.TlbBudgets.Items(0).PerformClick()
+            f.TxtBudgets2.Text = "CPT65"
+            f.TxtBudgets0.Text = AfficheDate(0, New Date(2026, 1, 1))
+            f.TxtBudgets1.Text = AfficheDate(0, New Date(2026, 3, 31))
+            f.TxtBudgets4.Text = "1000"
+            f.CmdVA0.PerformClick()
+            Assert.Equal("1:1000:0:3", Base.Valeur("select etat_bud || ':' || val_prev::int || ':' || val_dep::int || ':' || nbmois from budgets_cdes where id_cptimp='CPT65' and date_inf='2026-01-01' and date_sup='2026-03-31'"))
+            Assert.Equal(2, f.C1FGDepenses.Rows.Count)
+            Assert.Equal("C65", f.C1FGDepenses(1, 0))
+            f.TlbBudgets.Items(4).PerformClick()
+            Assert.Equal(AfficheDate(0, New Date(2026, 4, 1)), f.TxtBudgets0.Text)
+            Assert.Equal(AfficheDate(0, New Date(2026, 6, 30)), f.TxtBudgets1.Text)
+            f.CmdVA0.PerformClick()
+            Assert.Equal(2L, Base.Valeur("select count(*) from budgets_cdes where id_cptimp='CPT65'"))
+            Assert.Equal(1L, Base.Valeur("select count(*) from budgets_cdes where date_inf='2026-04-01' and date_sup='2026-06-30' and nbmois=3"))
+        Finally
+            Fermer(f, p)
+        End Try
+    End Sub
+
+    ' S66: the history opens on the last two months, lists the movements in that range with their part, quantity and object,
+    ' and prints report 23 with that date range.
+    <Fact>
+    Public Sub S66_HistoryListsRecentMovementsAndPrints()
+        Base.Valeur("insert into pieces (id_piece, des_piece, qte_stock, gest_stock, politique, qt_pcde, qt_cde) values ('P66', 'Courroie', 0, 1, 0, 0, 0)")
+        Base.Valeur("insert into mvts_pieces (id_piece, objet, date_ev, qte, vstock_res, prix, typemouv) values ('P66', 'Sortie recente', now() - interval '10 days', -2, 3, 5, 1)")
+        Base.Valeur("insert into mvts_pieces (id_piece, objet, date_ev, qte, vstock_res, prix, typemouv) values ('P66', 'Sortie ancienne', now() - interval '100 days', -1, 5, 5, 1)")
+        Dim fichier = Path.Combine(Base.Dossier, "Impressions.txt")
+        File.Delete(fichier)
+        Dim p As FrmPrincipale = Nothing
+        Dim f = Ouvrir(Of FrmHisto)(Function(x) x.CmdPrinci4, Function(x) x.CmdAnalyses1, p)
+        Try
+            Dim lignes = Enumerable.Range(1, f.C1FGMvts.Rows.Count - 1).Where(Function(r) CStr(f.C1FGMvts(r, 1)) = "P66").ToList()
+            Assert.Single(lignes)
+            Assert.Equal("Courroie|Sortie recente", f.C1FGMvts(lignes(0), 2) & "|" & f.C1FGMvts(lignes(0), 6))
+            Assert.Equal(-2D, CDec(f.C1FGMvts(lignes(0), 3)))
+            f.TlbDemande.Items(0).PerformClick()
+            Dim ligne = File.ReadAllLines(fichier).Single()
+            Assert.Contains("IdFonction=23" & vbTab, ligne)
+            Assert.Contains("ParamLong={mvts_pieces.date_ev} in date (" & Today.AddMonths(-2).ToString("yyyy,MM,dd") & ") to date (" & Today.ToString("yyyy,MM,dd") & ")" & vbTab, ligne)
+        Finally
+            Fermer(f, p)
+        End Try
+    End Sub
+
+    ' S63: the dashboard counts late orders, overrun budgets, parts to order, unmet requests, pending withdrawals and open DS.
+    <Fact>
+    Public Sub S63_DashboardCountsEachAlert()
+        Base.Valeur("insert into commandes (n_cde, etat_cde, dlivrdem) values ('C63A', 1, now() - interval '5 days'), ('C63B', 5, now() - interval '5 days'), ('C63C', 1, now() + interval '5 days')")
+        Base.Valeur("insert into budgets_cdes values ('B63', '2026-01-01', '2026-12-31', 1, 100, 150, null, 12, 0), ('B63', '2025-01-01', '2025-12-31', 1, 100, 50, null, 12, 0)")
+        Base.Valeur("insert into pieces (id_piece, qte_stock, gest_stock, politique, qt_pcde, qt_cde, qt_da) values ('P63A', 0, 1, 0, 0, 0, 4), ('P63B', 0, 1, 0, 0, 0, 0)")
+        Base.Valeur("insert into dempieces values ('P63A', now(), 5, null, 0, 'ADS ADS', null, null, null, 2, 0), ('P63B', now(), 1, null, 0, 'ADS ADS', null, null, null, 1, 0)")
+        Base.Valeur("insert into pieces_sorties (id_piece, dh_sortie, qte) values ('P63A', now(), 1)")
+        Base.Valeur("insert into ds (id_elem, num_ds, etat) values ('E1', 'DS1', 1), ('E1', 'DS2', 2)")
+        Dim p As FrmPrincipale = Nothing
+        Dim f = Ouvrir(Of FrmEtats)(Function(x) x.CmdPrinci3, Function(x) x.CmdInfo0, p)
+        Try
+            Assert.Equal("1 1 1 1 1 1", String.Join(" ", f.TxtEtats0.Text, f.TxtEtats1.Text, f.TxtEtats2.Text, f.TxtEtats3.Text, f.TxtEtats4.Text, f.TxtEtats5.Text))
+            Assert.Equal(Drawing.Color.Red, f.TxtEtats0.ForeColor)
+        Finally
+            Fermer(f, p)
+        End Try
+    End Sub
+
+    ' S67: consumption by tree level 1 over the last six months totals the issue lines' cost per top equipment;
+    ' the chart button opens the chart window and the print button asks report 24 for that date range.
+    <Fact>
+    Public Sub S67_ConsumptionReportChartAndPrint()
+        Base.Valeur("insert into elements (id_elem, pn1, des_elem, niv, utilisable) values ('USINE', null, 'Usine', 1, 1), ('POMPE', 'USINE', 'Pompe', 2, 1)")
+        Base.Valeur("insert into lignes_bs (id_elem, num_bs, nl_bs, id_piece, qte_bs, qs_bs, etat, ddate, cout) values ('POMPE', 'BS1', 1, 'P67', 1, 1, 1, now() - interval '3 days', 40), ('POMPE', 'BS1', 2, 'P67', 1, 1, 1, now() - interval '2 days', 2.5), ('POMPE', 'BS0', 1, 'P67', 1, 1, 1, now() - interval '400 days', 99)")
+        Dim fichier = Path.Combine(Base.Dossier, "Impressions.txt")
+        File.Delete(fichier)
+        Dim p As FrmPrincipale = Nothing
+        Dim f = Ouvrir(Of FrmBilans)(Function(x) x.CmdPrinci4, Function(x) x.CmdAnalyses2, p)
+        Dim a As FrmAfficheBilans = Nothing
+        Try
+            f.TxtNiv.Text = "1"
+            f.CmdVA0.PerformClick()
+            Application.DoEvents()
+            a = Application.OpenForms.OfType(Of FrmAfficheBilans)().Last()
+            Assert.Equal(2, a.C1FGBilans.Rows.Count)
+            Assert.Equal("USINE", a.C1FGBilans(1, 0))
+            Assert.Equal(42.5D, CDec(a.C1FGBilans(1, 1)))
+            a.TlbBilans.Items(0).PerformClick()
+            Application.DoEvents()
+            Dim graphe = Application.OpenForms.OfType(Of Form)().Single(Function(g) g IsNot a AndAlso g.Text = a.Text)
+            graphe.Close()
+            a.TlbBilans.Items(2).PerformClick()
+            Dim ligne = File.ReadAllLines(fichier).Single()
+            Assert.Contains("IdFonction=24" & vbTab & "Titre=" & LireChaine(756) & vbTab, ligne)
+            Assert.Contains("ParamLong=({lignes_bs.ddate} in date (" & Today.AddMonths(-6).ToString("yyyy,MM,dd") & ") to date (" & Today.ToString("yyyy,MM,dd") & "))" & vbTab, ligne)
+        Finally
+            If a IsNot Nothing Then a.Close()
+            Fermer(f, p)
+        End Try
+    End Sub
+
+    ' S65: a period ending before it starts is refused with message 26 and nothing is saved; a budget deleted after
+    ' confirming is gone.
+    <Fact>
+    Public Sub S65_EndBeforeStartRefusedAndDeleteRemoves()
+        Base.Valeur("insert into cptes_imp values ('ACPTX', null, 'Divers', null)")
+        Base.Valeur("insert into budgets_cdes values ('ACPTX', '2025-01-01', '2025-06-30', 1, 500, 0, null, 6, 0)")
+        Dim p As FrmPrincipale = Nothing
+        Dim f = Ouvrir(Of FrmBudgets)(Function(x) x.CmdPrinci4, Function(x) x.CmdAnalyses0, p)
+        Try
+            f.TlbBudgets.Items(0).PerformClick()
+            f.TxtBudgets2.Text = "ACPTX"
+            f.TxtBudgets0.Text = AfficheDate(0, New Date(2026, 5, 1))
+            f.TxtBudgets1.Text = AfficheDate(0, New Date(2026, 4, 1))
+            Assert.Equal(LireChaine(26), Modales.LireMessage(Sub() f.CmdVA0.PerformClick()))
+            Assert.Equal(1L, Base.Valeur("select count(*) from budgets_cdes where id_cptimp='ACPTX'"))
+            f.CmdVA1.PerformClick()
+            Assert.Equal("ACPTX", f.TxtBudgets2.Text) ' first in the list, so shown
+            Modales.Repondre(Sub(d) Ui.Click(d, "cmdVA"), Sub() f.TlbBudgets.Items(6).PerformClick())
+            Assert.Equal(0L, Base.Valeur("select count(*) from budgets_cdes where id_cptimp='ACPTX'"))
+        Finally
+            Fermer(f, p)
+        End Try
+    End Sub
+
+    ' S64: purging the sent tab up to today deletes the sent messages dated before today and keeps today's;
+    ' deleting a received message after confirming removes it.
+    <Fact>
+    Public Sub S64_PurgeSentAndDeleteReceived()
+        Base.Valeur("delete from messages")
+        Base.Valeur("insert into messages values (date_trunc('second', now()::timestamp) - interval '3 days', 'Ancien', 'ADS ADS', 'DUPONT Jean', 0, 1), (date_trunc('second', now()::timestamp), 'Recent', 'ADS ADS', 'DUPONT Jean', 0, 1), (date_trunc('second', now()::timestamp) - interval '1 day', 'Recu', 'DUPONT Jean', 'ADS ADS', 1, 1)")
+        Dim p As FrmPrincipale = Nothing
+        Dim f = Ouvrir(Of FrmMessages)(Function(x) x.CmdPrinci3, Function(x) x.CmdInfo1, p)
+        Try
+            Modales.Repondre(Sub(d) Ui.Click(d, "cmdVA"), Sub() f.TlbMess.Items(2).PerformClick())
+            Assert.Null(Base.Valeur("select message from messages where message='Recu'"))
+            f.TabCMessages.SelectedIndex = 1
+            Modales.Repondre(Sub(d) CType(d, FrmLectDate).CmdVA0.PerformClick(), Sub() f.TlbMess.Items(4).PerformClick())
+            Assert.Equal("Recent", Base.Valeur("select string_agg(message, ';') from messages"))
+        Finally
+            Fermer(f, p)
+        End Try
+    End Sub
+
+End Class
