@@ -9,7 +9,8 @@ Public Class BaseInventaire
 
     ''' <summary>A stock-managed part with its default store/location and, when qte > 0, its stock row there.</summary>
     Public Sub Piece(id As String, qte As Decimal, mag As String, adr As String)
-        Valeur("insert into pieces (id_piece, des_piece, qte_stock, gest_stock, politique, qt_pcde, qt_cde, defmag, defadr, prix, seuil, qt_da, aveclot) values (@p0, @p0, @p1, 1, 0, 0, 0, @p2, @p3, 2, 0, 0, 0)", id, qte, mag, adr)
+        Valeur("insert into pieces (id_piece, des_piece, qte_stock, gest_stock, politique, qt_pcde, qt_cde, defmag, defadr, prix, seuil, qt_da, aveclot) values (@p0, @p0, @p1, 1, 0, 0, 0, @p2, @p3, 2, 0, 0, 0)", id, qte, If(mag, CObj(DBNull.Value)), If(adr, CObj(DBNull.Value)))
+        If mag Is Nothing Then Return
         If qte > 0 Then Valeur("insert into stock values (@p0, @p1, @p2, @p3)", id, mag, adr, qte)
         Valeur("insert into ad_stockage select @p0, @p1, @p1 where not exists (select 1 from ad_stockage where id_mag=@p0 and id_adr=@p1)", mag, adr)
     End Sub
@@ -226,9 +227,7 @@ Public Class InventaireTests
                                                       el.TxtTaches53.Text = "Pompe"
                                                       el.CmdVA0.PerformClick()
                                                   End Sub, Sub() cg.__TlbFonctions_1_Button1.PerformClick())
-                                 ' Under Mono the grid form is left disabled after the nested line dialog (a modal inside a modal
-                                 ' answered from a timer); the user's click on Valider is made on an enabled form.
-                                 cg.Enabled = True
+                                 Assert.True(cg.Enabled) ' usable again once the line dialog is done
                                  Assert.Equal(2, cg.C1FGPDAM.Rows.Count)
                                  cg.CmdVA0.PerformClick()
                              End Sub, Sub() f.TlbDemande.Items(0).PerformClick())
@@ -360,6 +359,60 @@ Public Class InventaireTests
             Assert.Equal(7D, CDec(Base.Valeur("select qte from dempieces where id_piece='P49E'")))
             Modales.Repondre(Sub(d) Ui.Click(d, "cmdVA"), Sub() f.TlbDemande.Items(4).PerformClick())
             Assert.Null(Base.Valeur("select id_piece from dempieces where id_piece='P49E'"))
+        Finally
+            Fermer(f, p)
+        End Try
+    End Sub
+
+    ' S45: a full snapshot takes every stock-managed part that has a default store: one line per stock row, one line at
+    ' the default location for a part with no stock; a part with no default store is left out.
+    <Fact>
+    Public Sub S45_FullSnapshotTakesPartsWithDefaultStore()
+        Base.Piece("PSNAP1", 3, "MS", "A1")
+        Base.Piece("PSNAP2", 0, "MS", "A2")
+        Base.Piece("PSNAP3", 0, Nothing, Nothing)
+        Dim p As FrmPrincipale = Nothing
+        Dim f = Ouvrir(Of FrmInventaire)(Function(x) x.CmdPiec3, p)
+        Try
+            Modales.Repondre(Sub(c)
+                                 Dim cr = CType(c, FrmCreaInv)
+                                 cr.RdbType4.Checked = True
+                                 cr.TxtInv3.Text = "INVSNAP"
+                                 cr.CmdVA0.PerformClick()
+                             End Sub, Sub() f.TlbInventaire.Items(0).PerformClick())
+            Assert.Equal("PSNAP1:MS:A1:3;PSNAP2:MS:A2:0", Base.Valeur("select string_agg(id_piece || ':' || maga || ':' || adr || ':' || qte_theo::int, ';' order by id_piece) from lignes_inv where id_inv='INVSNAP' and id_piece like 'PSNAP%'"))
+            Assert.Equal(4, CInt(Base.Valeur("select typ_inv from inventaires where id_inv='INVSNAP'")))
+        Finally
+            Fermer(f, p)
+        End Try
+    End Sub
+
+    ' S46: a scanner file listing the same part twice at one location is stopped at validation with message 860; the
+    ' stock stays as it was and the inventory stays open.
+    <Fact>
+    Public Sub S46_DuplicateScanStopsValidationWithMessage860()
+        Base.Piece("P46D", 4, "M46D", "A1")
+        Base.Valeur("update pieces set cbarres='CB46D' where id_piece='P46D'")
+        Dim fichier = Path.Combine(Base.Dossier, "AdS_InvDouble.txt")
+        File.WriteAllText(fichier, "CB46D" & vbTab & "1" & vbTab & "M46D" & vbTab & "A1" & vbCrLf & "CB46D" & vbTab & "2" & vbTab & "M46D" & vbTab & "A1" & vbCrLf)
+        Dim p As FrmPrincipale = Nothing
+        Dim f = Ouvrir(Of FrmInventaire)(Function(x) x.CmdPiec3, p)
+        Dim message As String = Nothing
+        Try
+            Modales.Repondre(Sub(c)
+                                 Dim cr = CType(c, FrmCreaInv)
+                                 cr.RdbType3.Checked = True
+                                 cr.TxtFI.Text = fichier
+                                 Modales.Repondre(Sub(g)
+                                                      Dim gi = CType(g, FrmGestionInventaire)
+                                                      message = Modales.LireMessage(Sub() gi.CmdVA0.PerformClick())
+                                                      gi.CmdVA1.PerformClick()
+                                                  End Sub, Sub() cr.CmdVA0.PerformClick())
+                             End Sub, Sub() f.TlbInventaire.Items(0).PerformClick())
+            Assert.Equal(LireChaine(860), message)
+            Assert.Equal(4D, CDec(Base.Valeur("select qte_stockee from stock where id_piece='P46D'")))
+            Assert.Equal("0:AdS_InvDouble.txt", Base.Valeur("select etat_inv || ':' || lib_inv from inventaires where lib_inv='AdS_InvDouble.txt'"))
+            Assert.True(File.Exists(fichier)) ' no header line naming the program: not archived
         Finally
             Fermer(f, p)
         End Try

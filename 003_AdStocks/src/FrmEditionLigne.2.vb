@@ -176,10 +176,11 @@ Partial Friend Class FrmEditionLigne
 			Case 16
 				
 		End Select
-		' Hide rather than Close keeps the controls alive, so the caller can read them after
-		' ShowDialog returns.
+		' Ending the dialog through DialogResult rather than Close keeps the controls alive, so the
+		' caller can read them after ShowDialog returns (under Mono, Hide alone left the calling
+		' window disabled).
 		RetourValide = True
-		Hide()
+		DialogResult = DialogResult.OK
 	End Sub
 	Private Sub TxtTaches_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles TxtTaches19.Leave
 		TxtTaches19.Text = UCase(TxtTaches19.Text)
@@ -218,7 +219,7 @@ Partial Friend Class FrmEditionLigne
 	End Sub
 	Private Sub CmdVA1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CmdVA1.Click
 		RetourValide = False
-		Hide()
+		DialogResult = DialogResult.Cancel
 	End Sub
 	Private Sub CmdPiece0_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CmdPiece0.Click
 		Dim np As DataSet
