@@ -216,4 +216,35 @@ Public Class InformationsTests
         End Try
     End Sub
 
+    ' S67: split by month, each month of the range is a column headed month/year and the cost lands in its month.
+    <Fact>
+    Public Sub S67_MonthlySplitPutsCostInItsMonth()
+        Base.Valeur("insert into elements (id_elem, pn1, des_elem, niv, utilisable) values ('ATELIER', null, 'Atelier', 1, 1), ('TOUR', 'ATELIER', 'Tour', 2, 1)")
+        Base.Valeur("insert into lignes_bs (id_elem, num_bs, nl_bs, id_piece, qte_bs, qs_bs, etat, ddate, cout) values ('TOUR', 'BSM', 1, 'P67', 1, 1, 1, '2026-03-10', 10), ('TOUR', 'BSM', 2, 'P67', 1, 1, 1, '2026-05-20', 7)")
+        Dim p As FrmPrincipale = Nothing
+        Dim f = Ouvrir(Of FrmBilans)(Function(x) x.CmdPrinci4, Function(x) x.CmdAnalyses2, p)
+        Dim a As FrmAfficheBilans = Nothing
+        Try
+            f.TxtNiv.Text = "1"
+            f.ChkMois.Checked = True
+            f.TxtDate0.Text = AfficheDate(0, New Date(2026, 3, 1))
+            f.TxtDate1.Text = AfficheDate(0, New Date(2026, 5, 31))
+            Dim message As String = Nothing ' message 755 when the report can't be built
+            Modales.Repondre(Sub(m)
+                                 message = m.Controls.Find("TxtMessage", True)(0).Text
+                                 Ui.Click(m, "CmdOK")
+                             End Sub, Sub() f.CmdVA0.PerformClick())
+            Assert.Null(message)
+            Application.DoEvents()
+            a = Application.OpenForms.OfType(Of FrmAfficheBilans)().Last()
+            Assert.Equal("3/2026|4/2026|5/2026", a.C1FGBilans(0, 1) & "|" & a.C1FGBilans(0, 2) & "|" & a.C1FGBilans(0, 3))
+            Dim r = Enumerable.Range(1, a.C1FGBilans.Rows.Count - 1).Single(Function(i) CStr(a.C1FGBilans(i, 0)) = "ATELIER")
+            Assert.Equal(10D, CDec(a.C1FGBilans(r, 1)))
+            Assert.Equal(7D, CDec(a.C1FGBilans(r, 3)))
+        Finally
+            If a IsNot Nothing Then a.Close()
+            Fermer(f, p)
+        End Try
+    End Sub
+
 End Class

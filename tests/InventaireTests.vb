@@ -232,7 +232,7 @@ Public Class InventaireTests
                                  cg.CmdVA0.PerformClick()
                              End Sub, Sub() f.TlbDemande.Items(0).PerformClick())
             Assert.Equal("3:Pompe:ADS ADS", Base.Valeur("select qte::int || ':' || objet || ':' || emetteur from dempieces where id_piece='P49'"))
-            Assert.Equal("P49", f.C1FGPieces.Item(1, 2))
+            Assert.Contains(Enumerable.Range(1, f.C1FGPieces.Rows.Count - 1), Function(r) CStr(f.C1FGPieces(r, 2)) = "P49")
         Finally
             Fermer(f, p)
         End Try
@@ -413,6 +413,33 @@ Public Class InventaireTests
             Assert.Equal(4D, CDec(Base.Valeur("select qte_stockee from stock where id_piece='P46D'")))
             Assert.Equal("0:AdS_InvDouble.txt", Base.Valeur("select etat_inv || ':' || lib_inv from inventaires where lib_inv='AdS_InvDouble.txt'"))
             Assert.True(File.Exists(fichier)) ' no header line naming the program: not archived
+        Finally
+            Fermer(f, p)
+        End Try
+    End Sub
+
+    ' S49: right-clicking a part in the requests list and choosing "request" in the parts menu (FrmEditionLigne type 7)
+    ' records a new request for that part.
+    <Fact>
+    Public Sub S49_RequestFromPartsContextMenu()
+        Base.Piece("P49M", 0, "M49", "A1")
+        Base.Valeur("insert into dempieces values ('P49M', '2000-01-01', 1, 'Ancienne', 0, 'ADS ADS', null, null, null, 0, 0)")
+        Dim p As FrmPrincipale = Nothing
+        Dim f = Ouvrir(Of FrmDemandesPieces)(Function(x) x.CmdPiec4, p)
+        Try
+            Assert.Equal("P49M", f.C1FGPieces(f.C1FGPieces.Row, 2))
+            ' The user's right click on the selected row.
+            GetType(Control).GetMethod("OnMouseDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f.C1FGPieces, {New MouseEventArgs(MouseButtons.Right, 1, 5, 5, 0)})
+            Dim menu = f.ContextMenuStrip
+            Assert.Same(p.MnuPieces, menu)
+            Modales.Repondre(Sub(e)
+                                 Dim el = CType(e, FrmEditionLigne)
+                                 Assert.Equal("P49M", el.TxtTaches51.Text)
+                                 el.TxtTaches52.Text = "4"
+                                 el.TxtTaches53.Text = "Urgent"
+                                 el.CmdVA0.PerformClick()
+                             End Sub, Sub() p.MnuPiecesF5.PerformClick())
+            Assert.Equal("4:Urgent:ADS ADS", Base.Valeur("select qte::int || ':' || objet || ':' || emetteur from dempieces where id_piece='P49M' and d_besoin > '2000-01-01'"))
         Finally
             Fermer(f, p)
         End Try

@@ -225,11 +225,11 @@ Friend Class FrmAfficheBilans
 						
 						NbColPeriode = 1
 						' The month and year from the query are joined as "month/year" and matched
-						' against the header text written in the loop above. The two texts must be
-						' formatted identically. The loop has no upper bound, so a value with no
-						' matching header runs past the last column, and the Catch then returns
-						' False.
-						While rsBilans.Tables(0).Rows(ColNum).Item(0) & "/" & rsBilans.Tables(0).Rows(ColNum).Item(1) <> C1FGBilans(0, NbColPeriode)
+						' against the header text written in the loop above. The month is taken as a
+						' number, since to_char gives "03" where the header has "3". The loop has no
+						' upper bound, so a value with no matching header runs past the last column,
+						' and the Catch then returns False.
+						While CInt(rsBilans.Tables(0).Rows(ColNum).Item(0)) & "/" & rsBilans.Tables(0).Rows(ColNum).Item(1) <> C1FGBilans(0, NbColPeriode)
 							NbColPeriode = NbColPeriode + 1
 						End While
 						
