@@ -247,4 +247,57 @@ Public Class InformationsTests
         End Try
     End Sub
 
+    ' S66: a part typed in the part box (lower case is raised) narrows the list to that part once the box is left, and
+    ' the print asks for that part as well.
+    <Fact>
+    Public Sub S66_PartFilterNarrowsListAndPrint()
+        Base.Valeur("insert into pieces (id_piece, des_piece, qte_stock, gest_stock, politique, qt_pcde, qt_cde) values ('P66B', 'Filtre', 0, 1, 0, 0, 0), ('P66C', 'Joint', 0, 1, 0, 0, 0)")
+        Base.Valeur("insert into mvts_pieces (id_piece, objet, date_ev, qte, vstock_res, prix, typemouv) values ('P66B', 'B', now() - interval '1 day', 1, 1, 1, 1), ('P66C', 'C', now() - interval '1 day', 1, 1, 1, 1)")
+        Dim fichier = Path.Combine(Base.Dossier, "Impressions.txt")
+        File.Delete(fichier)
+        Dim p As FrmPrincipale = Nothing
+        Dim f = Ouvrir(Of FrmHisto)(Function(x) x.CmdPrinci4, Function(x) x.CmdAnalyses1, p)
+        Try
+            f.TxtPieceCh.Text = "p66b"
+            ' The user leaves the box.
+            GetType(Control).GetMethod("OnValidated", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f.TxtPieceCh, {EventArgs.Empty})
+            Assert.Equal("P66B", f.TxtPieceCh.Text)
+            Assert.Equal({"P66B"}, Enumerable.Range(1, f.C1FGMvts.Rows.Count - 1).Select(Function(r) CStr(f.C1FGMvts(r, 1))).ToArray())
+            f.TlbDemande.Items(0).PerformClick()
+            Assert.Contains(" and ({pieces.id_piece}=""P66B"")" & vbTab, File.ReadAllLines(fichier).Single())
+        Finally
+            Fermer(f, p)
+        End Try
+    End Sub
+
+    ' S65 and S64 prints: the budget print asks report 22 for the shown budget (open budgets only, no account filter);
+    ' the received-messages print asks report 21 for the user's messages of the shown message's day.
+    <Fact>
+    Public Sub S65_S64_PrintsAskReports22And21()
+        Base.Valeur("insert into cptes_imp values ('AAPRINT', null, 'Impression', null)")
+        Base.Valeur("insert into budgets_cdes values ('AAPRINT', '2026-02-01', '2026-02-28', 1, 10, 0, null, 1, 0)")
+        Base.Valeur("delete from messages")
+        Base.Valeur("insert into messages values ('2026-12-01 10:00:00', 'Bonjour', 'DUPONT Jean', 'ADS ADS', 1, 1)")
+        Dim fichier = Path.Combine(Base.Dossier, "Impressions.txt")
+        File.Delete(fichier)
+        Dim p As FrmPrincipale = Nothing
+        Dim b = Ouvrir(Of FrmBudgets)(Function(x) x.CmdPrinci4, Function(x) x.CmdAnalyses0, p)
+        Try
+            b.TlbBudgets.Items(8).PerformClick()
+            b.Close()
+            p.CmdPrinci3.PerformClick()
+            p.CmdInfo1.PerformClick()
+            Application.DoEvents()
+            Dim m = Application.OpenForms.OfType(Of FrmMessages)().Last()
+            m.TlbMess.Items(6).PerformClick()
+            m.Close()
+            Dim lignes = File.ReadAllLines(fichier)
+            Assert.Equal(2, lignes.Length)
+            Assert.StartsWith("IdFonction=22" & vbTab & "Titre=" & LireChaine(329) & vbTab & "ParamCourt=({budgets_cdes.id_cptimp}=""AAPRINT"" AND {budgets_cdes.date_inf}=date(""2026,02,01"") AND {budgets_cdes.date_sup}=date(""2026,02,28""))" & vbTab & "ParamLong={budgets_cdes.etat_bud} <> 0" & vbTab, lignes(0))
+            Assert.StartsWith("IdFonction=21" & vbTab & "Titre=" & LireChaine(409) & vbTab & "ParamCourt=({messages.desti} = ""ADS ADS"" AND {messages.date_emis} = date(""2026,12,01""))" & vbTab & "ParamLong=({messages.desti} = ""ADS ADS"")" & vbTab, lignes(1))
+        Finally
+            Fermer(Nothing, p)
+        End Try
+    End Sub
+
 End Class
