@@ -445,4 +445,31 @@ Public Class InventaireTests
         End Try
     End Sub
 
+    ' S45: a count by family (group/family as the family picker writes them) takes only that family's stock-managed parts
+    ' and gets a default label naming the family.
+    <Fact>
+    Public Sub S45_FamilyCountTakesOnlyThatFamily()
+        Base.Piece("PFAM1", 6, "MF", "A1")
+        Base.Piece("PFAM2", 1, "MF", "A1")
+        Base.Valeur("update pieces set id_grfp='GRF', id_fp='F1' where id_piece='PFAM1'")
+        Base.Valeur("update pieces set id_grfp='GRF', id_fp='F2' where id_piece='PFAM2'")
+        Dim p As FrmPrincipale = Nothing
+        Dim f = Ouvrir(Of FrmInventaire)(Function(x) x.CmdPiec3, p)
+        Try
+            Modales.Repondre(Sub(c)
+                                 Dim cr = CType(c, FrmCreaInv)
+                                 cr.RdbType2.Checked = True
+                                 cr.TxtFam0.Text = "GRF"
+                                 cr.TxtFam1.Text = "F1"
+                                 cr.TxtInv1.Text = ""
+                                 cr.TxtInv3.Text = "INVFAM"
+                                 cr.CmdVA0.PerformClick()
+                             End Sub, Sub() f.TlbInventaire.Items(0).PerformClick())
+            Assert.Equal("PFAM1:MF:A1:6", Base.Valeur("select string_agg(id_piece || ':' || maga || ':' || adr || ':' || qte_theo::int, ';') from lignes_inv where id_inv='INVFAM'"))
+            Assert.Equal("2:" & strTabVocab(8) & " GRF/F1", Base.Valeur("select typ_inv || ':' || lib_inv from inventaires where id_inv='INVFAM'"))
+        Finally
+            Fermer(f, p)
+        End Try
+    End Sub
+
 End Class
