@@ -96,6 +96,14 @@ Public Class InventaireTests
         Directory.SetCurrentDirectory(DossierAvant)
     End Sub
 
+    ' An imported count is named after the second it starts in: each import test starts in a second of its own.
+    Private Shared FinDernierImport As Date
+    Private Shared Sub SecondeLibre()
+        Do While Now.ToString("yyyyMMddHHmmss") = FinDernierImport.ToString("yyyyMMddHHmmss")
+            Threading.Thread.Sleep(50)
+        Loop
+    End Sub
+
     ' S45: a store count (store M45, every location) writes the header and one line per stock row there.
     <Fact>
     Public Sub S45_StoreCountCreatesHeaderAndLines()
@@ -187,6 +195,7 @@ Public Class InventaireTests
         Dim p As FrmPrincipale = Nothing
         Dim f = Ouvrir(Of FrmInventaire)(Function(x) x.CmdPiec3, p)
         Dim theo As Object = Nothing, message As String = Nothing
+        SecondeLibre()
         Try
             Modales.Repondre(Sub(c)
                                  Dim cr = CType(c, FrmCreaInv)
@@ -201,11 +210,12 @@ Public Class InventaireTests
                              End Sub, Sub() f.TlbInventaire.Items(0).PerformClick())
             Assert.Equal(4D, CDec(theo))
             Assert.Equal(LireChaine(597), message)
-            Assert.Equal("3:1:AdS_Inv.txt", Base.Valeur("select typ_inv || ':' || etat_inv || ':' || lib_inv from inventaires where typ_inv=3"))
+            Assert.Equal("3:1:AdS_Inv.txt", Base.Valeur("select typ_inv || ':' || etat_inv || ':' || lib_inv from inventaires where lib_inv='AdS_Inv.txt'"))
             Assert.Equal(9D, CDec(Base.Valeur("select qte_stockee from stock where id_piece='P46'")))
             Assert.False(File.Exists(fichier))
             Assert.Single(Directory.GetFiles(Base.Dossier, "INV_CB_*.sav"))
         Finally
+            FinDernierImport = Now
             Fermer(f, p)
         End Try
     End Sub
@@ -398,6 +408,7 @@ Public Class InventaireTests
         Dim p As FrmPrincipale = Nothing
         Dim f = Ouvrir(Of FrmInventaire)(Function(x) x.CmdPiec3, p)
         Dim message As String = Nothing
+        SecondeLibre()
         Try
             Modales.Repondre(Sub(c)
                                  Dim cr = CType(c, FrmCreaInv)
@@ -414,6 +425,7 @@ Public Class InventaireTests
             Assert.Equal("0:AdS_InvDouble.txt", Base.Valeur("select etat_inv || ':' || lib_inv from inventaires where lib_inv='AdS_InvDouble.txt'"))
             Assert.True(File.Exists(fichier)) ' no header line naming the program: not archived
         Finally
+            FinDernierImport = Now
             Fermer(f, p)
         End Try
     End Sub
@@ -468,6 +480,74 @@ Public Class InventaireTests
             Assert.Equal("PFAM1:MF:A1:6", Base.Valeur("select string_agg(id_piece || ':' || maga || ':' || adr || ':' || qte_theo::int, ';') from lignes_inv where id_inv='INVFAM'"))
             Assert.Equal("2:" & strTabVocab(8) & " GRF/F1", Base.Valeur("select typ_inv || ':' || lib_inv from inventaires where id_inv='INVFAM'"))
         Finally
+            Fermer(f, p)
+        End Try
+    End Sub
+
+    ' S47: a line added while counting (FrmEditionLigne type 10) takes the next line number, its expected quantity
+    ' from stock and the typed count; leaving without validating keeps it and the inventory open.
+    <Fact>
+    Public Sub S47_AddedLineTakesNextNumberAndStockQuantity()
+        Base.Piece("P47A", 1, "M47A", "A1")
+        Base.Piece("P47B", 6, "M47A", "A2")
+        Inventaire("INV47A", "P47A")
+        Dim p As FrmPrincipale = Nothing
+        Dim f = Ouvrir(Of FrmInventaire)(Function(x) x.CmdPiec3, p)
+        Dim lignes As Integer
+        Try
+            f.C1FGInvent.Row = Enumerable.Range(1, f.C1FGInvent.Rows.Count - 1).First(Function(r) CStr(f.C1FGInvent.Item(r, 1)) = "INV47A")
+            Modales.Repondre(Sub(g)
+                                 Dim gi = CType(g, FrmGestionInventaire)
+                                 Modales.Repondre(Sub(e)
+                                                      Dim el = CType(e, FrmEditionLigne)
+                                                      el.TxtTaches34.Text = "P47B"
+                                                      el.TxtMag0.Text = "M47A"
+                                                      el.TxtMag1.Text = "A2"
+                                                      el.TxtTaches38.Text = "5"
+                                                      el.CmdVA0.PerformClick()
+                                                  End Sub, Sub() gi.TlbFonctions.Items(0).PerformClick())
+                                 lignes = gi.C1FGInv.Rows.Count
+                                 gi.CmdVA1.PerformClick()
+                             End Sub, Sub() f.TlbInventaire.Items(2).PerformClick())
+            Assert.Equal(3, lignes)
+            Assert.Equal("P47B:M47A:A2:6:5:0", Base.Valeur("select id_piece || ':' || maga || ':' || adr || ':' || qte_theo::int || ':' || qte_comptee::int || ':' || etat_linv from lignes_inv where id_inv='INV47A' and id_linv=2"))
+            Assert.Equal(0, CInt(Base.Valeur("select etat_inv from inventaires where id_inv='INV47A'")))
+        Finally
+            Fermer(f, p)
+        End Try
+    End Sub
+
+    ' S46: a scanned line with no store gets the part's default store and location from the default-location button
+    ' (after confirming), with its expected quantity read there.
+    <Fact>
+    Public Sub S46_DefaultLocationFillsLineWithoutStore()
+        Base.Piece("P46L", 8, "M46L", "A3")
+        Base.Valeur("insert into stock values ('P46L', 'M46L', 'A4', 1)")
+        Base.Valeur("update pieces set cbarres='CB46L' where id_piece='P46L'")
+        Dim fichier = Path.Combine(Base.Dossier, "AdS_InvSansMag.txt")
+        File.WriteAllText(fichier, "CB46L" & vbTab & "8" & vbCrLf)
+        Dim p As FrmPrincipale = Nothing
+        Dim f = Ouvrir(Of FrmInventaire)(Function(x) x.CmdPiec3, p)
+        Dim avant As String = Nothing, apres As String = Nothing
+        SecondeLibre()
+        Try
+            Modales.Repondre(Sub(c)
+                                 Dim cr = CType(c, FrmCreaInv)
+                                 cr.RdbType3.Checked = True
+                                 cr.TxtFI.Text = fichier
+                                 Modales.Repondre(Sub(g)
+                                                      Dim gi = CType(g, FrmGestionInventaire)
+                                                      avant = gi.C1FGInv(1, 3) & "/" & gi.C1FGInv(1, 4) & "/" & gi.C1FGInv(1, 5)
+                                                      Modales.Repondre(Sub(d) Ui.Click(d, "cmdVA"), Sub() gi.TlbPieces.Items(0).PerformClick())
+                                                      apres = gi.C1FGInv(1, 3) & "/" & gi.C1FGInv(1, 4) & "/" & gi.C1FGInv(1, 5)
+                                                      gi.CmdVA1.PerformClick()
+                                                  End Sub, Sub() cr.CmdVA0.PerformClick())
+                             End Sub, Sub() f.TlbInventaire.Items(0).PerformClick())
+            Assert.Equal("//0", avant) ' two stock rows: no location guessed
+            Assert.Equal("M46L/A3/8", apres)
+            Assert.Equal("M46L:A3:8", Base.Valeur("select maga || ':' || adr || ':' || qte_theo::int from lignes_inv l join inventaires i on i.id_inv=l.id_inv where i.lib_inv='AdS_InvSansMag.txt'"))
+        Finally
+            FinDernierImport = Now
             Fermer(f, p)
         End Try
     End Sub
