@@ -300,4 +300,25 @@ Public Class InformationsTests
         End Try
     End Sub
 
+    ' S64: a message with no recipient chosen is refused with message 26 and nothing is sent.
+    <Fact>
+    Public Sub S64_MessageWithoutRecipientGivesMessage26()
+        Base.Valeur("delete from messages")
+        Dim p As FrmPrincipale = Nothing
+        Dim f = Ouvrir(Of FrmMessages)(Function(x) x.CmdPrinci3, Function(x) x.CmdInfo1, p)
+        Dim refus As String = Nothing
+        Try
+            Modales.Repondre(Sub(c)
+                                 Dim cm = CType(c, FrmCreaMess)
+                                 cm.TxtMess1.Text = "Sans destinataire"
+                                 refus = Modales.LireMessage(Sub() cm.CmdVA0.PerformClick())
+                                 cm.CmdVA1.PerformClick()
+                             End Sub, Sub() f.TlbMess.Items(0).PerformClick())
+            Assert.Equal(LireChaine(26), refus)
+            Assert.Equal(0L, Base.Valeur("select count(*) from messages"))
+        Finally
+            Fermer(f, p)
+        End Try
+    End Sub
+
 End Class
