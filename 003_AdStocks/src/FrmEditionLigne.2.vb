@@ -176,8 +176,9 @@ Partial Friend Class FrmEditionLigne
 			Case 16
 				
 		End Select
-		' Ending through DialogResult rather than Close keeps the controls alive, so the caller can read them after
-		' ShowDialog returns.
+		' Ending the dialog through DialogResult rather than Close keeps the controls alive, so the
+		' caller can read them after ShowDialog returns (under Mono, Hide alone left the calling
+		' window disabled).
 		RetourValide = True
 		DialogResult = DialogResult.OK
 	End Sub
