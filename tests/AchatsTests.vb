@@ -1,0 +1,163 @@
+Imports System.IO
+Imports AdStocks
+
+''' <summary>The purchasing tests' base: one supplier (FOUR1) and one stock-managed part (P1) in store M1/A1.</summary>
+Public Class BaseAchats
+    Inherits BaseDeTest
+
+    Public Sub New()
+        MyBase.New("adstocks_tests_achats")
+        Valeur("insert into tiers (id_tiers,id_devise,nom_tiers,delai,suiviq,fourni,v_remise,v_tva) values (@p0,'EUR',@p1,10,0,1,0,20)", "FOUR1", "Fournisseur un")
+        Valeur("insert into magasins values (@p0,null,@p1)", "M1", "Magasin un")
+        Valeur("insert into ad_stockage values (@p0,@p1,@p2)", "M1", "A1", "Adresse un")
+        Valeur("insert into pieces (id_piece,des_piece,prix,qte_stock,gest_stock,politique,seuil,qt_achat,qt_da,qt_pcde,qt_cde,defmag,defadr,aveclot) values (@p0,@p1,5,2,1,0,10,0,8,0,0,'M1','A1',0)", "P1", "Vis")
+        Valeur("insert into stock values (@p0,'M1','A1',2)", "P1")
+    End Sub
+End Class
+
+Public Class AchatsTests
+    Implements IClassFixture(Of BaseAchats)
+
+    Private ReadOnly Base As BaseAchats
+    Private ReadOnly DossierAvant As String = Directory.GetCurrentDirectory()
+    ''' <summary>Texts of the messages and questions the program showed during Modales.</summary>
+    Private ReadOnly Textes As New List(Of String)
+
+    Public Sub New(base As BaseAchats)
+        Me.Base = base
+    End Sub
+
+    ''' <summary>Logs in and opens Purchase orders from the STOCKS ACHATS menu.</summary>
+    Private Function OuvrirCommandes(ByRef principale As FrmPrincipale) As FrmCommandes
+        principale = Base.Connecter()
+        principale.CmdPrinci1.PerformClick()
+        principale.CmdPiec2.PerformClick()
+        Application.DoEvents()
+        Return Application.OpenForms.OfType(Of FrmCommandes)().Last()
+    End Function
+
+    ' Closing FrmPrincipale ends the program: it is only hidden.
+    Private Sub Fermer(principale As FrmPrincipale, ParamArray formes() As Form)
+        For Each f In formes
+            If f IsNot Nothing AndAlso Not f.IsDisposed Then f.Close()
+        Next
+        principale.Hide()
+        Application.DoEvents()
+        Directory.SetCurrentDirectory(DossierAvant)
+    End Sub
+
+    ''' <summary>
+    ''' Runs action while each modal form that opens (nested ones too) is answered once by answer;
+    ''' a message box is noted in Textes and closed, a yes/no question is noted and answered by oui
+    ''' (when answer leaves it). After 20 s any modal form still open is closed, so a test cannot hang.
+    ''' </summary>
+    Private Sub Modales(answer As Action(Of Form), action As Action, Optional oui As Boolean = True)
+        Dim vus As New HashSet(Of Form)
+        Dim fin = DateTime.Now.AddSeconds(20)
+        Dim t As New System.Windows.Forms.Timer With {.Interval = 60}
+        AddHandler t.Tick, Sub()
+                               Dim ouvertes = Application.OpenForms.Cast(Of Form)().Where(Function(x) x.Modal AndAlso x.Visible).ToArray()
+                               If DateTime.Now > fin Then
+                                   For Each x In ouvertes
+                                       x.Close()
+                                   Next
+                                   Return
+                               End If
+                               For Each f In ouvertes.Reverse()
+                                   If vus.Add(f) Then
+                                       ' Answered from a posted call, so that the timer ticks again for a dialog the answer opens.
+                                       f.BeginInvoke(Sub() Repondre(f, answer, oui))
+                                       Exit For
+                                   End If
+                               Next
+                           End Sub
+        t.Start()
+        Try
+            action()
+        Finally
+            t.Stop()
+            t.Dispose()
+        End Try
+    End Sub
+
+    Private Sub Repondre(f As Form, answer As Action(Of Form), oui As Boolean)
+        If f.Name = "FrmMessageRes" Then
+            Textes.Add(f.Controls.Find("TxtMessage", True)(0).Text)
+            Ui.Click(f, "CmdOK")
+        ElseIf f.Name = "FrmDialogueRes" Then
+            Textes.Add(f.Controls.Find("lblTexte", True)(0).Text)
+            answer(f)
+            If f.Visible Then Ui.Click(f, If(oui, "cmdVA", "CmdAN"))
+        Else
+            answer(f)
+        End If
+    End Sub
+
+    ''' <summary>Runs the steps one after the other, each posted on f's queue once the one before has
+    ''' returned (under Mono a modal closed in the same call that a nested modal returned to keeps waiting).</summary>
+    Private Shared Sub Etapes(f As Form, ParamArray pas() As Action)
+        pas(0).Invoke()
+        If pas.Length > 1 AndAlso Not f.IsDisposed Then f.BeginInvoke(New MethodInvoker(Sub() Etapes(f, pas.Skip(1).ToArray())))
+    End Sub
+
+    ''' <summary>Under Mono a modal form that closed itself right after a nested modal returned stays up,
+    ''' left disabled (so Close does nothing): it is enabled and closed again from a later call.</summary>
+    Private Shared Sub Fin(f As Form)
+        If f.Visible Then f.Enabled = True : f.Close()
+    End Sub
+
+    ''' <summary>Chooses value in a combo as a user does: types it and leaves the box.</summary>
+    Private Shared Sub Choisir(c As Control, valeur As String, suivant As Control)
+        c.Focus()
+        c.Text = valeur
+        Application.DoEvents()
+        suivant.Focus()
+        Application.DoEvents()
+    End Sub
+
+    ' S32: a new order for FOUR1 (header), then a part line for P1 and a free line, then validation
+    ' (state 1 to 2): the rows written and the part's quantity on order.
+    <Fact>
+    Public Sub S32_CreateOrderWithPartAndFreeLine()
+        Dim p As FrmPrincipale = Nothing
+        Dim cdes = OuvrirCommandes(p)
+        Try
+            Modales(Sub(f)
+                        If TypeOf f Is FrmEnteteCde Then
+                            Dim e = DirectCast(f, FrmEnteteCde)
+                            e.TxtCde0.Text = "CDE001"
+                            Choisir(e.C1Cbo_Tiers, "FOUR1", e.TxtCde3)
+                            e.CmdVA0.PerformClick()
+                        ElseIf TypeOf f Is FrmContenuCde Then
+                            Dim c = DirectCast(f, FrmContenuCde)
+                            Etapes(c, Sub()
+                                          c.RdbFiltre0.PerformClick()
+                                          c.C1FGPGene.Row = c.C1FGPGene.FindRow("P1", 1, 0, True)
+                                          c.TlbFonctions1.Items(0).PerformClick()
+                                      End Sub,
+                                   Sub() c.TlbFonctions0.Items(0).PerformClick(),
+                                   Sub() c.TlbLignes.Items(2).PerformClick(),
+                                   Sub() Fin(c))
+                        ElseIf TypeOf f Is FrmLigneCde Then
+                            Dim l = DirectCast(f, FrmLigneCde)
+                            If l.FraType0.Visible Then
+                                l.TxtPieces2.Text = "4"
+                            Else
+                                l.TxtPieces12.Text = "Transport"
+                                l.TxtPieces14.Text = "30"
+                            End If
+                            l.CmdVA0.PerformClick()
+                        End If
+                    End Sub, Sub() cdes.TlbCdes.Items(0).PerformClick())
+            Assert.Equal("FOUR1", Base.Valeur("select id_tiers from commandes where n_cde=@p0", "CDE001"))
+            Assert.Equal(2, CInt(Base.Valeur("select etat_cde from commandes where n_cde=@p0", "CDE001")))
+            Assert.Equal(2L, Base.Valeur("select count(*) from lignes where n_cde=@p0", "CDE001"))
+            Assert.Equal(50D, CDec(Base.Valeur("select mt_cde from commandes where n_cde=@p0", "CDE001")))
+            Assert.Equal(4D, CDec(Base.Valeur("select qt_cde from pieces where id_piece='P1'")))
+            Assert.Equal("CDE001", cdes.C1FGCdes.Item(cdes.C1FGCdes.Row, 1))
+        Finally
+            Fermer(p, cdes)
+        End Try
+    End Sub
+
+End Class
