@@ -13,6 +13,21 @@ Public Class BaseAchats
         Valeur("insert into pieces (id_piece,des_piece,prix,qte_stock,gest_stock,politique,seuil,qt_achat,qt_da,qt_pcde,qt_cde,defmag,defadr,aveclot) values (@p0,@p1,5,2,1,0,10,0,8,0,0,'M1','A1',0)", "P1", "Vis")
         Valeur("insert into stock values (@p0,'M1','A1',2)", "P1")
     End Sub
+
+    ''' <summary>Order n for FOUR1 dated today in state etat, with line 1 for a part of its own ("P" &amp; n):
+    ''' qte ordered at 10, livre of it delivered; the part's quantities on order as the program keeps them.</summary>
+    Public Sub Commande(n As String, etat As Integer, qte As Decimal, Optional livre As Decimal = 0)
+        Valeur("insert into pieces (id_piece,des_piece,prix,qte_stock,gest_stock,politique,seuil,qt_achat,qt_da,qt_pcde,qt_cde,defmag,defadr,aveclot) values (@p0,@p1,10,@p2,1,0,0,0,0,@p3,@p4,'M1','A1',0)",
+               "P" & n, "Piece " & n, livre, If(etat = 0, qte, 0D), If(etat = 0 OrElse etat = 5, 0D, qte - livre))
+        Valeur("insert into commandes (n_cde,id_devise,id_tiers,dcde,dlivrdem,emetteur,priorite,etat_cde,mt_cde,remise,mtav_ded,frais_cde,v_tva,v_change,mt_fact,mt_paye,comm) values (@p0,'EUR','FOUR1',current_date,current_date,'ADS',0,@p1,@p2,0,0,0,0,1,0,0,'')",
+               n, CShort(etat), qte * 10)
+        Valeur("insert into lignes (n_cde,id_ligne,id_piece,type_ligne,vol_cde,prix,v_remise,v_tva,qt_livr,qt_alivrer,vconv_u,dlprev,dd_livr,qtefact,mt_fact,mt_prev) values (@p0,1,@p1,0,@p2,10,0,0,@p3,@p4,1,current_date,current_date,0,0,@p5)",
+               n, "P" & n, qte, livre, If(etat = 5, 0D, qte - livre), qte * 10)
+    End Sub
+
+    Public Function Nombre(sql As String, ParamArray valeurs() As Object) As Decimal
+        Return CDec(Valeur(sql, valeurs))
+    End Function
 End Class
 
 Public Class AchatsTests
@@ -106,6 +121,17 @@ Public Class AchatsTests
         If f.Visible Then f.Enabled = True : f.Close()
     End Sub
 
+    ''' <summary>Selects order n in the orders grid, as a click on its row does.</summary>
+    Private Shared Sub Selectionner(cdes As FrmCommandes, n As String)
+        cdes.C1FGCdes.Row = cdes.C1FGCdes.FindRow(n, 1, 1, True)
+        Assert.True(cdes.C1FGCdes.Row > 0, n & " listed")
+    End Sub
+
+    ''' <summary>A user's click on a check box (it toggles it and raises Click).</summary>
+    Private Shared Sub Cocher(c As CheckBox)
+        GetType(CheckBox).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
+    End Sub
+
     ''' <summary>Chooses value in a combo as a user does: types it and leaves the box.</summary>
     Private Shared Sub Choisir(c As Control, valeur As String, suivant As Control)
         c.Focus()
@@ -155,6 +181,150 @@ Public Class AchatsTests
             Assert.Equal(50D, CDec(Base.Valeur("select mt_cde from commandes where n_cde=@p0", "CDE001")))
             Assert.Equal(4D, CDec(Base.Valeur("select qt_cde from pieces where id_piece='P1'")))
             Assert.Equal("CDE001", cdes.C1FGCdes.Item(cdes.C1FGCdes.Row, 1))
+        Finally
+            Fermer(p, cdes)
+        End Try
+    End Sub
+
+    ' S33: an open order's header (remark) and its part line (5 instead of 3) are modified; the part's
+    ' quantity on order follows, the state stays (the confirmation is declined).
+    <Fact>
+    Public Sub S33_ModifyOpenOrderHeaderAndLine()
+        Base.Commande("C33", 1, 3)
+        Dim p As FrmPrincipale = Nothing
+        Dim cdes = OuvrirCommandes(p)
+        Try
+            Selectionner(cdes, "C33")
+            Modales(Sub(f)
+                        If TypeOf f Is FrmEnteteCde Then
+                            Dim e = DirectCast(f, FrmEnteteCde)
+                            e.TxtCde8.Text = "urgent"
+                            e.CmdVA0.PerformClick()
+                        ElseIf TypeOf f Is FrmContenuCde Then
+                            Dim c = DirectCast(f, FrmContenuCde)
+                            Etapes(c, Sub()
+                                          c.C1FGLignes.Row = 1
+                                          c.TlbFonctions0.Items(2).PerformClick()
+                                      End Sub,
+                                   Sub() c.TlbLignes.Items(2).PerformClick(),
+                                   Sub() Fin(c))
+                        ElseIf TypeOf f Is FrmLigneCde Then
+                            Dim l = DirectCast(f, FrmLigneCde)
+                            l.TxtPieces2.Text = "5"
+                            l.CmdVA0.PerformClick()
+                        End If
+                    End Sub, Sub() cdes.TlbCdes.Items(2).PerformClick(), oui:=False)
+            Assert.Equal("urgent", Base.Valeur("select comm from commandes where n_cde='C33'"))
+            Assert.Equal(1D, Base.Nombre("select etat_cde from commandes where n_cde='C33'"))
+            Assert.Equal(50D, Base.Nombre("select mt_cde from commandes where n_cde='C33'"))
+            Assert.Equal(5D, Base.Nombre("select vol_cde from lignes where n_cde='C33'"))
+            Assert.Equal(5D, Base.Nombre("select qt_cde from pieces where id_piece='PC33'"))
+        Finally
+            Fermer(p, cdes)
+        End Try
+    End Sub
+
+    ' S40: a whole delivery is received (delivery note, then validation): stock, part, line, movement and order state 4.
+    <Fact>
+    Public Sub S40_ReceiveCompleteDelivery()
+        Base.Commande("C40", 2, 3)
+        Dim p As FrmPrincipale = Nothing
+        Dim cdes = OuvrirCommandes(p)
+        Try
+            Selectionner(cdes, "C40")
+            Modales(Sub(f)
+                        If TypeOf f Is FrmLivraisons Then
+                            Dim l = DirectCast(f, FrmLivraisons)
+                            Etapes(l, Sub() l.TlbFonctions.Items(0).PerformClick(),
+                                   Sub() l.TlbLignes.Items(2).PerformClick(),
+                                   Sub() Fin(l))
+                        End If
+                    End Sub, Sub() cdes.TlbCdes.Items(10).PerformClick())
+            Assert.Equal(4D, Base.Nombre("select etat_cde from commandes where n_cde='C40'"))
+            Assert.Equal(3D, Base.Nombre("select qt_livr from lignes where n_cde='C40'"))
+            Assert.Equal(3D, Base.Nombre("select qte_stock from pieces where id_piece='PC40'"))
+            Assert.Equal(0D, Base.Nombre("select qt_cde from pieces where id_piece='PC40'"))
+            Assert.Equal(3D, Base.Nombre("select qte_stockee from stock where id_piece='PC40' and id_mag='M1' and id_adr='A1'"))
+            Assert.Equal(3D, Base.Nombre("select qte from mvts_pieces where id_piece='PC40' and numcde='C40'"))
+            Assert.Equal(LireChaine(458), cdes.C1FGCdes.Item(cdes.C1FGCdes.Row, 6))
+        Finally
+            Fermer(p, cdes)
+        End Try
+    End Sub
+
+    ' S36: an open order with nothing delivered is deleted (after the question) and its part's quantity
+    ' on order goes back; one with a delivery is refused with message 460.
+    <Fact>
+    Public Sub S36_DeleteOrderOnlyWhenNothingDelivered()
+        Base.Commande("C36", 1, 2)
+        Base.Commande("C36L", 3, 2, 1)
+        Dim p As FrmPrincipale = Nothing
+        Dim cdes = OuvrirCommandes(p)
+        Try
+            Selectionner(cdes, "C36L")
+            Modales(Sub(f)
+                    End Sub, Sub() cdes.TlbCdes.Items(6).PerformClick())
+            Assert.Equal({LireChaine(460)}, Textes.ToArray())
+            Assert.Equal(1L, Base.Valeur("select count(*) from commandes where n_cde='C36L'"))
+            Selectionner(cdes, "C36")
+            Modales(Sub(f)
+                    End Sub, Sub() cdes.TlbCdes.Items(6).PerformClick())
+            Assert.Equal(0L, Base.Valeur("select count(*) from commandes where n_cde='C36'"))
+            Assert.Equal(0D, Base.Nombre("select qt_cde from pieces where id_piece='PC36'"))
+            Assert.Equal(-1, cdes.C1FGCdes.FindRow("C36", 1, 1, True))
+        Finally
+            Fermer(p, cdes)
+        End Try
+    End Sub
+
+    ' S37: a partly delivered order is closed (two questions): state 5, nothing left on order; shown
+    ' again with the closed filter, it is reopened: state 3 and the remainder on order again.
+    <Fact>
+    Public Sub S37_CloseThenReopenOrder()
+        Base.Commande("C37", 3, 4, 1)
+        Dim p As FrmPrincipale = Nothing
+        Dim cdes = OuvrirCommandes(p)
+        Try
+            Selectionner(cdes, "C37")
+            Modales(Sub(f)
+                    End Sub, Sub() cdes.TlbCdes.Items(8).PerformClick())
+            Assert.Equal(5D, Base.Nombre("select etat_cde from commandes where n_cde='C37'"))
+            Assert.Equal(0D, Base.Nombre("select qt_cde from pieces where id_piece='PC37'"))
+            Assert.Equal(0D, Base.Nombre("select qt_alivrer from lignes where n_cde='C37'"))
+            Cocher(cdes.ChkEtat5)
+            Selectionner(cdes, "C37")
+            Modales(Sub(f)
+                    End Sub, Sub() cdes.TlbCdes.Items(8).PerformClick())
+            Assert.Equal(3D, Base.Nombre("select etat_cde from commandes where n_cde='C37'"))
+            Assert.Equal(3D, Base.Nombre("select qt_cde from pieces where id_piece='PC37'"))
+            Assert.Equal(3D, Base.Nombre("select qt_alivrer from lignes where n_cde='C37'"))
+        Finally
+            Fermer(p, cdes)
+        End Try
+    End Sub
+
+    ' S35: an order is duplicated under a new number: header and line copied, the part's quantity on order doubled.
+    <Fact>
+    Public Sub S35_DuplicateOrder()
+        Base.Commande("C35", 2, 3)
+        Dim p As FrmPrincipale = Nothing
+        Dim cdes = OuvrirCommandes(p)
+        Try
+            Selectionner(cdes, "C35")
+            Modales(Sub(f)
+                        If TypeOf f Is FrmEnteteCde Then
+                            Dim e = DirectCast(f, FrmEnteteCde)
+                            e.TxtCde0.Text = "C35D"
+                            e.CmdVA0.PerformClick()
+                        ElseIf TypeOf f Is FrmContenuCde Then
+                            f.Close()
+                        End If
+                    End Sub, Sub() cdes.TlbCdes.Items(4).PerformClick())
+            Assert.Equal("FOUR1", Base.Valeur("select id_tiers from commandes where n_cde='C35D'"))
+            Assert.Equal(1D, Base.Nombre("select etat_cde from commandes where n_cde='C35D'"))
+            Assert.Equal(3D, Base.Nombre("select vol_cde from lignes where n_cde='C35D' and id_piece='PC35'"))
+            Assert.Equal(6D, Base.Nombre("select qt_cde from pieces where id_piece='PC35'"))
+            Assert.Equal("C35D", cdes.C1FGCdes.Item(cdes.C1FGCdes.Row, 1))
         Finally
             Fermer(p, cdes)
         End Try
