@@ -7,7 +7,7 @@ Public Class BaseAchats
 
     Public Sub New()
         MyBase.New("adstocks_tests_achats")
-        Valeur("insert into tiers (id_tiers,id_devise,nom_tiers,delai,suiviq,fourni,v_remise,v_tva) values (@p0,'EUR',@p1,10,0,1,0,20)", "FOUR1", "Fournisseur un")
+        Valeur("insert into tiers (id_tiers,id_devise,nom_tiers,delai,suiviq,fourni,v_remise,v_tva,email) values (@p0,'EUR',@p1,10,0,1,0,20,@p2)", "FOUR1", "Fournisseur un", "achats@four1.test")
         Valeur("insert into magasins values (@p0,null,@p1)", "M1", "Magasin un")
         Valeur("insert into ad_stockage values (@p0,@p1,@p2)", "M1", "A1", "Adresse un")
         Valeur("insert into pieces (id_piece,des_piece,prix,qte_stock,gest_stock,politique,seuil,qt_achat,qt_da,qt_pcde,qt_cde,defmag,defadr,aveclot) values (@p0,@p1,5,2,1,0,10,0,8,0,0,'M1','A1',0)", "P1", "Vis")
@@ -120,6 +120,11 @@ Public Class AchatsTests
     Private Shared Sub Fin(f As Form)
         If f.Visible Then f.Enabled = True : f.Close()
     End Sub
+
+    ''' <summary>The last line the print stand-in recorded in the working folder.</summary>
+    Private Function DerniereImpression() As String
+        Return File.ReadAllLines(Path.Combine(Base.Dossier, "Impressions.txt")).Last()
+    End Function
 
     ''' <summary>Selects order n in the orders grid, as a click on its row does.</summary>
     Private Shared Sub Selectionner(cdes As FrmCommandes, n As String)
@@ -327,6 +332,89 @@ Public Class AchatsTests
             Assert.Equal("C35D", cdes.C1FGCdes.Item(cdes.C1FGCdes.Row, 1))
         Finally
             Fermer(p, cdes)
+        End Try
+    End Sub
+
+    ' S42: one line is received in part with its invoiced quantity and amount (FrmLigneLivr), then the
+    ' delivery validated: line, stock, part and order state 3 (not all delivered).
+    <Fact>
+    Public Sub S42_ReceiveOneLineWithInvoicedAmount()
+        Base.Commande("C42", 2, 5)
+        Dim p As FrmPrincipale = Nothing
+        Dim cdes = OuvrirCommandes(p)
+        Try
+            Selectionner(cdes, "C42")
+            Modales(Sub(f)
+                        If TypeOf f Is FrmLivraisons Then
+                            Dim l = DirectCast(f, FrmLivraisons)
+                            Etapes(l, Sub()
+                                          l.C1FGLignes.Row = 1
+                                          l.TlbFonctions.Items(4).PerformClick()
+                                      End Sub,
+                                   Sub() l.TlbLignes.Items(2).PerformClick(),
+                                   Sub() Fin(l))
+                        ElseIf TypeOf f Is FrmLigneLivr Then
+                            Dim r = DirectCast(f, FrmLigneLivr)
+                            r.TxtPieces6.Text = "2"
+                            r.TxtPieces8.Text = "2"
+                            r.TxtPieces9.Text = "19.5"
+                            r.CmdVA0.PerformClick()
+                        End If
+                    End Sub, Sub() cdes.TlbCdes.Items(10).PerformClick())
+            Assert.Empty(Textes)
+            Assert.Equal(2D, Base.Nombre("select qt_livr from lignes where n_cde='C42'"))
+            Assert.Equal(3D, Base.Nombre("select qt_alivrer from lignes where n_cde='C42'"))
+            Assert.Equal(2D, Base.Nombre("select qtefact from lignes where n_cde='C42'"))
+            Assert.Equal(19.5D, Base.Nombre("select mt_fact from lignes where n_cde='C42'"))
+            Assert.Equal(2D, Base.Nombre("select qte_stock from pieces where id_piece='PC42'"))
+            Assert.Equal(3D, Base.Nombre("select qt_cde from pieces where id_piece='PC42'"))
+            Assert.Equal(2D, Base.Nombre("select qte_stockee from stock where id_piece='PC42' and id_mag='M1' and id_adr='A1'"))
+            Assert.Equal(3D, Base.Nombre("select etat_cde from commandes where n_cde='C42'"))
+        Finally
+            Fermer(p, cdes)
+        End Try
+    End Sub
+
+    ' S39: the selected order is printed from the list: report 11, the order, the screen's filters, sent to the supplier's address.
+    <Fact>
+    Public Sub S39_PrintSelectedOrderWithScreenFilters()
+        Base.Commande("C39", 2, 1)
+        Dim p As FrmPrincipale = Nothing
+        Dim cdes = OuvrirCommandes(p)
+        Try
+            Selectionner(cdes, "C39")
+            cdes.TlbCdes.Items(20).PerformClick()
+            Dim d = Format(Today, "yyyy,MM,dd")
+            Dim ligne = DerniereImpression()
+            Assert.StartsWith("IdFonction=11" & vbTab & "Titre=" & LireChaine(464) & vbTab & "ParamCourt=({commandes.n_cde} = ""C39"")" & vbTab, ligne)
+            Assert.Contains("ParamLong=({commandes.dcde} in date (", ligne)
+            Assert.Contains("to date (" & d & ")) and ({commandes.etat_cde} = 0  or {commandes.etat_cde} = 1  or {commandes.etat_cde} = 2  or {commandes.etat_cde} = 3  or {commandes.etat_cde} = 4 )" & vbTab, ligne)
+            Assert.EndsWith("EnvoiaMessage=achats@four1.test" & vbTab & "SujetMessage=C39", ligne)
+        Finally
+            Fermer(p, cdes)
+        End Try
+    End Sub
+
+    ' S43: the parts to order (below threshold) are listed from the orders screen and the list printed for the selected part.
+    <Fact>
+    Public Sub S43_ListPartsToOrderAndPrint()
+        Dim p As FrmPrincipale = Nothing
+        Dim cdes = OuvrirCommandes(p)
+        Dim liste As FrmPiecesACder = Nothing
+        Base.Valeur("insert into pieces (id_piece,des_piece,prix,qte_stock,gest_stock,politique,seuil,qt_achat,qt_da,qt_pcde,qt_cde,aveclot) values ('P43','Joint',1,1,1,0,7,0,6,0,0,0)")
+        Try
+            cdes.TlbCdes.Items(12).PerformClick()
+            liste = Application.OpenForms.OfType(Of FrmPiecesACder)().Last()
+            Dim r = liste.C1FGLignes.FindRow("P43", 1, 0, True)
+            Assert.True(r > 0)
+            Assert.Equal(6D, CDec(liste.C1FGLignes.Item(r, 2)))
+            Assert.Equal(-1, liste.C1FGLignes.FindRow("PC39", 1, 0, True))
+            liste.C1FGLignes.Row = r
+            liste.TlbLignes.Items(0).PerformClick()
+            Assert.Equal("IdFonction=2" & vbTab  & "Titre=" & LireChaine(331) & vbTab & "ParamCourt=({pieces.id_piece} = ""P43"")" & vbTab & "ParamLong={pieces.qt_da}>0" & vbTab,
+                         DerniereImpression().Substring(0, DerniereImpression().IndexOf("FormatFichier")))
+        Finally
+            Fermer(p, liste, cdes)
         End Try
     End Sub
 
