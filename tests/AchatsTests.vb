@@ -132,9 +132,9 @@ Public Class AchatsTests
         Assert.True(cdes.C1FGCdes.Row > 0, n & " listed")
     End Sub
 
-    ''' <summary>A user's click on a check box (it toggles it and raises Click).</summary>
-    Private Shared Sub Cocher(c As CheckBox)
-        GetType(CheckBox).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
+    ''' <summary>A user's click on a control (a check box toggles and raises Click; a grid raises Click on its current cell).</summary>
+    Private Shared Sub Cocher(c As Control)
+        GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
     End Sub
 
     ''' <summary>Chooses value in a combo as a user does: types it and leaves the box.</summary>
@@ -415,6 +415,80 @@ Public Class AchatsTests
                          DerniereImpression().Substring(0, DerniereImpression().IndexOf("FormatFichier")))
         Finally
             Fermer(p, liste, cdes)
+        End Try
+    End Sub
+
+    ' S41: the line ticked in the delivery list is received straight onto a new BS for equipment E41
+    ' (FrmReceptMult): BS and its line written, stock unchanged, the order line delivered.
+    <Fact>
+    Public Sub S41_ReceiveTickedLinesOntoNewBS()
+        Base.Commande("C41", 2, 3)
+        Base.Valeur("insert into elements (id_elem,des_elem,niv,utilisable) values ('E41','Pompe',0,1)")
+        Dim p As FrmPrincipale = Nothing
+        Dim cdes = OuvrirCommandes(p)
+        Try
+            Selectionner(cdes, "C41")
+            Modales(Sub(f)
+                        If TypeOf f Is FrmLivraisons Then
+                            Dim l = DirectCast(f, FrmLivraisons)
+                            Etapes(l, Sub()
+                                          l.C1FGLignes.Row = 1
+                                          l.C1FGLignes.Col = 0
+                                          Cocher(l.C1FGLignes)
+                                          l.TlbFonctions.Items(2).PerformClick()
+                                      End Sub,
+                                   Sub() l.TlbLignes.Items(2).PerformClick(),
+                                   Sub() Fin(l))
+                        ElseIf TypeOf f Is FrmReceptMult Then
+                            Dim r = DirectCast(f, FrmReceptMult)
+                            r.RdbPiece2.PerformClick()
+                            ' What the equipment picker (CmdFiltre) puts in the box.
+                            r.TxtPieces4.Text = "E41"
+                            r.CmdVA0.PerformClick()
+                        End If
+                    End Sub, Sub() cdes.TlbCdes.Items(10).PerformClick())
+            Assert.Empty(Textes.Where(Function(t) t <> LireChaine(686)))
+            Dim bs = CStr(Base.Valeur("select num_bs from bs where id_elem='E41'"))
+            Assert.NotNull(bs)
+            Assert.Equal(3D, Base.Nombre("select qs_bs from lignes_bs where num_bs=@p0 and id_piece='PC41'", bs))
+            Assert.Equal(3D, Base.Nombre("select qt_livr from lignes where n_cde='C41'"))
+            Assert.Equal(0D, Base.Nombre("select qte_stock from pieces where id_piece='PC41'"))
+            Assert.Equal(0D, Base.Nombre("select qt_cde from pieces where id_piece='PC41'"))
+            ' Only the delivery note ticks "all delivered": validated without it, the order is in state 3.
+            Assert.Equal(3D, Base.Nombre("select etat_cde from commandes where n_cde='C41'"))
+        Finally
+            Fermer(p, cdes)
+        End Try
+    End Sub
+
+    ' S34: a closed order's accounting data (cost centre, invoice reference, date and amount, paid) are amended.
+    <Fact>
+    Public Sub S34_AmendClosedOrderAccounting()
+        Base.Commande("C34", 5, 2, 2)
+        Base.Valeur("insert into centre_charge values ('CC1','Atelier')")
+        Dim p As FrmPrincipale = Nothing
+        Dim cdes = OuvrirCommandes(p)
+        Try
+            Cocher(cdes.ChkEtat5)
+            Selectionner(cdes, "C34")
+            Modales(Sub(f)
+                        Dim m = DirectCast(f, FrmModifCdeSoldee)
+                        Choisir(m.C1Cbo_CC, "CC1", m.TxtCde6)
+                        m.TxtCde16.Text = "F-34"
+                        m.TxtCde17.Text = AfficheDate(0, New Date(2026, 12, 1))
+                        m.TxtCde18.Text = "20.5"
+                        m.TxtCde5.Text = "20.5"
+                        m.CmdVA0.PerformClick()
+                    End Sub, Sub() cdes.TlbCdes.Items(2).PerformClick())
+            Assert.Equal("CC1", Base.Valeur("select id_cc from commandes where n_cde='C34'"))
+            Assert.Equal("F-34", Base.Valeur("select reffact from commandes where n_cde='C34'"))
+            Assert.Equal(New Date(2026, 12, 1), Base.Valeur("select d_fact from commandes where n_cde='C34'"))
+            Assert.Equal(20.5D, Base.Nombre("select mt_fact from commandes where n_cde='C34'"))
+            Assert.Equal(20.5D, Base.Nombre("select mt_paye from commandes where n_cde='C34'"))
+            Assert.Equal(5D, Base.Nombre("select etat_cde from commandes where n_cde='C34'"))
+            Assert.Equal("F-34", cdes.C1FGCdes.Item(cdes.C1FGCdes.Row, 11))
+        Finally
+            Fermer(p, cdes)
         End Try
     End Sub
 
