@@ -492,4 +492,126 @@ Public Class AchatsTests
         End Try
     End Sub
 
+    ''' <summary>A one-message SMTP listener on 127.0.0.1 (a free port below 32768, as the program keeps the port in a Short):
+    ''' it answers as a mail server does and keeps what it was sent in Recu.</summary>
+    Private Class ServeurSmtp
+        Public ReadOnly Port As Integer
+        Public Recu As String = ""
+        Private ReadOnly Ecoute As Net.Sockets.TcpListener
+        Private ReadOnly Fil As Threading.Thread
+
+        Public Sub New()
+            Dim hasard As New Random()
+            Do
+                Port = hasard.Next(20000, 32000)
+                Ecoute = New Net.Sockets.TcpListener(Net.IPAddress.Loopback, Port)
+                Try
+                    Ecoute.Start()
+                    Exit Do
+                Catch ex As Net.Sockets.SocketException
+                End Try
+            Loop
+            Fil = New Threading.Thread(AddressOf Servir) With {.IsBackground = True}
+            Fil.Start()
+        End Sub
+
+        Private Sub Servir()
+            Try
+                Using client = Ecoute.AcceptTcpClient(), flux = client.GetStream(),
+                      lire As New StreamReader(flux), ecrire As New StreamWriter(flux) With {.AutoFlush = True, .NewLine = vbCrLf}
+                    ecrire.WriteLine("220 localhost")
+                    Dim donnees = False
+                    Do
+                        Dim l = lire.ReadLine()
+                        If l Is Nothing Then Exit Do
+                        Recu &= l & vbLf
+                        If donnees Then
+                            If l = "." Then donnees = False : ecrire.WriteLine("250 OK")
+                        ElseIf l.StartsWith("DATA") Then
+                            donnees = True : ecrire.WriteLine("354 go")
+                        ElseIf l.StartsWith("QUIT") Then
+                            ecrire.WriteLine("221 bye") : Exit Do
+                        Else
+                            ecrire.WriteLine("250 OK")
+                        End If
+                    Loop
+                End Using
+            Catch ex As IOException
+            Finally
+                Ecoute.Stop()
+            End Try
+        End Sub
+
+        Public Function Attendre() As String
+            Fil.Join(5000)
+            Return Recu
+        End Function
+    End Class
+
+    ' S38: an order is confirmed (state 1 to 2) and, with signatures in use, mailed by SMTP to the user
+    ' whose signing limit it reaches, with the configured subject and the order number in the body.
+    <Fact>
+    Public Sub S38_ConfirmOrderMailsSignatories()
+        Base.Commande("C38", 1, 3)
+        Dim smtp As New ServeurSmtp()
+        Base.Valeur("update conf_email set numportsmtp=@p0, email_sign='Bon pour accord'", smtp.Port)
+        Base.Valeur("update configuration set util_sign=1, tit_em_cde='Commande a signer'")
+        Base.Valeur("update utilisateurs set email='ads@local.test' where nom='ADS'")
+        Base.Valeur("insert into utilisateurs values ('CHEFCHEF','CHEF','Jean','CHEF',0,0,'11111111111111111111111111111111111111111111111111',0,null,null,'chef@local.test',1,1,10,1)")
+        Dim p As FrmPrincipale = Nothing
+        Dim cdes As FrmCommandes = Nothing
+        Try
+            cdes = OuvrirCommandes(p)
+            Selectionner(cdes, "C38")
+            Modales(Sub(f)
+                        If TypeOf f Is FrmEnteteCde Then
+                            DirectCast(f, FrmEnteteCde).CmdVA0.PerformClick()
+                        ElseIf TypeOf f Is FrmContenuCde Then
+                            Dim c = DirectCast(f, FrmContenuCde)
+                            Etapes(c, Sub() c.TlbLignes.Items(2).PerformClick(), Sub() Fin(c))
+                        ElseIf f.Controls.Find("lblTexte", True)(0).Text = LireChaine(487) Then
+                            Ui.Click(f, "CmdAN")
+                        End If
+                    End Sub, Sub() cdes.TlbCdes.Items(2).PerformClick())
+            Dim recu = smtp.Attendre()
+            Assert.Equal(2D, Base.Nombre("select etat_cde from commandes where n_cde='C38'"))
+            Assert.Contains("RCPT TO:<chef@local.test>", recu)
+            Assert.DoesNotContain("RCPT TO:<ads@local.test>", recu)
+            Assert.Contains("MAIL FROM:<ads@local.test>", recu)
+            Assert.Contains("Subject: Commande a signer", recu)
+            Assert.Contains("C38", recu.Substring(recu.IndexOf("Bon pour accord")))
+        Finally
+            Base.Valeur("update configuration set util_sign=0")
+            Fermer(p, cdes)
+        End Try
+    End Sub
+
+    ' S44: purchases analysed by supplier (committed orders of the period), then column 1 drawn as a chart.
+    <Fact>
+    Public Sub S44_AnalysePurchasesBySupplierWithChart()
+        Base.Commande("C44", 2, 7)
+        Dim p As FrmPrincipale = Nothing
+        Dim cdes = OuvrirCommandes(p)
+        Dim analyse As FrmAnalysesCdes = Nothing
+        Dim graphe As Form = Nothing
+        Try
+            cdes.TlbCdes.Items(14).PerformClick()
+            analyse = Application.OpenForms.OfType(Of FrmAnalysesCdes)().Last()
+            Dim r = analyse.C1FGBilans.FindRow("FOUR1", 1, 0, True)
+            Assert.True(r > 0)
+            Dim engage = Base.Nombre("select sum(mt_cde) from commandes where etat_cde<>0")
+            Assert.Equal(engage, CDec(analyse.C1FGBilans.Item(r, 1)))
+            Assert.Equal(AfficheNum(5, engage), analyse.TxtTotaux0.Text)
+            analyse.C1FGBilans.Col = 1
+            analyse.TlbPannes.Items(0).PerformClick()
+            Application.DoEvents()
+            graphe = Application.OpenForms.Cast(Of Form)().Last()
+            Assert.Equal(analyse.Text, graphe.Text)
+            Assert.NotSame(analyse, graphe)
+            Assert.Contains(graphe.Controls.Cast(Of Control)(), Function(c) c.Text = analyse.TxtDate0.Text & " - " & analyse.TxtDate1.Text)
+        Finally
+            Fermer(p, graphe, analyse, cdes)
+        End Try
+    End Sub
+
 End Class

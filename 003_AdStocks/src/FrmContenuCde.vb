@@ -689,7 +689,7 @@ Partial Friend Class FrmContenuCde
 
             'objMessage.To est une collection d'objet de type mailAddress, pour 
             'ajouter un nouveau destinataire au mail on peut utiliser la méthode Add
-            objMessage.To.Add(strDestiMail)
+            objMessage.To.Add(strDestiMail.TrimEnd(ObjImpression.StructMessagerie.Separ.ToCharArray()))
 
 
             'objMessage.From est un objet de type MailAddress, pour instancier ce dernier il faut utiliser le constructeur qui prend une chaine de caractère en paramètre.    
