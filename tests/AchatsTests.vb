@@ -614,4 +614,133 @@ Public Class AchatsTests
         End Try
     End Sub
 
+    ' S42 rules: a nil quantity and a return larger than what was delivered are refused (message 26,
+    ' form left open); a return of 1 then goes back on order, out of the store, as a type 4 movement.
+    <Fact>
+    Public Sub S42_ReturnOnePart_AfterRefusedQuantities()
+        Base.Commande("C42R", 3, 5, 2)
+        Base.Valeur("insert into stock values ('PC42R','M1','A1',2)")
+        Dim p As FrmPrincipale = Nothing
+        Dim cdes = OuvrirCommandes(p)
+        Try
+            Selectionner(cdes, "C42R")
+            Modales(Sub(f)
+                        If TypeOf f Is FrmLivraisons Then
+                            Dim l = DirectCast(f, FrmLivraisons)
+                            Etapes(l, Sub()
+                                          l.C1FGLignes.Row = 1
+                                          l.TlbFonctions.Items(4).PerformClick()
+                                      End Sub,
+                                   Sub() Fin(l))
+                        ElseIf TypeOf f Is FrmLigneLivr Then
+                            Dim r = DirectCast(f, FrmLigneLivr)
+                            Etapes(r, Sub()
+                                          r.TxtPieces6.Text = "0"
+                                          r.CmdVA0.PerformClick()
+                                      End Sub,
+                                   Sub()
+                                       r.TxtPieces6.Text = "-3"
+                                       r.CmdVA0.PerformClick()
+                                   End Sub,
+                                   Sub()
+                                       r.TxtPieces6.Text = "-1"
+                                       r.CmdVA0.PerformClick()
+                                   End Sub,
+                                   Sub() Fin(r))
+                        End If
+                    End Sub, Sub() cdes.TlbCdes.Items(10).PerformClick())
+            Assert.Equal({LireChaine(26), LireChaine(26)}, Textes.ToArray())
+            Assert.Equal(1D, Base.Nombre("select qt_livr from lignes where n_cde='C42R'"))
+            Assert.Equal(4D, Base.Nombre("select qt_alivrer from lignes where n_cde='C42R'"))
+            Assert.Equal(1D, Base.Nombre("select qte_stock from pieces where id_piece='PC42R'"))
+            Assert.Equal(4D, Base.Nombre("select qt_cde from pieces where id_piece='PC42R'"))
+            Assert.Equal(1D, Base.Nombre("select qte_stockee from stock where id_piece='PC42R'"))
+            Assert.Equal(-1D, Base.Nombre("select qte from mvts_pieces where id_piece='PC42R' and typemouv=4"))
+        Finally
+            Fermer(p, cdes)
+        End Try
+    End Sub
+
+    ' The state guards of the orders list: an order being prepared (state 0) can be neither closed (493)
+    ' nor received (508); a closed one cannot be received (459). Nothing changes.
+    <Fact>
+    Public Sub OrderStateGuards_RefuseCloseAndDeliveries()
+        Base.Commande("CG0", 0, 1)
+        Base.Commande("CG5", 5, 1, 1)
+        Dim p As FrmPrincipale = Nothing
+        Dim cdes = OuvrirCommandes(p)
+        Try
+            Cocher(cdes.ChkEtat5)
+            Selectionner(cdes, "CG0")
+            Modales(Sub(f)
+                    End Sub, Sub()
+                                 cdes.TlbCdes.Items(8).PerformClick()
+                                 cdes.TlbCdes.Items(10).PerformClick()
+                             End Sub)
+            Selectionner(cdes, "CG5")
+            Modales(Sub(f)
+                    End Sub, Sub() cdes.TlbCdes.Items(10).PerformClick())
+            Assert.Equal({LireChaine(493), LireChaine(508), LireChaine(459)}, Textes.ToArray())
+            Assert.Equal(0D, Base.Nombre("select etat_cde from commandes where n_cde='CG0'"))
+            Assert.Equal(5D, Base.Nombre("select etat_cde from commandes where n_cde='CG5'"))
+        Finally
+            Fermer(p, cdes)
+        End Try
+    End Sub
+
+    ' A header confirmed with no supplier is refused with message 26 and nothing is written; cancelling
+    ' it opens no lines form.
+    <Fact>
+    Public Sub NewOrderHeaderWithoutSupplierIsRefused()
+        Dim p As FrmPrincipale = Nothing
+        Dim cdes = OuvrirCommandes(p)
+        Dim contenu = False
+        Try
+            Modales(Sub(f)
+                        If TypeOf f Is FrmEnteteCde Then
+                            Dim e = DirectCast(f, FrmEnteteCde)
+                            e.TxtCde0.Text = "CSANS"
+                            Etapes(e, Sub() e.CmdVA0.PerformClick(), Sub() e.CmdVA1.PerformClick(), Sub() Fin(e))
+                        ElseIf TypeOf f Is FrmContenuCde Then
+                            contenu = True
+                            f.Close()
+                        End If
+                    End Sub, Sub() cdes.TlbCdes.Items(0).PerformClick())
+            Assert.Equal({LireChaine(26)}, Textes.ToArray())
+            Assert.False(contenu)
+            Assert.Equal(0L, Base.Valeur("select count(*) from commandes where n_cde='CSANS'"))
+        Finally
+            Fermer(p, cdes)
+        End Try
+    End Sub
+
+    ' An order being prepared (state 0) turned into a real one in its header: the part's planned quantity
+    ' becomes quantity on order, and the open request for the part is tied to the order.
+    <Fact>
+    Public Sub PreparedOrderIssuedMovesPlannedQuantityToOrdered()
+        Base.Commande("CP0", 0, 4)
+        Base.Valeur("insert into dempieces values ('PCP0',current_date,4,'besoin',0,'ADS',null,null,null,0,0)")
+        Dim p As FrmPrincipale = Nothing
+        Dim cdes = OuvrirCommandes(p)
+        Try
+            Selectionner(cdes, "CP0")
+            Modales(Sub(f)
+                        If TypeOf f Is FrmEnteteCde Then
+                            Dim e = DirectCast(f, FrmEnteteCde)
+                            e.RdbEtat1.Checked = True
+                            e.CmdVA0.PerformClick()
+                        ElseIf TypeOf f Is FrmContenuCde Then
+                            f.Close()
+                        End If
+                    End Sub, Sub() cdes.TlbCdes.Items(2).PerformClick())
+            Assert.Equal(1D, Base.Nombre("select etat_cde from commandes where n_cde='CP0'"))
+            Assert.Equal(0D, Base.Nombre("select qt_pcde from pieces where id_piece='PCP0'"))
+            Assert.Equal(4D, Base.Nombre("select qt_cde from pieces where id_piece='PCP0'"))
+            Assert.Equal("CP0", Base.Valeur("select numcde from dempieces where id_piece='PCP0'"))
+            Assert.Equal(4D, Base.Nombre("select qt_cde from dempieces where id_piece='PCP0'"))
+        Finally
+            Fermer(p, cdes)
+        End Try
+    End Sub
+
 End Class
