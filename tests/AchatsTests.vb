@@ -109,16 +109,10 @@ Public Class AchatsTests
     End Sub
 
     ''' <summary>Runs the steps one after the other, each posted on f's queue once the one before has
-    ''' returned (under Mono a modal closed in the same call that a nested modal returned to keeps waiting).</summary>
+    ''' returned with the dialogs it opened answered.</summary>
     Private Shared Sub Etapes(f As Form, ParamArray pas() As Action)
         pas(0).Invoke()
         If pas.Length > 1 AndAlso Not f.IsDisposed Then f.BeginInvoke(New MethodInvoker(Sub() Etapes(f, pas.Skip(1).ToArray())))
-    End Sub
-
-    ''' <summary>Under Mono a modal form that closed itself right after a nested modal returned stays up,
-    ''' left disabled (so Close does nothing): it is enabled and closed again from a later call.</summary>
-    Private Shared Sub Fin(f As Form)
-        If f.Visible Then f.Enabled = True : f.Close()
     End Sub
 
     ''' <summary>The last line the print stand-in recorded in the working folder.</summary>
@@ -167,8 +161,7 @@ Public Class AchatsTests
                                           c.TlbFonctions1.Items(0).PerformClick()
                                       End Sub,
                                    Sub() c.TlbFonctions0.Items(0).PerformClick(),
-                                   Sub() c.TlbLignes.Items(2).PerformClick(),
-                                   Sub() Fin(c))
+                                   Sub() c.TlbLignes.Items(2).PerformClick())
                         ElseIf TypeOf f Is FrmLigneCde Then
                             Dim l = DirectCast(f, FrmLigneCde)
                             If l.FraType0.Visible Then
@@ -211,8 +204,7 @@ Public Class AchatsTests
                                           c.C1FGLignes.Row = 1
                                           c.TlbFonctions0.Items(2).PerformClick()
                                       End Sub,
-                                   Sub() c.TlbLignes.Items(2).PerformClick(),
-                                   Sub() Fin(c))
+                                   Sub() c.TlbLignes.Items(2).PerformClick())
                         ElseIf TypeOf f Is FrmLigneCde Then
                             Dim l = DirectCast(f, FrmLigneCde)
                             l.TxtPieces2.Text = "5"
@@ -241,8 +233,7 @@ Public Class AchatsTests
                         If TypeOf f Is FrmLivraisons Then
                             Dim l = DirectCast(f, FrmLivraisons)
                             Etapes(l, Sub() l.TlbFonctions.Items(0).PerformClick(),
-                                   Sub() l.TlbLignes.Items(2).PerformClick(),
-                                   Sub() Fin(l))
+                                   Sub() l.TlbLignes.Items(2).PerformClick())
                         End If
                     End Sub, Sub() cdes.TlbCdes.Items(10).PerformClick())
             Assert.Equal(4D, Base.Nombre("select etat_cde from commandes where n_cde='C40'"))
@@ -351,8 +342,7 @@ Public Class AchatsTests
                                           l.C1FGLignes.Row = 1
                                           l.TlbFonctions.Items(4).PerformClick()
                                       End Sub,
-                                   Sub() l.TlbLignes.Items(2).PerformClick(),
-                                   Sub() Fin(l))
+                                   Sub() l.TlbLignes.Items(2).PerformClick())
                         ElseIf TypeOf f Is FrmLigneLivr Then
                             Dim r = DirectCast(f, FrmLigneLivr)
                             r.TxtPieces6.Text = "2"
@@ -437,8 +427,7 @@ Public Class AchatsTests
                                           Cocher(l.C1FGLignes)
                                           l.TlbFonctions.Items(2).PerformClick()
                                       End Sub,
-                                   Sub() l.TlbLignes.Items(2).PerformClick(),
-                                   Sub() Fin(l))
+                                   Sub() l.TlbLignes.Items(2).PerformClick())
                         ElseIf TypeOf f Is FrmReceptMult Then
                             Dim r = DirectCast(f, FrmReceptMult)
                             r.RdbPiece2.PerformClick()
@@ -568,7 +557,7 @@ Public Class AchatsTests
                             DirectCast(f, FrmEnteteCde).CmdVA0.PerformClick()
                         ElseIf TypeOf f Is FrmContenuCde Then
                             Dim c = DirectCast(f, FrmContenuCde)
-                            Etapes(c, Sub() c.TlbLignes.Items(2).PerformClick(), Sub() Fin(c))
+                            c.TlbLignes.Items(2).PerformClick()
                         ElseIf f.Controls.Find("lblTexte", True)(0).Text = LireChaine(487) Then
                             Ui.Click(f, "CmdAN")
                         End If
@@ -631,7 +620,7 @@ Public Class AchatsTests
                                           l.C1FGLignes.Row = 1
                                           l.TlbFonctions.Items(4).PerformClick()
                                       End Sub,
-                                   Sub() Fin(l))
+                                   Sub() l.Close())
                         ElseIf TypeOf f Is FrmLigneLivr Then
                             Dim r = DirectCast(f, FrmLigneLivr)
                             Etapes(r, Sub()
@@ -645,8 +634,7 @@ Public Class AchatsTests
                                    Sub()
                                        r.TxtPieces6.Text = "-1"
                                        r.CmdVA0.PerformClick()
-                                   End Sub,
-                                   Sub() Fin(r))
+                                   End Sub)
                         End If
                     End Sub, Sub() cdes.TlbCdes.Items(10).PerformClick())
             Assert.Equal({LireChaine(26), LireChaine(26)}, Textes.ToArray())
@@ -700,7 +688,7 @@ Public Class AchatsTests
                         If TypeOf f Is FrmEnteteCde Then
                             Dim e = DirectCast(f, FrmEnteteCde)
                             e.TxtCde0.Text = "CSANS"
-                            Etapes(e, Sub() e.CmdVA0.PerformClick(), Sub() e.CmdVA1.PerformClick(), Sub() Fin(e))
+                            Etapes(e, Sub() e.CmdVA0.PerformClick(), Sub() e.CmdVA1.PerformClick())
                         ElseIf TypeOf f Is FrmContenuCde Then
                             contenu = True
                             f.Close()

@@ -528,8 +528,8 @@ ErreurS:
 			
 		End If
 		
-        ' The form is hidden rather than closed, so the caller can still read RetourValide.
-        Me.Hide()
+        ' Closing ends the dialog and leaves its fields for the caller to read (RetourValide is global).
+        Me.Close()
 		
 	End Sub
 
@@ -571,6 +571,6 @@ ErreurS:
 
     Private Sub CmdVA1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdVA1.Click
         RetourValide = False
-        Me.Hide()
+        Me.Close()
     End Sub
 End Class

@@ -95,7 +95,7 @@ Class FrmReceptMult
 
     Private Sub CmdVA1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdVA1.Click
         RetourValide = False
-        Me.Hide()
+        Me.Close()
     End Sub
 
     Private Sub CmdFiltre_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles CmdFiltre.Click
@@ -234,7 +234,7 @@ Class FrmReceptMult
                 ' Set even when some lines failed; boolToutBienRecu tells the caller whether
                 ' everything was received.
                 RetourValide = True 
-                Me.Hide()
+                Me.Close()
             End If
         End If
              
