@@ -731,4 +731,57 @@ Public Class AchatsTests
         End Try
     End Sub
 
+    ' Order lines: a line with something delivered cannot be deleted (482); an undelivered line of an
+    ' issued order is deleted after the question, and its quantity leaves the part's quantity on order.
+    <Fact>
+    Public Sub OrderLineDelete_RefusedOnceDeliveredOtherwiseLowersQuantityOnOrder()
+        Base.Commande("CL", 2, 3)
+        Base.Valeur("insert into lignes (n_cde,id_ligne,id_piece,type_ligne,vol_cde,prix,v_remise,v_tva,qt_livr,qt_alivrer,vconv_u,dlprev,dd_livr,qtefact,mt_fact,mt_prev) values ('CL',2,'PCL',0,2,10,0,0,1,1,1,current_date,current_date,0,0,20)")
+        Base.Valeur("update pieces set qt_cde=4, qte_stock=1 where id_piece='PCL'")
+        Dim p As FrmPrincipale = Nothing
+        Dim cdes = OuvrirCommandes(p)
+        Try
+            Selectionner(cdes, "CL")
+            Modales(Sub(f)
+                        If TypeOf f Is FrmEnteteCde Then
+                            DirectCast(f, FrmEnteteCde).CmdVA0.PerformClick()
+                        ElseIf TypeOf f Is FrmContenuCde Then
+                            Dim c = DirectCast(f, FrmContenuCde)
+                            Etapes(c, Sub()
+                                          c.C1FGLignes.Row = 2
+                                          c.TlbFonctions0.Items(4).PerformClick()
+                                      End Sub,
+                                   Sub()
+                                       c.C1FGLignes.Row = 1
+                                       c.TlbFonctions0.Items(4).PerformClick()
+                                   End Sub,
+                                   Sub() c.Close())
+                        End If
+                    End Sub, Sub() cdes.TlbCdes.Items(2).PerformClick())
+            Assert.Equal({LireChaine(482), LireChaine(481)}, Textes.ToArray())
+            Assert.Equal(2L, Base.Valeur("select sum(id_ligne) from lignes where n_cde='CL'"))
+            Assert.Equal(1D, Base.Nombre("select qt_cde from pieces where id_piece='PCL'"))
+        Finally
+            Fermer(p, cdes)
+        End Try
+    End Sub
+
+    ' Deleting an order still being prepared (state 0) only gives back the part's planned quantity.
+    <Fact>
+    Public Sub PreparedOrderDeleted_GivesBackPlannedQuantity()
+        Base.Commande("CD0", 0, 5)
+        Dim p As FrmPrincipale = Nothing
+        Dim cdes = OuvrirCommandes(p)
+        Try
+            Selectionner(cdes, "CD0")
+            Modales(Sub(f)
+                    End Sub, Sub() cdes.TlbCdes.Items(6).PerformClick())
+            Assert.Equal(0L, Base.Valeur("select count(*) from commandes where n_cde='CD0'"))
+            Assert.Equal(0D, Base.Nombre("select qt_pcde from pieces where id_piece='PCD0'"))
+            Assert.Equal(0D, Base.Nombre("select qt_cde from pieces where id_piece='PCD0'"))
+        Finally
+            Fermer(p, cdes)
+        End Try
+    End Sub
+
 End Class
