@@ -10,14 +10,14 @@ Public Class BaseAchats
         Valeur("insert into tiers (id_tiers,id_devise,nom_tiers,delai,suiviq,fourni,v_remise,v_tva,email) values (@p0,'EUR',@p1,10,0,1,0,20,@p2)", "FOUR1", "Fournisseur un", "achats@four1.test")
         Valeur("insert into magasins values (@p0,null,@p1)", "M1", "Magasin un")
         Valeur("insert into ad_stockage values (@p0,@p1,@p2)", "M1", "A1", "Adresse un")
-        Valeur("insert into pieces (id_piece,des_piece,prix,qte_stock,gest_stock,politique,seuil,qt_achat,qt_da,qt_pcde,qt_cde,defmag,defadr,aveclot) values (@p0,@p1,5,2,1,0,10,0,8,0,0,'M1','A1',0)", "P1", "Vis")
+        Valeur("insert into pieces (id_piece,des_piece,prix,qte_stock,gest_stock,politique,seuil,qt_achat,qt_da,qt_pcde,qt_cde,defmag,defadr,aveclot,immo) values (@p0,@p1,5,2,1,0,10,0,8,0,0,'M1','A1',0,1)", "P1", "Vis")
         Valeur("insert into stock values (@p0,'M1','A1',2)", "P1")
     End Sub
 
     ''' <summary>Order n for FOUR1 dated today in state etat, with line 1 for a part of its own ("P" &amp; n):
     ''' qte ordered at 10, livre of it delivered; the part's quantities on order as the program keeps them.</summary>
     Public Sub Commande(n As String, etat As Integer, qte As Decimal, Optional livre As Decimal = 0)
-        Valeur("insert into pieces (id_piece,des_piece,prix,qte_stock,gest_stock,politique,seuil,qt_achat,qt_da,qt_pcde,qt_cde,defmag,defadr,aveclot) values (@p0,@p1,10,@p2,1,0,0,0,0,@p3,@p4,'M1','A1',0)",
+        Valeur("insert into pieces (id_piece,des_piece,prix,qte_stock,gest_stock,politique,seuil,qt_achat,qt_da,qt_pcde,qt_cde,defmag,defadr,aveclot,immo) values (@p0,@p1,10,@p2,1,0,0,0,0,@p3,@p4,'M1','A1',0,1)",
                "P" & n, "Piece " & n, livre, If(etat = 0, qte, 0D), If(etat = 0 OrElse etat = 5, 0D, qte - livre))
         Valeur("insert into commandes (n_cde,id_devise,id_tiers,dcde,dlivrdem,emetteur,priorite,etat_cde,mt_cde,remise,mtav_ded,frais_cde,v_tva,v_change,mt_fact,mt_paye,comm) values (@p0,'EUR','FOUR1',current_date,current_date,'ADS',0,@p1,@p2,0,0,0,0,1,0,0,'')",
                n, CShort(etat), qte * 10)
@@ -391,7 +391,7 @@ Public Class AchatsTests
         Dim p As FrmPrincipale = Nothing
         Dim cdes = OuvrirCommandes(p)
         Dim liste As FrmPiecesACder = Nothing
-        Base.Valeur("insert into pieces (id_piece,des_piece,prix,qte_stock,gest_stock,politique,seuil,qt_achat,qt_da,qt_pcde,qt_cde,aveclot) values ('P43','Joint',1,1,1,0,7,0,6,0,0,0)")
+        Base.Valeur("insert into pieces (id_piece,des_piece,prix,qte_stock,gest_stock,politique,seuil,qt_achat,qt_da,qt_pcde,qt_cde,aveclot,immo) values ('P43','Joint',1,1,1,0,7,0,6,0,0,0,1)")
         Try
             cdes.TlbCdes.Items(12).PerformClick()
             liste = Application.OpenForms.OfType(Of FrmPiecesACder)().Last()
@@ -779,6 +779,45 @@ Public Class AchatsTests
             Assert.Equal(0L, Base.Valeur("select count(*) from commandes where n_cde='CD0'"))
             Assert.Equal(0D, Base.Nombre("select qt_pcde from pieces where id_piece='PCD0'"))
             Assert.Equal(0D, Base.Nombre("select qt_cde from pieces where id_piece='PCD0'"))
+        Finally
+            Fermer(p, cdes)
+        End Try
+    End Sub
+
+    ' S32 (FrmCreaPieces): a part is created from the order lines screen and can be picked at once in its parts list.
+    <Fact>
+    Public Sub S32_CreatePartFromOrderLinesScreen()
+        Base.Commande("CCP", 1, 1)
+        Dim p As FrmPrincipale = Nothing
+        Dim cdes = OuvrirCommandes(p)
+        Dim trouvee = -1
+        Try
+            Selectionner(cdes, "CCP")
+            Modales(Sub(f)
+                        If TypeOf f Is FrmEnteteCde Then
+                            DirectCast(f, FrmEnteteCde).CmdVA0.PerformClick()
+                        ElseIf TypeOf f Is FrmContenuCde Then
+                            Dim c = DirectCast(f, FrmContenuCde)
+                            Etapes(c, Sub() c.TlbFonctions2.Items(0).PerformClick(),
+                                   Sub()
+                                       c.RdbFiltre0.PerformClick()
+                                       trouvee = c.C1FGPGene.FindRow("NEUVE", 1, 0, True)
+                                       c.Close()
+                                   End Sub)
+                        ElseIf TypeOf f Is FrmCreaPieces Then
+                            Dim cp = DirectCast(f, FrmCreaPieces)
+                            Etapes(cp, Sub()
+                                           cp.TlbPieces.Items(0).PerformClick()
+                                           cp.TxtPieces0.Text = "neuve"
+                                           cp.TxtPieces1.Text = "Ecrou"
+                                           cp.CmdVA0.PerformClick()
+                                       End Sub,
+                                   Sub() cp.TlbPieces.Items(8).PerformClick())
+                        End If
+                    End Sub, Sub() cdes.TlbCdes.Items(2).PerformClick())
+            Assert.Empty(Textes)
+            Assert.Equal("Ecrou", Base.Valeur("select des_piece from pieces where id_piece='NEUVE'"))
+            Assert.True(trouvee > 0)
         Finally
             Fermer(p, cdes)
         End Try
