@@ -538,7 +538,8 @@ Public Class AchatsTests
     End Class
 
     ' S38: an order is confirmed (state 1 to 2) and, with signatures in use, mailed by SMTP to the user
-    ' whose signing limit it reaches, with the configured subject and the order number in the body.
+    ' whose signing limit it reaches (not to one whose limit is above it, nor to the sender without a
+    ' limit), with the configured subject and the order number in the body.
     <Fact>
     Public Sub S38_ConfirmOrderMailsSignatories()
         Base.Commande("C38", 1, 3)
@@ -547,6 +548,7 @@ Public Class AchatsTests
         Base.Valeur("update configuration set util_sign=1, tit_em_cde='Commande a signer'")
         Base.Valeur("update utilisateurs set email='ads@local.test' where nom='ADS'")
         Base.Valeur("insert into utilisateurs values ('CHEFCHEF','CHEF','Jean','CHEF',0,0,'11111111111111111111111111111111111111111111111111',0,null,null,'chef@local.test',1,1,10,1)")
+        Base.Valeur("insert into utilisateurs values ('DIRDIR','DIR','Anne','DIR',0,0,'11111111111111111111111111111111111111111111111111',0,null,null,'dir@local.test',1,1,1000,1)")
         Dim p As FrmPrincipale = Nothing
         Dim cdes As FrmCommandes = Nothing
         Try
@@ -566,6 +568,7 @@ Public Class AchatsTests
             Assert.Equal(2D, Base.Nombre("select etat_cde from commandes where n_cde='C38'"))
             Assert.Contains("RCPT TO:<chef@local.test>", recu)
             Assert.DoesNotContain("RCPT TO:<ads@local.test>", recu)
+            Assert.DoesNotContain("RCPT TO:<dir@local.test>", recu)
             Assert.Contains("MAIL FROM:<ads@local.test>", recu)
             Assert.Contains("Subject: Commande a signer", recu)
             Assert.Contains("C38", recu.Substring(recu.IndexOf("Bon pour accord")))
