@@ -826,4 +826,30 @@ Public Class AchatsTests
         End Try
     End Sub
 
+    ' S40 rule: on the delivery note a part with no default location is not received; the user is told
+    ' the delivery is incomplete (600) and the validated order stays in state 3.
+    <Fact>
+    Public Sub S40_PartWithoutDefaultLocationIsNotReceived()
+        Base.Commande("C40N", 2, 2)
+        Base.Valeur("update pieces set defmag=null, defadr=null where id_piece='PC40N'")
+        Dim p As FrmPrincipale = Nothing
+        Dim cdes = OuvrirCommandes(p)
+        Try
+            Selectionner(cdes, "C40N")
+            Modales(Sub(f)
+                        If TypeOf f Is FrmLivraisons Then
+                            Dim l = DirectCast(f, FrmLivraisons)
+                            Etapes(l, Sub() l.TlbFonctions.Items(0).PerformClick(),
+                                   Sub() l.TlbLignes.Items(2).PerformClick())
+                        End If
+                    End Sub, Sub() cdes.TlbCdes.Items(10).PerformClick())
+            Assert.Equal({LireChaine(843), LireChaine(600)}, Textes.ToArray())
+            Assert.Equal(0D, Base.Nombre("select qt_livr from lignes where n_cde='C40N'"))
+            Assert.Equal(2D, Base.Nombre("select qt_cde from pieces where id_piece='PC40N'"))
+            Assert.Equal(3D, Base.Nombre("select etat_cde from commandes where n_cde='C40N'"))
+        Finally
+            Fermer(p, cdes)
+        End Try
+    End Sub
+
 End Class
