@@ -1,0 +1,855 @@
+Imports System.IO
+Imports AdStocks
+
+''' <summary>The purchasing tests' base: one supplier (FOUR1) and one stock-managed part (P1) in store M1/A1.</summary>
+Public Class BaseAchats
+    Inherits BaseDeTest
+
+    Public Sub New()
+        MyBase.New("adstocks_tests_achats")
+        Valeur("insert into tiers (id_tiers,id_devise,nom_tiers,delai,suiviq,fourni,v_remise,v_tva,email) values (@p0,'EUR',@p1,10,0,1,0,20,@p2)", "FOUR1", "Fournisseur un", "achats@four1.test")
+        Valeur("insert into magasins values (@p0,null,@p1)", "M1", "Magasin un")
+        Valeur("insert into ad_stockage values (@p0,@p1,@p2)", "M1", "A1", "Adresse un")
+        Valeur("insert into pieces (id_piece,des_piece,prix,qte_stock,gest_stock,politique,seuil,qt_achat,qt_da,qt_pcde,qt_cde,defmag,defadr,aveclot,immo) values (@p0,@p1,5,2,1,0,10,0,8,0,0,'M1','A1',0,1)", "P1", "Vis")
+        Valeur("insert into stock values (@p0,'M1','A1',2)", "P1")
+    End Sub
+
+    ''' <summary>Order n for FOUR1 dated today in state etat, with line 1 for a part of its own ("P" &amp; n):
+    ''' qte ordered at 10, livre of it delivered; the part's quantities on order as the program keeps them.</summary>
+    Public Sub Commande(n As String, etat As Integer, qte As Decimal, Optional livre As Decimal = 0)
+        Valeur("insert into pieces (id_piece,des_piece,prix,qte_stock,gest_stock,politique,seuil,qt_achat,qt_da,qt_pcde,qt_cde,defmag,defadr,aveclot,immo) values (@p0,@p1,10,@p2,1,0,0,0,0,@p3,@p4,'M1','A1',0,1)",
+               "P" & n, "Piece " & n, livre, If(etat = 0, qte, 0D), If(etat = 0 OrElse etat = 5, 0D, qte - livre))
+        Valeur("insert into commandes (n_cde,id_devise,id_tiers,dcde,dlivrdem,emetteur,priorite,etat_cde,mt_cde,remise,mtav_ded,frais_cde,v_tva,v_change,mt_fact,mt_paye,comm) values (@p0,'EUR','FOUR1',current_date,current_date,'ADS',0,@p1,@p2,0,0,0,0,1,0,0,'')",
+               n, CShort(etat), qte * 10)
+        Valeur("insert into lignes (n_cde,id_ligne,id_piece,type_ligne,vol_cde,prix,v_remise,v_tva,qt_livr,qt_alivrer,vconv_u,dlprev,dd_livr,qtefact,mt_fact,mt_prev) values (@p0,1,@p1,0,@p2,10,0,0,@p3,@p4,1,current_date,current_date,0,0,@p5)",
+               n, "P" & n, qte, livre, If(etat = 5, 0D, qte - livre), qte * 10)
+    End Sub
+
+    Public Function Nombre(sql As String, ParamArray valeurs() As Object) As Decimal
+        Return CDec(Valeur(sql, valeurs))
+    End Function
+End Class
+
+Public Class AchatsTests
+    Implements IClassFixture(Of BaseAchats)
+
+    Private ReadOnly Base As BaseAchats
+    Private ReadOnly DossierAvant As String = Directory.GetCurrentDirectory()
+    ''' <summary>Texts of the messages and questions the program showed during Modales.</summary>
+    Private ReadOnly Textes As New List(Of String)
+
+    Public Sub New(base As BaseAchats)
+        Me.Base = base
+    End Sub
+
+    ''' <summary>Logs in and opens Purchase orders from the STOCKS ACHATS menu.</summary>
+    Private Function OuvrirCommandes(ByRef principale As FrmPrincipale) As FrmCommandes
+        principale = Base.Connecter()
+        principale.CmdPrinci1.PerformClick()
+        principale.CmdPiec2.PerformClick()
+        Application.DoEvents()
+        Return Application.OpenForms.OfType(Of FrmCommandes)().Last()
+    End Function
+
+    ' Closing FrmPrincipale ends the program: it is only hidden.
+    Private Sub Fermer(principale As FrmPrincipale, ParamArray formes() As Form)
+        For Each f In formes
+            If f IsNot Nothing AndAlso Not f.IsDisposed Then f.Close()
+        Next
+        principale.Hide()
+        Application.DoEvents()
+        Directory.SetCurrentDirectory(DossierAvant)
+    End Sub
+
+    ''' <summary>
+    ''' Runs action while each modal form that opens (nested ones too) is answered once by answer;
+    ''' a message box is noted in Textes and closed, a yes/no question is noted and answered by oui
+    ''' (when answer leaves it). After 20 s any modal form still open is closed, so a test cannot hang.
+    ''' </summary>
+    Private Sub Modales(answer As Action(Of Form), action As Action, Optional oui As Boolean = True)
+        Dim vus As New HashSet(Of Form)
+        Dim fin = DateTime.Now.AddSeconds(20)
+        Dim t As New System.Windows.Forms.Timer With {.Interval = 60}
+        AddHandler t.Tick, Sub()
+                               Dim ouvertes = Application.OpenForms.Cast(Of Form)().Where(Function(x) x.Modal AndAlso x.Visible).ToArray()
+                               If DateTime.Now > fin Then
+                                   For Each x In ouvertes
+                                       x.Close()
+                                   Next
+                                   Return
+                               End If
+                               For Each f In ouvertes.Reverse()
+                                   If vus.Add(f) Then
+                                       ' Answered from a posted call, so that the timer ticks again for a dialog the answer opens.
+                                       f.BeginInvoke(Sub() Repondre(f, answer, oui))
+                                       Exit For
+                                   End If
+                               Next
+                           End Sub
+        t.Start()
+        Try
+            action()
+        Finally
+            t.Stop()
+            t.Dispose()
+        End Try
+    End Sub
+
+    Private Sub Repondre(f As Form, answer As Action(Of Form), oui As Boolean)
+        If f.Name = "FrmMessageRes" Then
+            Textes.Add(f.Controls.Find("TxtMessage", True)(0).Text)
+            Ui.Click(f, "CmdOK")
+        ElseIf f.Name = "FrmDialogueRes" Then
+            Textes.Add(f.Controls.Find("lblTexte", True)(0).Text)
+            answer(f)
+            If f.Visible Then Ui.Click(f, If(oui, "cmdVA", "CmdAN"))
+        Else
+            answer(f)
+        End If
+    End Sub
+
+    ''' <summary>Runs the steps one after the other, each posted on f's queue once the one before has
+    ''' returned with the dialogs it opened answered.</summary>
+    Private Shared Sub Etapes(f As Form, ParamArray pas() As Action)
+        pas(0).Invoke()
+        If pas.Length > 1 AndAlso Not f.IsDisposed Then f.BeginInvoke(New MethodInvoker(Sub() Etapes(f, pas.Skip(1).ToArray())))
+    End Sub
+
+    ''' <summary>The last line the print stand-in recorded in the working folder.</summary>
+    Private Function DerniereImpression() As String
+        Return File.ReadAllLines(Path.Combine(Base.Dossier, "Impressions.txt")).Last()
+    End Function
+
+    ''' <summary>Selects order n in the orders grid, as a click on its row does.</summary>
+    Private Shared Sub Selectionner(cdes As FrmCommandes, n As String)
+        cdes.C1FGCdes.Row = cdes.C1FGCdes.FindRow(n, 1, 1, True)
+        Assert.True(cdes.C1FGCdes.Row > 0, n & " listed")
+    End Sub
+
+    ''' <summary>A user's click on a control (a check box toggles and raises Click; a grid raises Click on its current cell).</summary>
+    Private Shared Sub Cocher(c As Control)
+        GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
+    End Sub
+
+    ''' <summary>Chooses value in a combo as a user does: types it and leaves the box.</summary>
+    Private Shared Sub Choisir(c As Control, valeur As String, suivant As Control)
+        c.Focus()
+        c.Text = valeur
+        Application.DoEvents()
+        suivant.Focus()
+        Application.DoEvents()
+    End Sub
+
+    ' S32: a new order for FOUR1 (header), then a part line for P1 and a free line, then validation
+    ' (state 1 to 2): the rows written and the part's quantity on order.
+    <Fact>
+    Public Sub S32_CreateOrderWithPartAndFreeLine()
+        Dim p As FrmPrincipale = Nothing
+        Dim cdes = OuvrirCommandes(p)
+        Try
+            Modales(Sub(f)
+                        If TypeOf f Is FrmEnteteCde Then
+                            Dim e = DirectCast(f, FrmEnteteCde)
+                            e.TxtCde0.Text = "CDE001"
+                            Choisir(e.C1Cbo_Tiers, "FOUR1", e.TxtCde3)
+                            e.CmdVA0.PerformClick()
+                        ElseIf TypeOf f Is FrmContenuCde Then
+                            Dim c = DirectCast(f, FrmContenuCde)
+                            Etapes(c, Sub()
+                                          c.RdbFiltre0.PerformClick()
+                                          c.C1FGPGene.Row = c.C1FGPGene.FindRow("P1", 1, 0, True)
+                                          c.TlbFonctions1.Items(0).PerformClick()
+                                      End Sub,
+                                   Sub() c.TlbFonctions0.Items(0).PerformClick(),
+                                   Sub() c.TlbLignes.Items(2).PerformClick())
+                        ElseIf TypeOf f Is FrmLigneCde Then
+                            Dim l = DirectCast(f, FrmLigneCde)
+                            If l.FraType0.Visible Then
+                                l.TxtPieces2.Text = "4"
+                            Else
+                                l.TxtPieces12.Text = "Transport"
+                                l.TxtPieces14.Text = "30"
+                            End If
+                            l.CmdVA0.PerformClick()
+                        End If
+                    End Sub, Sub() cdes.TlbCdes.Items(0).PerformClick())
+            Assert.Equal("FOUR1", Base.Valeur("select id_tiers from commandes where n_cde=@p0", "CDE001"))
+            Assert.Equal(2, CInt(Base.Valeur("select etat_cde from commandes where n_cde=@p0", "CDE001")))
+            Assert.Equal(2L, Base.Valeur("select count(*) from lignes where n_cde=@p0", "CDE001"))
+            Assert.Equal(50D, CDec(Base.Valeur("select mt_cde from commandes where n_cde=@p0", "CDE001")))
+            Assert.Equal(4D, CDec(Base.Valeur("select qt_cde from pieces where id_piece='P1'")))
+            Assert.Equal("CDE001", cdes.C1FGCdes.Item(cdes.C1FGCdes.Row, 1))
+        Finally
+            Fermer(p, cdes)
+        End Try
+    End Sub
+
+    ' S33: an open order's header (remark) and its part line (5 instead of 3) are modified; the part's
+    ' quantity on order follows, the state stays (the confirmation is declined).
+    <Fact>
+    Public Sub S33_ModifyOpenOrderHeaderAndLine()
+        Base.Commande("C33", 1, 3)
+        Dim p As FrmPrincipale = Nothing
+        Dim cdes = OuvrirCommandes(p)
+        Try
+            Selectionner(cdes, "C33")
+            Modales(Sub(f)
+                        If TypeOf f Is FrmEnteteCde Then
+                            Dim e = DirectCast(f, FrmEnteteCde)
+                            e.TxtCde8.Text = "urgent"
+                            e.CmdVA0.PerformClick()
+                        ElseIf TypeOf f Is FrmContenuCde Then
+                            Dim c = DirectCast(f, FrmContenuCde)
+                            Etapes(c, Sub()
+                                          c.C1FGLignes.Row = 1
+                                          c.TlbFonctions0.Items(2).PerformClick()
+                                      End Sub,
+                                   Sub() c.TlbLignes.Items(2).PerformClick())
+                        ElseIf TypeOf f Is FrmLigneCde Then
+                            Dim l = DirectCast(f, FrmLigneCde)
+                            l.TxtPieces2.Text = "5"
+                            l.CmdVA0.PerformClick()
+                        End If
+                    End Sub, Sub() cdes.TlbCdes.Items(2).PerformClick(), oui:=False)
+            Assert.Equal("urgent", Base.Valeur("select comm from commandes where n_cde='C33'"))
+            Assert.Equal(1D, Base.Nombre("select etat_cde from commandes where n_cde='C33'"))
+            Assert.Equal(50D, Base.Nombre("select mt_cde from commandes where n_cde='C33'"))
+            Assert.Equal(5D, Base.Nombre("select vol_cde from lignes where n_cde='C33'"))
+            Assert.Equal(5D, Base.Nombre("select qt_cde from pieces where id_piece='PC33'"))
+        Finally
+            Fermer(p, cdes)
+        End Try
+    End Sub
+
+    ' S40: a whole delivery is received (delivery note, then validation): stock, part, line, movement and order state 4.
+    <Fact>
+    Public Sub S40_ReceiveCompleteDelivery()
+        Base.Commande("C40", 2, 3)
+        Dim p As FrmPrincipale = Nothing
+        Dim cdes = OuvrirCommandes(p)
+        Try
+            Selectionner(cdes, "C40")
+            Modales(Sub(f)
+                        If TypeOf f Is FrmLivraisons Then
+                            Dim l = DirectCast(f, FrmLivraisons)
+                            Etapes(l, Sub() l.TlbFonctions.Items(0).PerformClick(),
+                                   Sub() l.TlbLignes.Items(2).PerformClick())
+                        End If
+                    End Sub, Sub() cdes.TlbCdes.Items(10).PerformClick())
+            Assert.Equal(4D, Base.Nombre("select etat_cde from commandes where n_cde='C40'"))
+            Assert.Equal(3D, Base.Nombre("select qt_livr from lignes where n_cde='C40'"))
+            Assert.Equal(3D, Base.Nombre("select qte_stock from pieces where id_piece='PC40'"))
+            Assert.Equal(0D, Base.Nombre("select qt_cde from pieces where id_piece='PC40'"))
+            Assert.Equal(3D, Base.Nombre("select qte_stockee from stock where id_piece='PC40' and id_mag='M1' and id_adr='A1'"))
+            Assert.Equal(3D, Base.Nombre("select qte from mvts_pieces where id_piece='PC40' and numcde='C40'"))
+            Assert.Equal(LireChaine(458), cdes.C1FGCdes.Item(cdes.C1FGCdes.Row, 6))
+        Finally
+            Fermer(p, cdes)
+        End Try
+    End Sub
+
+    ' S36: an open order with nothing delivered is deleted (after the question) and its part's quantity
+    ' on order goes back; one with a delivery is refused with message 460.
+    <Fact>
+    Public Sub S36_DeleteOrderOnlyWhenNothingDelivered()
+        Base.Commande("C36", 1, 2)
+        Base.Commande("C36L", 3, 2, 1)
+        Dim p As FrmPrincipale = Nothing
+        Dim cdes = OuvrirCommandes(p)
+        Try
+            Selectionner(cdes, "C36L")
+            Modales(Sub(f)
+                    End Sub, Sub() cdes.TlbCdes.Items(6).PerformClick())
+            Assert.Equal({LireChaine(460)}, Textes.ToArray())
+            Assert.Equal(1L, Base.Valeur("select count(*) from commandes where n_cde='C36L'"))
+            Selectionner(cdes, "C36")
+            Modales(Sub(f)
+                    End Sub, Sub() cdes.TlbCdes.Items(6).PerformClick())
+            Assert.Equal(0L, Base.Valeur("select count(*) from commandes where n_cde='C36'"))
+            Assert.Equal(0D, Base.Nombre("select qt_cde from pieces where id_piece='PC36'"))
+            Assert.Equal(-1, cdes.C1FGCdes.FindRow("C36", 1, 1, True))
+        Finally
+            Fermer(p, cdes)
+        End Try
+    End Sub
+
+    ' S37: a partly delivered order is closed (two questions): state 5, nothing left on order; shown
+    ' again with the closed filter, it is reopened: state 3 and the remainder on order again.
+    <Fact>
+    Public Sub S37_CloseThenReopenOrder()
+        Base.Commande("C37", 3, 4, 1)
+        Dim p As FrmPrincipale = Nothing
+        Dim cdes = OuvrirCommandes(p)
+        Try
+            Selectionner(cdes, "C37")
+            Modales(Sub(f)
+                    End Sub, Sub() cdes.TlbCdes.Items(8).PerformClick())
+            Assert.Equal(5D, Base.Nombre("select etat_cde from commandes where n_cde='C37'"))
+            Assert.Equal(0D, Base.Nombre("select qt_cde from pieces where id_piece='PC37'"))
+            Assert.Equal(0D, Base.Nombre("select qt_alivrer from lignes where n_cde='C37'"))
+            Cocher(cdes.ChkEtat5)
+            Selectionner(cdes, "C37")
+            Modales(Sub(f)
+                    End Sub, Sub() cdes.TlbCdes.Items(8).PerformClick())
+            Assert.Equal(3D, Base.Nombre("select etat_cde from commandes where n_cde='C37'"))
+            Assert.Equal(3D, Base.Nombre("select qt_cde from pieces where id_piece='PC37'"))
+            Assert.Equal(3D, Base.Nombre("select qt_alivrer from lignes where n_cde='C37'"))
+        Finally
+            Fermer(p, cdes)
+        End Try
+    End Sub
+
+    ' S35: an order is duplicated under a new number: header and line copied, the part's quantity on order doubled.
+    <Fact>
+    Public Sub S35_DuplicateOrder()
+        Base.Commande("C35", 2, 3)
+        Dim p As FrmPrincipale = Nothing
+        Dim cdes = OuvrirCommandes(p)
+        Try
+            Selectionner(cdes, "C35")
+            Modales(Sub(f)
+                        If TypeOf f Is FrmEnteteCde Then
+                            Dim e = DirectCast(f, FrmEnteteCde)
+                            e.TxtCde0.Text = "C35D"
+                            e.CmdVA0.PerformClick()
+                        ElseIf TypeOf f Is FrmContenuCde Then
+                            f.Close()
+                        End If
+                    End Sub, Sub() cdes.TlbCdes.Items(4).PerformClick())
+            Assert.Equal("FOUR1", Base.Valeur("select id_tiers from commandes where n_cde='C35D'"))
+            Assert.Equal(1D, Base.Nombre("select etat_cde from commandes where n_cde='C35D'"))
+            Assert.Equal(3D, Base.Nombre("select vol_cde from lignes where n_cde='C35D' and id_piece='PC35'"))
+            Assert.Equal(6D, Base.Nombre("select qt_cde from pieces where id_piece='PC35'"))
+            Assert.Equal("C35D", cdes.C1FGCdes.Item(cdes.C1FGCdes.Row, 1))
+        Finally
+            Fermer(p, cdes)
+        End Try
+    End Sub
+
+    ' S42: one line is received in part with its invoiced quantity and amount (FrmLigneLivr), then the
+    ' delivery validated: line, stock, part and order state 3 (not all delivered).
+    <Fact>
+    Public Sub S42_ReceiveOneLineWithInvoicedAmount()
+        Base.Commande("C42", 2, 5)
+        Dim p As FrmPrincipale = Nothing
+        Dim cdes = OuvrirCommandes(p)
+        Try
+            Selectionner(cdes, "C42")
+            Modales(Sub(f)
+                        If TypeOf f Is FrmLivraisons Then
+                            Dim l = DirectCast(f, FrmLivraisons)
+                            Etapes(l, Sub()
+                                          l.C1FGLignes.Row = 1
+                                          l.TlbFonctions.Items(4).PerformClick()
+                                      End Sub,
+                                   Sub() l.TlbLignes.Items(2).PerformClick())
+                        ElseIf TypeOf f Is FrmLigneLivr Then
+                            Dim r = DirectCast(f, FrmLigneLivr)
+                            r.TxtPieces6.Text = "2"
+                            r.TxtPieces8.Text = "2"
+                            r.TxtPieces9.Text = "19.5"
+                            r.CmdVA0.PerformClick()
+                        End If
+                    End Sub, Sub() cdes.TlbCdes.Items(10).PerformClick())
+            Assert.Empty(Textes)
+            Assert.Equal(2D, Base.Nombre("select qt_livr from lignes where n_cde='C42'"))
+            Assert.Equal(3D, Base.Nombre("select qt_alivrer from lignes where n_cde='C42'"))
+            Assert.Equal(2D, Base.Nombre("select qtefact from lignes where n_cde='C42'"))
+            Assert.Equal(19.5D, Base.Nombre("select mt_fact from lignes where n_cde='C42'"))
+            Assert.Equal(2D, Base.Nombre("select qte_stock from pieces where id_piece='PC42'"))
+            Assert.Equal(3D, Base.Nombre("select qt_cde from pieces where id_piece='PC42'"))
+            Assert.Equal(2D, Base.Nombre("select qte_stockee from stock where id_piece='PC42' and id_mag='M1' and id_adr='A1'"))
+            Assert.Equal(3D, Base.Nombre("select etat_cde from commandes where n_cde='C42'"))
+        Finally
+            Fermer(p, cdes)
+        End Try
+    End Sub
+
+    ' S39: the selected order is printed from the list: report 11, the order, the screen's filters, sent to the supplier's address.
+    <Fact>
+    Public Sub S39_PrintSelectedOrderWithScreenFilters()
+        Base.Commande("C39", 2, 1)
+        Dim p As FrmPrincipale = Nothing
+        Dim cdes = OuvrirCommandes(p)
+        Try
+            Selectionner(cdes, "C39")
+            cdes.TlbCdes.Items(20).PerformClick()
+            Dim d = Format(Today, "yyyy,MM,dd")
+            Dim ligne = DerniereImpression()
+            Assert.StartsWith("IdFonction=11" & vbTab & "Titre=" & LireChaine(464) & vbTab & "ParamCourt=({commandes.n_cde} = ""C39"")" & vbTab, ligne)
+            Assert.Contains("ParamLong=({commandes.dcde} in date (", ligne)
+            Assert.Contains("to date (" & d & ")) and ({commandes.etat_cde} = 0  or {commandes.etat_cde} = 1  or {commandes.etat_cde} = 2  or {commandes.etat_cde} = 3  or {commandes.etat_cde} = 4 )" & vbTab, ligne)
+            Assert.EndsWith("EnvoiaMessage=achats@four1.test" & vbTab & "SujetMessage=C39", ligne)
+        Finally
+            Fermer(p, cdes)
+        End Try
+    End Sub
+
+    ' S43: the parts to order (below threshold) are listed from the orders screen and the list printed for the selected part.
+    <Fact>
+    Public Sub S43_ListPartsToOrderAndPrint()
+        Dim p As FrmPrincipale = Nothing
+        Dim cdes = OuvrirCommandes(p)
+        Dim liste As FrmPiecesACder = Nothing
+        Base.Valeur("insert into pieces (id_piece,des_piece,prix,qte_stock,gest_stock,politique,seuil,qt_achat,qt_da,qt_pcde,qt_cde,aveclot,immo) values ('P43','Joint',1,1,1,0,7,0,6,0,0,0,1)")
+        Try
+            cdes.TlbCdes.Items(12).PerformClick()
+            liste = Application.OpenForms.OfType(Of FrmPiecesACder)().Last()
+            Dim r = liste.C1FGLignes.FindRow("P43", 1, 0, True)
+            Assert.True(r > 0)
+            Assert.Equal(6D, CDec(liste.C1FGLignes.Item(r, 2)))
+            Assert.Equal(-1, liste.C1FGLignes.FindRow("PC39", 1, 0, True))
+            liste.C1FGLignes.Row = r
+            liste.TlbLignes.Items(0).PerformClick()
+            Assert.Equal("IdFonction=2" & vbTab  & "Titre=" & LireChaine(331) & vbTab & "ParamCourt=({pieces.id_piece} = ""P43"")" & vbTab & "ParamLong={pieces.qt_da}>0" & vbTab,
+                         DerniereImpression().Substring(0, DerniereImpression().IndexOf("FormatFichier")))
+        Finally
+            Fermer(p, liste, cdes)
+        End Try
+    End Sub
+
+    ' S41: the line ticked in the delivery list is received straight onto a new BS for equipment E41
+    ' (FrmReceptMult): BS and its line written, stock unchanged, the order line delivered.
+    <Fact>
+    Public Sub S41_ReceiveTickedLinesOntoNewBS()
+        Base.Commande("C41", 2, 3)
+        Base.Valeur("insert into elements (id_elem,des_elem,niv,utilisable) values ('E41','Pompe',0,1)")
+        Dim p As FrmPrincipale = Nothing
+        Dim cdes = OuvrirCommandes(p)
+        Try
+            Selectionner(cdes, "C41")
+            Modales(Sub(f)
+                        If TypeOf f Is FrmLivraisons Then
+                            Dim l = DirectCast(f, FrmLivraisons)
+                            Etapes(l, Sub()
+                                          l.C1FGLignes.Row = 1
+                                          l.C1FGLignes.Col = 0
+                                          Cocher(l.C1FGLignes)
+                                          l.TlbFonctions.Items(2).PerformClick()
+                                      End Sub,
+                                   Sub() l.TlbLignes.Items(2).PerformClick())
+                        ElseIf TypeOf f Is FrmReceptMult Then
+                            Dim r = DirectCast(f, FrmReceptMult)
+                            r.RdbPiece2.PerformClick()
+                            ' What the equipment picker (CmdFiltre) puts in the box.
+                            r.TxtPieces4.Text = "E41"
+                            r.CmdVA0.PerformClick()
+                        End If
+                    End Sub, Sub() cdes.TlbCdes.Items(10).PerformClick())
+            Assert.Empty(Textes.Where(Function(t) t <> LireChaine(686)))
+            Dim bs = CStr(Base.Valeur("select num_bs from bs where id_elem='E41'"))
+            Assert.NotNull(bs)
+            Assert.Equal(3D, Base.Nombre("select qs_bs from lignes_bs where num_bs=@p0 and id_piece='PC41'", bs))
+            Assert.Equal(3D, Base.Nombre("select qt_livr from lignes where n_cde='C41'"))
+            Assert.Equal(0D, Base.Nombre("select qte_stock from pieces where id_piece='PC41'"))
+            Assert.Equal(0D, Base.Nombre("select qt_cde from pieces where id_piece='PC41'"))
+            ' Only the delivery note ticks "all delivered": validated without it, the order is in state 3.
+            Assert.Equal(3D, Base.Nombre("select etat_cde from commandes where n_cde='C41'"))
+        Finally
+            Fermer(p, cdes)
+        End Try
+    End Sub
+
+    ' S34: a closed order's accounting data (cost centre, invoice reference, date and amount, paid) are amended.
+    <Fact>
+    Public Sub S34_AmendClosedOrderAccounting()
+        Base.Commande("C34", 5, 2, 2)
+        Base.Valeur("insert into centre_charge values ('CC1','Atelier')")
+        Dim p As FrmPrincipale = Nothing
+        Dim cdes = OuvrirCommandes(p)
+        Try
+            Cocher(cdes.ChkEtat5)
+            Selectionner(cdes, "C34")
+            Modales(Sub(f)
+                        Dim m = DirectCast(f, FrmModifCdeSoldee)
+                        Choisir(m.C1Cbo_CC, "CC1", m.TxtCde6)
+                        m.TxtCde16.Text = "F-34"
+                        m.TxtCde17.Text = AfficheDate(0, New Date(2026, 12, 1))
+                        m.TxtCde18.Text = "20.5"
+                        m.TxtCde5.Text = "20.5"
+                        m.CmdVA0.PerformClick()
+                    End Sub, Sub() cdes.TlbCdes.Items(2).PerformClick())
+            Assert.Equal("CC1", Base.Valeur("select id_cc from commandes where n_cde='C34'"))
+            Assert.Equal("F-34", Base.Valeur("select reffact from commandes where n_cde='C34'"))
+            Assert.Equal(New Date(2026, 12, 1), Base.Valeur("select d_fact from commandes where n_cde='C34'"))
+            Assert.Equal(20.5D, Base.Nombre("select mt_fact from commandes where n_cde='C34'"))
+            Assert.Equal(20.5D, Base.Nombre("select mt_paye from commandes where n_cde='C34'"))
+            Assert.Equal(5D, Base.Nombre("select etat_cde from commandes where n_cde='C34'"))
+            Assert.Equal("F-34", cdes.C1FGCdes.Item(cdes.C1FGCdes.Row, 11))
+        Finally
+            Fermer(p, cdes)
+        End Try
+    End Sub
+
+    ''' <summary>A one-message SMTP listener on 127.0.0.1 (a free port below 32768, as the program keeps the port in a Short):
+    ''' it answers as a mail server does and keeps what it was sent in Recu.</summary>
+    Private Class ServeurSmtp
+        Public ReadOnly Port As Integer
+        Public Recu As String = ""
+        Private ReadOnly Ecoute As Net.Sockets.TcpListener
+        Private ReadOnly Fil As Threading.Thread
+
+        Public Sub New()
+            Dim hasard As New Random()
+            Do
+                Port = hasard.Next(20000, 32000)
+                Ecoute = New Net.Sockets.TcpListener(Net.IPAddress.Loopback, Port)
+                Try
+                    Ecoute.Start()
+                    Exit Do
+                Catch ex As Net.Sockets.SocketException
+                End Try
+            Loop
+            Fil = New Threading.Thread(AddressOf Servir) With {.IsBackground = True}
+            Fil.Start()
+        End Sub
+
+        Private Sub Servir()
+            Try
+                Using client = Ecoute.AcceptTcpClient(), flux = client.GetStream(),
+                      lire As New StreamReader(flux), ecrire As New StreamWriter(flux) With {.AutoFlush = True, .NewLine = vbCrLf}
+                    ecrire.WriteLine("220 localhost")
+                    Dim donnees = False
+                    Do
+                        Dim l = lire.ReadLine()
+                        If l Is Nothing Then Exit Do
+                        Recu &= l & vbLf
+                        If donnees Then
+                            If l = "." Then donnees = False : ecrire.WriteLine("250 OK")
+                        ElseIf l.StartsWith("DATA") Then
+                            donnees = True : ecrire.WriteLine("354 go")
+                        ElseIf l.StartsWith("QUIT") Then
+                            ecrire.WriteLine("221 bye") : Exit Do
+                        Else
+                            ecrire.WriteLine("250 OK")
+                        End If
+                    Loop
+                End Using
+            Catch ex As IOException
+            Finally
+                Ecoute.Stop()
+            End Try
+        End Sub
+
+        Public Function Attendre() As String
+            Fil.Join(5000)
+            Return Recu
+        End Function
+    End Class
+
+    ' S38: an order is confirmed (state 1 to 2) and, with signatures in use, mailed by SMTP to the user
+    ' whose signing limit it reaches (not to one whose limit is above it, nor to the sender without a
+    ' limit), with the configured subject and the order number in the body.
+    <Fact>
+    Public Sub S38_ConfirmOrderMailsSignatories()
+        Base.Commande("C38", 1, 3)
+        Dim smtp As New ServeurSmtp()
+        Base.Valeur("update conf_email set numportsmtp=@p0, email_sign='Bon pour accord'", smtp.Port)
+        Base.Valeur("update configuration set util_sign=1, tit_em_cde='Commande a signer'")
+        Base.Valeur("update utilisateurs set email='ads@local.test' where nom='ADS'")
+        Base.Valeur("insert into utilisateurs values ('CHEFCHEF','CHEF','Jean','CHEF',0,0,'11111111111111111111111111111111111111111111111111',0,null,null,'chef@local.test',1,1,10,1)")
+        Base.Valeur("insert into utilisateurs values ('DIRDIR','DIR','Anne','DIR',0,0,'11111111111111111111111111111111111111111111111111',0,null,null,'dir@local.test',1,1,1000,1)")
+        Dim p As FrmPrincipale = Nothing
+        Dim cdes As FrmCommandes = Nothing
+        Try
+            cdes = OuvrirCommandes(p)
+            Selectionner(cdes, "C38")
+            Modales(Sub(f)
+                        If TypeOf f Is FrmEnteteCde Then
+                            DirectCast(f, FrmEnteteCde).CmdVA0.PerformClick()
+                        ElseIf TypeOf f Is FrmContenuCde Then
+                            Dim c = DirectCast(f, FrmContenuCde)
+                            c.TlbLignes.Items(2).PerformClick()
+                        ElseIf f.Controls.Find("lblTexte", True)(0).Text = LireChaine(487) Then
+                            Ui.Click(f, "CmdAN")
+                        End If
+                    End Sub, Sub() cdes.TlbCdes.Items(2).PerformClick())
+            Dim recu = smtp.Attendre()
+            Assert.Equal(2D, Base.Nombre("select etat_cde from commandes where n_cde='C38'"))
+            Assert.Contains("RCPT TO:<chef@local.test>", recu)
+            Assert.DoesNotContain("RCPT TO:<ads@local.test>", recu)
+            Assert.DoesNotContain("RCPT TO:<dir@local.test>", recu)
+            Assert.Contains("MAIL FROM:<ads@local.test>", recu)
+            Assert.Contains("Subject: Commande a signer", recu)
+            Assert.Contains("C38", recu.Substring(recu.IndexOf("Bon pour accord")))
+        Finally
+            Base.Valeur("update configuration set util_sign=0")
+            Fermer(p, cdes)
+        End Try
+    End Sub
+
+    ' S44: purchases analysed by supplier (committed orders of the period), then column 1 drawn as a chart.
+    <Fact>
+    Public Sub S44_AnalysePurchasesBySupplierWithChart()
+        Base.Commande("C44", 2, 7)
+        Dim p As FrmPrincipale = Nothing
+        Dim cdes = OuvrirCommandes(p)
+        Dim analyse As FrmAnalysesCdes = Nothing
+        Dim graphe As Form = Nothing
+        Try
+            cdes.TlbCdes.Items(14).PerformClick()
+            analyse = Application.OpenForms.OfType(Of FrmAnalysesCdes)().Last()
+            Dim r = analyse.C1FGBilans.FindRow("FOUR1", 1, 0, True)
+            Assert.True(r > 0)
+            Dim engage = Base.Nombre("select sum(mt_cde) from commandes where etat_cde<>0")
+            Assert.Equal(engage, CDec(analyse.C1FGBilans.Item(r, 1)))
+            Assert.Equal(AfficheNum(5, engage), analyse.TxtTotaux0.Text)
+            analyse.C1FGBilans.Col = 1
+            analyse.TlbPannes.Items(0).PerformClick()
+            Application.DoEvents()
+            graphe = Application.OpenForms.Cast(Of Form)().Last()
+            Assert.Equal(analyse.Text, graphe.Text)
+            Assert.NotSame(analyse, graphe)
+            Assert.Contains(graphe.Controls.Cast(Of Control)(), Function(c) c.Text = analyse.TxtDate0.Text & " - " & analyse.TxtDate1.Text)
+        Finally
+            Fermer(p, graphe, analyse, cdes)
+        End Try
+    End Sub
+
+    ' S42 rules: a nil quantity and a return larger than what was delivered are refused (message 26,
+    ' form left open); a return of 1 then goes back on order, out of the store, as a type 4 movement.
+    <Fact>
+    Public Sub S42_ReturnOnePart_AfterRefusedQuantities()
+        Base.Commande("C42R", 3, 5, 2)
+        Base.Valeur("insert into stock values ('PC42R','M1','A1',2)")
+        Dim p As FrmPrincipale = Nothing
+        Dim cdes = OuvrirCommandes(p)
+        Try
+            Selectionner(cdes, "C42R")
+            Modales(Sub(f)
+                        If TypeOf f Is FrmLivraisons Then
+                            Dim l = DirectCast(f, FrmLivraisons)
+                            Etapes(l, Sub()
+                                          l.C1FGLignes.Row = 1
+                                          l.TlbFonctions.Items(4).PerformClick()
+                                      End Sub,
+                                   Sub() l.Close())
+                        ElseIf TypeOf f Is FrmLigneLivr Then
+                            Dim r = DirectCast(f, FrmLigneLivr)
+                            Etapes(r, Sub()
+                                          r.TxtPieces6.Text = "0"
+                                          r.CmdVA0.PerformClick()
+                                      End Sub,
+                                   Sub()
+                                       r.TxtPieces6.Text = "-3"
+                                       r.CmdVA0.PerformClick()
+                                   End Sub,
+                                   Sub()
+                                       r.TxtPieces6.Text = "-1"
+                                       r.CmdVA0.PerformClick()
+                                   End Sub)
+                        End If
+                    End Sub, Sub() cdes.TlbCdes.Items(10).PerformClick())
+            Assert.Equal({LireChaine(26), LireChaine(26)}, Textes.ToArray())
+            Assert.Equal(1D, Base.Nombre("select qt_livr from lignes where n_cde='C42R'"))
+            Assert.Equal(4D, Base.Nombre("select qt_alivrer from lignes where n_cde='C42R'"))
+            Assert.Equal(1D, Base.Nombre("select qte_stock from pieces where id_piece='PC42R'"))
+            Assert.Equal(4D, Base.Nombre("select qt_cde from pieces where id_piece='PC42R'"))
+            Assert.Equal(1D, Base.Nombre("select qte_stockee from stock where id_piece='PC42R'"))
+            Assert.Equal(-1D, Base.Nombre("select qte from mvts_pieces where id_piece='PC42R' and typemouv=4"))
+        Finally
+            Fermer(p, cdes)
+        End Try
+    End Sub
+
+    ' The state guards of the orders list: an order being prepared (state 0) can be neither closed (493)
+    ' nor received (508); a closed one cannot be received (459). Nothing changes.
+    <Fact>
+    Public Sub OrderStateGuards_RefuseCloseAndDeliveries()
+        Base.Commande("CG0", 0, 1)
+        Base.Commande("CG5", 5, 1, 1)
+        Dim p As FrmPrincipale = Nothing
+        Dim cdes = OuvrirCommandes(p)
+        Try
+            Cocher(cdes.ChkEtat5)
+            Selectionner(cdes, "CG0")
+            Modales(Sub(f)
+                    End Sub, Sub()
+                                 cdes.TlbCdes.Items(8).PerformClick()
+                                 cdes.TlbCdes.Items(10).PerformClick()
+                             End Sub)
+            Selectionner(cdes, "CG5")
+            Modales(Sub(f)
+                    End Sub, Sub() cdes.TlbCdes.Items(10).PerformClick())
+            Assert.Equal({LireChaine(493), LireChaine(508), LireChaine(459)}, Textes.ToArray())
+            Assert.Equal(0D, Base.Nombre("select etat_cde from commandes where n_cde='CG0'"))
+            Assert.Equal(5D, Base.Nombre("select etat_cde from commandes where n_cde='CG5'"))
+        Finally
+            Fermer(p, cdes)
+        End Try
+    End Sub
+
+    ' A header confirmed with no supplier is refused with message 26 and nothing is written; cancelling
+    ' it opens no lines form.
+    <Fact>
+    Public Sub NewOrderHeaderWithoutSupplierIsRefused()
+        Dim p As FrmPrincipale = Nothing
+        Dim cdes = OuvrirCommandes(p)
+        Dim contenu = False
+        Try
+            Modales(Sub(f)
+                        If TypeOf f Is FrmEnteteCde Then
+                            Dim e = DirectCast(f, FrmEnteteCde)
+                            e.TxtCde0.Text = "CSANS"
+                            Etapes(e, Sub() e.CmdVA0.PerformClick(), Sub() e.CmdVA1.PerformClick())
+                        ElseIf TypeOf f Is FrmContenuCde Then
+                            contenu = True
+                            f.Close()
+                        End If
+                    End Sub, Sub() cdes.TlbCdes.Items(0).PerformClick())
+            Assert.Equal({LireChaine(26)}, Textes.ToArray())
+            Assert.False(contenu)
+            Assert.Equal(0L, Base.Valeur("select count(*) from commandes where n_cde='CSANS'"))
+        Finally
+            Fermer(p, cdes)
+        End Try
+    End Sub
+
+    ' An order being prepared (state 0) turned into a real one in its header: the part's planned quantity
+    ' becomes quantity on order, and the open request for the part is tied to the order.
+    <Fact>
+    Public Sub PreparedOrderIssuedMovesPlannedQuantityToOrdered()
+        Base.Commande("CP0", 0, 4)
+        Base.Valeur("insert into dempieces values ('PCP0',current_date,4,'besoin',0,'ADS',null,null,null,0,0)")
+        Dim p As FrmPrincipale = Nothing
+        Dim cdes = OuvrirCommandes(p)
+        Try
+            Selectionner(cdes, "CP0")
+            Modales(Sub(f)
+                        If TypeOf f Is FrmEnteteCde Then
+                            Dim e = DirectCast(f, FrmEnteteCde)
+                            e.RdbEtat1.Checked = True
+                            e.CmdVA0.PerformClick()
+                        ElseIf TypeOf f Is FrmContenuCde Then
+                            f.Close()
+                        End If
+                    End Sub, Sub() cdes.TlbCdes.Items(2).PerformClick())
+            Assert.Equal(1D, Base.Nombre("select etat_cde from commandes where n_cde='CP0'"))
+            Assert.Equal(0D, Base.Nombre("select qt_pcde from pieces where id_piece='PCP0'"))
+            Assert.Equal(4D, Base.Nombre("select qt_cde from pieces where id_piece='PCP0'"))
+            Assert.Equal("CP0", Base.Valeur("select numcde from dempieces where id_piece='PCP0'"))
+            Assert.Equal(4D, Base.Nombre("select qt_cde from dempieces where id_piece='PCP0'"))
+        Finally
+            Fermer(p, cdes)
+        End Try
+    End Sub
+
+    ' Order lines: a line with something delivered cannot be deleted (482); an undelivered line of an
+    ' issued order is deleted after the question, and its quantity leaves the part's quantity on order.
+    <Fact>
+    Public Sub OrderLineDelete_RefusedOnceDeliveredOtherwiseLowersQuantityOnOrder()
+        Base.Commande("CL", 2, 3)
+        Base.Valeur("insert into lignes (n_cde,id_ligne,id_piece,type_ligne,vol_cde,prix,v_remise,v_tva,qt_livr,qt_alivrer,vconv_u,dlprev,dd_livr,qtefact,mt_fact,mt_prev) values ('CL',2,'PCL',0,2,10,0,0,1,1,1,current_date,current_date,0,0,20)")
+        Base.Valeur("update pieces set qt_cde=4, qte_stock=1 where id_piece='PCL'")
+        Dim p As FrmPrincipale = Nothing
+        Dim cdes = OuvrirCommandes(p)
+        Try
+            Selectionner(cdes, "CL")
+            Modales(Sub(f)
+                        If TypeOf f Is FrmEnteteCde Then
+                            DirectCast(f, FrmEnteteCde).CmdVA0.PerformClick()
+                        ElseIf TypeOf f Is FrmContenuCde Then
+                            Dim c = DirectCast(f, FrmContenuCde)
+                            Etapes(c, Sub()
+                                          c.C1FGLignes.Row = 2
+                                          c.TlbFonctions0.Items(4).PerformClick()
+                                      End Sub,
+                                   Sub()
+                                       c.C1FGLignes.Row = 1
+                                       c.TlbFonctions0.Items(4).PerformClick()
+                                   End Sub,
+                                   Sub() c.Close())
+                        End If
+                    End Sub, Sub() cdes.TlbCdes.Items(2).PerformClick())
+            Assert.Equal({LireChaine(482), LireChaine(481)}, Textes.ToArray())
+            Assert.Equal(2L, Base.Valeur("select sum(id_ligne) from lignes where n_cde='CL'"))
+            Assert.Equal(1D, Base.Nombre("select qt_cde from pieces where id_piece='PCL'"))
+        Finally
+            Fermer(p, cdes)
+        End Try
+    End Sub
+
+    ' Deleting an order still being prepared (state 0) only gives back the part's planned quantity.
+    <Fact>
+    Public Sub PreparedOrderDeleted_GivesBackPlannedQuantity()
+        Base.Commande("CD0", 0, 5)
+        Dim p As FrmPrincipale = Nothing
+        Dim cdes = OuvrirCommandes(p)
+        Try
+            Selectionner(cdes, "CD0")
+            Modales(Sub(f)
+                    End Sub, Sub() cdes.TlbCdes.Items(6).PerformClick())
+            Assert.Equal(0L, Base.Valeur("select count(*) from commandes where n_cde='CD0'"))
+            Assert.Equal(0D, Base.Nombre("select qt_pcde from pieces where id_piece='PCD0'"))
+            Assert.Equal(0D, Base.Nombre("select qt_cde from pieces where id_piece='PCD0'"))
+        Finally
+            Fermer(p, cdes)
+        End Try
+    End Sub
+
+    ' S32 (FrmCreaPieces): a part is created from the order lines screen and can be picked at once in its parts list.
+    <Fact>
+    Public Sub S32_CreatePartFromOrderLinesScreen()
+        Base.Commande("CCP", 1, 1)
+        Dim p As FrmPrincipale = Nothing
+        Dim cdes = OuvrirCommandes(p)
+        Dim trouvee = -1
+        Try
+            Selectionner(cdes, "CCP")
+            Modales(Sub(f)
+                        If TypeOf f Is FrmEnteteCde Then
+                            DirectCast(f, FrmEnteteCde).CmdVA0.PerformClick()
+                        ElseIf TypeOf f Is FrmContenuCde Then
+                            Dim c = DirectCast(f, FrmContenuCde)
+                            Etapes(c, Sub() c.TlbFonctions2.Items(0).PerformClick(),
+                                   Sub()
+                                       c.RdbFiltre0.PerformClick()
+                                       trouvee = c.C1FGPGene.FindRow("NEUVE", 1, 0, True)
+                                       c.Close()
+                                   End Sub)
+                        ElseIf TypeOf f Is FrmCreaPieces Then
+                            Dim cp = DirectCast(f, FrmCreaPieces)
+                            Etapes(cp, Sub()
+                                           cp.TlbPieces.Items(0).PerformClick()
+                                           cp.TxtPieces0.Text = "neuve"
+                                           cp.TxtPieces1.Text = "Ecrou"
+                                           cp.CmdVA0.PerformClick()
+                                       End Sub,
+                                   Sub() cp.TlbPieces.Items(8).PerformClick())
+                        End If
+                    End Sub, Sub() cdes.TlbCdes.Items(2).PerformClick())
+            Assert.Empty(Textes)
+            Assert.Equal("Ecrou", Base.Valeur("select des_piece from pieces where id_piece='NEUVE'"))
+            Assert.True(trouvee > 0)
+        Finally
+            Fermer(p, cdes)
+        End Try
+    End Sub
+
+    ' S40 rule: on the delivery note a part with no default location is not received; the user is told
+    ' the delivery is incomplete (600) and the validated order stays in state 3.
+    <Fact>
+    Public Sub S40_PartWithoutDefaultLocationIsNotReceived()
+        Base.Commande("C40N", 2, 2)
+        Base.Valeur("update pieces set defmag=null, defadr=null where id_piece='PC40N'")
+        Dim p As FrmPrincipale = Nothing
+        Dim cdes = OuvrirCommandes(p)
+        Try
+            Selectionner(cdes, "C40N")
+            Modales(Sub(f)
+                        If TypeOf f Is FrmLivraisons Then
+                            Dim l = DirectCast(f, FrmLivraisons)
+                            Etapes(l, Sub() l.TlbFonctions.Items(0).PerformClick(),
+                                   Sub() l.TlbLignes.Items(2).PerformClick())
+                        End If
+                    End Sub, Sub() cdes.TlbCdes.Items(10).PerformClick())
+            Assert.Equal({LireChaine(843), LireChaine(600)}, Textes.ToArray())
+            Assert.Equal(0D, Base.Nombre("select qt_livr from lignes where n_cde='C40N'"))
+            Assert.Equal(2D, Base.Nombre("select qt_cde from pieces where id_piece='PC40N'"))
+            Assert.Equal(3D, Base.Nombre("select etat_cde from commandes where n_cde='C40N'"))
+        Finally
+            Fermer(p, cdes)
+        End Try
+    End Sub
+
+End Class
