@@ -127,4 +127,38 @@ Public Class EnvironnementTests
         End Try
     End Sub
 
+    ''' <summary>Opens FrmTiers from the menu.</summary>
+    Private Function Tiers() As FrmTiers
+        Principale.CmdEnvi3.PerformClick()
+        Application.DoEvents()
+        Return Ouverte(Of FrmTiers)()
+    End Function
+
+    ''' <summary>Creates supplier code/name through FrmTiers's new button.</summary>
+    Private Shared Sub NouveauTiers(t As FrmTiers, code As String, nom As String)
+        t.TlbTiers.Items(0).PerformClick()
+        t.TxtTiers0.Text = code
+        t.TxtTiers1.Text = nom
+        t.ChkNature0.Checked = True
+        t.CmdVA0.PerformClick()
+    End Sub
+
+    ' S10: a supplier created in FrmTiers is saved (code upper-cased) and its sheet prints as report 4 filtered on it.
+    <Fact>
+    Public Sub S10_NewSupplierIsSavedAndItsSheetPrints()
+        Dim t = Tiers()
+        Try
+            NouveauTiers(t, "four10", "Fournisseur dix")
+            Assert.Equal("Fournisseur dix", Base.Valeur("select nom_tiers from tiers where id_tiers = @p0", "FOUR10"))
+            Assert.Equal("FOUR10", t.TxtTiers0.Text)
+            File.Delete("Impressions.txt")
+            t.TlbTiers.Items(8).PerformClick()
+            Dim ligne = File.ReadAllLines("Impressions.txt").Last()
+            Assert.StartsWith("IdFonction=4" & vbTab, ligne)
+            Assert.Contains("ParamCourt=({tiers.id_tiers} = ""FOUR10"")", ligne)
+        Finally
+            Fermer(t)
+        End Try
+    End Sub
+
 End Class
