@@ -161,4 +161,103 @@ Public Class EnvironnementTests
         End Try
     End Sub
 
+    ''' <summary>A user's click on a control.</summary>
+    Private Shared Sub Cliquer(c As Control)
+        GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
+    End Sub
+
+    ''' <summary>Clicks the grid row whose column col holds valeur.</summary>
+    Private Shared Sub ChoisirLigne(g As C1.Win.C1FlexGrid.C1FlexGrid, valeur As String, Optional col As Integer = 0)
+        For r = 1 To g.Rows.Count - 1
+            If CStr(g.Item(r, col)) = valeur Then
+                g.Row = r
+                Cliquer(g)
+                Return
+            End If
+        Next
+        Throw New Exception(valeur & " not in the grid")
+    End Sub
+
+    ''' <summary>An equipment row as FrmDestinations writes it (level niv, path pn1..).</summary>
+    Private Sub Equipement(id As String, niv As Integer, ParamArray pn() As String)
+        Dim p(5) As Object
+        For i = 0 To 5
+            p(i) = If(i < pn.Length, CObj(pn(i)), DBNull.Value)
+        Next
+        Base.Valeur("insert into elements (id_elem, pn1, pn2, pn3, pn4, pn5, pn6, des_elem, niv, utilisable) values (@p0, @p1, @p2, @p3, @p4, @p5, @p6, @p0, @p7, 1)", id, p(0), p(1), p(2), p(3), p(4), p(5), niv)
+    End Sub
+
+    Private Function Destinations() As FrmDestinations
+        Principale.CmdEnvi2.PerformClick()
+        Application.DoEvents()
+        Return Ouverte(Of FrmDestinations)()
+    End Function
+
+    ' S6: a child added under the chosen equipment gets the next level and its parent's path; its sheet prints as report 3 over its branch.
+    <Fact>
+    Public Sub S6_ChildEquipmentIsAddedAndItsSheetPrints()
+        Equipement("S6A", 1, "S6A")
+        Dim d = Destinations()
+        Try
+            ChoisirLigne(d.C1FGDesti, "S6A")
+            d.TlbMenuElements.Items(2).PerformClick()
+            d.TxtChEquip0.Text = "s6b"
+            d.TxtChEquip1.Text = "Pompe"
+            d.CmdVA0.PerformClick()
+            Assert.Equal("S6A|S6B|2|Pompe", Base.Valeur("select pn1 || '|' || pn2 || '|' || niv || '|' || des_elem from elements where id_elem = @p0 and pn3 is null", "S6B"))
+            Assert.Equal("S6B", d.TxtChEquip0.Text)
+            File.Delete("Impressions.txt")
+            d.TlbMenuElements.Items(14).PerformClick()
+            Dim ligne = File.ReadAllLines("Impressions.txt").Last()
+            Assert.StartsWith("IdFonction=3" & vbTab, ligne)
+            Assert.Contains("ParamCourt=({elements.id_elem}=""S6B"")", ligne)
+        Finally
+            Fermer(d)
+        End Try
+    End Sub
+
+
+    ' S4: in the part families tree (P6) a new group, then a family under it with its budget account, are saved.
+    <Fact>
+    Public Sub S4_PartFamilyTreeGetsGroupAndFamily()
+        Try
+            Parametre(Of FrmDArboElem)("P6", Sub(a)
+                                                 a.TlbDElem.Items(0).PerformClick()
+                                                 a.TxtDElem0.Text = "grf4"
+                                                 a.TxtDElem1.Text = "Roulements"
+                                                 a.CmdVA0.PerformClick()
+                                                 a.TRVDArbo.SelectedNode = a.TRVDArbo.Nodes.Find("K1GRF4", True)(0)
+                                                 a.TlbDElem.Items(2).PerformClick()
+                                                 a.TxtDElem0.Text = "fam4"
+                                                 a.TxtDElem1.Text = "A billes"
+                                                 a.TxtDElem2.Text = "CPT4"
+                                                 a.CmdVA0.PerformClick()
+                                             End Sub)
+            Assert.Equal("Roulements", Base.Valeur("select des_grfp from grf_pieces where id_grfp = @p0", "GRF4"))
+            Assert.Equal("A billes|CPT4", Base.Valeur("select lib_fp || '|' || id_cptimp from fpieces where id_grfp = @p0 and id_fp = @p1", "GRF4", "FAM4"))
+        Finally
+            Fermer()
+        End Try
+    End Sub
+
+    ' S5: a technician added in FrmIntervenants is saved; choosing him lists his withdrawals of the last 12 months only.
+    <Fact>
+    Public Sub S5_TechnicianIsAddedAndShowsHisRecentWithdrawals()
+        Base.Valeur("insert into mvts_pieces (id_piece, objet, date_ev, qte, id_interv) values ('P5', 'récent', now() - interval '1 month', 2, 'T5'), ('P5', 'ancien', now() - interval '13 months', 3, 'T5')")
+        Principale.CmdEnvi1.PerformClick()
+        Dim i = Ouverte(Of FrmIntervenants)()
+        Try
+            i.TlbInterv.Items(0).PerformClick()
+            i.TxtInterv0.Text = " t5 "
+            i.TxtInterv1.Text = "Martin"
+            i.CmdVA0.PerformClick()
+            Assert.Equal("Martin|1", Base.Valeur("select nom_int || '|' || present from intervenants where id_int = @p0", "T5"))
+            ChoisirLigne(i.C1FGInterv, "T5")
+            Assert.Equal(2, i.C1FGSorties.Rows.Count)
+            Assert.Equal("récent", i.C1FGSorties.Item(1, 3))
+        Finally
+            Fermer(i)
+        End Try
+    End Sub
+
 End Class
