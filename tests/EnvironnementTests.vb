@@ -260,4 +260,131 @@ Public Class EnvironnementTests
         End Try
     End Sub
 
+
+    ' S11: a contact typed in FrmEditionLigne (type 16) from the supplier's contacts toolbar is saved for that supplier and listed.
+    <Fact>
+    Public Sub S11_SupplierContactIsAdded()
+        Dim t = Tiers()
+        Try
+            NouveauTiers(t, "FOUR11", "Fournisseur onze")
+            Repondre(Of FrmEditionLigne)(Sub(e)
+                                             e.TxtTaches44.Text = "Durand"
+                                             e.TxtTaches45.Text = "Paul"
+                                             e.TxtTaches50.Text = "paul@example.org"
+                                             e.CmdVA0.PerformClick()
+                                         End Sub, Sub() t.TlbContacts.Items(0).PerformClick())
+            Assert.Equal("Paul|paul@example.org", Base.Valeur("select prenom_ct || '|' || email from contacts where id_tiers = @p0 and nom_ct = @p1", "FOUR11", "Durand"))
+            Assert.Equal("Durand", t.C1FGContacts.Item(t.C1FGContacts.Rows.Count - 1, 0))
+        Finally
+            Fermer(t)
+        End Try
+    End Sub
+
+    ' S12: a trade moved to the chosen list of FrmMetiersTiers is assigned to the supplier.
+    <Fact>
+    Public Sub S12_TradeIsAssignedToSupplier()
+        Base.Valeur("insert into metiers_tiers values ('MT12A', 'Usinage'), ('MT12B', 'Soudure')")
+        Dim t = Tiers()
+        Try
+            NouveauTiers(t, "FOUR12", "Fournisseur douze")
+            Repondre(Of FrmMetiersTiers)(Sub(m)
+                                             For Each it As ListViewItem In m.LstvMetiers.Items
+                                                 If it.Text = "MT12B" Then it.Focused = True
+                                             Next
+                                             m.CmdSelect0.PerformClick()
+                                             m.CmdVA0.PerformClick()
+                                         End Sub, Sub() t.TlbFct0_Button1.PerformClick())
+            Assert.Equal(1L, Base.Valeur("select count(*) from metiers_de where id_tiers = @p0", "FOUR12"))
+            Assert.Equal("MT12B", Base.Valeur("select id_mt from metiers_de where id_tiers = @p0", "FOUR12"))
+        Finally
+            Fermer(t)
+        End Try
+    End Sub
+
+
+    ''' <summary>A part row with only what the table requires.</summary>
+    Private Sub Piece(id As String, des As String)
+        Base.Valeur("insert into pieces (id_piece, des_piece, qte_stock, gest_stock, politique, qt_pcde, qt_cde) values (@p0, @p1, 0, 1, 0, 0, 0)", id, des)
+    End Sub
+
+    ' S13: a part picked into the supplier's catalogue (FrmChoixGrille type 14) is saved with the price typed in the grid.
+    <Fact>
+    Public Sub S13_PartIsAddedToSupplierCatalogue()
+        Piece("P13", "Joint")
+        Dim t = Tiers()
+        Try
+            NouveauTiers(t, "FOUR13", "Fournisseur treize")
+            Repondre(Of FrmChoixGrille)(Sub(g)
+                                            ChoisirLigne(g.C1FGPGene, "P13")
+                                            g.__TlbFonctions_1_Button1.PerformClick()
+                                            g.C1FGPieces.Item(g.C1FGPieces.Rows.Count - 1, 2) = "12.5"
+                                            g.CmdVA0.PerformClick()
+                                        End Sub, Sub() t.TlbFct1_Button1.PerformClick())
+            Assert.Equal(12.5D, Base.Valeur("select prix_cat from catalogues where id_tiers = @p0 and id_piece = @p1", "FOUR13", "P13"))
+        Finally
+            Fermer(t)
+        End Try
+    End Sub
+
+
+    ' S9: a part picked into an equipment's parts list (FrmChoixGrille type 12) is saved with its quantity and shown on the equipment.
+    <Fact>
+    Public Sub S9_PartIsAddedToEquipmentPartsList()
+        Piece("P9", "Courroie")
+        Equipement("S9A", 1, "S9A")
+        Dim d = Destinations()
+        Try
+            ChoisirLigne(d.C1FGDesti, "S9A")
+            Repondre(Of FrmChoixGrille)(Sub(g)
+                                            ChoisirLigne(g.C1FGPGene, "P9")
+                                            g.__TlbFonctions_1_Button1.PerformClick()
+                                            g.C1FGPieces.Item(g.C1FGPieces.Rows.Count - 1, 0) = "3"
+                                            g.CmdVA0.PerformClick()
+                                        End Sub, Sub() d.__TlbFonctions_1_Button1.PerformClick())
+            Assert.Equal(3D, Base.Valeur("select qte from pieces_elem where id_elem = @p0 and id_piece = @p1", "S9A", "P9"))
+            Assert.Equal("P9", d.C1FGPieces.Item(1, 0))
+        Finally
+            Fermer(d)
+        End Try
+    End Sub
+
+
+    ' S16: with a rating criterion (P27, coefficient 2) a quality audit of a supplier scored 15 is saved at 30, and the supplier's score becomes the initial 10 plus 30.
+    <Fact>
+    Public Sub S16_SupplierAuditIsRatedAndScoreUpdated()
+        Parametre(Of FrmDElem)("P27", Sub(d)
+                                          d.TlbDElem.Items(0).PerformClick()
+                                          d.TxtDElem40.Text = "qual"
+                                          d.TxtDElem41.Text = "Qualité"
+                                          d.TxtDElem44.Text = "2"
+                                          d.CmdVA0.PerformClick()
+                                      End Sub)
+        Dim t = Tiers()
+        Try
+            t.TlbTiers.Items(0).PerformClick()
+            t.TxtTiers0.Text = "FOUR16"
+            t.TxtTiers1.Text = "Fournisseur seize"
+            t.ChkQualite.Checked = True
+            t.CmdVA0.PerformClick()
+            Dim note = ""
+            Repondre(Of FrmNotation)(Sub(n)
+                                         Try
+                                             Repondre(Of FrmEditNote)(Sub(e)
+                                                                          Dim r = e.C1FGNote.FindRow("QUAL", 1, 0, True, True, False)
+                                                                          e.C1FGNote.Item(r, 2) = "15"
+                                                                          Oui(Sub() e.CmdVa0.PerformClick())
+                                                                      End Sub, Sub() n.TlbNotation.Items(0).PerformClick())
+                                             note = n.TxtNote.Text
+                                         Finally
+                                             n.Close()
+                                         End Try
+                                     End Sub, Sub() t.TlbFct2_Button1.PerformClick())
+            Assert.Equal("40", note)
+            Assert.Equal(30D, Base.Valeur("select note_audit from audits where id_tiers = @p0", "FOUR16"))
+            Assert.Equal(40D, Base.Valeur("select points_tiers from tiers where id_tiers = @p0", "FOUR16"))
+        Finally
+            Fermer(t)
+        End Try
+    End Sub
+
 End Class
