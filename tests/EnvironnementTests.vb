@@ -387,4 +387,56 @@ Public Class EnvironnementTests
         End Try
     End Sub
 
+
+    ' S17: a right-click on an order in FrmCommandes and the order menu's first item show the supplier's sheet with its catalogue and contacts.
+    <Fact>
+    Public Sub S17_SupplierSheetShowsFromOrderMenu()
+        Base.Valeur("insert into tiers (id_tiers, nom_tiers, ville, suiviq, fourni, fabri, transport, points_tiers) values ('FOUR17', 'Fournisseur dix-sept', 'Lyon', 0, 1, 0, 0, 10)")
+        Piece("P17", "Filtre")
+        Base.Valeur("insert into catalogues (id_tiers, id_piece, prix_cat, ref_tiers) values ('FOUR17', 'P17', 7.5, 'REF17')")
+        Base.Valeur("insert into contacts (id_tiers, nom_ct, prenom_ct) values ('FOUR17', 'Leroy', 'Anne')")
+        Base.Valeur("insert into commandes (n_cde, id_tiers, dcde, dlivrdem, etat_cde, priorite) values ('C17', 'FOUR17', current_date - 1, current_date + 9, 1, 1)")
+        Principale.CmdPrinci1.PerformClick()
+        Principale.CmdPiec2.PerformClick()
+        Application.DoEvents()
+        Dim c = Ouverte(Of FrmCommandes)()
+        Try
+            ChoisirLigne(c.C1FGCdes, "C17", 1)
+            GetType(Control).GetMethod("OnMouseDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c.C1FGCdes, {New MouseEventArgs(MouseButtons.Right, 1, 5, 5, 0)})
+            Dim nom = "", ville = "", piece = "", contact = ""
+            Repondre(Of frmInformationTiers)(Sub(i)
+                                                 nom = i.TxtTiers1.Text
+                                                 ville = i.TxtTiers4.Text
+                                                 piece = CStr(i.C1FGCat.Item(1, 0))
+                                                 contact = CStr(i.C1FGContacts.Item(1, 0))
+                                                 i.TlbTiers.Items(0).PerformClick()
+                                             End Sub, Sub() CType(c.ContextMenuStrip.Items(0), ToolStripMenuItem).PerformClick())
+            Assert.Equal("Fournisseur dix-sept|Lyon|P17|Leroy", String.Join("|", nom, ville, piece, contact))
+        Finally
+            Fermer(c)
+        End Try
+    End Sub
+
+
+    ' S7: moving a branch under another equipment (FrmRechElem as the picker) rewrites the level and path of the branch and of its children.
+    <Fact>
+    Public Sub S7_EquipmentBranchIsMoved()
+        Equipement("S7A", 1, "S7A")
+        Equipement("S7B", 2, "S7A", "S7B")
+        Equipement("S7D", 3, "S7A", "S7B", "S7D")
+        Equipement("S7C", 1, "S7C")
+        Dim d = Destinations()
+        Try
+            ChoisirLigne(d.C1FGDesti, "S7B")
+            Repondre(Of FrmRechElem)(Sub(r)
+                                         ChoisirLigne(r.C1FGEquip, "S7C")
+                                         r.CmdVA0.PerformClick()
+                                     End Sub, Sub() d.TlbMenuElements.Items(8).PerformClick())
+            Assert.Equal("2|S7C|S7B|", Base.Valeur("select niv || '|' || pn1 || '|' || pn2 || '|' || coalesce(pn3, '') from elements where id_elem = @p0", "S7B"))
+            Assert.Equal("3|S7C|S7B|S7D", Base.Valeur("select niv || '|' || pn1 || '|' || pn2 || '|' || pn3 from elements where id_elem = @p0", "S7D"))
+        Finally
+            Fermer(d)
+        End Try
+    End Sub
+
 End Class
