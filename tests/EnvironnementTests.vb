@@ -439,4 +439,157 @@ Public Class EnvironnementTests
         End Try
     End Sub
 
+
+    ' S8: a document attached to an equipment through FrmLienFichier is saved and listed; opening it hands the file to the system (here an executable file, which Mono runs itself).
+    <Fact>
+    Public Sub S8_DocumentIsAttachedAndOpened()
+        Equipement("S8A", 1, "S8A")
+        Dim doc = Path.Combine(Base.Dossier, "notice8.sh")
+        Dim trace = Path.Combine(Base.Dossier, "ouvert8.txt")
+        File.Delete(trace)
+        File.WriteAllText(doc, "#!/bin/sh" & vbLf & "echo ouvert > " & trace & vbLf)
+        Process.Start("chmod", "+x " & doc).WaitForExit()
+        Dim d = Destinations()
+        Try
+            ChoisirLigne(d.C1FGDesti, "S8A")
+            Repondre(Of FrmLienFichier)(Sub(l)
+                                            l.TxtFI0.Text = "Notice"
+                                            l.TxtFI1.Text = doc
+                                            l.CmdVA0.PerformClick()
+                                        End Sub, Sub() d.TlbMaj.Items(0).PerformClick())
+            Assert.Equal(doc, Base.Valeur("select nom_fichier from fi_elem where id_elem = @p0 and tf_elem = @p1", "S8A", "Notice"))
+            Assert.Equal("Notice", d.LstvFichiers.Items(0).Text)
+            d.LstvFichiers.Items(0).Focused = True
+            d.TlbMaj.Items(6).PerformClick()
+            Dim t0 = Now
+            Do Until File.Exists(trace) OrElse (Now - t0).TotalSeconds > 5
+                Threading.Thread.Sleep(50)
+            Loop
+            Assert.True(File.Exists(trace))
+        Finally
+            Fermer(d)
+        End Try
+    End Sub
+
+
+    ''' <summary>A one-message SMTP listener on 127.0.0.1: returns its port; the task gives what the client sent.</summary>
+    Private Shared Function EcouteSmtp(ByRef recu As Task(Of String)) As Integer
+        ' The program keeps the SMTP port in a Short: the listener takes a free port below 32768.
+        Dim l As Net.Sockets.TcpListener = Nothing
+        For port = 20000 + Process.GetCurrentProcess().Id Mod 10000 To 32767
+            Try
+                l = New Net.Sockets.TcpListener(Net.IPAddress.Loopback, port)
+                l.Start()
+                Exit For
+            Catch ex As Net.Sockets.SocketException
+            End Try
+        Next
+        recu = Task.Run(Function()
+                            Dim texte As New Text.StringBuilder
+                            Try
+                                Using c = l.AcceptTcpClient(), s = c.GetStream(), r As New StreamReader(s), w As New StreamWriter(s)
+                                    w.AutoFlush = True
+                                    w.Write("220 localhost" & vbCrLf)
+                                    Dim donnees = False
+                                    Do
+                                        Dim ligne = r.ReadLine()
+                                        If ligne Is Nothing Then Exit Do
+                                        texte.AppendLine(ligne)
+                                        If donnees Then
+                                            If ligne = "." Then donnees = False : w.Write("250 OK" & vbCrLf)
+                                        ElseIf ligne.StartsWith("DATA", StringComparison.OrdinalIgnoreCase) Then
+                                            donnees = True : w.Write("354 go" & vbCrLf)
+                                        ElseIf ligne.StartsWith("QUIT", StringComparison.OrdinalIgnoreCase) Then
+                                            w.Write("221 bye" & vbCrLf) : Exit Do
+                                        Else
+                                            w.Write("250 OK" & vbCrLf)
+                                        End If
+                                    Loop
+                                End Using
+                            Finally
+                                l.Stop()
+                            End Try
+                            Return texte.ToString()
+                        End Function)
+        Return CType(l.LocalEndpoint, Net.IPEndPoint).Port
+    End Function
+
+    ' S14: a supplier's catalogue exported by FrmGenereCatXML is written as XML in the working folder and e-mailed by SMTP (conf_email method 0) to the supplier's address.
+    <Fact>
+    Public Sub S14_CatalogueIsExportedToXmlAndMailed()
+        Dim recu As Task(Of String) = Nothing
+        Dim port = EcouteSmtp(recu)
+        Base.Valeur("update conf_email set server_smtp = '127.0.0.1', numportsmtp = @p0", port)
+        Base.Valeur("update utilisateurs set email = 'ads@example.org' where nom = 'ADS'")
+        Dim p2 = Base.Connecter()
+        p2.Hide()
+        Base.Valeur("insert into tiers (id_tiers, nom_tiers, email, suiviq, fourni, fabri, transport, points_tiers) values ('FOUR14', 'Fournisseur quatorze', 'four14@example.org', 0, 1, 0, 0, 10)")
+        Piece("P14", "Vanne")
+        Base.Valeur("insert into catalogues (id_tiers, id_piece, prix_cat, ref_tiers) values ('FOUR14', 'P14', 21, 'REF14')")
+        Dim t = Tiers()
+        Try
+            ChoisirLigne(t.C1FGTiers, "FOUR14")
+            Dim texte = ""
+            Repondre(Of FrmGenereCatXML)(Sub(g)
+                                             g.chkMail.Checked = True
+                                             texte = MessageDe(Sub() g.CmdVA0.PerformClick())
+                                             If g.Visible Then g.Close()
+                                         End Sub, Sub() t.TlbFct1_Button2.PerformClick())
+            Assert.Equal(LireChaine(865), texte)
+            Dim xml = File.ReadAllText(Path.Combine(Base.Dossier, "FOUR14.xml"))
+            Assert.Contains("<ref_tiers>REF14</ref_tiers>", xml)
+            Assert.Contains("<emailemetteur>ads@example.org</emailemetteur>", xml)
+            Assert.True(recu.Wait(5000))
+            Assert.Contains("RCPT TO:<four14@example.org>", recu.Result)
+            Assert.Contains("FOUR14.xml", recu.Result)
+        Finally
+            Fermer(t)
+        End Try
+    End Sub
+
+
+    ''' <summary>Points the mouse at the cell (row, col) of the grid and clicks it, as a user does.</summary>
+    Private Shared Sub CliquerCellule(g As C1.Win.C1FlexGrid.C1FlexGrid, row As Integer, col As Integer)
+        Dim souris = Function(nom As String) GetType(Control).GetMethod(nom, BindingFlags.NonPublic Or BindingFlags.Instance)
+        For y = 1 To g.Height - 1 Step 3
+            For x = 1 To g.Width - 1 Step 5
+                souris("OnMouseMove").Invoke(g, {New MouseEventArgs(MouseButtons.None, 0, x, y, 0)})
+                If g.MouseRow = row AndAlso g.MouseCol = col Then
+                    souris("OnMouseDown").Invoke(g, {New MouseEventArgs(MouseButtons.Left, 1, x, y, 0)})
+                    souris("OnMouseUp").Invoke(g, {New MouseEventArgs(MouseButtons.Left, 1, x, y, 0)})
+                    Return
+                End If
+            Next
+        Next
+        Throw New Exception("cell not found")
+    End Sub
+
+    ' S15: a supplier XML catalogue read through FrmLienFichier and fmrImportCatXML: the line ticked by a double-click in column 0 is imported, creating the missing part.
+    <Fact>
+    Public Sub S15_XmlCatalogueIsImported()
+        Base.Valeur("insert into tiers (id_tiers, nom_tiers, suiviq, fourni, fabri, transport, points_tiers) values ('FOUR15', 'Fournisseur quinze', 0, 1, 0, 0, 10)")
+        File.WriteAllText(Path.Combine(Base.Dossier, "FOUR15.xml"), "<Catalogue><Ligne><ref_tiers>REF15</ref_tiers><id_piece>P15</id_piece><des_piece>Ressort</des_piece><prix_cat>4.25</prix_cat><v_remise>0</v_remise><v_tva>20</v_tva><delai>8</delai></Ligne>" &
+                          "<Ligne><ref_tiers>REF15B</ref_tiers><id_piece>P15B</id_piece><des_piece>Non coché</des_piece><prix_cat>1</prix_cat></Ligne></Catalogue>")
+        Dim t = Tiers()
+        Try
+            ChoisirLigne(t.C1FGTiers, "FOUR15")
+            Dim catalogue = 0
+            Repondre(Of FrmLienFichier)(Sub(l) l.CmdVA0.PerformClick(),
+                                        Sub() Repondre(Of fmrImportCatXML)(Sub(i)
+                                                                               i.chkCrea.Checked = True
+                                                                               CliquerCellule(i.C1FGImport, 1, 0)
+                                                                               DoubleCliquer(i.C1FGImport)
+                                                                               i.TlbAjout_Button1.PerformClick()
+                                                                               catalogue = i.C1FGCat.Rows.Count - 1
+                                                                               i.TlbButton1.PerformClick()
+                                                                           End Sub, Sub() t.TlbFct1_Button3.PerformClick()))
+            Assert.Equal(1, catalogue)
+            Assert.Equal("REF15|4.25|8", Base.Valeur("select ref_tiers || '|' || prix_cat || '|' || delai from catalogues where id_tiers = @p0 and id_piece = @p1", "FOUR15", "P15"))
+            Assert.Equal("Ressort", Base.Valeur("select des_piece from pieces where id_piece = @p0", "P15"))
+            Assert.Null(Base.Valeur("select id_piece from pieces where id_piece = @p0", "P15B"))
+        Finally
+            Fermer(t)
+        End Try
+    End Sub
+
 End Class
