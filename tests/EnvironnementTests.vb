@@ -592,4 +592,265 @@ Public Class EnvironnementTests
         End Try
     End Sub
 
+
+    ''' <summary>Runs action answering every message box it shows with OK; returns their texts in order.</summary>
+    Private Shared Function MessagesDe(action As Action) As List(Of String)
+        Dim textes As New List(Of String)
+        Dim vus As New List(Of Form)
+        Dim tm As New Timer With {.Interval = 50}
+        AddHandler tm.Tick, Sub()
+                                For Each fo As Form In Application.OpenForms
+                                    If fo.GetType().Name = "FrmMessageRes" AndAlso fo.Visible AndAlso Not vus.Contains(fo) Then
+                                        vus.Add(fo)
+                                        textes.Add(fo.Controls.Find("TxtMessage", True)(0).Text)
+                                        Ui.Click(fo, "CmdOK")
+                                        Exit For
+                                    End If
+                                Next
+                            End Sub
+        tm.Start()
+        Try
+            action()
+        Finally
+            tm.Stop()
+            tm.Dispose()
+        End Try
+        Return textes
+    End Function
+
+    ' S3 rules (currencies): a renamed currency is carried over to the catalogue lines priced in it; the program's own currency cannot be deleted (message 73); deleting another currency deletes its catalogue lines.
+    <Fact>
+    Public Sub S3_CurrencyRenameAndDeleteRules()
+        Base.Valeur("insert into devises values ('USD', 1.1)")
+        Base.Valeur("insert into catalogues (id_tiers, id_piece, prix_cat, devise) values ('FOURD', 'PD', 3, 'USD')")
+        Dim refus As List(Of String) = Nothing
+        Parametre(Of FrmDElem)("P5", Sub(d)
+                                         d.LstDElem.SelectedItem = "USD"
+                                         d.TlbDElem.Items(2).PerformClick()
+                                         d.TxtDElem5.Text = "usx"
+                                         d.CmdVA0.PerformClick()
+                                         d.LstDElem.SelectedItem = vgDevise
+                                         refus = MessagesDe(Sub() Oui(Sub() d.TlbDElem.Items(4).PerformClick()))
+                                     End Sub)
+        Assert.Equal({LireChaine(73)}, refus)
+        Assert.NotNull(Base.Valeur("select id_devise from devises where id_devise = @p0", vgDevise))
+        Assert.Equal("USX", Base.Valeur("select devise from catalogues where id_tiers = 'FOURD'"))
+        Parametre(Of FrmDElem)("P5", Sub(d)
+                                         d.LstDElem.SelectedItem = "USX"
+                                         Oui(Sub() d.TlbDElem.Items(4).PerformClick())
+                                     End Sub)
+        Assert.Null(Base.Valeur("select id_devise from devises where id_devise = 'USX'"))
+        Assert.Null(Base.Valeur("select id_piece from catalogues where id_tiers = 'FOURD'"))
+        Fermer()
+    End Sub
+
+    ' S3 rules (frequencies): a frequency typed in months is stored with its length in days (x30); deleting it clears it from the parts that used it.
+    <Fact>
+    Public Sub S3_FrequencyInMonthsAndItsDeletion()
+        Parametre(Of FrmDElem)("P8", Sub(d)
+                                         d.TlbDElem.Items(0).PerformClick()
+                                         d.TxtDElem9.Text = "trimestre"
+                                         d.TxtDElem10.Text = "3"
+                                         d.RdbFreq2.Checked = True
+                                         d.CmdVA0.PerformClick()
+                                     End Sub)
+        Assert.Equal("3|2|90", Base.Valeur("select valf || '|' || type_vf || '|' || valj from frequences where id_freq = 'TRIMESTRE'"))
+        Piece("PF", "Graisse")
+        Base.Valeur("update pieces set id_freq = 'TRIMESTRE' where id_piece = 'PF'")
+        Parametre(Of FrmDElem)("P8", Sub(d)
+                                         d.LstDElem.SelectedItem = "TRIMESTRE"
+                                         Oui(Sub() d.TlbDElem.Items(4).PerformClick())
+                                     End Sub)
+        Assert.Null(Base.Valeur("select id_freq from frequences where id_freq = 'TRIMESTRE'"))
+        Assert.Null(Base.Valeur("select id_freq from pieces where id_piece = 'PF'"))
+        Fermer()
+    End Sub
+
+    ' S3 error path (rating criteria): a bonus threshold with points that are not a number gives message 26 and saves nothing.
+    <Fact>
+    Public Sub S3_RatingCriterionWithNonNumericBonusIsRefused()
+        Dim textes As List(Of String) = Nothing
+        Parametre(Of FrmDElem)("P27", Sub(d)
+                                          d.TlbDElem.Items(0).PerformClick()
+                                          d.TxtDElem40.Text = "delai"
+                                          d.TxtDElem16.Text = "12"
+                                          d.TxtDElem17.Text = "dix"
+                                          textes = MessagesDe(Sub() d.CmdVA0.PerformClick())
+                                      End Sub)
+        Assert.Equal({LireChaine(26)}, textes)
+        Assert.Null(Base.Valeur("select id_matiere from matieres where id_matiere = 'DELAI'"))
+        Fermer()
+    End Sub
+
+    ' S6 rules: renaming an equipment carries the new id into its children's paths and its movements; deleting it deletes its whole branch.
+    <Fact>
+    Public Sub S6_RenameCascadesAndDeleteTakesTheBranch()
+        Equipement("R6A", 1, "R6A")
+        Equipement("R6B", 2, "R6A", "R6B")
+        Base.Valeur("insert into mvts_pieces (id_piece, date_ev, qte, element) values ('P6', now(), 1, 'R6A')")
+        Dim d = Destinations()
+        Try
+            ChoisirLigne(d.C1FGDesti, "R6A")
+            d.TlbMenuElements.Items(4).PerformClick()
+            d.TxtChEquip0.Text = "r6z"
+            d.CmdVA0.PerformClick()
+            Assert.Equal("R6Z|R6B|2", Base.Valeur("select pn1 || '|' || pn2 || '|' || niv from elements where id_elem = 'R6B'"))
+            Assert.Equal("R6Z", Base.Valeur("select element from mvts_pieces where id_piece = 'P6'"))
+            ChoisirLigne(d.C1FGDesti, "R6Z")
+            Oui(Sub() d.TlbMenuElements.Items(6).PerformClick())
+            Assert.Equal(0L, Base.Valeur("select count(*) from elements where id_elem in ('R6A', 'R6Z', 'R6B')"))
+        Finally
+            Fermer(d)
+        End Try
+    End Sub
+
+    ' S6 error path: a new equipment whose secondary code another equipment already has gives message 855 (then 26) and is not saved.
+    <Fact>
+    Public Sub S6_DuplicateSecondaryCodeIsRefused()
+        Equipement("D6A", 1, "D6A")
+        Base.Valeur("update elements set id_second = 'SEC6' where id_elem = 'D6A'")
+        Dim d = Destinations()
+        Try
+            ChoisirLigne(d.C1FGDesti, "D6A")
+            d.TlbMenuElements.Items(0).PerformClick()
+            d.TxtChEquip0.Text = "D6B"
+            d.TxtChEquip9.Text = "SEC6"
+            Dim textes = MessagesDe(Sub() d.CmdVA0.PerformClick())
+            Assert.Equal({LireChaine(855), LireChaine(26)}, textes)
+            Assert.Null(Base.Valeur("select id_elem from elements where id_elem = 'D6B'"))
+        Finally
+            Fermer(d)
+        End Try
+    End Sub
+
+    ' S7 error path: moving an equipment under one of its own descendants gives message 609 and leaves the tree as it was.
+    <Fact>
+    Public Sub S7_MoveUnderOwnDescendantIsRefused()
+        Equipement("M7A", 1, "M7A")
+        Equipement("M7B", 2, "M7A", "M7B")
+        Dim d = Destinations()
+        Try
+            ChoisirLigne(d.C1FGDesti, "M7A")
+            Dim textes As List(Of String) = Nothing
+            Repondre(Of FrmRechElem)(Sub(r)
+                                         ChoisirLigne(r.C1FGEquip, "M7B")
+                                         r.CmdVA0.PerformClick()
+                                     End Sub, Sub() textes = MessagesDe(Sub() d.TlbMenuElements.Items(8).PerformClick()))
+            Assert.Equal({LireChaine(609)}, textes)
+            Assert.Equal("1|M7A|", Base.Valeur("select niv || '|' || pn1 || '|' || coalesce(pn2, '') from elements where id_elem = 'M7A'"))
+        Finally
+            Fermer(d)
+        End Try
+    End Sub
+
+
+    ' S10 rules: a renamed manufacturer's parts follow its new code; once it is no longer a manufacturer they lose it; deleting a supplier clears it from its parts too.
+    <Fact>
+    Public Sub S10_ManufacturerCodeFollowsOrLeavesItsParts()
+        Piece("PM10", "Moteur")
+        Dim t = Tiers()
+        Try
+            t.TlbTiers.Items(0).PerformClick()
+            t.TxtTiers0.Text = "FAB10"
+            t.ChkNature1.Checked = True
+            t.CmdVA0.PerformClick()
+            Base.Valeur("update pieces set nom_fab = 'FAB10' where id_piece = 'PM10'")
+            t.TlbTiers.Items(2).PerformClick()
+            t.TxtTiers0.Text = "fab11"
+            t.CmdVA0.PerformClick()
+            Assert.Equal("FAB11", Base.Valeur("select nom_fab from pieces where id_piece = 'PM10'"))
+            Assert.Null(Base.Valeur("select id_tiers from tiers where id_tiers = 'FAB10'"))
+            t.TlbTiers.Items(2).PerformClick()
+            t.ChkNature1.Checked = False
+            t.CmdVA0.PerformClick()
+            Assert.Null(Base.Valeur("select nom_fab from pieces where id_piece = 'PM10'"))
+            Base.Valeur("update pieces set nom_fab = 'FAB11' where id_piece = 'PM10'")
+            Oui(Sub() t.TlbTiers.Items(4).PerformClick())
+            Assert.Null(Base.Valeur("select id_tiers from tiers where id_tiers = 'FAB11'"))
+            Assert.Null(Base.Valeur("select nom_fab from pieces where id_piece = 'PM10'"))
+        Finally
+            Fermer(t)
+        End Try
+    End Sub
+
+    ' S16 error path: rating a supplier not followed for quality gives message 799 and opens no rating form.
+    <Fact>
+    Public Sub S16_SupplierWithoutQualityFollowUpCannotBeRated()
+        Dim t = Tiers()
+        Try
+            t.TlbTiers.Items(0).PerformClick()
+            t.TxtTiers0.Text = "FOUR16B"
+            t.ChkQualite.Checked = False
+            t.CmdVA0.PerformClick()
+            Dim textes = MessagesDe(Sub() t.TlbFct2_Button1.PerformClick())
+            Assert.Equal({LireChaine(799)}, textes)
+            Assert.Null(Ouverte(Of FrmNotation)())
+        Finally
+            Fermer(t)
+        End Try
+    End Sub
+
+    ' S5 rule: renaming a technician carries the new code over to his part withdrawals.
+    <Fact>
+    Public Sub S5_TechnicianRenameCarriesOverToWithdrawals()
+        Base.Valeur("insert into intervenants values ('T5A', 'Dupont', null, null, 1, null, null, null)")
+        Base.Valeur("insert into pieces_sorties (id_piece, dh_sortie, qte, id_interv) values ('P5A', now(), 1, 'T5A')")
+        Principale.CmdEnvi1.PerformClick()
+        Dim i = Ouverte(Of FrmIntervenants)()
+        Try
+            ChoisirLigne(i.C1FGInterv, "T5A")
+            i.TlbInterv.Items(2).PerformClick()
+            i.TxtInterv0.Text = "t5b"
+            i.CmdVA0.PerformClick()
+            Assert.Equal("Dupont", Base.Valeur("select nom_int from intervenants where id_int = 'T5B'"))
+            Assert.Equal("T5B", Base.Valeur("select id_interv from pieces_sorties where id_piece = 'P5A'"))
+        Finally
+            Fermer(i)
+        End Try
+    End Sub
+
+    ' S13 rule: a part already in the supplier's catalogue grid is not added a second time.
+    <Fact>
+    Public Sub S13_SamePartIsNotAddedTwiceToCatalogue()
+        Piece("P13B", "Bague")
+        Dim t = Tiers()
+        Try
+            NouveauTiers(t, "FOUR13B", "Fournisseur treize bis")
+            Repondre(Of FrmChoixGrille)(Sub(g)
+                                            ChoisirLigne(g.C1FGPGene, "P13B")
+                                            g.__TlbFonctions_1_Button1.PerformClick()
+                                            g.__TlbFonctions_1_Button1.PerformClick()
+                                            g.CmdVA0.PerformClick()
+                                        End Sub, Sub() t.TlbFct1_Button1.PerformClick())
+            Assert.Equal(1L, Base.Valeur("select count(*) from catalogues where id_tiers = 'FOUR13B'"))
+        Finally
+            Fermer(t)
+        End Try
+    End Sub
+
+    ' S15 error path: a ticked line for a part that does not exist, with part creation off, is not imported and stays in the grid.
+    <Fact>
+    Public Sub S15_UnknownPartIsNotImportedWithoutCreation()
+        Base.Valeur("insert into tiers (id_tiers, nom_tiers, suiviq, fourni, fabri, transport, points_tiers) values ('FOUR15B', 'Quinze bis', 0, 1, 0, 0, 10)")
+        File.WriteAllText(Path.Combine(Base.Dossier, "FOUR15B.xml"), "<Catalogue><Ligne><id_piece>P15X</id_piece><des_piece>Inconnue</des_piece><prix_cat>2</prix_cat><v_remise>0</v_remise><v_tva>20</v_tva><delai>1</delai></Ligne></Catalogue>")
+        Dim t = Tiers()
+        Try
+            ChoisirLigne(t.C1FGTiers, "FOUR15B")
+            Dim reste = 0
+            Repondre(Of FrmLienFichier)(Sub(l) l.CmdVA0.PerformClick(),
+                                        Sub() Repondre(Of fmrImportCatXML)(Sub(i)
+                                                                               CliquerCellule(i.C1FGImport, 1, 0)
+                                                                               DoubleCliquer(i.C1FGImport)
+                                                                               i.TlbAjout_Button1.PerformClick()
+                                                                               reste = i.C1FGImport.Rows.Count - 1
+                                                                               i.TlbButton1.PerformClick()
+                                                                           End Sub, Sub() t.TlbFct1_Button3.PerformClick()))
+            Assert.Equal(1, reste)
+            Assert.Null(Base.Valeur("select id_piece from catalogues where id_tiers = 'FOUR15B'"))
+            Assert.Null(Base.Valeur("select id_piece from pieces where id_piece = 'P15X'"))
+        Finally
+            Fermer(t)
+        End Try
+    End Sub
+
 End Class
