@@ -302,9 +302,9 @@ Public Class EnvironnementTests
     End Sub
 
 
-    ''' <summary>A part row with only what the table requires.</summary>
+    ''' <summary>A part row as the catalogue import creates one (barcode = id).</summary>
     Private Sub Piece(id As String, des As String)
-        Base.Valeur("insert into pieces (id_piece, des_piece, qte_stock, gest_stock, politique, qt_pcde, qt_cde) values (@p0, @p1, 0, 1, 0, 0, 0)", id, des)
+        Base.Valeur("insert into pieces values (@p0, null, null, null, null, null, @p1, @p0, null, null, null, null, 0, 0, 0, 1, 0, 0, 1, 0, 0, 0, current_date, null, null, null, 0, 0, 1, 1, null, 0, 0)", id, des)
     End Sub
 
     ' S13: a part picked into the supplier's catalogue (FrmChoixGrille type 14) is saved with the price typed in the grid.
@@ -850,6 +850,56 @@ Public Class EnvironnementTests
             Assert.Null(Base.Valeur("select id_piece from pieces where id_piece = 'P15X'"))
         Finally
             Fermer(t)
+        End Try
+    End Sub
+
+
+    ''' <summary>Opens the parts form from the menu and shows part id.</summary>
+    Private Function Pieces(id As String) As FrmPieces
+        Principale.CmdPrinci1.PerformClick()
+        Principale.CmdPiec0.PerformClick()
+        Application.DoEvents()
+        Dim p = Ouverte(Of FrmPieces)()
+        ChoisirLigne(p.C1FGPieces, id)
+        Assert.Equal(id, p.TxtPieces0.Text)
+        Return p
+    End Function
+
+    ' S9 (where-used): from the parts form, an equipment picked in FrmChoixGrille type 6 is saved as using the part.
+    <Fact>
+    Public Sub S9_EquipmentIsAddedToWhereUsedOfPart()
+        Piece("P9W", "Palier")
+        Equipement("S9W", 1, "S9W")
+        Dim p = Pieces("P9W")
+        Try
+            Repondre(Of FrmChoixGrille)(Sub(g)
+                                            ChoisirLigne(g.C1FGEquip, "S9W")
+                                            g.__TlbFonctions_1_Button1.PerformClick()
+                                            g.C1FGPiEquip.Item(1, 1) = "2"
+                                            g.CmdVA0.PerformClick()
+                                        End Sub, Sub() p.TlbFct2_Button1.PerformClick())
+            Assert.Equal(2D, Base.Valeur("select qte from pieces_elem where id_piece = 'P9W' and id_elem = 'S9W'"))
+        Finally
+            Fermer(p)
+        End Try
+    End Sub
+
+    ' S13 (suppliers of a part): from the parts form, a supplier picked in FrmChoixGrille type 5 is saved in the catalogue with the program's currency.
+    <Fact>
+    Public Sub S13_SupplierIsAddedToPartSuppliers()
+        Piece("P13S", "Douille")
+        Base.Valeur("insert into tiers (id_tiers, nom_tiers, suiviq, fourni, fabri, transport, points_tiers) values ('FOUR13S', 'Treize S', 0, 1, 0, 0, 10)")
+        Dim p = Pieces("P13S")
+        Try
+            Repondre(Of FrmChoixGrille)(Sub(g)
+                                            ChoisirLigne(g.C1FGFourni, "FOUR13S")
+                                            g.__TlbFonctions_1_Button1.PerformClick()
+                                            g.C1FGFoConnus.Item(1, 1) = "6.5"
+                                            g.CmdVA0.PerformClick()
+                                        End Sub, Sub() p.TlbFct1_Button1.PerformClick())
+            Assert.Equal("6.5|" & vgDevise, Base.Valeur("select prix_cat || '|' || devise from catalogues where id_piece = 'P13S' and id_tiers = 'FOUR13S'"))
+        Finally
+            Fermer(p)
         End Try
     End Sub
 
