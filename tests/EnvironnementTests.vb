@@ -903,4 +903,30 @@ Public Class EnvironnementTests
         End Try
     End Sub
 
+
+    ' S16 (print and delete): an audit prints as report 5 for its supplier and date; deleting it brings the supplier's score back to the initial 10.
+    <Fact>
+    Public Sub S16_AuditPrintsAndItsDeletionResetsTheScore()
+        Base.Valeur("insert into tiers (id_tiers, nom_tiers, suiviq, fourni, fabri, transport, points_tiers) values ('FOUR16P', 'Seize P', 1, 1, 0, 0, 25)")
+        Base.Valeur("insert into audits values ('FOUR16P', '2026-03-04 10:30:00', 'Visite', 'ADS', 15, 15)")
+        vgBoolNotationUtilisee = True
+        Dim t = Tiers()
+        Try
+            ChoisirLigne(t.C1FGTiers, "FOUR16P")
+            File.Delete("Impressions.txt")
+            Repondre(Of FrmNotation)(Sub(n)
+                                         n.TlbNotation.Items(6).PerformClick()
+                                         Oui(Sub() n.TlbNotation.Items(4).PerformClick())
+                                         n.Close()
+                                     End Sub, Sub() t.TlbFct2_Button1.PerformClick())
+            Dim ligne = File.ReadAllLines("Impressions.txt").Last()
+            Assert.StartsWith("IdFonction=5" & vbTab, ligne)
+            Assert.Contains("ParamCourt=({audits.id_tiers}=""FOUR16P"" AND {audits.dh_audit}=date(""2026,03,04""))", ligne)
+            Assert.Null(Base.Valeur("select objet from audits where id_tiers = 'FOUR16P'"))
+            Assert.Equal(10D, Base.Valeur("select points_tiers from tiers where id_tiers = 'FOUR16P'"))
+        Finally
+            Fermer(t)
+        End Try
+    End Sub
+
 End Class
