@@ -929,4 +929,22 @@ Public Class EnvironnementTests
         End Try
     End Sub
 
+
+    ' S4 rule: deleting a part family from the tree clears it from the parts that were in it.
+    <Fact>
+    Public Sub S4_DeletedPartFamilyIsClearedFromParts()
+        Base.Valeur("insert into grf_pieces values ('GRD', 'Groupe D')")
+        Base.Valeur("insert into fpieces values ('GRD', 'FD1', 'Famille D1', null)")
+        Piece("PD4", "Joint D")
+        Base.Valeur("update pieces set id_grfp = 'GRD', id_fp = 'FD1' where id_piece = 'PD4'")
+        Parametre(Of FrmDArboElem)("P6", Sub(a)
+                                             a.TRVDArbo.SelectedNode = a.TRVDArbo.Nodes.Find("K2K1GRDFD1", True)(0)
+                                             Oui(Sub() a.TlbDElem.Items(6).PerformClick())
+                                         End Sub)
+        Assert.Null(Base.Valeur("select id_fp from fpieces where id_grfp = 'GRD'"))
+        Assert.Equal("GRD", Base.Valeur("select id_grfp from grf_pieces where id_grfp = 'GRD'"))
+        Assert.Equal("||", Base.Valeur("select coalesce(id_grfp, '') || '|' || coalesce(id_fp, '') || '|' from pieces where id_piece = 'PD4'"))
+        Fermer()
+    End Sub
+
 End Class
