@@ -947,4 +947,28 @@ Public Class EnvironnementTests
         Fermer()
     End Sub
 
+
+    ' S11 rules: a contact renamed in FrmEditionLigne is updated under its old name; a deleted contact leaves the supplier and its grid.
+    <Fact>
+    Public Sub S11_ContactIsRenamedThenDeleted()
+        Base.Valeur("insert into tiers (id_tiers, nom_tiers, suiviq, fourni, fabri, transport, points_tiers) values ('FOUR11B', 'Onze bis', 0, 1, 0, 0, 10)")
+        Base.Valeur("insert into contacts (id_tiers, nom_ct, prenom_ct) values ('FOUR11B', 'Martin', 'Luc')")
+        Dim t = Tiers()
+        Try
+            ChoisirLigne(t.C1FGTiers, "FOUR11B")
+            ChoisirLigne(t.C1FGContacts, "Martin")
+            Repondre(Of FrmEditionLigne)(Sub(e)
+                                             e.TxtTaches44.Text = "Moreau"
+                                             e.CmdVA0.PerformClick()
+                                         End Sub, Sub() t.TlbContacts.Items(2).PerformClick())
+            Assert.Equal("Luc", Base.Valeur("select prenom_ct from contacts where id_tiers = 'FOUR11B' and nom_ct = 'Moreau'"))
+            Assert.Equal(1L, Base.Valeur("select count(*) from contacts where id_tiers = 'FOUR11B'"))
+            Oui(Sub() t.TlbContacts.Items(4).PerformClick())
+            Assert.Equal(0L, Base.Valeur("select count(*) from contacts where id_tiers = 'FOUR11B'"))
+            Assert.Equal(1, t.C1FGContacts.Rows.Count)
+        Finally
+            Fermer(t)
+        End Try
+    End Sub
+
 End Class
