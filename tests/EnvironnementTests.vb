@@ -971,4 +971,25 @@ Public Class EnvironnementTests
         End Try
     End Sub
 
+
+    ' S12 rule: a trade moved back out of the chosen list is taken off the supplier (the list replaces its trades).
+    <Fact>
+    Public Sub S12_TradeRemovedFromSupplier()
+        Base.Valeur("insert into metiers_tiers values ('MT12C', 'Peinture')")
+        Base.Valeur("insert into tiers (id_tiers, nom_tiers, suiviq, fourni, fabri, transport, points_tiers) values ('FOUR12B', 'Douze bis', 0, 1, 0, 0, 10)")
+        Base.Valeur("insert into metiers_de values ('FOUR12B', 'MT12C')")
+        Dim t = Tiers()
+        Try
+            ChoisirLigne(t.C1FGTiers, "FOUR12B")
+            Repondre(Of FrmMetiersTiers)(Sub(m)
+                                             m.LstvChoisi.Items(0).Focused = True
+                                             m.CmdSelect1.PerformClick()
+                                             m.CmdVA0.PerformClick()
+                                         End Sub, Sub() t.TlbFct0_Button1.PerformClick())
+            Assert.Equal(0L, Base.Valeur("select count(*) from metiers_de where id_tiers = 'FOUR12B'"))
+        Finally
+            Fermer(t)
+        End Try
+    End Sub
+
 End Class
