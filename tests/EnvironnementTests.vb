@@ -992,4 +992,31 @@ Public Class EnvironnementTests
         End Try
     End Sub
 
+
+    ' S10 (search): FrmChercheTiers filtered on part of the town lists only the matching supplier, and choosing it shows it in FrmTiers.
+    <Fact>
+    Public Sub S10_SupplierIsFoundByTown()
+        Base.Valeur("insert into tiers (id_tiers, nom_tiers, ville, suiviq, fourni, fabri, transport, points_tiers) values ('FOURGR', 'Alpes', 'Grenoble', 0, 1, 0, 0, 10), ('FOURLI', 'Nord', 'Lille', 0, 1, 0, 0, 10)")
+        Dim t = Tiers()
+        Try
+            Dim trouves As New List(Of String)
+            Repondre(Of FrmChercheTiers)(Sub(c)
+                                             c.TxtChamp.Text = "renob"
+                                             c.RdbSup0.Checked = True
+                                             c.RdbFiltre3.Checked = True
+                                             Cliquer(c.RdbFiltre3)
+                                             For r = 1 To c.C1FGTiers.Rows.Count - 1
+                                                 trouves.Add(CStr(c.C1FGTiers.Item(r, 0)))
+                                             Next
+                                             c.C1FGTiers.Row = 1
+                                             c.CmdVA0.PerformClick()
+                                         End Sub, Sub() t.CmdChTiers.PerformClick())
+            Assert.Equal({"FOURGR"}, trouves)
+            Assert.Equal("FOURGR", t.TxtTiers0.Text)
+            Assert.Equal("Alpes", t.TxtTiers1.Text)
+        Finally
+            Fermer(t)
+        End Try
+    End Sub
+
 End Class
