@@ -37,6 +37,16 @@ psql_su -v u="$user" -v p="$pass" <<'SQL'
 select format('create role %I login password %L', :'u', :'p')
  where not exists (select 1 from pg_roles where rolname = :'u') \gexec
 SQL
+# The test suite logs in many times, each login keeping its connection: allow more than the default 100.
+if [ "$(psql_su -tAc 'show max_connections')" -lt 400 ]; then
+    psql_su -c 'alter system set max_connections = 400'
+    if command -v pg_lsclusters >/dev/null; then
+        pg_ctlcluster $(pg_lsclusters -h | awk -v p="$port" '$3 == p {print $1 " " $2; exit}') restart
+    else
+        aspg pg_ctl -D "${PGDATA_ADSTOCKS:-/tmp/adstocks-pg}" -o "-p $port -k /tmp" -l "${PGDATA_ADSTOCKS:-/tmp/adstocks-pg}/log" restart >/dev/null
+    fi
+    for _ in $(seq 30); do pg_isready -q -h "$host" -p "$port" && break; sleep 1; done
+fi
 if [ "${2:-}" = keep ] && [ "$(psql_su -tAc "select 1 from pg_database where datname = '$db'")" = 1 ]; then
     exit 0
 fi
