@@ -19,9 +19,13 @@ Public Class BaseDeTest
         Dim p = Process.Start(New ProcessStartInfo("bash", "db/start.sh " & Nom) With {.WorkingDirectory = racine, .UseShellExecute = False})
         p.WaitForExit()
         Assert.Equal(0, p.ExitCode)
+        ' Connections pooled by an earlier test class against the database just dropped are dead.
+        Npgsql.NpgsqlConnection.ClearAllPools()
         Dossier = Path.Combine(Path.GetTempPath(), Nom)
         Directory.CreateDirectory(Dossier)
         Dim ini = File.ReadAllText(Path.Combine(racine, "AdStocks.ini"))
+        ' The repository's INI with this database in place of the shipped one.
+        ini = Text.RegularExpressions.Regex.Replace(ini, "(?m)^(NOMBDD *=).*$", "$1 " & Nom)
         File.WriteAllText(Path.Combine(Dossier, "AdStocks.ini"), Text.RegularExpressions.Regex.Replace(ini, "(SERVEURBDD = [^/\r\n]*/)\w+", "${1}" & Nom))
         Connexion = "Host=localhost;Database=" & Nom & ";Username=adstocks;Password=adstocks"
     End Sub

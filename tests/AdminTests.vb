@@ -1,30 +1,16 @@
 Imports System.IO
 Imports Adm = Admin_AdStocks
 
-''' <summary>A test database made by db/start.sh and a working folder whose AdStocks.ini points at it, as Admin is started.</summary>
+''' <summary>The test base of AdStocksSession.vb for Admin, whose working folder stays current while its tests run, as Admin is started.</summary>
 Public Class AdminDb
+    Inherits BaseDeTest
     Implements IDisposable
 
     Public Const Nom As String = "adstocks_admin_tests"
-    Public ReadOnly Dossier As String = Path.Combine(Path.GetTempPath(), Nom)
     Private ReadOnly ancienDossier As String = Directory.GetCurrentDirectory()
 
     Public Sub New()
-        Dim racine As String = Path.GetDirectoryName(GetType(AdminDb).Assembly.Location)
-        Do Until File.Exists(Path.Combine(racine, "db", "start.sh"))
-            racine = Path.GetDirectoryName(racine.TrimEnd(Path.DirectorySeparatorChar))
-        Loop
-        Dim p As Process = Process.Start(New ProcessStartInfo("bash", "db/start.sh " & Nom) With {.WorkingDirectory = racine, .UseShellExecute = False})
-        p.WaitForExit()
-        Assert.Equal(0, p.ExitCode)
-        ' Connections pooled by an earlier test class against the database just dropped are dead.
-        Npgsql.NpgsqlConnection.ClearAllPools()
-        ' The repository's INI with this database in place of the shipped one.
-        Directory.CreateDirectory(Dossier)
-        Dim ini As String = File.ReadAllText(Path.Combine(racine, "AdStocks.ini"))
-        ini = Text.RegularExpressions.Regex.Replace(ini, "(?m)^(NOMBDD *=).*$", "$1 " & Nom)
-        ini = Text.RegularExpressions.Regex.Replace(ini, "(?m)^(SERVEURBDD *=[^/]*/).*$", "${1}" & Nom)
-        File.WriteAllText(Path.Combine(Dossier, "AdStocks.ini"), ini)
+        MyBase.New(Nom)
         Directory.SetCurrentDirectory(Dossier)
     End Sub
 
