@@ -55,8 +55,8 @@ Friend Class FrmBilans
 
         ChkMois.Text = LireChaine(744)
 
-        Obj_Res_AdStocks.InitBouton(CmdVA0, , 2)
-        Obj_Res_AdStocks.InitBouton(CmdVA1, , 3)
+        Obj_Res_AdStocks.InitBouton(CmdVA0, 2)
+        Obj_Res_AdStocks.InitBouton(CmdVA1, 3)
 
         ' Type 4 with "*" is the same pair that CmdFiltre_Click sets for case 4, so the two must
         ' stay in step.

@@ -53,7 +53,7 @@ Partial Friend Class FrmChoixGrille
                 C1FGPDS.Cols(3).Caption = strTabVocab(3) 'Soustraction
                 C1FGPDS.Cols(4).Caption = strTabVocab(VA_Pieces) 'n° piece(ref pieces)
                 C1FGPDS.Cols(5).Caption = LireChaine(LC_AdStocks.RAdStocks_29)
-                C1FGPDS.Cols(6).Caption = LireChaine(LC_AdStocks.RAdStocks_89)
+                C1FGPDS.Cols(6).Caption = LireChaine(LC_AdStocks.RAdStocks_314)
                 Init_C1FG(C1FGPDS, 2)
 
                 OuvrirDataSet("select nl_ds,qte_ds,id_mag,id_adr,lignes_ds.id_piece,des_piece,objet from lignes_ds,pieces where lignes_ds.id_piece = pieces.id_piece and id_elem =" & FcStr(strElem) & " and num_ds=" & FcStr(strNumDS) & " order by nl_ds", DsObjet)

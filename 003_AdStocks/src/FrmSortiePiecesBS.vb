@@ -101,7 +101,7 @@ Friend Class FrmSortiePiecesBS
         ' The element is copied at load because the search dialogs overwrite vgIdElem;
         ' TlbLignes_ButtonClick writes it back before closing.
         strLocalIdElem = vgIdElem
-        Obj_Res_AdStocks.InitToolStrip(TlbLignes, 1, New Int16() {0}, New Int16() {27}, New Int16() {177})
+        Obj_Res_AdStocks.InitToolStrip(TlbLignes, 1, New Int16() {0}, New Int16() {27}, New Int16() {22})
         Obj_Res_AdStocks.InitToolStrip(TlbFonctions0, 2, New Int16() {0, 2}, New Int16() {39, 40}, New Int16() {213, 214})
         Obj_Res_AdStocks.InitToolStrip(TlbFonctions1, 1, New Int16() {0}, New Int16() {41}, New Int16() {211})
         Obj_Res_AdStocks.InitToolStrip(TlbFonctions2, 2, New Int16() {0}, New Int16() {79}, New Int16() {588})

@@ -155,7 +155,7 @@ Friend Class FrmCommandes
 				End If
 			End If
 			
-			Obj_Res_AdStocks.InitToolStrip(TlbFonctions, 1, New Short() {0}, New Short() {39}, New Short() {203})
+			Obj_Res_AdStocks.InitToolStrip(TlbFonctions, 1, New Short() {0}, New Short() {39}, New Short() {213})
 			
 			C1FGCdes.Cols.Item(0).Caption = LireChaine(183)
 			C1FGCdes.Cols.Item(1).Caption = LireChaine(264)
