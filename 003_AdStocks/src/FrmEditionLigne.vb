@@ -64,8 +64,8 @@ Partial Friend Class FrmEditionLigne
             Case enumTypeCh.avibs
                 Text = LireChaine(562)
                 lblTaches6.Text = strTabVocab(15)      'Produit
-                lblTaches7.Text = LireChaine(230)      'N° BS
-                lblTaches8.Text = LireChaine(204)      'Interlocuteur
+                lblTaches7.Text = LireChaine(230)      'Date de sortie
+                lblTaches8.Text = LireChaine(204)      'Quantité
                 lblTaches9.Text = LireChaine(403)      'Demandé le
                 lblTaches13.Text = strTabVocab(2)      'Zone
                 lblTaches14.Text = strTabVocab(3)      'Secteur
@@ -98,7 +98,7 @@ Partial Friend Class FrmEditionLigne
                 LblLot4.Text = LireChaine(434)  'Volume
                 LblLot5.Text = strTabVocab(2)   'Zone
                 LblLot6.Text = strTabVocab(3)  'secteur
-                LblLot7.Text = LireChaine(235)  'réf chantier
+                LblLot7.Text = LireChaine(235)  'Quantité disponible
                 FraEdition3.Visible = True
 
             Case enumTypeCh.avipiece
@@ -168,8 +168,8 @@ Partial Friend Class FrmEditionLigne
             ' apart.
             Case enumTypeCh.tachInEvt, enumTypeCh.evtFollowTask
                 Text = LireChaine(764)  'Evènement
-                lblTaches60.Text = LireChaine(219)  'Objet
-                lblTaches61.Text = LireChaine(204)  'Tiers
+                lblTaches60.Text = LireChaine(219)  'Pièce
+                lblTaches61.Text = LireChaine(204)  'Quantité
                 lblTaches62.Text = LireChaine(314)  'Lieu
                 lblTaches63.Text = LireChaine(183)  'Responsable
                 lblTaches64.Text = strTabVocab(0)   'Affaire
@@ -180,7 +180,7 @@ Partial Friend Class FrmEditionLigne
             Case enumTypeCh.act, enumTypeCh.mailing
                 Me.Text = LireChaine(562)
                 lblTaches33.Text = LireChaine(28)   'Date
-                lblTaches32.Text = LireChaine(121)  'commercial
+                lblTaches32.Text = LireChaine(121)  'Code-barres
                 lblTaches31.Text = LireChaine(29)   'Tiers
                 lblTaches34.Text = LireChaine(558)  'Interlocuteurs
                 lblTaches35.Text = LireChaine(309)  'Adresse client
@@ -205,7 +205,7 @@ Partial Friend Class FrmEditionLigne
             Case enumTypeCh.aff
                 Text = LireChaine(582)  'Affaires
                 lblTaches44.Text = LireChaine(28)   'Date
-                lblTaches39.Text = LireChaine(121)  'commercial
+                lblTaches39.Text = LireChaine(121)  'Code-barres
                 lblTaches40.Text = LireChaine(29)   'Tiers
                 lblTaches41.Text = LireChaine(309)  'Libellé
                 lblTaches42.Text = LireChaine(580)  'Montant

@@ -114,8 +114,8 @@ Friend Class FrmGestionBS
         C1FGBS.Cols(5).Caption = LireChaine(183) 'Prio
         C1FGBS.Cols(6).Caption = LireChaine(314) 'Objet
         C1FGBS.Cols(7).Caption = strTabVocab(17) 'DS
-        C1FGBS.Cols(8).Caption = LireChaine(79) 'Serv
-        C1FGBS.Cols(9).Caption = LireChaine(176) 'Lancé le
+        C1FGBS.Cols(8).Caption = LireChaine(79) 'N° externe
+        C1FGBS.Cols(9).Caption = LireChaine(176) 'Date souhaitée
         C1FGBS.Cols(10).Caption = LireChaine(313) 'Soldé le
         C1FGBS.Cols(1).TextAlign = C1.Win.C1FlexGrid.TextAlignEnum.CenterCenter
         C1FGBS.Cols(9).TextAlign = C1.Win.C1FlexGrid.TextAlignEnum.CenterCenter
@@ -157,7 +157,7 @@ Friend Class FrmGestionBS
         End If
 
         ChkEtat0.Text = LireChaine(171) 'Ouvert
-        ChkEtat1.Text = LireChaine(159) 'accepté
+        ChkEtat1.Text = LireChaine(159) 'en cours
         ChkEtat2.Text = LireChaine(173) 'soldé
 
         RemplirC1Combo(C1Cbo_Dem, LireChaine(313), "intervenants", 3, LireChaine(28) & ";" & LireChaine(88) & ";" & LireChaine(142), "id_int,nom_int,prenom_int", "where present=1", "id_int", True, True, False, False)
@@ -258,7 +258,7 @@ Friend Class FrmGestionBS
                     Case 0
                         strLibEtat = LireChaine(171) ' Ouvert
                     Case 1
-                        strLibEtat = LireChaine(159) ' accepté
+                        strLibEtat = LireChaine(159) ' en cours
                     Case 2
                         strLibEtat = LireChaine(173) ' soldé
                 End Select
@@ -919,7 +919,7 @@ Friend Class FrmGestionBS
                 Else
                     Beep()
                 End If
-            Case 14 'Imprimer les stocks
+            Case 14 'Sorties en attente
                 Dim FrmIP As New FrmImpPieces
 
                 FrmIP.Prechargement()
@@ -1185,7 +1185,7 @@ Friend Class FrmGestionBS
         ' When at least one line was issued, only the state label in column 3 is changed. The
         ' other columns are not reread.
         If bLigneOK Then
-            C1FGBS.Item(C1FGBS.Row, 3) = LireChaine(159) 'Accepté
+            C1FGBS.Item(C1FGBS.Row, 3) = LireChaine(159) 'En cours
         End If
 
         If Not bTous Then

@@ -99,8 +99,8 @@ Friend Class FrmLigneCde
             LblPieces25.Text = LireChaine(29) 'Designation
             LblPieces2.Text = LireChaine(204) 'Qte commandée
             LblPieces3.Text = LireChaine(114) 'Prix unitaire
-            LblPieces23.Text = LireChaine(102)  'Remise
-            LblPieces4.Text = LireChaine(101)  'TVA
+            LblPieces23.Text = LireChaine(102)  'TVA
+            LblPieces4.Text = LireChaine(101)  'Remise
             LblPieces5.Text = LireChaine(300) 'Ref tiers
             LblPieces6.Text = LireChaine(123) 'Unite
             LblPieces7.Text = LireChaine(338) 'Coeff
@@ -179,8 +179,8 @@ Friend Class FrmLigneCde
             LblPieces14.Text = LireChaine(29) 'Designation
             LblPieces15.Text = LireChaine(204) 'Volume
             LblPieces16.Text = LireChaine(114) 'Prix unitaire
-            LblPieces24.Text = LireChaine(102) 'Remise
-            LblPieces17.Text = LireChaine(101) 'TVA
+            LblPieces24.Text = LireChaine(102) 'TVA
+            LblPieces17.Text = LireChaine(101) 'Remise
             LblPieces18.Text = LireChaine(31) 'Date de livraison
             LblPieces19.Text = LireChaine(896) 'Mt total prévisionnel
             LblPieces20.Text = LireChaine(436) 'Mt facturé
