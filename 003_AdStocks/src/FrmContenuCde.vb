@@ -164,7 +164,7 @@ Partial Friend Class FrmContenuCde
 		If RdbFiltre0.Checked = True Then 
             C1FGPGene.Cols.Count = 8
 
-			C1FGPGene.Cols(4).Caption = LireChaine(116) 'Quantité à commander
+			C1FGPGene.Cols(4).Caption = LireChaine(116) 'À commander
 			C1FGPGene.Cols(5).Caption = LireChaine(472) 'Quantité a commander
 			'6 prix
 			C1FGPGene.Cols(6).Caption = LireChaine(121) 'Code-barres
@@ -181,7 +181,7 @@ Partial Friend Class FrmContenuCde
 			End If
 			
 			If RdbFiltre1.Checked = True Then 
-				C1FGPGene.Cols(4).Caption = LireChaine(116) 'Quantité à commander
+				C1FGPGene.Cols(4).Caption = LireChaine(116) 'À commander
 				C1FGPGene.Cols(5).Caption = LireChaine(473) 'Prix du Catalogue
 				
                 stWhere = stWhere & "pieces.id_piece = catalogues.id_piece and catalogues.id_tiers=" & FcStr(vgIdTiers)
@@ -189,7 +189,7 @@ Partial Friend Class FrmContenuCde
 				
 				
 			ElseIf RdbFiltre2.Checked = True Then 
-				C1FGPGene.Cols(4).Caption = LireChaine(116) 'Quantité à commander
+				C1FGPGene.Cols(4).Caption = LireChaine(116) 'À commander
 				C1FGPGene.Cols(5).Caption = LireChaine(472) 'Quantité a commander
 				
                 stWhere = stWhere & "qt_da > 0"
