@@ -210,7 +210,7 @@ PbParamBases:
             FrmVisuPha.ObjWeb.Navigate(New Uri(CType(DataS.Tables(0).Rows(0)(0), String)))
             FrmVisuPha.Show(Me)
         Else
-            Obj_Res_AdStocks.Message(302, "")
+            Obj_Res_AdStocks.Message(310, "")
         End If
         DataS.Dispose()
     End Sub
