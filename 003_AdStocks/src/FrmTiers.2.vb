@@ -110,7 +110,7 @@ Partial Friend Class FrmTiers
         'Initialiser les images des différentes barres d'outils
         Call Obj_Res_AdStocks.InitBouton(Me.CmdVA0, 2, 0, 0)
         Call Obj_Res_AdStocks.InitBouton(Me.CmdVA1, 3, 0, 0)
-        Call Obj_Res_AdStocks.InitBouton(Me.CmdChTiers, 46, 0, 295)
+        Call Obj_Res_AdStocks.InitBouton(Me.CmdChTiers, 46, 0, 898)
 
 
         'Recherche à efefctuer sur les clients
