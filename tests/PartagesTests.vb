@@ -280,9 +280,9 @@ Public Class PartagesTests
         End Try
     End Sub
 
-    ' S72: a part with no picture gives message 302 instead of the picture window.
+    ' S72: a part with no picture gives message 310 instead of the picture window.
     <Fact>
-    Public Sub ImagePiece_SansImageDonneLeMessage302()
+    Public Sub ImagePiece_SansImageDonneLeMessage310()
         Dim p As FrmPrincipale = Nothing
         Dim f = OuvrirPieces(p)
         Try
@@ -292,7 +292,7 @@ Public Class PartagesTests
                           texte = m.Controls.Find("TxtMessage", True)(0).Text
                           Ui.Click(m, "CmdOK")
                       End Sub, Sub() Menu(f, p.MnuPiecesF2))
-            Assert.Equal(LireChaine(302), texte)
+            Assert.Equal(LireChaine(310), texte)
             Assert.Empty(Application.OpenForms.OfType(Of FrmImageEquip)())
         Finally
             Fermer(p, f)
