@@ -1019,4 +1019,38 @@ Public Class EnvironnementTests
         End Try
     End Sub
 
+    ' S10 (trade filter): the dropped filter holds every trade under its heading, and a click on the last trade's row
+    ' lists only that trade's suppliers.
+    <Fact>
+    Public Sub S10_TradeFilterRowIsPickedByClick()
+        For Each mt In {"MTZ1", "MTZ2"}
+            Base.Valeur("insert into metiers_tiers values (@p0, @p1)", mt, "Metier " & mt)
+        Next
+        Base.Valeur("insert into tiers (id_tiers, nom_tiers, suiviq, fourni, fabri, transport, points_tiers) values (@p0, @p1, 0, 1, 0, 0, 10)", "FOURZ", "Metier Z")
+        Base.Valeur("insert into metiers_de values (@p0, @p1)", "FOURZ", "MTZ2")
+        Dim t = Tiers()
+        Try
+            Dim c = t.C1Cbo_Metiers
+            c.Focus()
+            Application.DoEvents()
+            c.DroppedDown = True
+            Application.DoEvents()
+            Dim n = c.ListCount
+            Assert.Equal(Base.Valeur("select string_agg(id_mt, @p0 order by id_mt) from metiers_tiers", ","),
+                         String.Join(",", Enumerable.Range(3, n - 3).Select(Function(i) c.GetItemText(i, 0))))
+            Dim liste = CType(GetType(ComboBox).GetField("listbox_ctrl", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(c), Control)
+            Dim y = Enumerable.Range(0, n - 1).Sum(Function(i) c.GetItemHeight(i)) + c.GetItemHeight(n - 1) \ 2
+            Assert.True(y < liste.ClientSize.Height, "last row at " & y & ", list " & liste.ClientSize.Height & " high")
+            Dim clic As New MouseEventArgs(MouseButtons.Left, 1, 20, y, 0)
+            For Each m In {"OnMouseDown", "OnMouseUp"}
+                liste.GetType().GetMethod(m, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(liste, {clic})
+            Next
+            Application.DoEvents()
+            Assert.Equal("MTZ2", c.Text)
+            Assert.Equal({"FOURZ"}, Enumerable.Range(1, t.C1FGTiers.Rows.Count - 1).Select(Function(r) CStr(t.C1FGTiers.Item(r, 0))))
+        Finally
+            Fermer(t)
+        End Try
+    End Sub
+
 End Class

@@ -4,6 +4,7 @@
 ' Only the members the program calls are here.
 Imports System.ComponentModel
 Imports System.Drawing.Drawing2D
+Imports System.Reflection
 
 Namespace C1.Win.C1List
 
@@ -266,9 +267,9 @@ Namespace C1.Win.C1List
             Items.Clear()
         End Sub
 
-        ''' <summary>Column titles, separated like the items.</summary>
+        ''' <summary>Column titles, separated by semicolons.</summary>
         Public Sub AddItemTitles(titles As String)
-            m_titles = If(titles, "").Split(AddItemSeparator)
+            m_titles = If(titles, "").Split(";"c)
             RefreshItems()
         End Sub
 
@@ -346,6 +347,23 @@ Namespace C1.Win.C1List
                 End If
             End If
             MyBase.OnLostFocus(e)
+        End Sub
+
+        Protected Overrides Sub OnDropDown(e As EventArgs)
+            ' Mono gives a list of no more than MaxDropDownItems rows one ItemHeight a row, leaving out the
+            ' heading band above row 0, so the last rows were cut off: the list is made as tall as its rows.
+            Dim lb As Control = TryCast(GetType(ComboBox).GetField("listbox_ctrl", BindingFlags.NonPublic Or BindingFlags.Instance)?.GetValue(Me), Control)
+            If lb IsNot Nothing AndAlso Items.Count <= MaxDropDownItems Then
+                Dim h As Integer = 0
+                For i As Integer = 0 To Items.Count - 1
+                    h += GetItemHeight(i)
+                Next
+                lb.Height += h - lb.ClientSize.Height
+                lb.GetType().GetField("textarea_drawable", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(lb, New Rectangle(0, 0, lb.ClientSize.Width, h))
+                lb.GetType().GetMethod("UpdateLastVisibleItem").Invoke(lb, Nothing)
+                lb.Invalidate()
+            End If
+            MyBase.OnDropDown(e)
         End Sub
 
         Protected Overrides Sub OnDropDownClosed(e As EventArgs)
