@@ -350,8 +350,8 @@ Namespace C1.Win.C1List
         End Sub
 
         Protected Overrides Sub OnDropDown(e As EventArgs)
-            ' Mono gives a list of no more than MaxDropDownItems rows one ItemHeight a row, leaving out the
-            ' heading band above row 0, so the last rows were cut off: the list is made as tall as its rows.
+            ' Mono makes a list of no more than MaxDropDownItems rows one ItemHeight a row tall, leaving out the
+            ' heading band drawn above row 0 (its last rows fell off): the list is made as tall as its rows.
             Dim lb As Control = TryCast(GetType(ComboBox).GetField("listbox_ctrl", BindingFlags.NonPublic Or BindingFlags.Instance)?.GetValue(Me), Control)
             If lb IsNot Nothing AndAlso Items.Count <= MaxDropDownItems Then
                 Dim h As Integer = 0
