@@ -25,11 +25,11 @@ Friend Class FrmSaisieDate
             ' Example: a start of 15 March and an end of 10 March gives an end of 15 March.
             If DateTimePicker2.Value < DateTimePicker1.Value Then DateTimePicker2.Value = DateTimePicker1.Value
         End If
-        ' The form is hidden, not closed, so the caller can still read the pickers. The caller
-        ' closes it afterwards.
-        ValidDialogue = ValeurVrai : Me.Hide()
+        ' DialogResult ends the dialog without closing the form, so the caller can still read the
+        ' pickers. The caller closes it afterwards.
+        ValidDialogue = ValeurVrai : Me.DialogResult = DialogResult.OK
     End Sub
     Private Sub CmdAN_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CmdAN.Click
-        ValidDialogue = ValeurFaux : Me.Hide()
+        ValidDialogue = ValeurFaux : Me.DialogResult = DialogResult.Cancel
     End Sub
 End Class

@@ -44,7 +44,7 @@ Friend Class FrmAjoutPiece
 		End If
 		vgIdPiece = TxtPieces0.Text
 		RetourValide = True
-		' Hide, not close, so the caller can still read this form and the result flag before
+		' DialogResult, not Close, so the caller can still read this form and the result flag before
 		' disposing it.
 		Me.DialogResult = DialogResult.OK
 	End Sub

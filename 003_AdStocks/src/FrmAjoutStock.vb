@@ -30,7 +30,7 @@ Friend Class FrmAjoutStock
         ' runs only after both boxes passed the numeric test.
         If CDec(TxtPieces0.Text) <= 0 Or CDec(TxtPieces1.Text) < 0 Then Beep() : Exit Sub
 
-        ' Hide keeps the form and its values for the caller; RetourValide marks the entry as
+        ' DialogResult keeps the form and its values for the caller; RetourValide marks the entry as
         ' confirmed.
         RetourValide = True : Me.DialogResult = DialogResult.OK
     End Sub

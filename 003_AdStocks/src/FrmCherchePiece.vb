@@ -305,7 +305,7 @@ Friend Class FrmCherchePiece
 
 	Private Sub CmdVA1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdVA1.Click
 		RetourValide = False
-		' Hide keeps the instance and its filters, and the caller reads RetourValide.
+		' DialogResult keeps the instance and its filters, and the caller reads RetourValide.
 		DialogResult = DialogResult.Cancel
 	End Sub
 

@@ -33,7 +33,7 @@ L0:
 	Private Sub CmdVa0_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles CmdVA0.Click
 		
 		RetourValide = True
-		Me.Hide()
+		Me.DialogResult = DialogResult.OK
 		
 	End Sub
 	
@@ -68,7 +68,7 @@ L0:
 
     Private Sub CmdVA1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdVA1.Click
         RetourValide = False
-        Me.Hide()
+        Me.DialogResult = DialogResult.Cancel
     End Sub
 
 End Class
