@@ -458,6 +458,7 @@ Public Class EnvironnementTests
                                             l.CmdVA0.PerformClick()
                                         End Sub, Sub() d.TlbMaj.Items(0).PerformClick())
             Assert.Equal(doc, Base.Valeur("select nom_fichier from fi_elem where id_elem = @p0 and tf_elem = @p1", "S8A", "Notice"))
+            Assert.True(d.Enabled)
             Assert.Equal("Notice", d.LstvFichiers.Items(0).Text)
             d.LstvFichiers.Items(0).Focused = True
             d.TlbMaj.Items(6).PerformClick()
@@ -587,6 +588,7 @@ Public Class EnvironnementTests
             Assert.Equal("REF15|4.25|8", Base.Valeur("select ref_tiers || '|' || prix_cat || '|' || delai from catalogues where id_tiers = @p0 and id_piece = @p1", "FOUR15", "P15"))
             Assert.Equal("Ressort", Base.Valeur("select des_piece from pieces where id_piece = @p0", "P15"))
             Assert.Null(Base.Valeur("select id_piece from pieces where id_piece = @p0", "P15B"))
+            Assert.True(t.Enabled)
         Finally
             Fermer(t)
         End Try
@@ -1014,6 +1016,7 @@ Public Class EnvironnementTests
             Assert.Equal({"FOURGR"}, trouves)
             Assert.Equal("FOURGR", t.TxtTiers0.Text)
             Assert.Equal("Alpes", t.TxtTiers1.Text)
+            Assert.True(t.Enabled)
         Finally
             Fermer(t)
         End Try

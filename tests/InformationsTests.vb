@@ -321,4 +321,35 @@ Public Class InformationsTests
         End Try
     End Sub
 
+    ' D5 through the purge of sent messages: the date picked in the picker (double-click on the purge date) is the limit,
+    ' and the purge date window takes input again once the picker has closed.
+    <Fact>
+    Public Sub D5_PurgeUpToADatePickedInThePicker()
+        Base.Valeur("delete from messages")
+        For Each jours In {3, 1}
+            Base.Valeur("insert into messages values (@p0, @p1, @p2, @p3, @p4, @p5)", Today.AddDays(-jours), "J-" & jours, "ADS ADS", "DUPONT Jean", 0, 1)
+        Next
+        Dim p As FrmPrincipale = Nothing
+        Dim f = Ouvrir(Of FrmMessages)(Function(x) x.CmdPrinci3, Function(x) x.CmdInfo1, p)
+        Dim actif = False
+        Try
+            f.TabCMessages.SelectedIndex = 1
+            Ui.Answer(Sub(d)
+                          Dim l = CType(d, FrmLectDate)
+                          ' The picker opens over the purge date window, which Ui.Answer would find first.
+                          Modales.Repondre(Sub(s)
+                                               CType(s.Controls.Find("DateTimePicker1", True)(0), DateTimePicker).Value = Today.AddDays(-2)
+                                               Ui.Click(s, "cmdVA")
+                                           End Sub, Sub() GetType(Control).GetMethod("OnDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(l.TxtVDate, {EventArgs.Empty}))
+                          actif = l.Enabled
+                          ' Under Mono a disabled window ignores its buttons and Close: DialogResult ends it, so the test fails instead of waiting.
+                          If actif Then l.CmdVA0.PerformClick() Else l.DialogResult = DialogResult.Cancel
+                      End Sub, Sub() f.TlbMess.Items(4).PerformClick())
+            Assert.True(actif)
+            Assert.Equal("J-1", Base.Valeur("select string_agg(message, ';') from messages"))
+        Finally
+            Fermer(f, p)
+        End Try
+    End Sub
+
 End Class

@@ -794,4 +794,27 @@ Public Class SortiesTests
         End Try
     End Sub
 
+    ' D6 through the BS list: the range picked on a double-click of the start date filters the list on the creation date,
+    ' and the list takes input again.
+    <Fact>
+    Public Sub D6_PickedDateRangeFiltersTheList()
+        Base.PreparerBS("D6A", 1, 1, 0)
+        Base.PreparerBS("D6B", 1, 1, 0)
+        Base.Valeur("update bs set dcrea_bs = @p0 where num_bs = @p1", Today.AddDays(-10), "BSD6A")
+        Dim g = OuvrirBS()
+        Try
+            g.TxtDate0.Focus()
+            Ui.Answer(Sub(s)
+                          CType(s.Controls.Find("DateTimePicker1", True)(0), DateTimePicker).Value = Today.AddDays(-5)
+                          Ui.Click(s, "cmdVA")
+                      End Sub, Sub() GetType(Control).GetMethod("OnDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(g.TxtDate0, {EventArgs.Empty}))
+            Dim nums = Enumerable.Range(1, g.C1FGBS.Rows.Count - 1).Select(Function(r) CStr(g.C1FGBS.Item(r, 4))).ToList()
+            Assert.Contains("BSD6B", nums)
+            Assert.DoesNotContain("BSD6A", nums)
+            Assert.True(g.Enabled)
+        Finally
+            Fermer(g)
+        End Try
+    End Sub
+
 End Class
