@@ -9,6 +9,8 @@ Public Class AdminJobsTests
 
     Private ReadOnly mdp As Adm.frmMdP
     Private ReadOnly admin As Adm.FrmAdmin_AdStocks
+    ' Texts of the messages and questions answered.
+    Private ReadOnly Textes As New List(Of String)
 
     ' Each test starts behind the login: the pre-filled administrator (ADS/ADS) and OK, as the user does.
     Public Sub New(db As AdminDb)
@@ -17,8 +19,8 @@ Public Class AdminJobsTests
         Adm.vgFrmPrincipale = Nothing
         mdp = New Adm.frmMdP
         mdp.Show()
-        ' A failed login shows a message: answered here, so the test fails instead of waiting on it.
-        Assert.Empty(Repondre(Sub() mdp.CmdVA0.PerformClick(), "CmdOK"))
+        ' A failed login would show a message: closed by Ui.Answer, and the test fails.
+        Ui.Answer(Nothing, Sub() mdp.CmdVA0.PerformClick())
         admin = Adm.vgFrmPrincipale
     End Sub
 
@@ -51,31 +53,6 @@ Public Class AdminJobsTests
 
     Private Function Nombre(requete As String, ParamArray args() As Object) As Long
         Return CLng(Sql(requete, args))
-    End Function
-
-    ''' <summary>Runs action while each modal form that opens is answered in turn by clicking the next button of boutons;
-    ''' returns the texts the forms showed.</summary>
-    Private Function Repondre(action As Action, ParamArray boutons() As String) As List(Of String)
-        Dim textes As New List(Of String)
-        Dim t As New System.Windows.Forms.Timer With {.Interval = 50}
-        AddHandler t.Tick, Sub()
-                               If textes.Count >= boutons.Length Then Return
-                               For Each f As Form In Application.OpenForms
-                                   If f.Modal AndAlso f.Visible Then
-                                       textes.Add(f.Controls.Find("lblTexte", True)(0).Text)
-                                       Ui.Click(f, boutons(textes.Count - 1))
-                                       Exit For
-                                   End If
-                               Next
-                           End Sub
-        t.Start()
-        Try
-            action()
-        Finally
-            t.Stop()
-            t.Dispose()
-        End Try
-        Return textes
     End Function
 
     Private Sub Menu(i As Integer)
@@ -133,8 +110,8 @@ Public Class AdminJobsTests
         Assert.Equal(Adm.NomUser, admin.TxtBdd2.Text)
         Assert.False(admin.CmdBdd.Visible)
         admin.TxtBdd2.Text = "autre"
-        Dim textes As List(Of String) = Repondre(Sub() admin.CmdVA0.PerformClick(), "CmdOK")
-        Assert.Equal({Adm.LireChaine(205)}, textes)
+        Ui.Answer(Ui.Reply("CmdOK", Textes), Sub() admin.CmdVA0.PerformClick())
+        Assert.Equal({Adm.LireChaine(205)}, Textes)
         admin.CmdVA1.PerformClick()
         Assert.Equal(Adm.NomUser, admin.TxtBdd2.Text)
     End Sub
@@ -154,8 +131,8 @@ Public Class AdminJobsTests
         Assert.Equal(Jour(#1/1/2001#), admin.TxtPurge0.Text)
         admin.ChkPurge0.Checked = True
         admin.TxtPurge2.Text = Jour(#1/1/2002#)
-        Dim textes As List(Of String) = Repondre(Sub() admin.CmdVA0.PerformClick(), "CmdOuiNon0", "CmdOK")
-        Assert.Equal({Adm.LireChaine(107), Adm.LireChaine(110)}, textes)
+        Ui.Answer(Ui.Reply("CmdOuiNon0", Textes), Sub() admin.CmdVA0.PerformClick(), Ui.Reply("CmdOK", Textes))
+        Assert.Equal({Adm.LireChaine(107), Adm.LireChaine(110)}, Textes)
         ' The window is usable again once both boxes are closed.
         Assert.True(admin.Enabled)
         Assert.Equal(1, Nombre("select count(*) from mvts_pieces where id_piece='A4'"))
@@ -178,8 +155,8 @@ Public Class AdminJobsTests
         Assert.Equal(Jour(#1/1/2001#), admin.TxtPurge1.Text)
         admin.ChkPurge1.Checked = True
         admin.TxtPurge3.Text = Jour(#1/1/2002#)
-        Dim textes As List(Of String) = Repondre(Sub() admin.CmdVA0.PerformClick(), "CmdOuiNon0", "CmdOK")
-        Assert.Equal({Adm.LireChaine(109), Adm.LireChaine(111)}, textes)
+        Ui.Answer(Ui.Reply("CmdOuiNon0", Textes), Sub() admin.CmdVA0.PerformClick(), Ui.Reply("CmdOK", Textes))
+        Assert.Equal({Adm.LireChaine(109), Adm.LireChaine(111)}, Textes)
         Assert.Equal("A5-2,A5-3", Sql("select string_agg(n_cde,',' order by n_cde) from commandes where n_cde like 'A5%'"))
         Assert.Equal(#3/1/2003#, Sql("select date_sup from budgets_cdes where id_cptimp='A5'"))
         Assert.Equal(#3/1/2003#, Sql("select dh_audit from audits where id_tiers='A5'"))
@@ -198,11 +175,12 @@ Public Class AdminJobsTests
         ' Box ticked, date not later than the limit.
         admin.ChkPurge1.Checked = True
         admin.TxtPurge3.Text = Jour(#1/1/2010#)
-        Assert.Empty(Repondre(Sub() admin.CmdVA0.PerformClick(), "CmdOK"))
+        Ui.Answer(Nothing, Sub() admin.CmdVA0.PerformClick())
         ' Box ticked, later date, but No to the confirmation.
         admin.ChkPurge0.Checked = True
         admin.ChkPurge1.Checked = False
-        Assert.Equal({Adm.LireChaine(107)}, Repondre(Sub() admin.CmdVA0.PerformClick(), "CmdOuiNon1"))
+        Ui.Answer(Ui.Reply("CmdOuiNon1", Textes), Sub() admin.CmdVA0.PerformClick())
+        Assert.Equal({Adm.LireChaine(107)}, Textes)
         Assert.Equal(1, Nombre("select count(*) from mvts_pieces where id_piece='R4'"))
         Assert.Equal(1, Nombre("select count(*) from audits where id_tiers='R5'"))
         Assert.Equal(#1/1/2010#, Sql("select limsuprhisto from configuration"))
@@ -225,9 +203,9 @@ Public Class AdminJobsTests
             Menu(2)
             admin.ChkPurge0.Checked = True
             admin.TxtPurge2.Text = Jour(#1/1/2013#)
-            Dim textes As List(Of String) = Repondre(Sub() admin.CmdVA0.PerformClick(), "CmdOuiNon0", "CmdOK")
-            Assert.Equal(2, textes.Count)
-            Assert.Contains("bs locked", textes(1))
+            Ui.Answer(Ui.Reply("CmdOuiNon0", Textes), Sub() admin.CmdVA0.PerformClick(), Ui.Reply("CmdOK", Textes))
+            Assert.Equal(2, Textes.Count)
+            Assert.Contains("bs locked", Textes(1))
         Finally
             Sql("drop trigger t4_refus on bs")
             Sql("drop function t4_refus()")
@@ -381,7 +359,8 @@ Public Class AdminJobsTests
         Menu(5)
         Dim avant As Long = Nombre("select count(*) from utilisateurs")
         ChoisirUtil("A10NOM", "Eve")
-        Assert.Equal({Adm.LireChaine(83)}, Repondre(Sub() admin.TlbUtil.Items(4).PerformClick(), "CmdOuiNon0"))
+        Ui.Answer(Ui.Reply("CmdOuiNon0", Textes), Sub() admin.TlbUtil.Items(4).PerformClick())
+        Assert.Equal({Adm.LireChaine(83)}, Textes)
         Assert.True(admin.Enabled)
         Assert.Equal(0, Nombre("select count(*) from utilisateurs where id_util='PWA10'"))
         Assert.Equal("Ida", Sql("select prenom from utilisateurs where nom='A10NOM'"))
@@ -415,29 +394,38 @@ Public Class AdminJobsTests
         admin.TlbUtil.Items(0).PerformClick()
         admin.TxtUtil0.Text = "r1nom"
         admin.TxtUtil1.Text = "Zoe"
-        Assert.Equal({Adm.LireChaine(84)}, Repondre(Sub() admin.CmdVA0.PerformClick(), "CmdOK"))
+        Ui.Answer(Ui.Reply("CmdOK", Textes), Sub() admin.CmdVA0.PerformClick())
+        Assert.Equal({Adm.LireChaine(84)}, Textes)
         admin.TxtUtil2.Text = "autre"
-        Assert.Equal({Adm.LireChaine(85)}, Repondre(Sub() admin.CmdVA0.PerformClick(), "CmdOK"))
+        Textes.Clear()
+        Ui.Answer(Ui.Reply("CmdOK", Textes), Sub() admin.CmdVA0.PerformClick())
+        Assert.Equal({Adm.LireChaine(85)}, Textes)
         Assert.Equal(avant, Nombre("select count(*) from utilisateurs"))
         ' Same name and password with another first name: same id_util (86).
         admin.TxtUtil1.Text = "Yan"
         admin.TxtUtil2.Text = "pw"
-        Assert.Equal({Adm.LireChaine(86)}, Repondre(Sub() admin.CmdVA0.PerformClick(), "CmdOK"))
+        Textes.Clear()
+        Ui.Answer(Ui.Reply("CmdOK", Textes), Sub() admin.CmdVA0.PerformClick())
+        Assert.Equal({Adm.LireChaine(86)}, Textes)
         Assert.Equal(avant, Nombre("select count(*) from utilisateurs"))
         admin.CmdVA1.PerformClick()
         ChoisirUtil("R2NOM", "Zoe")
         admin.TlbUtil.Items(2).PerformClick()
         admin.TxtUtil0.Text = "R1NOM"
-        Assert.Equal({Adm.LireChaine(85)}, Repondre(Sub() admin.CmdVA0.PerformClick(), "CmdOK"))
+        Textes.Clear()
+        Ui.Answer(Ui.Reply("CmdOK", Textes), Sub() admin.CmdVA0.PerformClick())
+        Assert.Equal({Adm.LireChaine(85)}, Textes)
         admin.CmdVA1.PerformClick()
         Assert.Equal("R2NOM", Sql("select nom from utilisateurs where id_util='PWR2'"))
         ChoisirUtil("R2NOM", "Zoe")
-        Repondre(Sub() admin.TlbUtil.Items(4).PerformClick(), "CmdOuiNon1")
+        Ui.Answer(Ui.Reply("CmdOuiNon1", Textes), Sub() admin.TlbUtil.Items(4).PerformClick())
         Assert.Equal(avant, Nombre("select count(*) from utilisateurs"))
         ' Down to one user: deleting is refused.
         Sql("delete from utilisateurs where id_util<>'ADSADS'")
         Menu(5)
-        Assert.Equal({Adm.LireChaine(81)}, Repondre(Sub() admin.TlbUtil.Items(4).PerformClick(), "CmdOK"))
+        Textes.Clear()
+        Ui.Answer(Ui.Reply("CmdOK", Textes), Sub() admin.TlbUtil.Items(4).PerformClick())
+        Assert.Equal({Adm.LireChaine(81)}, Textes)
         Assert.Equal(1, Nombre("select count(*) from utilisateurs"))
     End Sub
 

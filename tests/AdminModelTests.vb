@@ -18,8 +18,8 @@ Public Class AdminModelTests
         vgFrmPrincipale = Nothing
         mdp = New frmMdP
         mdp.Show()
-        ' A failed login would show a message: closed by Repondre, and the test fails.
-        Repondre(Sub() mdp.CmdVA0.PerformClick())
+        ' A failed login would show a message: closed by Ui.Answer, and the test fails.
+        Ui.Answer(Nothing, Sub() mdp.CmdVA0.PerformClick())
         frm = vgFrmPrincipale
         Assert.NotNull(frm)
         Dim hote = NomServeur.Split("/"c)(0).Split(":"c)
@@ -72,46 +72,6 @@ Public Class AdminModelTests
         Sql("insert into mod_cb values(@p0,1,@p1,@p2,@p3,@p4,@p5,@p6,@p7,10,5,2,3,15,@p8,@p9,@p10,@p11,@p12,@p13,@p14)",
             id, codif, tPap, oPap, lignes, cols, larg, ht, positions(0), positions(1), positions(2), positions(3), positions(4), positions(5), positions(6))
     End Sub
-
-    ''' <summary>Runs action while a timer answers, in turn, each modal form that opens (one answer each).</summary>
-    Private Shared Sub Repondre(action As Action, ParamArray reponses As Action(Of Form)())
-        Dim n = 0
-        Dim vus As New List(Of Form)
-        Dim t As New Timer With {.Interval = 50}
-        AddHandler t.Tick, Sub()
-                               ' The newest one: a window still loading may already count as shown under the box it opens.
-                               Dim f As Form = Nothing
-                               For Each g As Form In Application.OpenForms
-                                   If g.Modal AndAlso g.Visible AndAlso Not vus.Contains(g) Then f = g
-                               Next
-                               If f Is Nothing Then Exit Sub
-                               vus.Add(f)
-                               n += 1
-                               ' A form no answer was planned for is closed (and fails the test below).
-                               If n <= reponses.Length Then reponses(n - 1)(f) Else f.Close()
-                           End Sub
-        t.Start()
-        Try
-            action()
-        Finally
-            t.Stop()
-            t.Dispose()
-        End Try
-        Assert.Equal(reponses.Length, n)
-    End Sub
-
-    ''' <summary>Answers a Message box after reading its text.</summary>
-    Private Shared Function Lire(textes As List(Of String)) As Action(Of Form)
-        Return Sub(f As Form)
-                   textes.Add(f.Controls.Find("lblTexte", True)(0).Text)
-                   Ui.Click(f, "CmdOK")
-               End Sub
-    End Function
-
-    ''' <summary>Answers the yes/no Dialogue (button 0 yes, 1 no).</summary>
-    Private Shared Function Repondre(oui As Boolean) As Action(Of Form)
-        Return Sub(f As Form) Ui.Click(f, If(oui, "CmdOuiNon0", "CmdOuiNon1"))
-    End Function
 
     Private Sub OuvrirModelesCB()
         frm.TlbPrincipale.Items(8).PerformClick()
@@ -213,7 +173,7 @@ Public Class AdminModelTests
         Modele("ETIQ B", 1, 1, 0, 8, 3, 63.5D, 33.9D)
         OuvrirModelesCB()
         Choisir(frm.LstvCB, 1)
-        Repondre(Sub() frm._TlbCB_Button5.PerformClick(), Repondre(True))
+        Ui.Answer(Ui.Reply("CmdOuiNon0"), Sub() frm._TlbCB_Button5.PerformClick())
         Assert.Equal({"ETIQ A"}, Lignes("select id_modcb from mod_cb").Select(Function(r) r(0)))
         Assert.Equal(1, frm.LstvCB.Items.Count)
         Assert.Equal("ETIQ A", frm.TxtCB0.Text)
@@ -265,13 +225,12 @@ Public Class AdminModelTests
         Modele("ETIQ A", 1, 1, 0, 7, 3, 63.5D, 33.9D)
         OuvrirModelesCB()
         Dim bmp As Bitmap = Nothing, titre = "", titrePap = "", taille As Size, feuille As Bitmap = Nothing
-        Repondre(Sub() frm._TlbCB_Button7.PerformClick(),
-                 Sub(f As Form)
-                     Dim ctl = CType(f, FrmCBAperCodeBarres).CtlCB
-                     titre = f.Text
-                     bmp = Ecran(ctl)
-                     f.Close()
-                 End Sub,
+        Ui.Answer(Sub(f As Form)
+                      Dim ctl = CType(f, FrmCBAperCodeBarres).CtlCB
+                      titre = f.Text
+                      bmp = Ecran(ctl)
+                      f.Close()
+                  End Sub, Sub() frm._TlbCB_Button7.PerformClick(),
                  Sub(f As Form)
                      titrePap = f.Text
                      Dim pap = f.Controls.Find("PictPapier", True)(0)
@@ -340,12 +299,11 @@ Public Class AdminModelTests
         ' The file is picked with the "..." button: its open dialog, file name typed, Open.
         Dim fichier = Path.Combine(Path.GetTempPath(), "devis.rpt")
         File.WriteAllText(fichier, "")
-        Repondre(Sub() frm.CmdModImp.PerformClick(),
-                 Sub(f As Form)
-                     Dim nom = Tous(f).OfType(Of ComboBox).First(Function(c) c.GetType() Is GetType(ComboBox) And c.DropDownStyle = ComboBoxStyle.DropDown)
-                     nom.Text = fichier
-                     Tous(f).OfType(Of Button).First(Function(b) b.Text = "Open").PerformClick()
-                 End Sub)
+        Ui.Answer(Sub(f As Form)
+                      Dim nom = Tous(f).OfType(Of ComboBox).First(Function(c) c.GetType() Is GetType(ComboBox) And c.DropDownStyle = ComboBoxStyle.DropDown)
+                      nom.Text = fichier
+                      Tous(f).OfType(Of Button).First(Function(b) b.Text = "Open").PerformClick()
+                  End Sub, Sub() frm.CmdModImp.PerformClick())
         Assert.Equal(fichier, frm.TxtModImp1.Text)
         frm.RdbModImp1.Checked = True
         frm.CmdVA0.PerformClick()
@@ -377,7 +335,7 @@ Public Class AdminModelTests
         Sql("insert into modeles_imp values('Bon A','bon_a.rpt',3),('Bon C','bon_c.rpt',3)")
         OuvrirModelesImp()
         frm.TrvModImp.SelectedNode = Noeud("Bon A")
-        Repondre(Sub() frm._TlbModeles_Button5.PerformClick(), Repondre(True))
+        Ui.Answer(Ui.Reply("CmdOuiNon0"), Sub() frm._TlbModeles_Button5.PerformClick())
         Assert.Equal({"Bon C"}, Lignes("select modele from modeles_imp").Select(Function(r) r(0)))
         Assert.Empty(frm.TrvModImp.Nodes.Find("Bon A", True))
         Assert.Equal("M1F1", frm.TrvModImp.SelectedNode.Name)
@@ -393,10 +351,10 @@ Public Class AdminModelTests
         frm._TlbCB_Button1.PerformClick()
         Saisir({"ETIQ", "1", "7", "trois", "10", "5", "35", "70", "2", "3", "15"}, 1, False, False, {2, 1, 0, 0, 0, 0, 0})
         Dim textes As New List(Of String)
-        Repondre(Sub() frm.CmdVA0.PerformClick(), Lire(textes))
+        Ui.Answer(Ui.Reply("CmdOK", textes), Sub() frm.CmdVA0.PerformClick())
         frm.TxtCB3.Text = "3"
         frm.ChkVoir4.Checked = True
-        Repondre(Sub() frm.CmdVA0.PerformClick(), Lire(textes))
+        Ui.Answer(Ui.Reply("CmdOK", textes), Sub() frm.CmdVA0.PerformClick())
         Assert.Equal({LireChaine(163), LireChaine(163)}, textes)
         Assert.Empty(Lignes("select * from mod_cb"))
         Assert.True(frm.CmdVA0.Visible And frm.FraCB0.Enabled)
@@ -412,10 +370,10 @@ Public Class AdminModelTests
         frm._TlbCB_Button1.PerformClick()
         Saisir({" etiq a ", "1", "2", "2", "10", "5", "35", "70", "2", "3", "15"}, 0, False, False, {2, 1, 0, 0, 0, 0, 0})
         Dim titre = ""
-        Repondre(Sub() frm.CmdVA0.PerformClick(), Sub(f As Form)
-                                                      titre = f.Text
-                                                      Ui.Click(f, "CmdOK")
-                                                  End Sub)
+        Ui.Answer(Sub(f As Form)
+                      titre = f.Text
+                      Ui.Click(f, "CmdOK")
+                  End Sub, Sub() frm.CmdVA0.PerformClick())
         Assert.Equal(LireChaine(3), titre)
         Assert.Equal(New Object() {7S, 63.5D}, Lignes("select nblignes, larg_etiq from mod_cb").Single())
         Assert.True(frm.CmdVA0.Visible)
@@ -430,9 +388,9 @@ Public Class AdminModelTests
     Public Sub DeleteModel_NoKeepsIt_LastOneGoneLeavesOnlyCreate()
         Modele("ETIQ A", 1, 1, 0, 7, 3, 63.5D, 33.9D)
         OuvrirModelesCB()
-        Repondre(Sub() frm._TlbCB_Button5.PerformClick(), Repondre(False))
+        Ui.Answer(Ui.Reply("CmdOuiNon1"), Sub() frm._TlbCB_Button5.PerformClick())
         Assert.Single(Lignes("select * from mod_cb"))
-        Repondre(Sub() frm._TlbCB_Button5.PerformClick(), Repondre(True))
+        Ui.Answer(Ui.Reply("CmdOuiNon0"), Sub() frm._TlbCB_Button5.PerformClick())
         Assert.Empty(Lignes("select * from mod_cb"))
         Assert.Equal(0, frm.LstvCB.Items.Count)
         Assert.Equal({"", ""}, {frm.TxtCB0.Text, frm.TxtCB7.Text})
@@ -452,14 +410,14 @@ Public Class AdminModelTests
             End Sub}
         messages.Clear()
         For i = 1 To nbMessages
-            reponses.Add(Lire(messages))
+            reponses.Add(Ui.Reply("CmdOK", messages))
         Next
         reponses.Add(Sub(f As Form)
                          t = f.Text
                          z = f.Controls.Find("PictPapier", True)(0).Size
                          f.Close()
                      End Sub)
-        Repondre(Sub() frm._TlbCB_Button7.PerformClick(), reponses.ToArray())
+        Ui.Answer(reponses(0), Sub() frm._TlbCB_Button7.PerformClick(), reponses.Skip(1).ToArray())
         titrePap = t
         taille = z
         Return etiq
@@ -532,10 +490,10 @@ Public Class AdminModelTests
         Dim textes As New List(Of String)
         frm.TxtModImp0.Text = "   "
         frm.TxtModImp1.Text = "a.rpt"
-        Repondre(Sub() frm.CmdVA0.PerformClick(), Lire(textes))
+        Ui.Answer(Ui.Reply("CmdOK", textes), Sub() frm.CmdVA0.PerformClick())
         frm.TxtModImp0.Text = "Inventaire"
         frm.TxtModImp1.Text = ""
-        Repondre(Sub() frm.CmdVA0.PerformClick(), Lire(textes))
+        Ui.Answer(Ui.Reply("CmdOK", textes), Sub() frm.CmdVA0.PerformClick())
         Assert.Equal({LireChaine(84), LireChaine(84)}, textes)
         Assert.Empty(Lignes("select * from modeles_imp"))
         Assert.True(frm.FraModImp.Enabled And frm.CmdVA0.Visible)
@@ -552,7 +510,7 @@ Public Class AdminModelTests
         Dim textes As New List(Of String)
         frm.TxtModImp0.Text = "Bon C"
         frm.TxtModImp1.Text = "x.rpt"
-        Repondre(Sub() frm.CmdVA0.PerformClick(), Lire(textes))
+        Ui.Answer(Ui.Reply("CmdOK", textes), Sub() frm.CmdVA0.PerformClick())
         frm.TxtModImp0.Text = "Bon D"
         frm.CmdVA0.PerformClick()
         Assert.Equal(New Object() {"Bon D", "x.rpt", 13D}, Lignes("select * from modeles_imp where modele='Bon D'").Single())
@@ -561,7 +519,7 @@ Public Class AdminModelTests
         frm.TrvModImp.SelectedNode = Noeud("Bon D")
         frm._TlbModeles_Button3.PerformClick()
         frm.TxtModImp0.Text = "Bon A"
-        Repondre(Sub() frm.CmdVA0.PerformClick(), Lire(textes))
+        Ui.Answer(Ui.Reply("CmdOK", textes), Sub() frm.CmdVA0.PerformClick())
         frm.TxtModImp0.Text = "Bon D"
         frm.TxtModImp1.Text = "y.rpt"
         frm.CmdVA0.PerformClick()
@@ -576,7 +534,7 @@ Public Class AdminModelTests
         Sql("insert into modeles_imp values('Bon A','bon_a.rpt',21)")
         OuvrirModelesImp()
         frm.TrvModImp.SelectedNode = Noeud("Bon A")
-        Repondre(Sub() frm._TlbModeles_Button5.PerformClick(), Repondre(False))
+        Ui.Answer(Ui.Reply("CmdOuiNon1"), Sub() frm._TlbModeles_Button5.PerformClick())
         frm._TlbModeles_Button3.PerformClick()
         frm.TxtModImp0.Text = "Autre"
         frm.RdbModImp1.Checked = True

@@ -87,16 +87,21 @@ Public Class DortaDorTests
     <Fact>
     Public Sub LireDate_ReturnsPickedDateAndTime()
         Dim dates = NouvellesDates()
-        Dim ok = Repondre(Sub(f)
-                              Picker(f, 1).Value = #3/20/2026 9:00:00 AM#
-                              Picker(f, 3).Value = #3/20/2026 4:45:00 PM#
-                          End Sub, "cmdVA", Function() dates.LireDate(0, "2026-03-15 10:30"))
+        Dim ok As Boolean
+        Ui.Answer(Sub(f)
+                      Picker(f, 1).Value = #3/20/2026 9:00:00 AM#
+                      Picker(f, 3).Value = #3/20/2026 4:45:00 PM#
+                      Ui.Click(f, "cmdVA")
+                  End Sub, Sub() ok = dates.LireDate(0, "2026-03-15 10:30"))
         Assert.True(ok)
         Assert.Equal(#3/20/2026#, dates.Date1.Date)
         Assert.Equal(New TimeSpan(16, 45, 0), dates.Heure.TimeOfDay)
         ' TypeLecture = 1 reads the date only; the time picker stays hidden and Heure is kept.
         Dim heureVisible = True
-        ok = Repondre(Sub(f) heureVisible = Picker(f, 3).Visible, "cmdVA", Function() dates.LireDate(1, "2026-04-02"))
+        Ui.Answer(Sub(f)
+                      heureVisible = Picker(f, 3).Visible
+                      Ui.Click(f, "cmdVA")
+                  End Sub, Sub() ok = dates.LireDate(1, "2026-04-02"))
         Assert.True(ok)
         Assert.False(heureVisible)
         Assert.Equal(#4/2/2026#, dates.Date1.Date)
@@ -107,7 +112,11 @@ Public Class DortaDorTests
     <Fact>
     Public Sub LirePlage_ReturnsPickedRange()
         Dim dates = NouvellesDates()
-        Dim ok = Repondre(Sub(f) Picker(f, 2).Value = #4/30/2026#, "cmdVA", Function() dates.LirePlage("2026-04-01", "2026-04-10"))
+        Dim ok As Boolean
+        Ui.Answer(Sub(f)
+                      Picker(f, 2).Value = #4/30/2026#
+                      Ui.Click(f, "cmdVA")
+                  End Sub, Sub() ok = dates.LirePlage("2026-04-01", "2026-04-10"))
         Assert.True(ok)
         Assert.Equal(#4/1/2026#, dates.Date1.Date)
         Assert.Equal(#4/30/2026#, dates.Date2.Date)
@@ -119,7 +128,11 @@ Public Class DortaDorTests
         Dim dates = NouvellesDates()
         dates.Date1 = #5/6/2026#
         Dim montre As Date
-        Dim ok = Repondre(Sub(f) montre = Picker(f, 1).Value, "cmdVA", Function() dates.LireDate(1, "pas une date"))
+        Dim ok As Boolean
+        Ui.Answer(Sub(f)
+                      montre = Picker(f, 1).Value
+                      Ui.Click(f, "cmdVA")
+                  End Sub, Sub() ok = dates.LireDate(1, "pas une date"))
         Assert.True(ok)
         Assert.Equal(#5/6/2026#, montre.Date)
         Assert.Equal(#5/6/2026#, dates.Date1.Date)
@@ -136,9 +149,14 @@ Public Class DortaDorTests
                           Picker(f, 1).Value = #1/1/2027#
                           Picker(f, 2).Value = #1/2/2027#
                           Picker(f, 3).Value = #1/1/2027 11:00:00 PM#
+                          Ui.Click(f, "CmdAN")
                       End Sub
-        Assert.False(Repondre(changer, "CmdAN", Function() dates.LireDate(0, "2026-07-01 12:00")))
-        Assert.False(Repondre(changer, "CmdAN", Function() dates.LirePlage("2026-07-01", "2026-07-31")))
+        Dim ok = True
+        Ui.Answer(changer, Sub() ok = dates.LireDate(0, "2026-07-01 12:00"))
+        Assert.False(ok)
+        ok = True
+        Ui.Answer(changer, Sub() ok = dates.LirePlage("2026-07-01", "2026-07-31"))
+        Assert.False(ok)
         Assert.Equal(#5/6/2026#, dates.Date1)
         Assert.Equal(#5/9/2026#, dates.Date2)
         Assert.Equal(#5/6/2026 8:15:00 AM#, dates.Heure)
@@ -148,7 +166,11 @@ Public Class DortaDorTests
     <Fact>
     Public Sub LirePlage_EndBeforeStartIsRaisedToStart()
         Dim dates = NouvellesDates()
-        Dim ok = Repondre(Sub(f) Picker(f, 2).Value = #3/10/2026#, "cmdVA", Function() dates.LirePlage("2026-03-15", "2026-03-20"))
+        Dim ok As Boolean
+        Ui.Answer(Sub(f)
+                      Picker(f, 2).Value = #3/10/2026#
+                      Ui.Click(f, "cmdVA")
+                  End Sub, Sub() ok = dates.LirePlage("2026-03-15", "2026-03-20"))
         Assert.True(ok)
         Assert.Equal(#3/15/2026#, dates.Date1.Date)
         Assert.Equal(#3/15/2026#, dates.Date2.Date)
@@ -176,16 +198,6 @@ Public Class DortaDorTests
         dates.AffichageDesHeures = "HH:mm:ss"
         dates.Caption = "Date"
         Return dates
-    End Function
-
-    ' Opens a date dialog with lire, lets answer act on its pickers, then clicks the button named bouton.
-    Private Shared Function Repondre(answer As Action(Of Form), bouton As String, lire As Func(Of Boolean)) As Boolean
-        Dim ok As Boolean
-        Ui.Answer(Sub(f)
-                      answer(f)
-                      Ui.Click(f, bouton)
-                  End Sub, Sub() ok = lire())
-        Return ok
     End Function
 
     Private Shared Function Picker(f As Form, i As Integer) As DateTimePicker

@@ -41,51 +41,6 @@ Public Class EnvironnementTests
         Return r
     End Function
 
-    ''' <summary>Runs action while a timer answers the modal form of type T that it opens.</summary>
-    Private Shared Sub Repondre(Of T As Form)(answer As Action(Of T), action As Action)
-        Repondre(GetType(T).Name, Sub(f) answer(CType(f, T)), action)
-    End Sub
-
-    ''' <summary>Runs action while a timer answers the form of class nom that it opens.</summary>
-    Private Shared Sub Repondre(nom As String, answer As Action(Of Form), action As Action)
-        Dim vu As New List(Of Form)
-        For Each fo As Form In Application.OpenForms
-            vu.Add(fo)
-        Next
-        Dim tm As New Timer With {.Interval = 50}
-        AddHandler tm.Tick, Sub()
-                                For Each fo As Form In Application.OpenForms
-                                    If fo.GetType().Name = nom AndAlso fo.Visible AndAlso Not vu.Contains(fo) Then
-                                        tm.Stop()
-                                        answer(fo)
-                                        Exit For
-                                    End If
-                                Next
-                            End Sub
-        tm.Start()
-        Try
-            action()
-        Finally
-            tm.Stop()
-            tm.Dispose()
-        End Try
-    End Sub
-
-    ''' <summary>Runs action and returns the text of the message box it shows (closed with its OK button).</summary>
-    Private Shared Function MessageDe(action As Action) As String
-        Dim texte As String = Nothing
-        Repondre("FrmMessageRes", Sub(m)
-                                      texte = m.Controls.Find("TxtMessage", True)(0).Text
-                                      Ui.Click(m, "CmdOK")
-                                  End Sub, action)
-        Return texte
-    End Function
-
-    ''' <summary>Runs action answering its yes/no dialogue with yes.</summary>
-    Private Shared Sub Oui(action As Action)
-        Repondre("FrmDialogueRes", Sub(d) Ui.Click(d, "cmdVA"), action)
-    End Sub
-
     ''' <summary>A user's double-click on a control.</summary>
     Private Shared Sub DoubleCliquer(c As Control)
         GetType(Control).GetMethod("OnDoubleClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
@@ -98,13 +53,13 @@ Public Class EnvironnementTests
         Try
             Dim item = p.LstvParam.Items(cle)
             item.Focused = True
-            Repondre(Of T)(Sub(f)
-                               Try
-                                   dialog(f)
-                               Finally
-                                   f.Close()
-                               End Try
-                           End Sub, Sub() DoubleCliquer(p.LstvParam))
+            Ui.Answer(Sub(f)
+                          Try
+                              dialog(CType(f, T))
+                          Finally
+                              f.Close()
+                          End Try
+                      End Sub, Sub() DoubleCliquer(p.LstvParam))
         Finally
             p.Close()
         End Try
@@ -267,12 +222,12 @@ Public Class EnvironnementTests
         Dim t = Tiers()
         Try
             NouveauTiers(t, "FOUR11", "Fournisseur onze")
-            Repondre(Of FrmEditionLigne)(Sub(e)
-                                             e.TxtTaches44.Text = "Durand"
-                                             e.TxtTaches45.Text = "Paul"
-                                             e.TxtTaches50.Text = "paul@example.org"
-                                             e.CmdVA0.PerformClick()
-                                         End Sub, Sub() t.TlbContacts.Items(0).PerformClick())
+            Ui.Answer(Sub(e As FrmEditionLigne)
+                          e.TxtTaches44.Text = "Durand"
+                          e.TxtTaches45.Text = "Paul"
+                          e.TxtTaches50.Text = "paul@example.org"
+                          e.CmdVA0.PerformClick()
+                      End Sub, Sub() t.TlbContacts.Items(0).PerformClick())
             Assert.Equal("Paul|paul@example.org", Base.Valeur("select prenom_ct || '|' || email from contacts where id_tiers = @p0 and nom_ct = @p1", "FOUR11", "Durand"))
             Assert.Equal("Durand", t.C1FGContacts.Item(t.C1FGContacts.Rows.Count - 1, 0))
         Finally
@@ -287,13 +242,13 @@ Public Class EnvironnementTests
         Dim t = Tiers()
         Try
             NouveauTiers(t, "FOUR12", "Fournisseur douze")
-            Repondre(Of FrmMetiersTiers)(Sub(m)
-                                             For Each it As ListViewItem In m.LstvMetiers.Items
-                                                 If it.Text = "MT12B" Then it.Focused = True
-                                             Next
-                                             m.CmdSelect0.PerformClick()
-                                             m.CmdVA0.PerformClick()
-                                         End Sub, Sub() t.TlbFct0_Button1.PerformClick())
+            Ui.Answer(Sub(m As FrmMetiersTiers)
+                          For Each it As ListViewItem In m.LstvMetiers.Items
+                              If it.Text = "MT12B" Then it.Focused = True
+                          Next
+                          m.CmdSelect0.PerformClick()
+                          m.CmdVA0.PerformClick()
+                      End Sub, Sub() t.TlbFct0_Button1.PerformClick())
             Assert.Equal(1L, Base.Valeur("select count(*) from metiers_de where id_tiers = @p0", "FOUR12"))
             Assert.Equal("MT12B", Base.Valeur("select id_mt from metiers_de where id_tiers = @p0", "FOUR12"))
         Finally
@@ -314,12 +269,12 @@ Public Class EnvironnementTests
         Dim t = Tiers()
         Try
             NouveauTiers(t, "FOUR13", "Fournisseur treize")
-            Repondre(Of FrmChoixGrille)(Sub(g)
-                                            ChoisirLigne(g.C1FGPGene, "P13")
-                                            g.__TlbFonctions_1_Button1.PerformClick()
-                                            g.C1FGPieces.Item(g.C1FGPieces.Rows.Count - 1, 2) = "12.5"
-                                            g.CmdVA0.PerformClick()
-                                        End Sub, Sub() t.TlbFct1_Button1.PerformClick())
+            Ui.Answer(Sub(g As FrmChoixGrille)
+                          ChoisirLigne(g.C1FGPGene, "P13")
+                          g.__TlbFonctions_1_Button1.PerformClick()
+                          g.C1FGPieces.Item(g.C1FGPieces.Rows.Count - 1, 2) = "12.5"
+                          g.CmdVA0.PerformClick()
+                      End Sub, Sub() t.TlbFct1_Button1.PerformClick())
             Assert.Equal(12.5D, Base.Valeur("select prix_cat from catalogues where id_tiers = @p0 and id_piece = @p1", "FOUR13", "P13"))
         Finally
             Fermer(t)
@@ -335,12 +290,12 @@ Public Class EnvironnementTests
         Dim d = Destinations()
         Try
             ChoisirLigne(d.C1FGDesti, "S9A")
-            Repondre(Of FrmChoixGrille)(Sub(g)
-                                            ChoisirLigne(g.C1FGPGene, "P9")
-                                            g.__TlbFonctions_1_Button1.PerformClick()
-                                            g.C1FGPieces.Item(g.C1FGPieces.Rows.Count - 1, 0) = "3"
-                                            g.CmdVA0.PerformClick()
-                                        End Sub, Sub() d.__TlbFonctions_1_Button1.PerformClick())
+            Ui.Answer(Sub(g As FrmChoixGrille)
+                          ChoisirLigne(g.C1FGPGene, "P9")
+                          g.__TlbFonctions_1_Button1.PerformClick()
+                          g.C1FGPieces.Item(g.C1FGPieces.Rows.Count - 1, 0) = "3"
+                          g.CmdVA0.PerformClick()
+                      End Sub, Sub() d.__TlbFonctions_1_Button1.PerformClick())
             Assert.Equal(3D, Base.Valeur("select qte from pieces_elem where id_elem = @p0 and id_piece = @p1", "S9A", "P9"))
             Assert.Equal("P9", d.C1FGPieces.Item(1, 0))
         Finally
@@ -367,18 +322,18 @@ Public Class EnvironnementTests
             t.ChkQualite.Checked = True
             t.CmdVA0.PerformClick()
             Dim note = ""
-            Repondre(Of FrmNotation)(Sub(n)
-                                         Try
-                                             Repondre(Of FrmEditNote)(Sub(e)
-                                                                          Dim r = e.C1FGNote.FindRow("QUAL", 1, 0, True, True, False)
-                                                                          e.C1FGNote.Item(r, 2) = "15"
-                                                                          Oui(Sub() e.CmdVa0.PerformClick())
-                                                                      End Sub, Sub() n.TlbNotation.Items(0).PerformClick())
-                                             note = n.TxtNote.Text
-                                         Finally
-                                             n.Close()
-                                         End Try
-                                     End Sub, Sub() t.TlbFct2_Button1.PerformClick())
+            Ui.Answer(Sub(n As FrmNotation)
+                          Try
+                              Ui.Answer(Sub(e As FrmEditNote)
+                                            Dim r = e.C1FGNote.FindRow("QUAL", 1, 0, True, True, False)
+                                            e.C1FGNote.Item(r, 2) = "15"
+                                            Ui.Answer(Ui.Reply("cmdVA"), Sub() e.CmdVa0.PerformClick())
+                                        End Sub, Sub() n.TlbNotation.Items(0).PerformClick())
+                              note = n.TxtNote.Text
+                          Finally
+                              n.Close()
+                          End Try
+                      End Sub, Sub() t.TlbFct2_Button1.PerformClick())
             Assert.Equal("40", note)
             Assert.Equal(30D, Base.Valeur("select note_audit from audits where id_tiers = @p0", "FOUR16"))
             Assert.Equal(40D, Base.Valeur("select points_tiers from tiers where id_tiers = @p0", "FOUR16"))
@@ -404,13 +359,13 @@ Public Class EnvironnementTests
             ChoisirLigne(c.C1FGCdes, "C17", 1)
             GetType(Control).GetMethod("OnMouseDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c.C1FGCdes, {New MouseEventArgs(MouseButtons.Right, 1, 5, 5, 0)})
             Dim nom = "", ville = "", piece = "", contact = ""
-            Repondre(Of frmInformationTiers)(Sub(i)
-                                                 nom = i.TxtTiers1.Text
-                                                 ville = i.TxtTiers4.Text
-                                                 piece = CStr(i.C1FGCat.Item(1, 0))
-                                                 contact = CStr(i.C1FGContacts.Item(1, 0))
-                                                 i.TlbTiers.Items(0).PerformClick()
-                                             End Sub, Sub() CType(c.ContextMenuStrip.Items(0), ToolStripMenuItem).PerformClick())
+            Ui.Answer(Sub(i As frmInformationTiers)
+                          nom = i.TxtTiers1.Text
+                          ville = i.TxtTiers4.Text
+                          piece = CStr(i.C1FGCat.Item(1, 0))
+                          contact = CStr(i.C1FGContacts.Item(1, 0))
+                          i.TlbTiers.Items(0).PerformClick()
+                      End Sub, Sub() CType(c.ContextMenuStrip.Items(0), ToolStripMenuItem).PerformClick())
             Assert.Equal("Fournisseur dix-sept|Lyon|P17|Leroy", String.Join("|", nom, ville, piece, contact))
         Finally
             Fermer(c)
@@ -428,10 +383,10 @@ Public Class EnvironnementTests
         Dim d = Destinations()
         Try
             ChoisirLigne(d.C1FGDesti, "S7B")
-            Repondre(Of FrmRechElem)(Sub(r)
-                                         ChoisirLigne(r.C1FGEquip, "S7C")
-                                         r.CmdVA0.PerformClick()
-                                     End Sub, Sub() d.TlbMenuElements.Items(8).PerformClick())
+            Ui.Answer(Sub(r As FrmRechElem)
+                          ChoisirLigne(r.C1FGEquip, "S7C")
+                          r.CmdVA0.PerformClick()
+                      End Sub, Sub() d.TlbMenuElements.Items(8).PerformClick())
             Assert.Equal("2|S7C|S7B|", Base.Valeur("select niv || '|' || pn1 || '|' || pn2 || '|' || coalesce(pn3, '') from elements where id_elem = @p0", "S7B"))
             Assert.Equal("3|S7C|S7B|S7D", Base.Valeur("select niv || '|' || pn1 || '|' || pn2 || '|' || pn3 from elements where id_elem = @p0", "S7D"))
         Finally
@@ -452,11 +407,11 @@ Public Class EnvironnementTests
         Dim d = Destinations()
         Try
             ChoisirLigne(d.C1FGDesti, "S8A")
-            Repondre(Of FrmLienFichier)(Sub(l)
-                                            l.TxtFI0.Text = "Notice"
-                                            l.TxtFI1.Text = doc
-                                            l.CmdVA0.PerformClick()
-                                        End Sub, Sub() d.TlbMaj.Items(0).PerformClick())
+            Ui.Answer(Sub(l As FrmLienFichier)
+                          l.TxtFI0.Text = "Notice"
+                          l.TxtFI1.Text = doc
+                          l.CmdVA0.PerformClick()
+                      End Sub, Sub() d.TlbMaj.Items(0).PerformClick())
             Assert.Equal(doc, Base.Valeur("select nom_fichier from fi_elem where id_elem = @p0 and tf_elem = @p1", "S8A", "Notice"))
             Assert.Equal("Notice", d.LstvFichiers.Items(0).Text)
             d.LstvFichiers.Items(0).Focused = True
@@ -529,13 +484,13 @@ Public Class EnvironnementTests
         Dim t = Tiers()
         Try
             ChoisirLigne(t.C1FGTiers, "FOUR14")
-            Dim texte = ""
-            Repondre(Of FrmGenereCatXML)(Sub(g)
-                                             g.chkMail.Checked = True
-                                             texte = MessageDe(Sub() g.CmdVA0.PerformClick())
-                                             If g.Visible Then g.Close()
-                                         End Sub, Sub() t.TlbFct1_Button2.PerformClick())
-            Assert.Equal(LireChaine(865), texte)
+            Dim textes As New List(Of String)
+            Ui.Answer(Sub(g As FrmGenereCatXML)
+                          g.chkMail.Checked = True
+                          Ui.Answer(Ui.Reply("CmdOK", textes), Sub() g.CmdVA0.PerformClick())
+                          If g.Visible Then g.Close()
+                      End Sub, Sub() t.TlbFct1_Button2.PerformClick())
+            Assert.Equal({LireChaine(865)}, textes)
             Dim xml = File.ReadAllText(Path.Combine(Base.Dossier, "FOUR14.xml"))
             Assert.Contains("<ref_tiers>REF14</ref_tiers>", xml)
             Assert.Contains("<emailemetteur>ads@example.org</emailemetteur>", xml)
@@ -574,15 +529,15 @@ Public Class EnvironnementTests
         Try
             ChoisirLigne(t.C1FGTiers, "FOUR15")
             Dim catalogue = 0
-            Repondre(Of FrmLienFichier)(Sub(l) l.CmdVA0.PerformClick(),
-                                        Sub() Repondre(Of fmrImportCatXML)(Sub(i)
-                                                                               i.chkCrea.Checked = True
-                                                                               CliquerCellule(i.C1FGImport, 1, 0)
-                                                                               DoubleCliquer(i.C1FGImport)
-                                                                               i.TlbAjout_Button1.PerformClick()
-                                                                               catalogue = i.C1FGCat.Rows.Count - 1
-                                                                               i.TlbButton1.PerformClick()
-                                                                           End Sub, Sub() t.TlbFct1_Button3.PerformClick()))
+            Ui.Answer(Sub(l As FrmLienFichier) l.CmdVA0.PerformClick(), Sub() t.TlbFct1_Button3.PerformClick(),
+                      Sub(i As fmrImportCatXML)
+                          i.chkCrea.Checked = True
+                          CliquerCellule(i.C1FGImport, 1, 0)
+                          DoubleCliquer(i.C1FGImport)
+                          i.TlbAjout_Button1.PerformClick()
+                          catalogue = i.C1FGCat.Rows.Count - 1
+                          i.TlbButton1.PerformClick()
+                      End Sub)
             Assert.Equal(1, catalogue)
             Assert.Equal("REF15|4.25|8", Base.Valeur("select ref_tiers || '|' || prix_cat || '|' || delai from catalogues where id_tiers = @p0 and id_piece = @p1", "FOUR15", "P15"))
             Assert.Equal("Ressort", Base.Valeur("select des_piece from pieces where id_piece = @p0", "P15"))
@@ -593,51 +548,27 @@ Public Class EnvironnementTests
     End Sub
 
 
-    ''' <summary>Runs action answering every message box it shows with OK; returns their texts in order.</summary>
-    Private Shared Function MessagesDe(action As Action) As List(Of String)
-        Dim textes As New List(Of String)
-        Dim vus As New List(Of Form)
-        Dim tm As New Timer With {.Interval = 50}
-        AddHandler tm.Tick, Sub()
-                                For Each fo As Form In Application.OpenForms
-                                    If fo.GetType().Name = "FrmMessageRes" AndAlso fo.Visible AndAlso Not vus.Contains(fo) Then
-                                        vus.Add(fo)
-                                        textes.Add(fo.Controls.Find("TxtMessage", True)(0).Text)
-                                        Ui.Click(fo, "CmdOK")
-                                        Exit For
-                                    End If
-                                Next
-                            End Sub
-        tm.Start()
-        Try
-            action()
-        Finally
-            tm.Stop()
-            tm.Dispose()
-        End Try
-        Return textes
-    End Function
 
     ' S3 rules (currencies): a renamed currency is carried over to the catalogue lines priced in it; the program's own currency cannot be deleted (message 73); deleting another currency deletes its catalogue lines.
     <Fact>
     Public Sub S3_CurrencyRenameAndDeleteRules()
         Base.Valeur("insert into devises values ('USD', 1.1)")
         Base.Valeur("insert into catalogues (id_tiers, id_piece, prix_cat, devise) values ('FOURD', 'PD', 3, 'USD')")
-        Dim refus As List(Of String) = Nothing
+        Dim refus As New List(Of String)
         Parametre(Of FrmDElem)("P5", Sub(d)
                                          d.LstDElem.SelectedItem = "USD"
                                          d.TlbDElem.Items(2).PerformClick()
                                          d.TxtDElem5.Text = "usx"
                                          d.CmdVA0.PerformClick()
                                          d.LstDElem.SelectedItem = vgDevise
-                                         refus = MessagesDe(Sub() Oui(Sub() d.TlbDElem.Items(4).PerformClick()))
+                                         Ui.Answer(Ui.Reply("cmdVA"), Sub() d.TlbDElem.Items(4).PerformClick(), Ui.Reply("CmdOK", refus))
                                      End Sub)
         Assert.Equal({LireChaine(73)}, refus)
         Assert.NotNull(Base.Valeur("select id_devise from devises where id_devise = @p0", vgDevise))
         Assert.Equal("USX", Base.Valeur("select devise from catalogues where id_tiers = 'FOURD'"))
         Parametre(Of FrmDElem)("P5", Sub(d)
                                          d.LstDElem.SelectedItem = "USX"
-                                         Oui(Sub() d.TlbDElem.Items(4).PerformClick())
+                                         Ui.Answer(Ui.Reply("cmdVA"), Sub() d.TlbDElem.Items(4).PerformClick())
                                      End Sub)
         Assert.Null(Base.Valeur("select id_devise from devises where id_devise = 'USX'"))
         Assert.Null(Base.Valeur("select id_piece from catalogues where id_tiers = 'FOURD'"))
@@ -659,7 +590,7 @@ Public Class EnvironnementTests
         Base.Valeur("update pieces set id_freq = 'TRIMESTRE' where id_piece = 'PF'")
         Parametre(Of FrmDElem)("P8", Sub(d)
                                          d.LstDElem.SelectedItem = "TRIMESTRE"
-                                         Oui(Sub() d.TlbDElem.Items(4).PerformClick())
+                                         Ui.Answer(Ui.Reply("cmdVA"), Sub() d.TlbDElem.Items(4).PerformClick())
                                      End Sub)
         Assert.Null(Base.Valeur("select id_freq from frequences where id_freq = 'TRIMESTRE'"))
         Assert.Null(Base.Valeur("select id_freq from pieces where id_piece = 'PF'"))
@@ -669,13 +600,13 @@ Public Class EnvironnementTests
     ' S3 error path (rating criteria): a bonus threshold with points that are not a number gives message 26 and saves nothing.
     <Fact>
     Public Sub S3_RatingCriterionWithNonNumericBonusIsRefused()
-        Dim textes As List(Of String) = Nothing
+        Dim textes As New List(Of String)
         Parametre(Of FrmDElem)("P27", Sub(d)
                                           d.TlbDElem.Items(0).PerformClick()
                                           d.TxtDElem40.Text = "delai"
                                           d.TxtDElem16.Text = "12"
                                           d.TxtDElem17.Text = "dix"
-                                          textes = MessagesDe(Sub() d.CmdVA0.PerformClick())
+                                          Ui.Answer(Ui.Reply("CmdOK", textes), Sub() d.CmdVA0.PerformClick())
                                       End Sub)
         Assert.Equal({LireChaine(26)}, textes)
         Assert.Null(Base.Valeur("select id_matiere from matieres where id_matiere = 'DELAI'"))
@@ -697,7 +628,7 @@ Public Class EnvironnementTests
             Assert.Equal("R6Z|R6B|2", Base.Valeur("select pn1 || '|' || pn2 || '|' || niv from elements where id_elem = 'R6B'"))
             Assert.Equal("R6Z", Base.Valeur("select element from mvts_pieces where id_piece = 'P6'"))
             ChoisirLigne(d.C1FGDesti, "R6Z")
-            Oui(Sub() d.TlbMenuElements.Items(6).PerformClick())
+            Ui.Answer(Ui.Reply("cmdVA"), Sub() d.TlbMenuElements.Items(6).PerformClick())
             Assert.Equal(0L, Base.Valeur("select count(*) from elements where id_elem in ('R6A', 'R6Z', 'R6B')"))
         Finally
             Fermer(d)
@@ -715,7 +646,8 @@ Public Class EnvironnementTests
             d.TlbMenuElements.Items(0).PerformClick()
             d.TxtChEquip0.Text = "D6B"
             d.TxtChEquip9.Text = "SEC6"
-            Dim textes = MessagesDe(Sub() d.CmdVA0.PerformClick())
+            Dim textes As New List(Of String)
+            Ui.Answer(Ui.Reply("CmdOK", textes), Sub() d.CmdVA0.PerformClick(), Ui.Reply("CmdOK", textes))
             Assert.Equal({LireChaine(855), LireChaine(26)}, textes)
             Assert.Null(Base.Valeur("select id_elem from elements where id_elem = 'D6B'"))
         Finally
@@ -731,11 +663,11 @@ Public Class EnvironnementTests
         Dim d = Destinations()
         Try
             ChoisirLigne(d.C1FGDesti, "M7A")
-            Dim textes As List(Of String) = Nothing
-            Repondre(Of FrmRechElem)(Sub(r)
-                                         ChoisirLigne(r.C1FGEquip, "M7B")
-                                         r.CmdVA0.PerformClick()
-                                     End Sub, Sub() textes = MessagesDe(Sub() d.TlbMenuElements.Items(8).PerformClick()))
+            Dim textes As New List(Of String)
+            Ui.Answer(Sub(r As FrmRechElem)
+                          ChoisirLigne(r.C1FGEquip, "M7B")
+                          r.CmdVA0.PerformClick()
+                      End Sub, Sub() d.TlbMenuElements.Items(8).PerformClick(), Ui.Reply("CmdOK", textes))
             Assert.Equal({LireChaine(609)}, textes)
             Assert.Equal("1|M7A|", Base.Valeur("select niv || '|' || pn1 || '|' || coalesce(pn2, '') from elements where id_elem = 'M7A'"))
         Finally
@@ -765,7 +697,7 @@ Public Class EnvironnementTests
             t.CmdVA0.PerformClick()
             Assert.Null(Base.Valeur("select nom_fab from pieces where id_piece = 'PM10'"))
             Base.Valeur("update pieces set nom_fab = 'FAB11' where id_piece = 'PM10'")
-            Oui(Sub() t.TlbTiers.Items(4).PerformClick())
+            Ui.Answer(Ui.Reply("cmdVA"), Sub() t.TlbTiers.Items(4).PerformClick())
             Assert.Null(Base.Valeur("select id_tiers from tiers where id_tiers = 'FAB11'"))
             Assert.Null(Base.Valeur("select nom_fab from pieces where id_piece = 'PM10'"))
         Finally
@@ -782,7 +714,8 @@ Public Class EnvironnementTests
             t.TxtTiers0.Text = "FOUR16B"
             t.ChkQualite.Checked = False
             t.CmdVA0.PerformClick()
-            Dim textes = MessagesDe(Sub() t.TlbFct2_Button1.PerformClick())
+            Dim textes As New List(Of String)
+            Ui.Answer(Ui.Reply("CmdOK", textes), Sub() t.TlbFct2_Button1.PerformClick())
             Assert.Equal({LireChaine(799)}, textes)
             Assert.Null(Ouverte(Of FrmNotation)())
         Finally
@@ -816,12 +749,12 @@ Public Class EnvironnementTests
         Dim t = Tiers()
         Try
             NouveauTiers(t, "FOUR13B", "Fournisseur treize bis")
-            Repondre(Of FrmChoixGrille)(Sub(g)
-                                            ChoisirLigne(g.C1FGPGene, "P13B")
-                                            g.__TlbFonctions_1_Button1.PerformClick()
-                                            g.__TlbFonctions_1_Button1.PerformClick()
-                                            g.CmdVA0.PerformClick()
-                                        End Sub, Sub() t.TlbFct1_Button1.PerformClick())
+            Ui.Answer(Sub(g As FrmChoixGrille)
+                          ChoisirLigne(g.C1FGPGene, "P13B")
+                          g.__TlbFonctions_1_Button1.PerformClick()
+                          g.__TlbFonctions_1_Button1.PerformClick()
+                          g.CmdVA0.PerformClick()
+                      End Sub, Sub() t.TlbFct1_Button1.PerformClick())
             Assert.Equal(1L, Base.Valeur("select count(*) from catalogues where id_tiers = 'FOUR13B'"))
         Finally
             Fermer(t)
@@ -837,14 +770,14 @@ Public Class EnvironnementTests
         Try
             ChoisirLigne(t.C1FGTiers, "FOUR15B")
             Dim reste = 0
-            Repondre(Of FrmLienFichier)(Sub(l) l.CmdVA0.PerformClick(),
-                                        Sub() Repondre(Of fmrImportCatXML)(Sub(i)
-                                                                               CliquerCellule(i.C1FGImport, 1, 0)
-                                                                               DoubleCliquer(i.C1FGImport)
-                                                                               i.TlbAjout_Button1.PerformClick()
-                                                                               reste = i.C1FGImport.Rows.Count - 1
-                                                                               i.TlbButton1.PerformClick()
-                                                                           End Sub, Sub() t.TlbFct1_Button3.PerformClick()))
+            Ui.Answer(Sub(l As FrmLienFichier) l.CmdVA0.PerformClick(), Sub() t.TlbFct1_Button3.PerformClick(),
+                      Sub(i As fmrImportCatXML)
+                          CliquerCellule(i.C1FGImport, 1, 0)
+                          DoubleCliquer(i.C1FGImport)
+                          i.TlbAjout_Button1.PerformClick()
+                          reste = i.C1FGImport.Rows.Count - 1
+                          i.TlbButton1.PerformClick()
+                      End Sub)
             Assert.Equal(1, reste)
             Assert.Null(Base.Valeur("select id_piece from catalogues where id_tiers = 'FOUR15B'"))
             Assert.Null(Base.Valeur("select id_piece from pieces where id_piece = 'P15X'"))
@@ -872,12 +805,12 @@ Public Class EnvironnementTests
         Equipement("S9W", 1, "S9W")
         Dim p = Pieces("P9W")
         Try
-            Repondre(Of FrmChoixGrille)(Sub(g)
-                                            ChoisirLigne(g.C1FGEquip, "S9W")
-                                            g.__TlbFonctions_1_Button1.PerformClick()
-                                            g.C1FGPiEquip.Item(1, 1) = "2"
-                                            g.CmdVA0.PerformClick()
-                                        End Sub, Sub() p.TlbFct2_Button1.PerformClick())
+            Ui.Answer(Sub(g As FrmChoixGrille)
+                          ChoisirLigne(g.C1FGEquip, "S9W")
+                          g.__TlbFonctions_1_Button1.PerformClick()
+                          g.C1FGPiEquip.Item(1, 1) = "2"
+                          g.CmdVA0.PerformClick()
+                      End Sub, Sub() p.TlbFct2_Button1.PerformClick())
             Assert.Equal(2D, Base.Valeur("select qte from pieces_elem where id_piece = 'P9W' and id_elem = 'S9W'"))
         Finally
             Fermer(p)
@@ -891,12 +824,12 @@ Public Class EnvironnementTests
         Base.Valeur("insert into tiers (id_tiers, nom_tiers, suiviq, fourni, fabri, transport, points_tiers) values ('FOUR13S', 'Treize S', 0, 1, 0, 0, 10)")
         Dim p = Pieces("P13S")
         Try
-            Repondre(Of FrmChoixGrille)(Sub(g)
-                                            ChoisirLigne(g.C1FGFourni, "FOUR13S")
-                                            g.__TlbFonctions_1_Button1.PerformClick()
-                                            g.C1FGFoConnus.Item(1, 1) = "6.5"
-                                            g.CmdVA0.PerformClick()
-                                        End Sub, Sub() p.TlbFct1_Button1.PerformClick())
+            Ui.Answer(Sub(g As FrmChoixGrille)
+                          ChoisirLigne(g.C1FGFourni, "FOUR13S")
+                          g.__TlbFonctions_1_Button1.PerformClick()
+                          g.C1FGFoConnus.Item(1, 1) = "6.5"
+                          g.CmdVA0.PerformClick()
+                      End Sub, Sub() p.TlbFct1_Button1.PerformClick())
             Assert.Equal("6.5|" & vgDevise, Base.Valeur("select prix_cat || '|' || devise from catalogues where id_piece = 'P13S' and id_tiers = 'FOUR13S'"))
         Finally
             Fermer(p)
@@ -914,11 +847,11 @@ Public Class EnvironnementTests
         Try
             ChoisirLigne(t.C1FGTiers, "FOUR16P")
             File.Delete("Impressions.txt")
-            Repondre(Of FrmNotation)(Sub(n)
-                                         n.TlbNotation.Items(6).PerformClick()
-                                         Oui(Sub() n.TlbNotation.Items(4).PerformClick())
-                                         n.Close()
-                                     End Sub, Sub() t.TlbFct2_Button1.PerformClick())
+            Ui.Answer(Sub(n As FrmNotation)
+                          n.TlbNotation.Items(6).PerformClick()
+                          Ui.Answer(Ui.Reply("cmdVA"), Sub() n.TlbNotation.Items(4).PerformClick())
+                          n.Close()
+                      End Sub, Sub() t.TlbFct2_Button1.PerformClick())
             Dim ligne = File.ReadAllLines("Impressions.txt").Last()
             Assert.StartsWith("IdFonction=5" & vbTab, ligne)
             Assert.Contains("ParamCourt=({audits.id_tiers}=""FOUR16P"" AND {audits.dh_audit}=date(""2026,03,04""))", ligne)
@@ -939,7 +872,7 @@ Public Class EnvironnementTests
         Base.Valeur("update pieces set id_grfp = 'GRD', id_fp = 'FD1' where id_piece = 'PD4'")
         Parametre(Of FrmDArboElem)("P6", Sub(a)
                                              a.TRVDArbo.SelectedNode = a.TRVDArbo.Nodes.Find("K2K1GRDFD1", True)(0)
-                                             Oui(Sub() a.TlbDElem.Items(6).PerformClick())
+                                             Ui.Answer(Ui.Reply("cmdVA"), Sub() a.TlbDElem.Items(6).PerformClick())
                                          End Sub)
         Assert.Null(Base.Valeur("select id_fp from fpieces where id_grfp = 'GRD'"))
         Assert.Equal("GRD", Base.Valeur("select id_grfp from grf_pieces where id_grfp = 'GRD'"))
@@ -957,13 +890,13 @@ Public Class EnvironnementTests
         Try
             ChoisirLigne(t.C1FGTiers, "FOUR11B")
             ChoisirLigne(t.C1FGContacts, "Martin")
-            Repondre(Of FrmEditionLigne)(Sub(e)
-                                             e.TxtTaches44.Text = "Moreau"
-                                             e.CmdVA0.PerformClick()
-                                         End Sub, Sub() t.TlbContacts.Items(2).PerformClick())
+            Ui.Answer(Sub(e As FrmEditionLigne)
+                          e.TxtTaches44.Text = "Moreau"
+                          e.CmdVA0.PerformClick()
+                      End Sub, Sub() t.TlbContacts.Items(2).PerformClick())
             Assert.Equal("Luc", Base.Valeur("select prenom_ct from contacts where id_tiers = 'FOUR11B' and nom_ct = 'Moreau'"))
             Assert.Equal(1L, Base.Valeur("select count(*) from contacts where id_tiers = 'FOUR11B'"))
-            Oui(Sub() t.TlbContacts.Items(4).PerformClick())
+            Ui.Answer(Ui.Reply("cmdVA"), Sub() t.TlbContacts.Items(4).PerformClick())
             Assert.Equal(0L, Base.Valeur("select count(*) from contacts where id_tiers = 'FOUR11B'"))
             Assert.Equal(1, t.C1FGContacts.Rows.Count)
         Finally
@@ -981,11 +914,11 @@ Public Class EnvironnementTests
         Dim t = Tiers()
         Try
             ChoisirLigne(t.C1FGTiers, "FOUR12B")
-            Repondre(Of FrmMetiersTiers)(Sub(m)
-                                             m.LstvChoisi.Items(0).Focused = True
-                                             m.CmdSelect1.PerformClick()
-                                             m.CmdVA0.PerformClick()
-                                         End Sub, Sub() t.TlbFct0_Button1.PerformClick())
+            Ui.Answer(Sub(m As FrmMetiersTiers)
+                          m.LstvChoisi.Items(0).Focused = True
+                          m.CmdSelect1.PerformClick()
+                          m.CmdVA0.PerformClick()
+                      End Sub, Sub() t.TlbFct0_Button1.PerformClick())
             Assert.Equal(0L, Base.Valeur("select count(*) from metiers_de where id_tiers = 'FOUR12B'"))
         Finally
             Fermer(t)
@@ -1000,17 +933,17 @@ Public Class EnvironnementTests
         Dim t = Tiers()
         Try
             Dim trouves As New List(Of String)
-            Repondre(Of FrmChercheTiers)(Sub(c)
-                                             c.TxtChamp.Text = "renob"
-                                             c.RdbSup0.Checked = True
-                                             c.RdbFiltre3.Checked = True
-                                             Cliquer(c.RdbFiltre3)
-                                             For r = 1 To c.C1FGTiers.Rows.Count - 1
-                                                 trouves.Add(CStr(c.C1FGTiers.Item(r, 0)))
-                                             Next
-                                             c.C1FGTiers.Row = 1
-                                             c.CmdVA0.PerformClick()
-                                         End Sub, Sub() t.CmdChTiers.PerformClick())
+            Ui.Answer(Sub(c As FrmChercheTiers)
+                          c.TxtChamp.Text = "renob"
+                          c.RdbSup0.Checked = True
+                          c.RdbFiltre3.Checked = True
+                          Cliquer(c.RdbFiltre3)
+                          For r = 1 To c.C1FGTiers.Rows.Count - 1
+                              trouves.Add(CStr(c.C1FGTiers.Item(r, 0)))
+                          Next
+                          c.C1FGTiers.Row = 1
+                          c.CmdVA0.PerformClick()
+                      End Sub, Sub() t.CmdChTiers.PerformClick())
             Assert.Equal({"FOURGR"}, trouves)
             Assert.Equal("FOURGR", t.TxtTiers0.Text)
             Assert.Equal("Alpes", t.TxtTiers1.Text)

@@ -5,17 +5,53 @@ Imports System.Threading
 
 Public Module Ui
 
-    ''' <summary>Runs action while a timer answers the first modal form that opens with answer(form), once it shows (answered earlier, Mono leaves the other forms disabled).</summary>
-    Public Sub Answer(answer As Action(Of Form), action As Action)
+    ''' <summary>
+    ''' Runs action while a timer answers, in turn, each new modal form that shows (the newest first) with answer, then with
+    ''' each of more (Nothing: none expected). A form is answered once its Shown event has come (or a few ticks after it was
+    ''' seen, when it came before), so a DoEvents in its Load doesn't answer it half-loaded, and from its own queue, so a form
+    ''' an answer opens gets the next answer. Forms beyond the answers are left to an inner Answer; one still open after 20 s
+    ''' is closed, so a test cannot hang. A failed answer closes its form; it, a form closed so or an answer unused fails.
+    ''' </summary>
+    Public Sub Answer(answer As Action(Of Form), action As Action, ParamArray more() As Action(Of Form))
+        Dim reponses = {answer}.Concat(more).Where(Function(r) r IsNot Nothing).ToList()
+        Dim ouvertes = Function() Application.OpenForms.Cast(Of Form)().Where(Function(x) x.Modal AndAlso x.Visible).ToList()
+        ' Forms already shown, then those answered, are left alone while they stay visible.
+        Dim vus = ouvertes()
+        Dim attente As New Dictionary(Of Form, Integer), montrees As New HashSet(Of Form)
+        Dim n = 0, erreurs = "", fin = Now.AddSeconds(20)
         Dim t As New System.Windows.Forms.Timer With {.Interval = 50}
         AddHandler t.Tick, Sub()
-                               For Each f As Form In Application.OpenForms
-                                   If f.Modal AndAlso f.Visible Then
-                                       t.Stop()
-                                       answer(f)
-                                       Exit For
-                                   End If
-                               Next
+                               Dim visibles = ouvertes()
+                               vus.RemoveAll(Function(x) Not visibles.Contains(x))
+                               If Now > fin Then
+                                   For Each x In visibles.Except(vus)
+                                       erreurs &= "left open: " & x.Name & " | "
+                                       x.Close()
+                                   Next
+                                   Return
+                               End If
+                               If n >= reponses.Count Then Return
+                               Dim f = visibles.LastOrDefault(Function(x) Not vus.Contains(x))
+                               If f Is Nothing Then Return
+                               If Not attente.ContainsKey(f) Then
+                                   attente(f) = 0
+                                   AddHandler f.Shown, Sub() montrees.Add(f)
+                                   Return
+                               End If
+                               attente(f) += 1
+                               If Not montrees.Contains(f) AndAlso attente(f) < 6 Then Return
+                               attente.Remove(f)
+                               vus.Add(f)
+                               Dim r = reponses(n)
+                               n += 1
+                               f.BeginInvoke(New MethodInvoker(Sub()
+                                                                   Try
+                                                                       r(f)
+                                                                   Catch e As Exception
+                                                                       erreurs &= f.Name & ": " & e.ToString() & " | "
+                                                                       f.Close()
+                                                                   End Try
+                                                               End Sub))
                            End Sub
         t.Start()
         Try
@@ -24,7 +60,17 @@ Public Module Ui
             t.Stop()
             t.Dispose()
         End Try
+        Assert.Equal("", erreurs)
+        Assert.Equal(reponses.Count, n)
     End Sub
+
+    ''' <summary>An answer to a message box or yes/no question: notes its text in texts (when given), then clicks button.</summary>
+    Public Function Reply(button As String, Optional texts As List(Of String) = Nothing) As Action(Of Form)
+        Return Sub(f)
+                   texts?.Add(f.Controls.Find("TxtMessage", True).Concat(f.Controls.Find("lblTexte", True)).First().Text)
+                   Click(f, button)
+               End Sub
+    End Function
 
     ''' <summary>Clicks the button of the dialog named name.</summary>
     Public Sub Click(f As Form, name As String)
