@@ -7,22 +7,22 @@ Public Class BaseAchats
 
     Public Sub New()
         MyBase.New("adstocks_tests_achats")
-        Valeur("insert into tiers (id_tiers,id_devise,nom_tiers,delai,suiviq,fourni,v_remise,v_tva,email) values (@p0,'EUR',@p1,10,0,1,0,20,@p2)", "FOUR1", "Fournisseur un", "achats@four1.test")
+        Valeur("insert into tiers (id_tiers,id_devise,nom_tiers,delai,suiviq,fourni,v_remise,v_tva,email) values (@p0,@p3,@p1,@p4,@p5,@p6,@p5,@p7,@p2)", "FOUR1", "Fournisseur un", "achats@four1.test", "EUR", 10, 0, 1, 20)
         Valeur("insert into magasins values (@p0,null,@p1)", "M1", "Magasin un")
         Valeur("insert into ad_stockage values (@p0,@p1,@p2)", "M1", "A1", "Adresse un")
-        Valeur("insert into pieces (id_piece,des_piece,prix,qte_stock,gest_stock,politique,seuil,qt_achat,qt_da,qt_pcde,qt_cde,defmag,defadr,aveclot,immo) values (@p0,@p1,5,2,1,0,10,0,8,0,0,'M1','A1',0,1)", "P1", "Vis")
-        Valeur("insert into stock values (@p0,'M1','A1',2)", "P1")
+        Valeur("insert into pieces (id_piece,des_piece,prix,qte_stock,gest_stock,politique,seuil,qt_achat,qt_da,qt_pcde,qt_cde,defmag,defadr,aveclot,immo) values (@p0,@p1,@p2,@p3,@p4,@p5,@p6,@p5,@p7,@p5,@p5,@p8,@p9,@p5,@p4)", "P1", "Vis", 5, 2, 1, 0, 10, 8, "M1", "A1")
+        Valeur("insert into stock values (@p0,@p1,@p2,@p3)", "P1", "M1", "A1", 2)
     End Sub
 
     ''' <summary>Order n for FOUR1 dated today in state etat, with line 1 for a part of its own ("P" &amp; n):
     ''' qte ordered at 10, livre of it delivered; the part's quantities on order as the program keeps them.</summary>
     Public Sub Commande(n As String, etat As Integer, qte As Decimal, Optional livre As Decimal = 0)
-        Valeur("insert into pieces (id_piece,des_piece,prix,qte_stock,gest_stock,politique,seuil,qt_achat,qt_da,qt_pcde,qt_cde,defmag,defadr,aveclot,immo) values (@p0,@p1,10,@p2,1,0,0,0,0,@p3,@p4,'M1','A1',0,1)",
-               "P" & n, "Piece " & n, livre, If(etat = 0, qte, 0D), If(etat = 0 OrElse etat = 5, 0D, qte - livre))
-        Valeur("insert into commandes (n_cde,id_devise,id_tiers,dcde,dlivrdem,emetteur,priorite,etat_cde,mt_cde,remise,mtav_ded,frais_cde,v_tva,v_change,mt_fact,mt_paye,comm) values (@p0,'EUR','FOUR1',current_date,current_date,'ADS',0,@p1,@p2,0,0,0,0,1,0,0,'')",
-               n, CShort(etat), qte * 10)
-        Valeur("insert into lignes (n_cde,id_ligne,id_piece,type_ligne,vol_cde,prix,v_remise,v_tva,qt_livr,qt_alivrer,vconv_u,dlprev,dd_livr,qtefact,mt_fact,mt_prev) values (@p0,1,@p1,0,@p2,10,0,0,@p3,@p4,1,current_date,current_date,0,0,@p5)",
-               n, "P" & n, qte, livre, If(etat = 5, 0D, qte - livre), qte * 10)
+        Valeur("insert into pieces (id_piece,des_piece,prix,qte_stock,gest_stock,politique,seuil,qt_achat,qt_da,qt_pcde,qt_cde,defmag,defadr,aveclot,immo) values (@p0,@p1,@p5,@p2,@p6,@p7,@p7,@p7,@p7,@p3,@p4,@p8,@p9,@p7,@p6)",
+               "P" & n, "Piece " & n, livre, If(etat = 0, qte, 0D), If(etat = 0 OrElse etat = 5, 0D, qte - livre), 10, 1, 0, "M1", "A1")
+        Valeur("insert into commandes (n_cde,id_devise,id_tiers,dcde,dlivrdem,emetteur,priorite,etat_cde,mt_cde,remise,mtav_ded,frais_cde,v_tva,v_change,mt_fact,mt_paye,comm) values (@p0,@p3,@p4,current_date,current_date,@p5,@p6,@p1,@p2,@p6,@p6,@p6,@p6,@p7,@p6,@p6,@p8)",
+               n, CShort(etat), qte * 10, "EUR", "FOUR1", "ADS", 0, 1, "")
+        Valeur("insert into lignes (n_cde,id_ligne,id_piece,type_ligne,vol_cde,prix,v_remise,v_tva,qt_livr,qt_alivrer,vconv_u,dlprev,dd_livr,qtefact,mt_fact,mt_prev) values (@p0,@p6,@p1,@p7,@p2,@p8,@p7,@p7,@p3,@p4,@p6,current_date,current_date,@p7,@p7,@p5)",
+               n, "P" & n, qte, livre, If(etat = 5, 0D, qte - livre), qte * 10, 1, 0, 10)
     End Sub
 
     Public Function Nombre(sql As String, ParamArray valeurs() As Object) As Decimal
@@ -35,7 +35,7 @@ Public Class AchatsTests
 
     Private ReadOnly Base As BaseAchats
     Private ReadOnly DossierAvant As String = Directory.GetCurrentDirectory()
-    ''' <summary>Texts of the messages and questions the program showed during Modales.</summary>
+    ''' <summary>Texts of the messages and questions answered.</summary>
     Private ReadOnly Textes As New List(Of String)
 
     Public Sub New(base As BaseAchats)
@@ -59,53 +59,6 @@ Public Class AchatsTests
         principale.Hide()
         Application.DoEvents()
         Directory.SetCurrentDirectory(DossierAvant)
-    End Sub
-
-    ''' <summary>
-    ''' Runs action while each modal form that opens (nested ones too) is answered once by answer;
-    ''' a message box is noted in Textes and closed, a yes/no question is noted and answered by oui
-    ''' (when answer leaves it). After 20 s any modal form still open is closed, so a test cannot hang.
-    ''' </summary>
-    Private Sub Modales(answer As Action(Of Form), action As Action, Optional oui As Boolean = True)
-        Dim vus As New HashSet(Of Form)
-        Dim fin = DateTime.Now.AddSeconds(20)
-        Dim t As New System.Windows.Forms.Timer With {.Interval = 60}
-        AddHandler t.Tick, Sub()
-                               Dim ouvertes = Application.OpenForms.Cast(Of Form)().Where(Function(x) x.Modal AndAlso x.Visible).ToArray()
-                               If DateTime.Now > fin Then
-                                   For Each x In ouvertes
-                                       x.Close()
-                                   Next
-                                   Return
-                               End If
-                               For Each f In ouvertes.Reverse()
-                                   If vus.Add(f) Then
-                                       ' Answered from a posted call, so that the timer ticks again for a dialog the answer opens.
-                                       f.BeginInvoke(Sub() Repondre(f, answer, oui))
-                                       Exit For
-                                   End If
-                               Next
-                           End Sub
-        t.Start()
-        Try
-            action()
-        Finally
-            t.Stop()
-            t.Dispose()
-        End Try
-    End Sub
-
-    Private Sub Repondre(f As Form, answer As Action(Of Form), oui As Boolean)
-        If f.Name = "FrmMessageRes" Then
-            Textes.Add(f.Controls.Find("TxtMessage", True)(0).Text)
-            Ui.Click(f, "CmdOK")
-        ElseIf f.Name = "FrmDialogueRes" Then
-            Textes.Add(f.Controls.Find("lblTexte", True)(0).Text)
-            answer(f)
-            If f.Visible Then Ui.Click(f, If(oui, "cmdVA", "CmdAN"))
-        Else
-            answer(f)
-        End If
     End Sub
 
     ''' <summary>Runs the steps one after the other, each posted on f's queue once the one before has
@@ -147,37 +100,34 @@ Public Class AchatsTests
         Dim p As FrmPrincipale = Nothing
         Dim cdes = OuvrirCommandes(p)
         Try
-            Modales(Sub(f)
-                        If TypeOf f Is FrmEnteteCde Then
-                            Dim e = DirectCast(f, FrmEnteteCde)
-                            e.TxtCde0.Text = "CDE001"
-                            Choisir(e.C1Cbo_Tiers, "FOUR1", e.TxtCde3)
-                            e.CmdVA0.PerformClick()
-                        ElseIf TypeOf f Is FrmContenuCde Then
-                            Dim c = DirectCast(f, FrmContenuCde)
-                            Etapes(c, Sub()
-                                          c.RdbFiltre0.PerformClick()
-                                          c.C1FGPGene.Row = c.C1FGPGene.FindRow("P1", 1, 0, True)
-                                          c.TlbFonctions1.Items(0).PerformClick()
-                                      End Sub,
-                                   Sub() c.TlbFonctions0.Items(0).PerformClick(),
-                                   Sub() c.TlbLignes.Items(2).PerformClick())
-                        ElseIf TypeOf f Is FrmLigneCde Then
-                            Dim l = DirectCast(f, FrmLigneCde)
-                            If l.FraType0.Visible Then
-                                l.TxtPieces2.Text = "4"
-                            Else
-                                l.TxtPieces12.Text = "Transport"
-                                l.TxtPieces14.Text = "30"
-                            End If
-                            l.CmdVA0.PerformClick()
-                        End If
-                    End Sub, Sub() cdes.TlbCdes.Items(0).PerformClick())
+            Dim ligne As Action(Of Form) = Sub(l As FrmLigneCde)
+                                               If l.FraType0.Visible Then
+                                                   l.TxtPieces2.Text = "4"
+                                               Else
+                                                   l.TxtPieces12.Text = "Transport"
+                                                   l.TxtPieces14.Text = "30"
+                                               End If
+                                               l.CmdVA0.PerformClick()
+                                           End Sub
+            Ui.Answer(Sub(e As FrmEnteteCde)
+                          e.TxtCde0.Text = "CDE001"
+                          Choisir(e.C1Cbo_Tiers, "FOUR1", e.TxtCde3)
+                          e.CmdVA0.PerformClick()
+                      End Sub, Sub() cdes.TlbCdes.Items(0).PerformClick(),
+                      Sub(c As FrmContenuCde)
+                          Etapes(c, Sub()
+                                        c.RdbFiltre0.PerformClick()
+                                        c.C1FGPGene.Row = c.C1FGPGene.FindRow("P1", 1, 0, True)
+                                        c.TlbFonctions1.Items(0).PerformClick()
+                                    End Sub,
+                                 Sub() c.TlbFonctions0.Items(0).PerformClick(),
+                                 Sub() c.TlbLignes.Items(2).PerformClick())
+                      End Sub, ligne, ligne, Ui.Reply("cmdVA", Textes), Ui.Reply("cmdVA", Textes))
             Assert.Equal("FOUR1", Base.Valeur("select id_tiers from commandes where n_cde=@p0", "CDE001"))
             Assert.Equal(2, CInt(Base.Valeur("select etat_cde from commandes where n_cde=@p0", "CDE001")))
             Assert.Equal(2L, Base.Valeur("select count(*) from lignes where n_cde=@p0", "CDE001"))
             Assert.Equal(50D, CDec(Base.Valeur("select mt_cde from commandes where n_cde=@p0", "CDE001")))
-            Assert.Equal(4D, CDec(Base.Valeur("select qt_cde from pieces where id_piece='P1'")))
+            Assert.Equal(4D, CDec(Base.Valeur("select qt_cde from pieces where id_piece=@p0", "P1")))
             Assert.Equal("CDE001", cdes.C1FGCdes.Item(cdes.C1FGCdes.Row, 1))
         Finally
             Fermer(p, cdes)
@@ -193,29 +143,26 @@ Public Class AchatsTests
         Dim cdes = OuvrirCommandes(p)
         Try
             Selectionner(cdes, "C33")
-            Modales(Sub(f)
-                        If TypeOf f Is FrmEnteteCde Then
-                            Dim e = DirectCast(f, FrmEnteteCde)
-                            e.TxtCde8.Text = "urgent"
-                            e.CmdVA0.PerformClick()
-                        ElseIf TypeOf f Is FrmContenuCde Then
-                            Dim c = DirectCast(f, FrmContenuCde)
-                            Etapes(c, Sub()
-                                          c.C1FGLignes.Row = 1
-                                          c.TlbFonctions0.Items(2).PerformClick()
-                                      End Sub,
-                                   Sub() c.TlbLignes.Items(2).PerformClick())
-                        ElseIf TypeOf f Is FrmLigneCde Then
-                            Dim l = DirectCast(f, FrmLigneCde)
-                            l.TxtPieces2.Text = "5"
-                            l.CmdVA0.PerformClick()
-                        End If
-                    End Sub, Sub() cdes.TlbCdes.Items(2).PerformClick(), oui:=False)
-            Assert.Equal("urgent", Base.Valeur("select comm from commandes where n_cde='C33'"))
-            Assert.Equal(1D, Base.Nombre("select etat_cde from commandes where n_cde='C33'"))
-            Assert.Equal(50D, Base.Nombre("select mt_cde from commandes where n_cde='C33'"))
-            Assert.Equal(5D, Base.Nombre("select vol_cde from lignes where n_cde='C33'"))
-            Assert.Equal(5D, Base.Nombre("select qt_cde from pieces where id_piece='PC33'"))
+            Ui.Answer(Sub(e As FrmEnteteCde)
+                          e.TxtCde8.Text = "urgent"
+                          e.CmdVA0.PerformClick()
+                      End Sub, Sub() cdes.TlbCdes.Items(2).PerformClick(),
+                      Sub(c As FrmContenuCde)
+                          Etapes(c, Sub()
+                                        c.C1FGLignes.Row = 1
+                                        c.TlbFonctions0.Items(2).PerformClick()
+                                    End Sub,
+                                 Sub() c.TlbLignes.Items(2).PerformClick())
+                      End Sub,
+                      Sub(l As FrmLigneCde)
+                          l.TxtPieces2.Text = "5"
+                          l.CmdVA0.PerformClick()
+                      End Sub, Ui.Reply("CmdAN", Textes), Ui.Reply("CmdAN", Textes))
+            Assert.Equal("urgent", Base.Valeur("select comm from commandes where n_cde=@p0", "C33"))
+            Assert.Equal(1D, Base.Nombre("select etat_cde from commandes where n_cde=@p0", "C33"))
+            Assert.Equal(50D, Base.Nombre("select mt_cde from commandes where n_cde=@p0", "C33"))
+            Assert.Equal(5D, Base.Nombre("select vol_cde from lignes where n_cde=@p0", "C33"))
+            Assert.Equal(5D, Base.Nombre("select qt_cde from pieces where id_piece=@p0", "PC33"))
         Finally
             Fermer(p, cdes)
         End Try
@@ -229,19 +176,16 @@ Public Class AchatsTests
         Dim cdes = OuvrirCommandes(p)
         Try
             Selectionner(cdes, "C40")
-            Modales(Sub(f)
-                        If TypeOf f Is FrmLivraisons Then
-                            Dim l = DirectCast(f, FrmLivraisons)
-                            Etapes(l, Sub() l.TlbFonctions.Items(0).PerformClick(),
-                                   Sub() l.TlbLignes.Items(2).PerformClick())
-                        End If
-                    End Sub, Sub() cdes.TlbCdes.Items(10).PerformClick())
-            Assert.Equal(4D, Base.Nombre("select etat_cde from commandes where n_cde='C40'"))
-            Assert.Equal(3D, Base.Nombre("select qt_livr from lignes where n_cde='C40'"))
-            Assert.Equal(3D, Base.Nombre("select qte_stock from pieces where id_piece='PC40'"))
-            Assert.Equal(0D, Base.Nombre("select qt_cde from pieces where id_piece='PC40'"))
-            Assert.Equal(3D, Base.Nombre("select qte_stockee from stock where id_piece='PC40' and id_mag='M1' and id_adr='A1'"))
-            Assert.Equal(3D, Base.Nombre("select qte from mvts_pieces where id_piece='PC40' and numcde='C40'"))
+            Ui.Answer(Sub(l As FrmLivraisons)
+                          Etapes(l, Sub() l.TlbFonctions.Items(0).PerformClick(),
+                                 Sub() l.TlbLignes.Items(2).PerformClick())
+                      End Sub, Sub() cdes.TlbCdes.Items(10).PerformClick(), Ui.Reply("cmdVA", Textes))
+            Assert.Equal(4D, Base.Nombre("select etat_cde from commandes where n_cde=@p0", "C40"))
+            Assert.Equal(3D, Base.Nombre("select qt_livr from lignes where n_cde=@p0", "C40"))
+            Assert.Equal(3D, Base.Nombre("select qte_stock from pieces where id_piece=@p0", "PC40"))
+            Assert.Equal(0D, Base.Nombre("select qt_cde from pieces where id_piece=@p0", "PC40"))
+            Assert.Equal(3D, Base.Nombre("select qte_stockee from stock where id_piece=@p0 and id_mag=@p1 and id_adr=@p2", "PC40", "M1", "A1"))
+            Assert.Equal(3D, Base.Nombre("select qte from mvts_pieces where id_piece=@p0 and numcde=@p1", "PC40", "C40"))
             Assert.Equal(LireChaine(458), cdes.C1FGCdes.Item(cdes.C1FGCdes.Row, 6))
         Finally
             Fermer(p, cdes)
@@ -258,15 +202,13 @@ Public Class AchatsTests
         Dim cdes = OuvrirCommandes(p)
         Try
             Selectionner(cdes, "C36L")
-            Modales(Sub(f)
-                    End Sub, Sub() cdes.TlbCdes.Items(6).PerformClick())
+            Ui.Answer(Ui.Reply("CmdOK", Textes), Sub() cdes.TlbCdes.Items(6).PerformClick())
             Assert.Equal({LireChaine(460)}, Textes.ToArray())
-            Assert.Equal(1L, Base.Valeur("select count(*) from commandes where n_cde='C36L'"))
+            Assert.Equal(1L, Base.Valeur("select count(*) from commandes where n_cde=@p0", "C36L"))
             Selectionner(cdes, "C36")
-            Modales(Sub(f)
-                    End Sub, Sub() cdes.TlbCdes.Items(6).PerformClick())
-            Assert.Equal(0L, Base.Valeur("select count(*) from commandes where n_cde='C36'"))
-            Assert.Equal(0D, Base.Nombre("select qt_cde from pieces where id_piece='PC36'"))
+            Ui.Answer(Ui.Reply("cmdVA", Textes), Sub() cdes.TlbCdes.Items(6).PerformClick())
+            Assert.Equal(0L, Base.Valeur("select count(*) from commandes where n_cde=@p0", "C36"))
+            Assert.Equal(0D, Base.Nombre("select qt_cde from pieces where id_piece=@p0", "PC36"))
             Assert.Equal(-1, cdes.C1FGCdes.FindRow("C36", 1, 1, True))
         Finally
             Fermer(p, cdes)
@@ -282,18 +224,16 @@ Public Class AchatsTests
         Dim cdes = OuvrirCommandes(p)
         Try
             Selectionner(cdes, "C37")
-            Modales(Sub(f)
-                    End Sub, Sub() cdes.TlbCdes.Items(8).PerformClick())
-            Assert.Equal(5D, Base.Nombre("select etat_cde from commandes where n_cde='C37'"))
-            Assert.Equal(0D, Base.Nombre("select qt_cde from pieces where id_piece='PC37'"))
-            Assert.Equal(0D, Base.Nombre("select qt_alivrer from lignes where n_cde='C37'"))
+            Ui.Answer(Ui.Reply("cmdVA", Textes), Sub() cdes.TlbCdes.Items(8).PerformClick(), Ui.Reply("cmdVA", Textes))
+            Assert.Equal(5D, Base.Nombre("select etat_cde from commandes where n_cde=@p0", "C37"))
+            Assert.Equal(0D, Base.Nombre("select qt_cde from pieces where id_piece=@p0", "PC37"))
+            Assert.Equal(0D, Base.Nombre("select qt_alivrer from lignes where n_cde=@p0", "C37"))
             Cocher(cdes.ChkEtat5)
             Selectionner(cdes, "C37")
-            Modales(Sub(f)
-                    End Sub, Sub() cdes.TlbCdes.Items(8).PerformClick())
-            Assert.Equal(3D, Base.Nombre("select etat_cde from commandes where n_cde='C37'"))
-            Assert.Equal(3D, Base.Nombre("select qt_cde from pieces where id_piece='PC37'"))
-            Assert.Equal(3D, Base.Nombre("select qt_alivrer from lignes where n_cde='C37'"))
+            Ui.Answer(Ui.Reply("cmdVA", Textes), Sub() cdes.TlbCdes.Items(8).PerformClick())
+            Assert.Equal(3D, Base.Nombre("select etat_cde from commandes where n_cde=@p0", "C37"))
+            Assert.Equal(3D, Base.Nombre("select qt_cde from pieces where id_piece=@p0", "PC37"))
+            Assert.Equal(3D, Base.Nombre("select qt_alivrer from lignes where n_cde=@p0", "C37"))
         Finally
             Fermer(p, cdes)
         End Try
@@ -307,19 +247,15 @@ Public Class AchatsTests
         Dim cdes = OuvrirCommandes(p)
         Try
             Selectionner(cdes, "C35")
-            Modales(Sub(f)
-                        If TypeOf f Is FrmEnteteCde Then
-                            Dim e = DirectCast(f, FrmEnteteCde)
-                            e.TxtCde0.Text = "C35D"
-                            e.CmdVA0.PerformClick()
-                        ElseIf TypeOf f Is FrmContenuCde Then
-                            f.Close()
-                        End If
-                    End Sub, Sub() cdes.TlbCdes.Items(4).PerformClick())
-            Assert.Equal("FOUR1", Base.Valeur("select id_tiers from commandes where n_cde='C35D'"))
-            Assert.Equal(1D, Base.Nombre("select etat_cde from commandes where n_cde='C35D'"))
-            Assert.Equal(3D, Base.Nombre("select vol_cde from lignes where n_cde='C35D' and id_piece='PC35'"))
-            Assert.Equal(6D, Base.Nombre("select qt_cde from pieces where id_piece='PC35'"))
+            Ui.Answer(Sub(e As FrmEnteteCde)
+                          e.TxtCde0.Text = "C35D"
+                          e.CmdVA0.PerformClick()
+                      End Sub, Sub() cdes.TlbCdes.Items(4).PerformClick(),
+                      Sub(f As FrmContenuCde) f.Close())
+            Assert.Equal("FOUR1", Base.Valeur("select id_tiers from commandes where n_cde=@p0", "C35D"))
+            Assert.Equal(1D, Base.Nombre("select etat_cde from commandes where n_cde=@p0", "C35D"))
+            Assert.Equal(3D, Base.Nombre("select vol_cde from lignes where n_cde=@p0 and id_piece=@p1", "C35D", "PC35"))
+            Assert.Equal(6D, Base.Nombre("select qt_cde from pieces where id_piece=@p0", "PC35"))
             Assert.Equal("C35D", cdes.C1FGCdes.Item(cdes.C1FGCdes.Row, 1))
         Finally
             Fermer(p, cdes)
@@ -335,31 +271,28 @@ Public Class AchatsTests
         Dim cdes = OuvrirCommandes(p)
         Try
             Selectionner(cdes, "C42")
-            Modales(Sub(f)
-                        If TypeOf f Is FrmLivraisons Then
-                            Dim l = DirectCast(f, FrmLivraisons)
-                            Etapes(l, Sub()
-                                          l.C1FGLignes.Row = 1
-                                          l.TlbFonctions.Items(4).PerformClick()
-                                      End Sub,
-                                   Sub() l.TlbLignes.Items(2).PerformClick())
-                        ElseIf TypeOf f Is FrmLigneLivr Then
-                            Dim r = DirectCast(f, FrmLigneLivr)
-                            r.TxtPieces6.Text = "2"
-                            r.TxtPieces8.Text = "2"
-                            r.TxtPieces9.Text = "19.5"
-                            r.CmdVA0.PerformClick()
-                        End If
-                    End Sub, Sub() cdes.TlbCdes.Items(10).PerformClick())
+            Ui.Answer(Sub(l As FrmLivraisons)
+                          Etapes(l, Sub()
+                                        l.C1FGLignes.Row = 1
+                                        l.TlbFonctions.Items(4).PerformClick()
+                                    End Sub,
+                                 Sub() l.TlbLignes.Items(2).PerformClick())
+                      End Sub, Sub() cdes.TlbCdes.Items(10).PerformClick(),
+                      Sub(r As FrmLigneLivr)
+                          r.TxtPieces6.Text = "2"
+                          r.TxtPieces8.Text = "2"
+                          r.TxtPieces9.Text = "19.5"
+                          r.CmdVA0.PerformClick()
+                      End Sub)
             Assert.Empty(Textes)
-            Assert.Equal(2D, Base.Nombre("select qt_livr from lignes where n_cde='C42'"))
-            Assert.Equal(3D, Base.Nombre("select qt_alivrer from lignes where n_cde='C42'"))
-            Assert.Equal(2D, Base.Nombre("select qtefact from lignes where n_cde='C42'"))
-            Assert.Equal(19.5D, Base.Nombre("select mt_fact from lignes where n_cde='C42'"))
-            Assert.Equal(2D, Base.Nombre("select qte_stock from pieces where id_piece='PC42'"))
-            Assert.Equal(3D, Base.Nombre("select qt_cde from pieces where id_piece='PC42'"))
-            Assert.Equal(2D, Base.Nombre("select qte_stockee from stock where id_piece='PC42' and id_mag='M1' and id_adr='A1'"))
-            Assert.Equal(3D, Base.Nombre("select etat_cde from commandes where n_cde='C42'"))
+            Assert.Equal(2D, Base.Nombre("select qt_livr from lignes where n_cde=@p0", "C42"))
+            Assert.Equal(3D, Base.Nombre("select qt_alivrer from lignes where n_cde=@p0", "C42"))
+            Assert.Equal(2D, Base.Nombre("select qtefact from lignes where n_cde=@p0", "C42"))
+            Assert.Equal(19.5D, Base.Nombre("select mt_fact from lignes where n_cde=@p0", "C42"))
+            Assert.Equal(2D, Base.Nombre("select qte_stock from pieces where id_piece=@p0", "PC42"))
+            Assert.Equal(3D, Base.Nombre("select qt_cde from pieces where id_piece=@p0", "PC42"))
+            Assert.Equal(2D, Base.Nombre("select qte_stockee from stock where id_piece=@p0 and id_mag=@p1 and id_adr=@p2", "PC42", "M1", "A1"))
+            Assert.Equal(3D, Base.Nombre("select etat_cde from commandes where n_cde=@p0", "C42"))
         Finally
             Fermer(p, cdes)
         End Try
@@ -391,7 +324,7 @@ Public Class AchatsTests
         Dim p As FrmPrincipale = Nothing
         Dim cdes = OuvrirCommandes(p)
         Dim liste As FrmPiecesACder = Nothing
-        Base.Valeur("insert into pieces (id_piece,des_piece,prix,qte_stock,gest_stock,politique,seuil,qt_achat,qt_da,qt_pcde,qt_cde,aveclot,immo) values ('P43','Joint',1,1,1,0,7,0,6,0,0,0,1)")
+        Base.Valeur("insert into pieces (id_piece,des_piece,prix,qte_stock,gest_stock,politique,seuil,qt_achat,qt_da,qt_pcde,qt_cde,aveclot,immo) values (@p0,@p1,@p2,@p2,@p2,@p3,@p4,@p3,@p5,@p3,@p3,@p3,@p2)", "P43", "Joint", 1, 0, 7, 6)
         Try
             cdes.TlbCdes.Items(12).PerformClick()
             liste = Application.OpenForms.OfType(Of FrmPiecesACder)().Last()
@@ -413,38 +346,35 @@ Public Class AchatsTests
     <Fact>
     Public Sub S41_ReceiveTickedLinesOntoNewBS()
         Base.Commande("C41", 2, 3)
-        Base.Valeur("insert into elements (id_elem,des_elem,niv,utilisable) values ('E41','Pompe',0,1)")
+        Base.Valeur("insert into elements (id_elem,des_elem,niv,utilisable) values (@p0,@p1,@p2,@p3)", "E41", "Pompe", 0, 1)
         Dim p As FrmPrincipale = Nothing
         Dim cdes = OuvrirCommandes(p)
         Try
             Selectionner(cdes, "C41")
-            Modales(Sub(f)
-                        If TypeOf f Is FrmLivraisons Then
-                            Dim l = DirectCast(f, FrmLivraisons)
-                            Etapes(l, Sub()
-                                          l.C1FGLignes.Row = 1
-                                          l.C1FGLignes.Col = 0
-                                          Cocher(l.C1FGLignes)
-                                          l.TlbFonctions.Items(2).PerformClick()
-                                      End Sub,
-                                   Sub() l.TlbLignes.Items(2).PerformClick())
-                        ElseIf TypeOf f Is FrmReceptMult Then
-                            Dim r = DirectCast(f, FrmReceptMult)
-                            r.RdbPiece2.PerformClick()
-                            ' What the equipment picker (CmdFiltre) puts in the box.
-                            r.TxtPieces4.Text = "E41"
-                            r.CmdVA0.PerformClick()
-                        End If
-                    End Sub, Sub() cdes.TlbCdes.Items(10).PerformClick())
+            Ui.Answer(Sub(l As FrmLivraisons)
+                          Etapes(l, Sub()
+                                        l.C1FGLignes.Row = 1
+                                        l.C1FGLignes.Col = 0
+                                        Cocher(l.C1FGLignes)
+                                        l.TlbFonctions.Items(2).PerformClick()
+                                    End Sub,
+                                 Sub() l.TlbLignes.Items(2).PerformClick())
+                      End Sub, Sub() cdes.TlbCdes.Items(10).PerformClick(),
+                      Sub(r As FrmReceptMult)
+                          r.RdbPiece2.PerformClick()
+                          ' What the equipment picker (CmdFiltre) puts in the box.
+                          r.TxtPieces4.Text = "E41"
+                          r.CmdVA0.PerformClick()
+                      End Sub, Ui.Reply("cmdVA", Textes))
             Assert.Empty(Textes.Where(Function(t) t <> LireChaine(686)))
-            Dim bs = CStr(Base.Valeur("select num_bs from bs where id_elem='E41'"))
+            Dim bs = CStr(Base.Valeur("select num_bs from bs where id_elem=@p0", "E41"))
             Assert.NotNull(bs)
-            Assert.Equal(3D, Base.Nombre("select qs_bs from lignes_bs where num_bs=@p0 and id_piece='PC41'", bs))
-            Assert.Equal(3D, Base.Nombre("select qt_livr from lignes where n_cde='C41'"))
-            Assert.Equal(0D, Base.Nombre("select qte_stock from pieces where id_piece='PC41'"))
-            Assert.Equal(0D, Base.Nombre("select qt_cde from pieces where id_piece='PC41'"))
+            Assert.Equal(3D, Base.Nombre("select qs_bs from lignes_bs where num_bs=@p0 and id_piece=@p1", bs, "PC41"))
+            Assert.Equal(3D, Base.Nombre("select qt_livr from lignes where n_cde=@p0", "C41"))
+            Assert.Equal(0D, Base.Nombre("select qte_stock from pieces where id_piece=@p0", "PC41"))
+            Assert.Equal(0D, Base.Nombre("select qt_cde from pieces where id_piece=@p0", "PC41"))
             ' Only the delivery note ticks "all delivered": validated without it, the order is in state 3.
-            Assert.Equal(3D, Base.Nombre("select etat_cde from commandes where n_cde='C41'"))
+            Assert.Equal(3D, Base.Nombre("select etat_cde from commandes where n_cde=@p0", "C41"))
         Finally
             Fermer(p, cdes)
         End Try
@@ -454,27 +384,26 @@ Public Class AchatsTests
     <Fact>
     Public Sub S34_AmendClosedOrderAccounting()
         Base.Commande("C34", 5, 2, 2)
-        Base.Valeur("insert into centre_charge values ('CC1','Atelier')")
+        Base.Valeur("insert into centre_charge values (@p0,@p1)", "CC1", "Atelier")
         Dim p As FrmPrincipale = Nothing
         Dim cdes = OuvrirCommandes(p)
         Try
             Cocher(cdes.ChkEtat5)
             Selectionner(cdes, "C34")
-            Modales(Sub(f)
-                        Dim m = DirectCast(f, FrmModifCdeSoldee)
-                        Choisir(m.C1Cbo_CC, "CC1", m.TxtCde6)
-                        m.TxtCde16.Text = "F-34"
-                        m.TxtCde17.Text = AfficheDate(0, New Date(2026, 12, 1))
-                        m.TxtCde18.Text = "20.5"
-                        m.TxtCde5.Text = "20.5"
-                        m.CmdVA0.PerformClick()
-                    End Sub, Sub() cdes.TlbCdes.Items(2).PerformClick())
-            Assert.Equal("CC1", Base.Valeur("select id_cc from commandes where n_cde='C34'"))
-            Assert.Equal("F-34", Base.Valeur("select reffact from commandes where n_cde='C34'"))
-            Assert.Equal(New Date(2026, 12, 1), Base.Valeur("select d_fact from commandes where n_cde='C34'"))
-            Assert.Equal(20.5D, Base.Nombre("select mt_fact from commandes where n_cde='C34'"))
-            Assert.Equal(20.5D, Base.Nombre("select mt_paye from commandes where n_cde='C34'"))
-            Assert.Equal(5D, Base.Nombre("select etat_cde from commandes where n_cde='C34'"))
+            Ui.Answer(Sub(m As FrmModifCdeSoldee)
+                          Choisir(m.C1Cbo_CC, "CC1", m.TxtCde6)
+                          m.TxtCde16.Text = "F-34"
+                          m.TxtCde17.Text = AfficheDate(0, New Date(2026, 12, 1))
+                          m.TxtCde18.Text = "20.5"
+                          m.TxtCde5.Text = "20.5"
+                          m.CmdVA0.PerformClick()
+                      End Sub, Sub() cdes.TlbCdes.Items(2).PerformClick())
+            Assert.Equal("CC1", Base.Valeur("select id_cc from commandes where n_cde=@p0", "C34"))
+            Assert.Equal("F-34", Base.Valeur("select reffact from commandes where n_cde=@p0", "C34"))
+            Assert.Equal(New Date(2026, 12, 1), Base.Valeur("select d_fact from commandes where n_cde=@p0", "C34"))
+            Assert.Equal(20.5D, Base.Nombre("select mt_fact from commandes where n_cde=@p0", "C34"))
+            Assert.Equal(20.5D, Base.Nombre("select mt_paye from commandes where n_cde=@p0", "C34"))
+            Assert.Equal(5D, Base.Nombre("select etat_cde from commandes where n_cde=@p0", "C34"))
             Assert.Equal("F-34", cdes.C1FGCdes.Item(cdes.C1FGCdes.Row, 11))
         Finally
             Fermer(p, cdes)
@@ -544,28 +473,22 @@ Public Class AchatsTests
     Public Sub S38_ConfirmOrderMailsSignatories()
         Base.Commande("C38", 1, 3)
         Dim smtp As New ServeurSmtp()
-        Base.Valeur("update conf_email set numportsmtp=@p0, email_sign='Bon pour accord'", smtp.Port)
-        Base.Valeur("update configuration set util_sign=1, tit_em_cde='Commande a signer'")
-        Base.Valeur("update utilisateurs set email='ads@local.test' where nom='ADS'")
-        Base.Valeur("insert into utilisateurs values ('CHEFCHEF','CHEF','Jean','CHEF',0,0,'11111111111111111111111111111111111111111111111111',0,null,null,'chef@local.test',1,1,10,1)")
-        Base.Valeur("insert into utilisateurs values ('DIRDIR','DIR','Anne','DIR',0,0,'11111111111111111111111111111111111111111111111111',0,null,null,'dir@local.test',1,1,1000,1)")
+        Base.Valeur("update conf_email set numportsmtp=@p0, email_sign=@p1", smtp.Port, "Bon pour accord")
+        Base.Valeur("update configuration set util_sign=@p0, tit_em_cde=@p1", 1, "Commande a signer")
+        Base.Valeur("update utilisateurs set email=@p0 where nom=@p1", "ads@local.test", "ADS")
+        Base.Valeur("insert into utilisateurs values (@p0,@p1,@p2,@p1,@p3,@p3,@p4,@p3,null,null,@p5,@p6,@p6,@p7,@p6)", "CHEFCHEF", "CHEF", "Jean", 0, "11111111111111111111111111111111111111111111111111", "chef@local.test", 1, 10)
+        Base.Valeur("insert into utilisateurs values (@p0,@p1,@p2,@p1,@p3,@p3,@p4,@p3,null,null,@p5,@p6,@p6,@p7,@p6)", "DIRDIR", "DIR", "Anne", 0, "11111111111111111111111111111111111111111111111111", "dir@local.test", 1, 1000)
         Dim p As FrmPrincipale = Nothing
         Dim cdes As FrmCommandes = Nothing
         Try
             cdes = OuvrirCommandes(p)
             Selectionner(cdes, "C38")
-            Modales(Sub(f)
-                        If TypeOf f Is FrmEnteteCde Then
-                            DirectCast(f, FrmEnteteCde).CmdVA0.PerformClick()
-                        ElseIf TypeOf f Is FrmContenuCde Then
-                            Dim c = DirectCast(f, FrmContenuCde)
-                            c.TlbLignes.Items(2).PerformClick()
-                        ElseIf f.Controls.Find("lblTexte", True)(0).Text = LireChaine(487) Then
-                            Ui.Click(f, "CmdAN")
-                        End If
-                    End Sub, Sub() cdes.TlbCdes.Items(2).PerformClick())
+            ' Question 487 answered No, the others Yes.
+            Dim question As Action(Of Form) = Sub(q) Ui.Reply(If(q.Controls.Find("lblTexte", True)(0).Text = LireChaine(487), "CmdAN", "cmdVA"), Textes)(q)
+            Ui.Answer(Sub(e As FrmEnteteCde) e.CmdVA0.PerformClick(), Sub() cdes.TlbCdes.Items(2).PerformClick(),
+                      Sub(c As FrmContenuCde) c.TlbLignes.Items(2).PerformClick(), question, question)
             Dim recu = smtp.Attendre()
-            Assert.Equal(2D, Base.Nombre("select etat_cde from commandes where n_cde='C38'"))
+            Assert.Equal(2D, Base.Nombre("select etat_cde from commandes where n_cde=@p0", "C38"))
             Assert.Contains("RCPT TO:<chef@local.test>", recu)
             Assert.DoesNotContain("RCPT TO:<ads@local.test>", recu)
             Assert.DoesNotContain("RCPT TO:<dir@local.test>", recu)
@@ -573,7 +496,7 @@ Public Class AchatsTests
             Assert.Contains("Subject: Commande a signer", recu)
             Assert.Contains("C38", recu.Substring(recu.IndexOf("Bon pour accord")))
         Finally
-            Base.Valeur("update configuration set util_sign=0")
+            Base.Valeur("update configuration set util_sign=@p0", 0)
             Fermer(p, cdes)
         End Try
     End Sub
@@ -591,7 +514,7 @@ Public Class AchatsTests
             analyse = Application.OpenForms.OfType(Of FrmAnalysesCdes)().Last()
             Dim r = analyse.C1FGBilans.FindRow("FOUR1", 1, 0, True)
             Assert.True(r > 0)
-            Dim engage = Base.Nombre("select sum(mt_cde) from commandes where etat_cde<>0")
+            Dim engage = Base.Nombre("select sum(mt_cde) from commandes where etat_cde<>@p0", 0)
             Assert.Equal(engage, CDec(analyse.C1FGBilans.Item(r, 1)))
             Assert.Equal(AfficheNum(5, engage), analyse.TxtTotaux0.Text)
             analyse.C1FGBilans.Col = 1
@@ -611,42 +534,39 @@ Public Class AchatsTests
     <Fact>
     Public Sub S42_ReturnOnePart_AfterRefusedQuantities()
         Base.Commande("C42R", 3, 5, 2)
-        Base.Valeur("insert into stock values ('PC42R','M1','A1',2)")
+        Base.Valeur("insert into stock values (@p0,@p1,@p2,@p3)", "PC42R", "M1", "A1", 2)
         Dim p As FrmPrincipale = Nothing
         Dim cdes = OuvrirCommandes(p)
         Try
             Selectionner(cdes, "C42R")
-            Modales(Sub(f)
-                        If TypeOf f Is FrmLivraisons Then
-                            Dim l = DirectCast(f, FrmLivraisons)
-                            Etapes(l, Sub()
-                                          l.C1FGLignes.Row = 1
-                                          l.TlbFonctions.Items(4).PerformClick()
-                                      End Sub,
-                                   Sub() l.Close())
-                        ElseIf TypeOf f Is FrmLigneLivr Then
-                            Dim r = DirectCast(f, FrmLigneLivr)
-                            Etapes(r, Sub()
-                                          r.TxtPieces6.Text = "0"
-                                          r.CmdVA0.PerformClick()
-                                      End Sub,
-                                   Sub()
-                                       r.TxtPieces6.Text = "-3"
-                                       r.CmdVA0.PerformClick()
-                                   End Sub,
-                                   Sub()
-                                       r.TxtPieces6.Text = "-1"
-                                       r.CmdVA0.PerformClick()
-                                   End Sub)
-                        End If
-                    End Sub, Sub() cdes.TlbCdes.Items(10).PerformClick())
+            Ui.Answer(Sub(l As FrmLivraisons)
+                          Etapes(l, Sub()
+                                        l.C1FGLignes.Row = 1
+                                        l.TlbFonctions.Items(4).PerformClick()
+                                    End Sub,
+                                 Sub() l.Close())
+                      End Sub, Sub() cdes.TlbCdes.Items(10).PerformClick(),
+                      Sub(r As FrmLigneLivr)
+                          Etapes(r, Sub()
+                                        r.TxtPieces6.Text = "0"
+                                        r.CmdVA0.PerformClick()
+                                    End Sub,
+                                 Sub()
+                                     r.TxtPieces6.Text = "-3"
+                                     r.CmdVA0.PerformClick()
+                                 End Sub,
+                                 Sub()
+                                     r.TxtPieces6.Text = "-1"
+                                     r.CmdVA0.PerformClick()
+                                 End Sub)
+                      End Sub, Ui.Reply("CmdOK", Textes), Ui.Reply("CmdOK", Textes))
             Assert.Equal({LireChaine(26), LireChaine(26)}, Textes.ToArray())
-            Assert.Equal(1D, Base.Nombre("select qt_livr from lignes where n_cde='C42R'"))
-            Assert.Equal(4D, Base.Nombre("select qt_alivrer from lignes where n_cde='C42R'"))
-            Assert.Equal(1D, Base.Nombre("select qte_stock from pieces where id_piece='PC42R'"))
-            Assert.Equal(4D, Base.Nombre("select qt_cde from pieces where id_piece='PC42R'"))
-            Assert.Equal(1D, Base.Nombre("select qte_stockee from stock where id_piece='PC42R'"))
-            Assert.Equal(-1D, Base.Nombre("select qte from mvts_pieces where id_piece='PC42R' and typemouv=4"))
+            Assert.Equal(1D, Base.Nombre("select qt_livr from lignes where n_cde=@p0", "C42R"))
+            Assert.Equal(4D, Base.Nombre("select qt_alivrer from lignes where n_cde=@p0", "C42R"))
+            Assert.Equal(1D, Base.Nombre("select qte_stock from pieces where id_piece=@p0", "PC42R"))
+            Assert.Equal(4D, Base.Nombre("select qt_cde from pieces where id_piece=@p0", "PC42R"))
+            Assert.Equal(1D, Base.Nombre("select qte_stockee from stock where id_piece=@p0", "PC42R"))
+            Assert.Equal(-1D, Base.Nombre("select qte from mvts_pieces where id_piece=@p0 and typemouv=@p1", "PC42R", 4))
         Finally
             Fermer(p, cdes)
         End Try
@@ -663,17 +583,15 @@ Public Class AchatsTests
         Try
             Cocher(cdes.ChkEtat5)
             Selectionner(cdes, "CG0")
-            Modales(Sub(f)
-                    End Sub, Sub()
+            Ui.Answer(Ui.Reply("CmdOK", Textes), Sub()
                                  cdes.TlbCdes.Items(8).PerformClick()
                                  cdes.TlbCdes.Items(10).PerformClick()
-                             End Sub)
+                             End Sub, Ui.Reply("CmdOK", Textes))
             Selectionner(cdes, "CG5")
-            Modales(Sub(f)
-                    End Sub, Sub() cdes.TlbCdes.Items(10).PerformClick())
+            Ui.Answer(Ui.Reply("CmdOK", Textes), Sub() cdes.TlbCdes.Items(10).PerformClick())
             Assert.Equal({LireChaine(493), LireChaine(508), LireChaine(459)}, Textes.ToArray())
-            Assert.Equal(0D, Base.Nombre("select etat_cde from commandes where n_cde='CG0'"))
-            Assert.Equal(5D, Base.Nombre("select etat_cde from commandes where n_cde='CG5'"))
+            Assert.Equal(0D, Base.Nombre("select etat_cde from commandes where n_cde=@p0", "CG0"))
+            Assert.Equal(5D, Base.Nombre("select etat_cde from commandes where n_cde=@p0", "CG5"))
         Finally
             Fermer(p, cdes)
         End Try
@@ -687,19 +605,13 @@ Public Class AchatsTests
         Dim cdes = OuvrirCommandes(p)
         Dim contenu = False
         Try
-            Modales(Sub(f)
-                        If TypeOf f Is FrmEnteteCde Then
-                            Dim e = DirectCast(f, FrmEnteteCde)
-                            e.TxtCde0.Text = "CSANS"
-                            Etapes(e, Sub() e.CmdVA0.PerformClick(), Sub() e.CmdVA1.PerformClick())
-                        ElseIf TypeOf f Is FrmContenuCde Then
-                            contenu = True
-                            f.Close()
-                        End If
-                    End Sub, Sub() cdes.TlbCdes.Items(0).PerformClick())
+            Ui.Answer(Sub(e As FrmEnteteCde)
+                          e.TxtCde0.Text = "CSANS"
+                          Etapes(e, Sub() e.CmdVA0.PerformClick(), Sub() e.CmdVA1.PerformClick())
+                      End Sub, Sub() cdes.TlbCdes.Items(0).PerformClick(), Ui.Reply("CmdOK", Textes))
             Assert.Equal({LireChaine(26)}, Textes.ToArray())
             Assert.False(contenu)
-            Assert.Equal(0L, Base.Valeur("select count(*) from commandes where n_cde='CSANS'"))
+            Assert.Equal(0L, Base.Valeur("select count(*) from commandes where n_cde=@p0", "CSANS"))
         Finally
             Fermer(p, cdes)
         End Try
@@ -710,25 +622,21 @@ Public Class AchatsTests
     <Fact>
     Public Sub PreparedOrderIssuedMovesPlannedQuantityToOrdered()
         Base.Commande("CP0", 0, 4)
-        Base.Valeur("insert into dempieces values ('PCP0',current_date,4,'besoin',0,'ADS',null,null,null,0,0)")
+        Base.Valeur("insert into dempieces values (@p0,current_date,@p1,@p2,@p3,@p4,null,null,null,@p3,@p3)", "PCP0", 4, "besoin", 0, "ADS")
         Dim p As FrmPrincipale = Nothing
         Dim cdes = OuvrirCommandes(p)
         Try
             Selectionner(cdes, "CP0")
-            Modales(Sub(f)
-                        If TypeOf f Is FrmEnteteCde Then
-                            Dim e = DirectCast(f, FrmEnteteCde)
-                            e.RdbEtat1.Checked = True
-                            e.CmdVA0.PerformClick()
-                        ElseIf TypeOf f Is FrmContenuCde Then
-                            f.Close()
-                        End If
-                    End Sub, Sub() cdes.TlbCdes.Items(2).PerformClick())
-            Assert.Equal(1D, Base.Nombre("select etat_cde from commandes where n_cde='CP0'"))
-            Assert.Equal(0D, Base.Nombre("select qt_pcde from pieces where id_piece='PCP0'"))
-            Assert.Equal(4D, Base.Nombre("select qt_cde from pieces where id_piece='PCP0'"))
-            Assert.Equal("CP0", Base.Valeur("select numcde from dempieces where id_piece='PCP0'"))
-            Assert.Equal(4D, Base.Nombre("select qt_cde from dempieces where id_piece='PCP0'"))
+            Ui.Answer(Sub(e As FrmEnteteCde)
+                          e.RdbEtat1.Checked = True
+                          e.CmdVA0.PerformClick()
+                      End Sub, Sub() cdes.TlbCdes.Items(2).PerformClick(),
+                      Sub(f As FrmContenuCde) f.Close())
+            Assert.Equal(1D, Base.Nombre("select etat_cde from commandes where n_cde=@p0", "CP0"))
+            Assert.Equal(0D, Base.Nombre("select qt_pcde from pieces where id_piece=@p0", "PCP0"))
+            Assert.Equal(4D, Base.Nombre("select qt_cde from pieces where id_piece=@p0", "PCP0"))
+            Assert.Equal("CP0", Base.Valeur("select numcde from dempieces where id_piece=@p0", "PCP0"))
+            Assert.Equal(4D, Base.Nombre("select qt_cde from dempieces where id_piece=@p0", "PCP0"))
         Finally
             Fermer(p, cdes)
         End Try
@@ -739,31 +647,27 @@ Public Class AchatsTests
     <Fact>
     Public Sub OrderLineDelete_RefusedOnceDeliveredOtherwiseLowersQuantityOnOrder()
         Base.Commande("CL", 2, 3)
-        Base.Valeur("insert into lignes (n_cde,id_ligne,id_piece,type_ligne,vol_cde,prix,v_remise,v_tva,qt_livr,qt_alivrer,vconv_u,dlprev,dd_livr,qtefact,mt_fact,mt_prev) values ('CL',2,'PCL',0,2,10,0,0,1,1,1,current_date,current_date,0,0,20)")
-        Base.Valeur("update pieces set qt_cde=4, qte_stock=1 where id_piece='PCL'")
+        Base.Valeur("insert into lignes (n_cde,id_ligne,id_piece,type_ligne,vol_cde,prix,v_remise,v_tva,qt_livr,qt_alivrer,vconv_u,dlprev,dd_livr,qtefact,mt_fact,mt_prev) values (@p0,@p1,@p2,@p3,@p1,@p4,@p3,@p3,@p5,@p5,@p5,current_date,current_date,@p3,@p3,@p6)", "CL", 2, "PCL", 0, 10, 1, 20)
+        Base.Valeur("update pieces set qt_cde=@p0, qte_stock=@p1 where id_piece=@p2", 4, 1, "PCL")
         Dim p As FrmPrincipale = Nothing
         Dim cdes = OuvrirCommandes(p)
         Try
             Selectionner(cdes, "CL")
-            Modales(Sub(f)
-                        If TypeOf f Is FrmEnteteCde Then
-                            DirectCast(f, FrmEnteteCde).CmdVA0.PerformClick()
-                        ElseIf TypeOf f Is FrmContenuCde Then
-                            Dim c = DirectCast(f, FrmContenuCde)
-                            Etapes(c, Sub()
-                                          c.C1FGLignes.Row = 2
-                                          c.TlbFonctions0.Items(4).PerformClick()
-                                      End Sub,
-                                   Sub()
-                                       c.C1FGLignes.Row = 1
-                                       c.TlbFonctions0.Items(4).PerformClick()
-                                   End Sub,
-                                   Sub() c.Close())
-                        End If
-                    End Sub, Sub() cdes.TlbCdes.Items(2).PerformClick())
+            Ui.Answer(Sub(e As FrmEnteteCde) e.CmdVA0.PerformClick(), Sub() cdes.TlbCdes.Items(2).PerformClick(),
+                      Sub(c As FrmContenuCde)
+                          Etapes(c, Sub()
+                                        c.C1FGLignes.Row = 2
+                                        c.TlbFonctions0.Items(4).PerformClick()
+                                    End Sub,
+                                 Sub()
+                                     c.C1FGLignes.Row = 1
+                                     c.TlbFonctions0.Items(4).PerformClick()
+                                 End Sub,
+                                 Sub() c.Close())
+                      End Sub, Ui.Reply("CmdOK", Textes), Ui.Reply("cmdVA", Textes))
             Assert.Equal({LireChaine(482), LireChaine(481)}, Textes.ToArray())
-            Assert.Equal(2L, Base.Valeur("select sum(id_ligne) from lignes where n_cde='CL'"))
-            Assert.Equal(1D, Base.Nombre("select qt_cde from pieces where id_piece='PCL'"))
+            Assert.Equal(2L, Base.Valeur("select sum(id_ligne) from lignes where n_cde=@p0", "CL"))
+            Assert.Equal(1D, Base.Nombre("select qt_cde from pieces where id_piece=@p0", "PCL"))
         Finally
             Fermer(p, cdes)
         End Try
@@ -777,11 +681,10 @@ Public Class AchatsTests
         Dim cdes = OuvrirCommandes(p)
         Try
             Selectionner(cdes, "CD0")
-            Modales(Sub(f)
-                    End Sub, Sub() cdes.TlbCdes.Items(6).PerformClick())
-            Assert.Equal(0L, Base.Valeur("select count(*) from commandes where n_cde='CD0'"))
-            Assert.Equal(0D, Base.Nombre("select qt_pcde from pieces where id_piece='PCD0'"))
-            Assert.Equal(0D, Base.Nombre("select qt_cde from pieces where id_piece='PCD0'"))
+            Ui.Answer(Ui.Reply("cmdVA", Textes), Sub() cdes.TlbCdes.Items(6).PerformClick())
+            Assert.Equal(0L, Base.Valeur("select count(*) from commandes where n_cde=@p0", "CD0"))
+            Assert.Equal(0D, Base.Nombre("select qt_pcde from pieces where id_piece=@p0", "PCD0"))
+            Assert.Equal(0D, Base.Nombre("select qt_cde from pieces where id_piece=@p0", "PCD0"))
         Finally
             Fermer(p, cdes)
         End Try
@@ -796,30 +699,26 @@ Public Class AchatsTests
         Dim trouvee = -1
         Try
             Selectionner(cdes, "CCP")
-            Modales(Sub(f)
-                        If TypeOf f Is FrmEnteteCde Then
-                            DirectCast(f, FrmEnteteCde).CmdVA0.PerformClick()
-                        ElseIf TypeOf f Is FrmContenuCde Then
-                            Dim c = DirectCast(f, FrmContenuCde)
-                            Etapes(c, Sub() c.TlbFonctions2.Items(0).PerformClick(),
-                                   Sub()
-                                       c.RdbFiltre0.PerformClick()
-                                       trouvee = c.C1FGPGene.FindRow("NEUVE", 1, 0, True)
-                                       c.Close()
-                                   End Sub)
-                        ElseIf TypeOf f Is FrmCreaPieces Then
-                            Dim cp = DirectCast(f, FrmCreaPieces)
-                            Etapes(cp, Sub()
-                                           cp.TlbPieces.Items(0).PerformClick()
-                                           cp.TxtPieces0.Text = "neuve"
-                                           cp.TxtPieces1.Text = "Ecrou"
-                                           cp.CmdVA0.PerformClick()
-                                       End Sub,
-                                   Sub() cp.TlbPieces.Items(8).PerformClick())
-                        End If
-                    End Sub, Sub() cdes.TlbCdes.Items(2).PerformClick())
+            Ui.Answer(Sub(e As FrmEnteteCde) e.CmdVA0.PerformClick(), Sub() cdes.TlbCdes.Items(2).PerformClick(),
+                      Sub(c As FrmContenuCde)
+                          Etapes(c, Sub() c.TlbFonctions2.Items(0).PerformClick(),
+                                 Sub()
+                                     c.RdbFiltre0.PerformClick()
+                                     trouvee = c.C1FGPGene.FindRow("NEUVE", 1, 0, True)
+                                     c.Close()
+                                 End Sub)
+                      End Sub,
+                      Sub(cp As FrmCreaPieces)
+                          Etapes(cp, Sub()
+                                         cp.TlbPieces.Items(0).PerformClick()
+                                         cp.TxtPieces0.Text = "neuve"
+                                         cp.TxtPieces1.Text = "Ecrou"
+                                         cp.CmdVA0.PerformClick()
+                                     End Sub,
+                                 Sub() cp.TlbPieces.Items(8).PerformClick())
+                      End Sub)
             Assert.Empty(Textes)
-            Assert.Equal("Ecrou", Base.Valeur("select des_piece from pieces where id_piece='NEUVE'"))
+            Assert.Equal("Ecrou", Base.Valeur("select des_piece from pieces where id_piece=@p0", "NEUVE"))
             Assert.True(trouvee > 0)
         Finally
             Fermer(p, cdes)
@@ -831,22 +730,19 @@ Public Class AchatsTests
     <Fact>
     Public Sub S40_PartWithoutDefaultLocationIsNotReceived()
         Base.Commande("C40N", 2, 2)
-        Base.Valeur("update pieces set defmag=null, defadr=null where id_piece='PC40N'")
+        Base.Valeur("update pieces set defmag=null, defadr=null where id_piece=@p0", "PC40N")
         Dim p As FrmPrincipale = Nothing
         Dim cdes = OuvrirCommandes(p)
         Try
             Selectionner(cdes, "C40N")
-            Modales(Sub(f)
-                        If TypeOf f Is FrmLivraisons Then
-                            Dim l = DirectCast(f, FrmLivraisons)
-                            Etapes(l, Sub() l.TlbFonctions.Items(0).PerformClick(),
-                                   Sub() l.TlbLignes.Items(2).PerformClick())
-                        End If
-                    End Sub, Sub() cdes.TlbCdes.Items(10).PerformClick())
+            Ui.Answer(Sub(l As FrmLivraisons)
+                          Etapes(l, Sub() l.TlbFonctions.Items(0).PerformClick(),
+                                 Sub() l.TlbLignes.Items(2).PerformClick())
+                      End Sub, Sub() cdes.TlbCdes.Items(10).PerformClick(), Ui.Reply("cmdVA", Textes), Ui.Reply("CmdOK", Textes))
             Assert.Equal({LireChaine(843), LireChaine(600)}, Textes.ToArray())
-            Assert.Equal(0D, Base.Nombre("select qt_livr from lignes where n_cde='C40N'"))
-            Assert.Equal(2D, Base.Nombre("select qt_cde from pieces where id_piece='PC40N'"))
-            Assert.Equal(3D, Base.Nombre("select etat_cde from commandes where n_cde='C40N'"))
+            Assert.Equal(0D, Base.Nombre("select qt_livr from lignes where n_cde=@p0", "C40N"))
+            Assert.Equal(2D, Base.Nombre("select qt_cde from pieces where id_piece=@p0", "PC40N"))
+            Assert.Equal(3D, Base.Nombre("select etat_cde from commandes where n_cde=@p0", "C40N"))
         Finally
             Fermer(p, cdes)
         End Try

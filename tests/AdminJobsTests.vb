@@ -77,7 +77,7 @@ Public Class AdminJobsTests
     End Sub
 
     Private Sub AjouterUtil(id As String, nom As String, prenom As String, mdpUtil As String, droits As String)
-        Sql("insert into utilisateurs values(@p0,@p1,@p2,@p3,0,0,@p4,0,'0102','0607','x@y.z',1,0,2500,1)", id, nom, prenom, mdpUtil, droits)
+        Sql("insert into utilisateurs values(@p0,@p1,@p2,@p3,@p5,@p5,@p4,@p5,@p6,@p7,@p8,@p9,@p5,@p10,@p9)", id, nom, prenom, mdpUtil, droits, 0, "0102", "0607", "x@y.z", 1, 2500)
     End Sub
 
     Private Function Jour(d As Date) As String
@@ -124,9 +124,9 @@ Public Class AdminJobsTests
     <Fact>
     Public Sub PurgeHistorique_SupprimeAvantLaDate()
         Sql("update configuration set limsuprhisto=@p0", #1/1/2001#)
-        Sql("insert into mvts_pieces (id_piece,date_ev) values ('A4',@p0),('A4',@p1)", #3/1/2001#, #3/1/2003#)
-        Sql("insert into dempieces (id_piece,d_besoin,qt_cde,qte_recue) values ('A4',@p0,0,0),('A4',@p1,0,0)", #3/1/2001#, #3/1/2003#)
-        Sql("insert into bs (id_elem,num_bs,dldem,etat) values ('A4','1',@p0,2),('A4','2',@p0,1),('A4','3',@p1,2)", #3/1/2001#, #3/1/2003#)
+        Sql("insert into mvts_pieces (id_piece,date_ev) values (@p2,@p0),(@p2,@p1)", #3/1/2001#, #3/1/2003#, "A4")
+        Sql("insert into dempieces (id_piece,d_besoin,qt_cde,qte_recue) values (@p2,@p0,@p3,@p3),(@p2,@p1,@p3,@p3)", #3/1/2001#, #3/1/2003#, "A4", 0)
+        Sql("insert into bs (id_elem,num_bs,dldem,etat) values (@p2,@p3,@p0,@p4),(@p2,@p5,@p0,@p6),(@p2,@p7,@p1,@p4)", #3/1/2001#, #3/1/2003#, "A4", "1", 2, "2", 1, "3")
         Menu(2)
         Assert.Equal(Jour(#1/1/2001#), admin.TxtPurge0.Text)
         admin.ChkPurge0.Checked = True
@@ -135,10 +135,10 @@ Public Class AdminJobsTests
         Assert.Equal({Adm.LireChaine(107), Adm.LireChaine(110)}, Textes)
         ' The window is usable again once both boxes are closed.
         Assert.True(admin.Enabled)
-        Assert.Equal(1, Nombre("select count(*) from mvts_pieces where id_piece='A4'"))
-        Assert.Equal(#3/1/2003#, Sql("select date_ev from mvts_pieces where id_piece='A4'"))
-        Assert.Equal(#3/1/2003#, Sql("select d_besoin from dempieces where id_piece='A4'"))
-        Assert.Equal("2,3", Sql("select string_agg(num_bs,',' order by num_bs) from bs where id_elem='A4'"))
+        Assert.Equal(1, Nombre("select count(*) from mvts_pieces where id_piece=@p0", "A4"))
+        Assert.Equal(#3/1/2003#, Sql("select date_ev from mvts_pieces where id_piece=@p0", "A4"))
+        Assert.Equal(#3/1/2003#, Sql("select d_besoin from dempieces where id_piece=@p0", "A4"))
+        Assert.Equal("2,3", Sql("select string_agg(num_bs,@p0 order by num_bs) from bs where id_elem=@p1", ",", "A4"))
         Assert.Equal(#1/1/2002#, Sql("select limsuprhisto from configuration"))
         Assert.Equal(Jour(#1/1/2002#), admin.TxtPurge0.Text)
         Assert.False(admin.ChkPurge0.Checked)
@@ -148,18 +148,18 @@ Public Class AdminJobsTests
     <Fact>
     Public Sub PurgeCommandes_SupprimeAvantLaDate()
         Sql("update configuration set limsuprcde=@p0", #1/1/2001#)
-        Sql("insert into commandes (n_cde,dcde,etat_cde) values ('A5-1',@p0,5),('A5-2',@p0,4),('A5-3',@p1,6)", #3/1/2001#, #3/1/2003#)
-        Sql("insert into budgets_cdes (id_cptimp,date_inf,date_sup) values ('A5',@p0,@p0),('A5',@p0,@p1)", #3/1/2001#, #3/1/2003#)
-        Sql("insert into audits (id_tiers,dh_audit) values ('A5',@p0),('A5',@p1)", #3/1/2001#, #3/1/2003#)
+        Sql("insert into commandes (n_cde,dcde,etat_cde) values (@p2,@p0,@p3),(@p4,@p0,@p5),(@p6,@p1,@p7)", #3/1/2001#, #3/1/2003#, "A5-1", 5, "A5-2", 4, "A5-3", 6)
+        Sql("insert into budgets_cdes (id_cptimp,date_inf,date_sup) values (@p2,@p0,@p0),(@p2,@p0,@p1)", #3/1/2001#, #3/1/2003#, "A5")
+        Sql("insert into audits (id_tiers,dh_audit) values (@p2,@p0),(@p2,@p1)", #3/1/2001#, #3/1/2003#, "A5")
         Menu(2)
         Assert.Equal(Jour(#1/1/2001#), admin.TxtPurge1.Text)
         admin.ChkPurge1.Checked = True
         admin.TxtPurge3.Text = Jour(#1/1/2002#)
         Ui.Answer(Ui.Reply("CmdOuiNon0", Textes), Sub() admin.CmdVA0.PerformClick(), Ui.Reply("CmdOK", Textes))
         Assert.Equal({Adm.LireChaine(109), Adm.LireChaine(111)}, Textes)
-        Assert.Equal("A5-2,A5-3", Sql("select string_agg(n_cde,',' order by n_cde) from commandes where n_cde like 'A5%'"))
-        Assert.Equal(#3/1/2003#, Sql("select date_sup from budgets_cdes where id_cptimp='A5'"))
-        Assert.Equal(#3/1/2003#, Sql("select dh_audit from audits where id_tiers='A5'"))
+        Assert.Equal("A5-2,A5-3", Sql("select string_agg(n_cde,@p0 order by n_cde) from commandes where n_cde like @p1", ",", "A5%"))
+        Assert.Equal(#3/1/2003#, Sql("select date_sup from budgets_cdes where id_cptimp=@p0", "A5"))
+        Assert.Equal(#3/1/2003#, Sql("select dh_audit from audits where id_tiers=@p0", "A5"))
         Assert.Equal(#1/1/2002#, Sql("select limsuprcde from configuration"))
     End Sub
 
@@ -167,8 +167,8 @@ Public Class AdminJobsTests
     <Fact>
     Public Sub Purge_SeulementCocheeApresLaLimiteEtConfirmee()
         Sql("update configuration set limsuprhisto=@p0, limsuprcde=@p0", #1/1/2010#)
-        Sql("insert into mvts_pieces (id_piece,date_ev) values ('R4',@p0)", #3/1/2009#)
-        Sql("insert into audits (id_tiers,dh_audit) values ('R5',@p0)", #3/1/2009#)
+        Sql("insert into mvts_pieces (id_piece,date_ev) values (@p1,@p0)", #3/1/2009#, "R4")
+        Sql("insert into audits (id_tiers,dh_audit) values (@p1,@p0)", #3/1/2009#, "R5")
         Menu(2)
         ' Box unticked, later date: no dialogue, nothing deleted.
         admin.TxtPurge2.Text = Jour(#1/1/2011#)
@@ -181,8 +181,8 @@ Public Class AdminJobsTests
         admin.ChkPurge1.Checked = False
         Ui.Answer(Ui.Reply("CmdOuiNon1", Textes), Sub() admin.CmdVA0.PerformClick())
         Assert.Equal({Adm.LireChaine(107)}, Textes)
-        Assert.Equal(1, Nombre("select count(*) from mvts_pieces where id_piece='R4'"))
-        Assert.Equal(1, Nombre("select count(*) from audits where id_tiers='R5'"))
+        Assert.Equal(1, Nombre("select count(*) from mvts_pieces where id_piece=@p0", "R4"))
+        Assert.Equal(1, Nombre("select count(*) from audits where id_tiers=@p0", "R5"))
         Assert.Equal(#1/1/2010#, Sql("select limsuprhisto from configuration"))
         Assert.Equal(#1/1/2010#, Sql("select limsuprcde from configuration"))
         ' Cancel clears the entries and the boxes.
@@ -195,8 +195,8 @@ Public Class AdminJobsTests
     <Fact>
     Public Sub Purge_EchecAnnuleToutLaTransaction()
         Sql("update configuration set limsuprhisto=@p0", #1/1/2012#)
-        Sql("insert into mvts_pieces (id_piece,date_ev) values ('T4',@p0)", #3/1/2012#)
-        Sql("insert into bs (id_elem,num_bs,dldem,etat) values ('T4','1',@p0,2)", #3/1/2012#)
+        Sql("insert into mvts_pieces (id_piece,date_ev) values (@p1,@p0)", #3/1/2012#, "T4")
+        Sql("insert into bs (id_elem,num_bs,dldem,etat) values (@p1,@p2,@p0,@p3)", #3/1/2012#, "T4", "1", 2)
         Sql("create function t4_refus() returns trigger language plpgsql as $$ begin raise exception 'bs locked'; end $$")
         Sql("create trigger t4_refus before delete on bs for each row execute function t4_refus()")
         Try
@@ -210,7 +210,7 @@ Public Class AdminJobsTests
             Sql("drop trigger t4_refus on bs")
             Sql("drop function t4_refus()")
         End Try
-        Assert.Equal(1, Nombre("select count(*) from mvts_pieces where id_piece='T4'"))
+        Assert.Equal(1, Nombre("select count(*) from mvts_pieces where id_piece=@p0", "T4"))
         Assert.Equal(#1/1/2012#, Sql("select limsuprhisto from configuration"))
         Assert.Equal(Jour(#1/1/2012#), admin.TxtPurge0.Text)
     End Sub
@@ -222,7 +222,7 @@ Public Class AdminJobsTests
     ' A6: the external command method (2) with its phrases is written to conf_email.
     <Fact>
     Public Sub MethodeMessage_LigneDeCommande()
-        Sql("update conf_email set typeenvoi=0, server_smtp=@p0", "127.0.0.1")
+        Sql("update conf_email set typeenvoi=@p1, server_smtp=@p0", "127.0.0.1", 0)
         Menu(4)
         Assert.True(admin.RdbMethMess0.Checked)
         Assert.Equal("127.0.0.1", admin.TxtEmail0.Text)
@@ -238,7 +238,7 @@ Public Class AdminJobsTests
         admin.TxtEmail10.Text = "-x"
         admin.TxtEmail11.Text = ";"
         admin.CmdVA0.PerformClick()
-        Assert.Equal("2|mailer|-to|-cc|-s|-b|-a|-x|;", Sql("select concat_ws('|',typeenvoi,phrase_cde,phrase_desti,phrase_cc,phrase_sujet,phrase_corps,phrase_pj,phrase_fin,sep_desti) from conf_email"))
+        Assert.Equal("2|mailer|-to|-cc|-s|-b|-a|-x|;", Sql("select concat_ws(@p0,typeenvoi,phrase_cde,phrase_desti,phrase_cc,phrase_sujet,phrase_corps,phrase_pj,phrase_fin,sep_desti) from conf_email", "|"))
     End Sub
 
     ' SMTP with authentication keeps server, port, user and password; a non-numeric port is stored as 25; Cancel reloads.
@@ -253,7 +253,7 @@ Public Class AdminJobsTests
         admin.TxtEmail1.Text = "moi"
         admin.TxtEmail2.Text = "secret"
         admin.CmdVA0.PerformClick()
-        Assert.Equal("0|smtp.test|25|1|moi|secret", Sql("select concat_ws('|',typeenvoi,server_smtp,numportsmtp,auth,user_smtp,passw_smtp) from conf_email"))
+        Assert.Equal("0|smtp.test|25|1|moi|secret", Sql("select concat_ws(@p0,typeenvoi,server_smtp,numportsmtp,auth,user_smtp,passw_smtp) from conf_email", "|"))
         admin.TxtEmail0.Text = "autre"
         admin.CmdVA1.PerformClick()
         Assert.Equal("smtp.test", admin.TxtEmail0.Text)
@@ -269,12 +269,12 @@ Public Class AdminJobsTests
         Assert.False(admin.TxtEmail4.Visible)
         admin.TxtEmail5.Text = "mailto:"
         admin.CmdVA0.PerformClick()
-        Assert.Equal("1||mailto:", Sql("select concat_ws('|',typeenvoi,phrase_cde,phrase_desti) from conf_email"))
+        Assert.Equal("1||mailto:", Sql("select concat_ws(@p0,typeenvoi,phrase_cde,phrase_desti) from conf_email", "|"))
         admin.RdbMethMess3.PerformClick()
         Assert.False(admin.FraMethMess0.Visible)
         Assert.False(admin.FraMethMess1.Visible)
         admin.CmdVA0.PerformClick()
-        Assert.Equal("3|Outlook.Application", Sql("select concat_ws('|',typeenvoi,phrase_cde) from conf_email"))
+        Assert.Equal("3|Outlook.Application", Sql("select concat_ws(@p0,typeenvoi,phrase_cde) from conf_email", "|"))
     End Sub
 
 #End Region
@@ -325,9 +325,9 @@ Public Class AdminJobsTests
         Cliquer(admin.LblTitreDroit4)
         admin.CmdVA0.PerformClick()
         Assert.Equal("PW8A8NOM|A8NOM|Anne|PW8|1|0|0|anne@ici|0|1|1500|1",
-                     Sql("select concat_ws('|',id_util,nom,prenom,mdp,langage,col5,dr_admin,email,logi,imprime,ca_sign,col14) from utilisateurs where nom='A8NOM'"))
+                     Sql("select concat_ws(@p0,id_util,nom,prenom,mdp,langage,col5,dr_admin,email,logi,imprime,ca_sign,col14) from utilisateurs where nom=@p1", "|", "A8NOM"))
         Assert.Equal("1011000000" & "2111100000" & "1110000000" & "1100000000" & "0000000000" & "0000000000",
-                     Sql("select droits from utilisateurs where nom='A8NOM'"))
+                     Sql("select droits from utilisateurs where nom=@p0", "A8NOM"))
         Assert.False(admin.FraUtil.Enabled)
         Assert.True(admin.TlbPrincipale.Enabled)
     End Sub
@@ -345,10 +345,10 @@ Public Class AdminJobsTests
         admin.ChkIdUtil2.Checked = False
         Cliquer(admin.LblDroitsM3_2)
         admin.CmdVA0.PerformClick()
-        Assert.Equal(0, Nombre("select count(*) from utilisateurs where id_util='PWA9NOM'"))
+        Assert.Equal(0, Nombre("select count(*) from utilisateurs where id_util=@p0", "PWA9NOM"))
         Assert.Equal("NEUFA9NOM|NEUF|0999|1|-1",
-                     Sql("select concat_ws('|',id_util,mdp,numtel,dr_admin,ca_sign) from utilisateurs where nom='A9NOM'"))
-        Assert.Equal("1111000000" & "1111100000" & "1100000000", Left(CStr(Sql("select droits from utilisateurs where nom='A9NOM'")), 30))
+                     Sql("select concat_ws(@p0,id_util,mdp,numtel,dr_admin,ca_sign) from utilisateurs where nom=@p1", "|", "A9NOM"))
+        Assert.Equal("1111000000" & "1111100000" & "1100000000", Left(CStr(Sql("select droits from utilisateurs where nom=@p0", "A9NOM")), 30))
     End Sub
 
     ' A10: deleting a user, after Yes, removes that row only (a namesake with another first name stays).
@@ -362,8 +362,8 @@ Public Class AdminJobsTests
         Ui.Answer(Ui.Reply("CmdOuiNon0", Textes), Sub() admin.TlbUtil.Items(4).PerformClick())
         Assert.Equal({Adm.LireChaine(83)}, Textes)
         Assert.True(admin.Enabled)
-        Assert.Equal(0, Nombre("select count(*) from utilisateurs where id_util='PWA10'"))
-        Assert.Equal("Ida", Sql("select prenom from utilisateurs where nom='A10NOM'"))
+        Assert.Equal(0, Nombre("select count(*) from utilisateurs where id_util=@p0", "PWA10"))
+        Assert.Equal("Ida", Sql("select prenom from utilisateurs where nom=@p0", "A10NOM"))
         Assert.Equal(avant - 1, Nombre("select count(*) from utilisateurs"))
         Assert.Equal(avant - 1, admin.LstvUtil.Items.Count)
     End Sub
@@ -379,7 +379,7 @@ Public Class AdminJobsTests
         admin.ChkIdUtil2.Checked = True
         admin.TxtUtil6.Text = (45000.5).ToString()
         admin.CmdVA0.PerformClick()
-        Assert.Equal(45000.5D, Sql("select ca_sign from utilisateurs where nom='SIGNE'"))
+        Assert.Equal(45000.5D, Sql("select ca_sign from utilisateurs where nom=@p0", "SIGNE"))
     End Sub
 
     ' The user rules: missing name/first name/password gives 84, a taken name + first name gives 85 (create and modify),
@@ -416,12 +416,12 @@ Public Class AdminJobsTests
         Ui.Answer(Ui.Reply("CmdOK", Textes), Sub() admin.CmdVA0.PerformClick())
         Assert.Equal({Adm.LireChaine(85)}, Textes)
         admin.CmdVA1.PerformClick()
-        Assert.Equal("R2NOM", Sql("select nom from utilisateurs where id_util='PWR2'"))
+        Assert.Equal("R2NOM", Sql("select nom from utilisateurs where id_util=@p0", "PWR2"))
         ChoisirUtil("R2NOM", "Zoe")
         Ui.Answer(Ui.Reply("CmdOuiNon1", Textes), Sub() admin.TlbUtil.Items(4).PerformClick())
         Assert.Equal(avant, Nombre("select count(*) from utilisateurs"))
         ' Down to one user: deleting is refused.
-        Sql("delete from utilisateurs where id_util<>'ADSADS'")
+        Sql("delete from utilisateurs where id_util<>@p0", "ADSADS")
         Menu(5)
         Textes.Clear()
         Ui.Answer(Ui.Reply("CmdOK", Textes), Sub() admin.TlbUtil.Items(4).PerformClick())
@@ -442,7 +442,7 @@ Public Class AdminJobsTests
         admin.TxtVocab0.Text = "Machine"
         admin.TxtVocab17.Text = "Retours"
         admin.CmdVA0.PerformClick()
-        Assert.Equal("Machine|Zone|Retours", Sql("select concat_ws('|',nom_elem,nom_zone,nom_cc_bs) from vocab"))
+        Assert.Equal("Machine|Zone|Retours", Sql("select concat_ws(@p0,nom_elem,nom_zone,nom_cc_bs) from vocab", "|"))
     End Sub
 
     ' A12: the general options go to configuration (and the signature to conf_email when it is used).
@@ -461,7 +461,7 @@ Public Class AdminJobsTests
         admin.TxtParam9.Text = "x"
         admin.CmdVA0.PerformClick()
         Assert.Equal("Commande|Cordialement|1|1|0|3|echange|2|1|1",
-                     Sql("select concat_ws('|',tit_em_cde,sign_mail,util_sign,rspplages,ireserv1,gest_acha,modele_pj,util_cb,util_bl,gest_rech) from configuration"))
+                     Sql("select concat_ws(@p0,tit_em_cde,sign_mail,util_sign,rspplages,ireserv1,gest_acha,modele_pj,util_cb,util_bl,gest_rech) from configuration", "|"))
         Assert.Equal("Le magasin", Sql("select email_sign from conf_email"))
     End Sub
 
@@ -481,7 +481,7 @@ Public Class AdminJobsTests
         admin.CboParam3.SelectedIndex = 2
         admin.CmdVA0.PerformClick()
         Assert.Equal("12|1|15|0|2|||||2",
-                     Sql("select concat_ws('|',note_inti,gestion_note_glob,note_bonus,loi_bonus,point_bonus,coalesce(note_malus::text,''),coalesce(loi_malus::text,''),coalesce(point_malus::text,''),'',g_audit_tiers) from reglesnotes"))
+                     Sql("select concat_ws(@p0,note_inti,gestion_note_glob,note_bonus,loi_bonus,point_bonus,coalesce(note_malus::text,@p1),coalesce(loi_malus::text,@p1),coalesce(point_malus::text,@p1),@p1,g_audit_tiers) from reglesnotes", "|", ""))
     End Sub
 
 #End Region

@@ -45,12 +45,15 @@ Public Class AdminModelTests
         End Using
     End Sub
 
-    ''' <summary>Rows of a query, each as an array of its values (numbers as Decimal/Short, as PostgreSQL returns them).</summary>
-    Private Shared Function Lignes(ordre As String) As List(Of Object())
+    ''' <summary>Rows of a query (values as parameters @p0, @p1...), each as an array of its values (numbers as Decimal/Short, as PostgreSQL returns them).</summary>
+    Private Shared Function Lignes(ordre As String, ParamArray valeurs As Object()) As List(Of Object())
         Dim res As New List(Of Object())
         Using c As New NpgsqlConnection(cnx)
             c.Open()
             Using cmd As New NpgsqlCommand(ordre, c)
+                For i = 0 To valeurs.Length - 1
+                    cmd.Parameters.AddWithValue("p" & i, valeurs(i))
+                Next
                 Using r = cmd.ExecuteReader()
                     While r.Read()
                         Dim v(r.FieldCount - 1) As Object
@@ -69,8 +72,8 @@ Public Class AdminModelTests
     Private Shared Sub Modele(id As String, codif As Short, tPap As Short, oPap As Short, lignes As Short, cols As Short,
                               larg As Decimal, ht As Decimal, Optional positions As Short() = Nothing)
         If positions Is Nothing Then positions = {2, 1, 3, 0, 0, 0, 0}
-        Sql("insert into mod_cb values(@p0,1,@p1,@p2,@p3,@p4,@p5,@p6,@p7,10,5,2,3,15,@p8,@p9,@p10,@p11,@p12,@p13,@p14)",
-            id, codif, tPap, oPap, lignes, cols, larg, ht, positions(0), positions(1), positions(2), positions(3), positions(4), positions(5), positions(6))
+        Sql("insert into mod_cb values(@p0,@p15,@p1,@p2,@p3,@p4,@p5,@p6,@p7,@p16,@p17,@p18,@p19,@p20,@p8,@p9,@p10,@p11,@p12,@p13,@p14)",
+            id, codif, tPap, oPap, lignes, cols, larg, ht, positions(0), positions(1), positions(2), positions(3), positions(4), positions(5), positions(6), 1, 10, 5, 2, 3, 15)
     End Sub
 
     Private Sub OuvrirModelesCB()
@@ -268,7 +271,7 @@ Public Class AdminModelTests
     ' and picking it shows its name, file and option (negative num_mod).
     <Fact>
     Public Sub A19_ConsultTemplates_TreeAndFieldsFromModeles_imp()
-        Sql("insert into modeles_imp values('Bon A','bon_a.rpt',3),('Relance','relance.rpt',-22)")
+        Sql("insert into modeles_imp values(@p0,@p1,@p2),(@p3,@p4,@p5)", "Bon A", "bon_a.rpt", 3, "Relance", "relance.rpt", -22)
         OuvrirModelesImp()
         Assert.Equal(5, frm.TrvModImp.Nodes.Count)
         Assert.Equal(16, frm.TrvModImp.Nodes.Cast(Of TreeNode).Sum(Function(n) n.Nodes.Count))
@@ -316,7 +319,7 @@ Public Class AdminModelTests
     ' A21: Modify updates the row found by its old name (name, file and option) and renames the node.
     <Fact>
     Public Sub A21_ModifyTemplate_UpdatesRowUnderItsOldName()
-        Sql("insert into modeles_imp values('Bon A','bon_a.rpt',3)")
+        Sql("insert into modeles_imp values(@p0,@p1,@p2)", "Bon A", "bon_a.rpt", 3)
         OuvrirModelesImp()
         frm.TrvModImp.SelectedNode = Noeud("Bon A")
         frm._TlbModeles_Button3.PerformClick()
@@ -332,7 +335,7 @@ Public Class AdminModelTests
     ' A22: Delete on a template asks first; yes removes the row and the node, and selects its category.
     <Fact>
     Public Sub A22_DeleteTemplate_RemovesRowAndNodeAfterYes()
-        Sql("insert into modeles_imp values('Bon A','bon_a.rpt',3),('Bon C','bon_c.rpt',3)")
+        Sql("insert into modeles_imp values(@p0,@p1,@p2),(@p3,@p4,@p2)", "Bon A", "bon_a.rpt", 3, "Bon C", "bon_c.rpt")
         OuvrirModelesImp()
         frm.TrvModImp.SelectedNode = Noeud("Bon A")
         Ui.Answer(Ui.Reply("CmdOuiNon0"), Sub() frm._TlbModeles_Button5.PerformClick())
@@ -503,7 +506,7 @@ Public Class AdminModelTests
     ' refused (Message 101) on create and on rename, while keeping one's own name needs no check.
     <Fact>
     Public Sub SaveTemplate_ExistingNameRefused_OwnNameKept_CreatedBesideSelectedTemplate()
-        Sql("insert into modeles_imp values('Bon A','bon_a.rpt',13),('Bon C','bon_c.rpt',-13)")
+        Sql("insert into modeles_imp values(@p0,@p1,@p2),(@p3,@p4,@p5)", "Bon A", "bon_a.rpt", 13, "Bon C", "bon_c.rpt", -13)
         OuvrirModelesImp()
         frm.TrvModImp.SelectedNode = Noeud("Bon A")
         frm._TlbModeles_Button1.PerformClick()
@@ -513,7 +516,7 @@ Public Class AdminModelTests
         Ui.Answer(Ui.Reply("CmdOK", textes), Sub() frm.CmdVA0.PerformClick())
         frm.TxtModImp0.Text = "Bon D"
         frm.CmdVA0.PerformClick()
-        Assert.Equal(New Object() {"Bon D", "x.rpt", 13D}, Lignes("select * from modeles_imp where modele='Bon D'").Single())
+        Assert.Equal(New Object() {"Bon D", "x.rpt", 13D}, Lignes("select * from modeles_imp where modele=@p0", "Bon D").Single())
         Assert.Equal("M3F1", Noeud("Bon D").Parent.Name)
 
         frm.TrvModImp.SelectedNode = Noeud("Bon D")
@@ -531,7 +534,7 @@ Public Class AdminModelTests
     ' No keeps the template; Cancel during a modify shows the saved values again and writes nothing.
     <Fact>
     Public Sub DeleteNoOrCancelModify_TemplateKept()
-        Sql("insert into modeles_imp values('Bon A','bon_a.rpt',21)")
+        Sql("insert into modeles_imp values(@p0,@p1,@p2)", "Bon A", "bon_a.rpt", 21)
         OuvrirModelesImp()
         frm.TrvModImp.SelectedNode = Noeud("Bon A")
         Ui.Answer(Ui.Reply("CmdOuiNon1"), Sub() frm._TlbModeles_Button5.PerformClick())

@@ -139,7 +139,7 @@ Public Class EnvironnementTests
         For i = 0 To 5
             p(i) = If(i < pn.Length, CObj(pn(i)), DBNull.Value)
         Next
-        Base.Valeur("insert into elements (id_elem, pn1, pn2, pn3, pn4, pn5, pn6, des_elem, niv, utilisable) values (@p0, @p1, @p2, @p3, @p4, @p5, @p6, @p0, @p7, 1)", id, p(0), p(1), p(2), p(3), p(4), p(5), niv)
+        Base.Valeur("insert into elements (id_elem, pn1, pn2, pn3, pn4, pn5, pn6, des_elem, niv, utilisable) values (@p0, @p1, @p2, @p3, @p4, @p5, @p6, @p0, @p7, @p8)", id, p(0), p(1), p(2), p(3), p(4), p(5), niv, 1)
     End Sub
 
     Private Function Destinations() As FrmDestinations
@@ -159,7 +159,7 @@ Public Class EnvironnementTests
             d.TxtChEquip0.Text = "s6b"
             d.TxtChEquip1.Text = "Pompe"
             d.CmdVA0.PerformClick()
-            Assert.Equal("S6A|S6B|2|Pompe", Base.Valeur("select pn1 || '|' || pn2 || '|' || niv || '|' || des_elem from elements where id_elem = @p0 and pn3 is null", "S6B"))
+            Assert.Equal("S6A|S6B|2|Pompe", Base.Valeur("select pn1 || @p1 || pn2 || @p1 || niv || @p1 || des_elem from elements where id_elem = @p0 and pn3 is null", "S6B", "|"))
             Assert.Equal("S6B", d.TxtChEquip0.Text)
             File.Delete("Impressions.txt")
             d.TlbMenuElements.Items(14).PerformClick()
@@ -189,7 +189,7 @@ Public Class EnvironnementTests
                                                  a.CmdVA0.PerformClick()
                                              End Sub)
             Assert.Equal("Roulements", Base.Valeur("select des_grfp from grf_pieces where id_grfp = @p0", "GRF4"))
-            Assert.Equal("A billes|CPT4", Base.Valeur("select lib_fp || '|' || id_cptimp from fpieces where id_grfp = @p0 and id_fp = @p1", "GRF4", "FAM4"))
+            Assert.Equal("A billes|CPT4", Base.Valeur("select lib_fp || @p2 || id_cptimp from fpieces where id_grfp = @p0 and id_fp = @p1", "GRF4", "FAM4", "|"))
         Finally
             Fermer()
         End Try
@@ -198,7 +198,7 @@ Public Class EnvironnementTests
     ' S5: a technician added in FrmIntervenants is saved; choosing him lists his withdrawals of the last 12 months only.
     <Fact>
     Public Sub S5_TechnicianIsAddedAndShowsHisRecentWithdrawals()
-        Base.Valeur("insert into mvts_pieces (id_piece, objet, date_ev, qte, id_interv) values ('P5', 'récent', now() - interval '1 month', 2, 'T5'), ('P5', 'ancien', now() - interval '13 months', 3, 'T5')")
+        Base.Valeur("insert into mvts_pieces (id_piece, objet, date_ev, qte, id_interv) values (@p0, @p1, now() - @p2::interval, @p3, @p4), (@p0, @p5, now() - @p6::interval, @p7, @p4)", "P5", "récent", "1 month", 2, "T5", "ancien", "13 months", 3)
         Principale.CmdEnvi1.PerformClick()
         Dim i = Ouverte(Of FrmIntervenants)()
         Try
@@ -206,7 +206,7 @@ Public Class EnvironnementTests
             i.TxtInterv0.Text = " t5 "
             i.TxtInterv1.Text = "Martin"
             i.CmdVA0.PerformClick()
-            Assert.Equal("Martin|1", Base.Valeur("select nom_int || '|' || present from intervenants where id_int = @p0", "T5"))
+            Assert.Equal("Martin|1", Base.Valeur("select nom_int || @p1 || present from intervenants where id_int = @p0", "T5", "|"))
             ChoisirLigne(i.C1FGInterv, "T5")
             Assert.Equal(2, i.C1FGSorties.Rows.Count)
             Assert.Equal("récent", i.C1FGSorties.Item(1, 3))
@@ -228,7 +228,7 @@ Public Class EnvironnementTests
                           e.TxtTaches50.Text = "paul@example.org"
                           e.CmdVA0.PerformClick()
                       End Sub, Sub() t.TlbContacts.Items(0).PerformClick())
-            Assert.Equal("Paul|paul@example.org", Base.Valeur("select prenom_ct || '|' || email from contacts where id_tiers = @p0 and nom_ct = @p1", "FOUR11", "Durand"))
+            Assert.Equal("Paul|paul@example.org", Base.Valeur("select prenom_ct || @p2 || email from contacts where id_tiers = @p0 and nom_ct = @p1", "FOUR11", "Durand", "|"))
             Assert.Equal("Durand", t.C1FGContacts.Item(t.C1FGContacts.Rows.Count - 1, 0))
         Finally
             Fermer(t)
@@ -238,7 +238,7 @@ Public Class EnvironnementTests
     ' S12: a trade moved to the chosen list of FrmMetiersTiers is assigned to the supplier.
     <Fact>
     Public Sub S12_TradeIsAssignedToSupplier()
-        Base.Valeur("insert into metiers_tiers values ('MT12A', 'Usinage'), ('MT12B', 'Soudure')")
+        Base.Valeur("insert into metiers_tiers values (@p0, @p1), (@p2, @p3)", "MT12A", "Usinage", "MT12B", "Soudure")
         Dim t = Tiers()
         Try
             NouveauTiers(t, "FOUR12", "Fournisseur douze")
@@ -259,7 +259,7 @@ Public Class EnvironnementTests
 
     ''' <summary>A part row as the catalogue import creates one (barcode = id).</summary>
     Private Sub Piece(id As String, des As String)
-        Base.Valeur("insert into pieces values (@p0, null, null, null, null, null, @p1, @p0, null, null, null, null, 0, 0, 0, 1, 0, 0, 1, 0, 0, 0, current_date, null, null, null, 0, 0, 1, 1, null, 0, 0)", id, des)
+        Base.Valeur("insert into pieces values (@p0, null, null, null, null, null, @p1, @p0, null, null, null, null, @p2, @p2, @p2, @p3, @p2, @p2, @p3, @p2, @p2, @p2, current_date, null, null, null, @p2, @p2, @p3, @p3, null, @p2, @p2)", id, des, 0, 1)
     End Sub
 
     ' S13: a part picked into the supplier's catalogue (FrmChoixGrille type 14) is saved with the price typed in the grid.
@@ -346,11 +346,11 @@ Public Class EnvironnementTests
     ' S17: a right-click on an order in FrmCommandes and the order menu's first item show the supplier's sheet with its catalogue and contacts.
     <Fact>
     Public Sub S17_SupplierSheetShowsFromOrderMenu()
-        Base.Valeur("insert into tiers (id_tiers, nom_tiers, ville, suiviq, fourni, fabri, transport, points_tiers) values ('FOUR17', 'Fournisseur dix-sept', 'Lyon', 0, 1, 0, 0, 10)")
+        Base.Valeur("insert into tiers (id_tiers, nom_tiers, ville, suiviq, fourni, fabri, transport, points_tiers) values (@p0, @p1, @p2, @p3, @p4, @p3, @p3, @p5)", "FOUR17", "Fournisseur dix-sept", "Lyon", 0, 1, 10)
         Piece("P17", "Filtre")
-        Base.Valeur("insert into catalogues (id_tiers, id_piece, prix_cat, ref_tiers) values ('FOUR17', 'P17', 7.5, 'REF17')")
-        Base.Valeur("insert into contacts (id_tiers, nom_ct, prenom_ct) values ('FOUR17', 'Leroy', 'Anne')")
-        Base.Valeur("insert into commandes (n_cde, id_tiers, dcde, dlivrdem, etat_cde, priorite) values ('C17', 'FOUR17', current_date - 1, current_date + 9, 1, 1)")
+        Base.Valeur("insert into catalogues (id_tiers, id_piece, prix_cat, ref_tiers) values (@p0, @p1, @p2, @p3)", "FOUR17", "P17", 7.5D, "REF17")
+        Base.Valeur("insert into contacts (id_tiers, nom_ct, prenom_ct) values (@p0, @p1, @p2)", "FOUR17", "Leroy", "Anne")
+        Base.Valeur("insert into commandes (n_cde, id_tiers, dcde, dlivrdem, etat_cde, priorite) values (@p0, @p1, current_date - @p2, current_date + @p3, @p2, @p2)", "C17", "FOUR17", 1, 9)
         Principale.CmdPrinci1.PerformClick()
         Principale.CmdPiec2.PerformClick()
         Application.DoEvents()
@@ -387,8 +387,8 @@ Public Class EnvironnementTests
                           ChoisirLigne(r.C1FGEquip, "S7C")
                           r.CmdVA0.PerformClick()
                       End Sub, Sub() d.TlbMenuElements.Items(8).PerformClick())
-            Assert.Equal("2|S7C|S7B|", Base.Valeur("select niv || '|' || pn1 || '|' || pn2 || '|' || coalesce(pn3, '') from elements where id_elem = @p0", "S7B"))
-            Assert.Equal("3|S7C|S7B|S7D", Base.Valeur("select niv || '|' || pn1 || '|' || pn2 || '|' || pn3 from elements where id_elem = @p0", "S7D"))
+            Assert.Equal("2|S7C|S7B|", Base.Valeur("select niv || @p1 || pn1 || @p1 || pn2 || @p1 || coalesce(pn3, @p2) from elements where id_elem = @p0", "S7B", "|", ""))
+            Assert.Equal("3|S7C|S7B|S7D", Base.Valeur("select niv || @p1 || pn1 || @p1 || pn2 || @p1 || pn3 from elements where id_elem = @p0", "S7D", "|"))
         Finally
             Fermer(d)
         End Try
@@ -474,13 +474,13 @@ Public Class EnvironnementTests
     Public Sub S14_CatalogueIsExportedToXmlAndMailed()
         Dim recu As Task(Of String) = Nothing
         Dim port = EcouteSmtp(recu)
-        Base.Valeur("update conf_email set server_smtp = '127.0.0.1', numportsmtp = @p0", port)
-        Base.Valeur("update utilisateurs set email = 'ads@example.org' where nom = 'ADS'")
+        Base.Valeur("update conf_email set server_smtp = @p1, numportsmtp = @p0", port, "127.0.0.1")
+        Base.Valeur("update utilisateurs set email = @p0 where nom = @p1", "ads@example.org", "ADS")
         Dim p2 = Base.Connecter()
         p2.Hide()
-        Base.Valeur("insert into tiers (id_tiers, nom_tiers, email, suiviq, fourni, fabri, transport, points_tiers) values ('FOUR14', 'Fournisseur quatorze', 'four14@example.org', 0, 1, 0, 0, 10)")
+        Base.Valeur("insert into tiers (id_tiers, nom_tiers, email, suiviq, fourni, fabri, transport, points_tiers) values (@p0, @p1, @p2, @p3, @p4, @p3, @p3, @p5)", "FOUR14", "Fournisseur quatorze", "four14@example.org", 0, 1, 10)
         Piece("P14", "Vanne")
-        Base.Valeur("insert into catalogues (id_tiers, id_piece, prix_cat, ref_tiers) values ('FOUR14', 'P14', 21, 'REF14')")
+        Base.Valeur("insert into catalogues (id_tiers, id_piece, prix_cat, ref_tiers) values (@p0, @p1, @p2, @p3)", "FOUR14", "P14", 21, "REF14")
         Dim t = Tiers()
         Try
             ChoisirLigne(t.C1FGTiers, "FOUR14")
@@ -522,7 +522,7 @@ Public Class EnvironnementTests
     ' S15: a supplier XML catalogue read through FrmLienFichier and fmrImportCatXML: the line ticked by a double-click in column 0 is imported, creating the missing part.
     <Fact>
     Public Sub S15_XmlCatalogueIsImported()
-        Base.Valeur("insert into tiers (id_tiers, nom_tiers, suiviq, fourni, fabri, transport, points_tiers) values ('FOUR15', 'Fournisseur quinze', 0, 1, 0, 0, 10)")
+        Base.Valeur("insert into tiers (id_tiers, nom_tiers, suiviq, fourni, fabri, transport, points_tiers) values (@p0, @p1, @p2, @p3, @p2, @p2, @p4)", "FOUR15", "Fournisseur quinze", 0, 1, 10)
         File.WriteAllText(Path.Combine(Base.Dossier, "FOUR15.xml"), "<Catalogue><Ligne><ref_tiers>REF15</ref_tiers><id_piece>P15</id_piece><des_piece>Ressort</des_piece><prix_cat>4.25</prix_cat><v_remise>0</v_remise><v_tva>20</v_tva><delai>8</delai></Ligne>" &
                           "<Ligne><ref_tiers>REF15B</ref_tiers><id_piece>P15B</id_piece><des_piece>Non coché</des_piece><prix_cat>1</prix_cat></Ligne></Catalogue>")
         Dim t = Tiers()
@@ -539,7 +539,7 @@ Public Class EnvironnementTests
                           i.TlbButton1.PerformClick()
                       End Sub)
             Assert.Equal(1, catalogue)
-            Assert.Equal("REF15|4.25|8", Base.Valeur("select ref_tiers || '|' || prix_cat || '|' || delai from catalogues where id_tiers = @p0 and id_piece = @p1", "FOUR15", "P15"))
+            Assert.Equal("REF15|4.25|8", Base.Valeur("select ref_tiers || @p2 || prix_cat || @p2 || delai from catalogues where id_tiers = @p0 and id_piece = @p1", "FOUR15", "P15", "|"))
             Assert.Equal("Ressort", Base.Valeur("select des_piece from pieces where id_piece = @p0", "P15"))
             Assert.Null(Base.Valeur("select id_piece from pieces where id_piece = @p0", "P15B"))
         Finally
@@ -552,8 +552,8 @@ Public Class EnvironnementTests
     ' S3 rules (currencies): a renamed currency is carried over to the catalogue lines priced in it; the program's own currency cannot be deleted (message 73); deleting another currency deletes its catalogue lines.
     <Fact>
     Public Sub S3_CurrencyRenameAndDeleteRules()
-        Base.Valeur("insert into devises values ('USD', 1.1)")
-        Base.Valeur("insert into catalogues (id_tiers, id_piece, prix_cat, devise) values ('FOURD', 'PD', 3, 'USD')")
+        Base.Valeur("insert into devises values (@p0, @p1)", "USD", 1.1D)
+        Base.Valeur("insert into catalogues (id_tiers, id_piece, prix_cat, devise) values (@p0, @p1, @p2, @p3)", "FOURD", "PD", 3, "USD")
         Dim refus As New List(Of String)
         Parametre(Of FrmDElem)("P5", Sub(d)
                                          d.LstDElem.SelectedItem = "USD"
@@ -565,13 +565,13 @@ Public Class EnvironnementTests
                                      End Sub)
         Assert.Equal({LireChaine(73)}, refus)
         Assert.NotNull(Base.Valeur("select id_devise from devises where id_devise = @p0", vgDevise))
-        Assert.Equal("USX", Base.Valeur("select devise from catalogues where id_tiers = 'FOURD'"))
+        Assert.Equal("USX", Base.Valeur("select devise from catalogues where id_tiers = @p0", "FOURD"))
         Parametre(Of FrmDElem)("P5", Sub(d)
                                          d.LstDElem.SelectedItem = "USX"
                                          Ui.Answer(Ui.Reply("cmdVA"), Sub() d.TlbDElem.Items(4).PerformClick())
                                      End Sub)
-        Assert.Null(Base.Valeur("select id_devise from devises where id_devise = 'USX'"))
-        Assert.Null(Base.Valeur("select id_piece from catalogues where id_tiers = 'FOURD'"))
+        Assert.Null(Base.Valeur("select id_devise from devises where id_devise = @p0", "USX"))
+        Assert.Null(Base.Valeur("select id_piece from catalogues where id_tiers = @p0", "FOURD"))
         Fermer()
     End Sub
 
@@ -585,15 +585,15 @@ Public Class EnvironnementTests
                                          d.RdbFreq2.Checked = True
                                          d.CmdVA0.PerformClick()
                                      End Sub)
-        Assert.Equal("3|2|90", Base.Valeur("select valf || '|' || type_vf || '|' || valj from frequences where id_freq = 'TRIMESTRE'"))
+        Assert.Equal("3|2|90", Base.Valeur("select valf || @p0 || type_vf || @p0 || valj from frequences where id_freq = @p1", "|", "TRIMESTRE"))
         Piece("PF", "Graisse")
-        Base.Valeur("update pieces set id_freq = 'TRIMESTRE' where id_piece = 'PF'")
+        Base.Valeur("update pieces set id_freq = @p0 where id_piece = @p1", "TRIMESTRE", "PF")
         Parametre(Of FrmDElem)("P8", Sub(d)
                                          d.LstDElem.SelectedItem = "TRIMESTRE"
                                          Ui.Answer(Ui.Reply("cmdVA"), Sub() d.TlbDElem.Items(4).PerformClick())
                                      End Sub)
-        Assert.Null(Base.Valeur("select id_freq from frequences where id_freq = 'TRIMESTRE'"))
-        Assert.Null(Base.Valeur("select id_freq from pieces where id_piece = 'PF'"))
+        Assert.Null(Base.Valeur("select id_freq from frequences where id_freq = @p0", "TRIMESTRE"))
+        Assert.Null(Base.Valeur("select id_freq from pieces where id_piece = @p0", "PF"))
         Fermer()
     End Sub
 
@@ -609,7 +609,7 @@ Public Class EnvironnementTests
                                           Ui.Answer(Ui.Reply("CmdOK", textes), Sub() d.CmdVA0.PerformClick())
                                       End Sub)
         Assert.Equal({LireChaine(26)}, textes)
-        Assert.Null(Base.Valeur("select id_matiere from matieres where id_matiere = 'DELAI'"))
+        Assert.Null(Base.Valeur("select id_matiere from matieres where id_matiere = @p0", "DELAI"))
         Fermer()
     End Sub
 
@@ -618,18 +618,18 @@ Public Class EnvironnementTests
     Public Sub S6_RenameCascadesAndDeleteTakesTheBranch()
         Equipement("R6A", 1, "R6A")
         Equipement("R6B", 2, "R6A", "R6B")
-        Base.Valeur("insert into mvts_pieces (id_piece, date_ev, qte, element) values ('P6', now(), 1, 'R6A')")
+        Base.Valeur("insert into mvts_pieces (id_piece, date_ev, qte, element) values (@p0, now(), @p1, @p2)", "P6", 1, "R6A")
         Dim d = Destinations()
         Try
             ChoisirLigne(d.C1FGDesti, "R6A")
             d.TlbMenuElements.Items(4).PerformClick()
             d.TxtChEquip0.Text = "r6z"
             d.CmdVA0.PerformClick()
-            Assert.Equal("R6Z|R6B|2", Base.Valeur("select pn1 || '|' || pn2 || '|' || niv from elements where id_elem = 'R6B'"))
-            Assert.Equal("R6Z", Base.Valeur("select element from mvts_pieces where id_piece = 'P6'"))
+            Assert.Equal("R6Z|R6B|2", Base.Valeur("select pn1 || @p0 || pn2 || @p0 || niv from elements where id_elem = @p1", "|", "R6B"))
+            Assert.Equal("R6Z", Base.Valeur("select element from mvts_pieces where id_piece = @p0", "P6"))
             ChoisirLigne(d.C1FGDesti, "R6Z")
             Ui.Answer(Ui.Reply("cmdVA"), Sub() d.TlbMenuElements.Items(6).PerformClick())
-            Assert.Equal(0L, Base.Valeur("select count(*) from elements where id_elem in ('R6A', 'R6Z', 'R6B')"))
+            Assert.Equal(0L, Base.Valeur("select count(*) from elements where id_elem in (@p0, @p1, @p2)", "R6A", "R6Z", "R6B"))
         Finally
             Fermer(d)
         End Try
@@ -639,7 +639,7 @@ Public Class EnvironnementTests
     <Fact>
     Public Sub S6_DuplicateSecondaryCodeIsRefused()
         Equipement("D6A", 1, "D6A")
-        Base.Valeur("update elements set id_second = 'SEC6' where id_elem = 'D6A'")
+        Base.Valeur("update elements set id_second = @p0 where id_elem = @p1", "SEC6", "D6A")
         Dim d = Destinations()
         Try
             ChoisirLigne(d.C1FGDesti, "D6A")
@@ -649,7 +649,7 @@ Public Class EnvironnementTests
             Dim textes As New List(Of String)
             Ui.Answer(Ui.Reply("CmdOK", textes), Sub() d.CmdVA0.PerformClick(), Ui.Reply("CmdOK", textes))
             Assert.Equal({LireChaine(855), LireChaine(26)}, textes)
-            Assert.Null(Base.Valeur("select id_elem from elements where id_elem = 'D6B'"))
+            Assert.Null(Base.Valeur("select id_elem from elements where id_elem = @p0", "D6B"))
         Finally
             Fermer(d)
         End Try
@@ -669,7 +669,7 @@ Public Class EnvironnementTests
                           r.CmdVA0.PerformClick()
                       End Sub, Sub() d.TlbMenuElements.Items(8).PerformClick(), Ui.Reply("CmdOK", textes))
             Assert.Equal({LireChaine(609)}, textes)
-            Assert.Equal("1|M7A|", Base.Valeur("select niv || '|' || pn1 || '|' || coalesce(pn2, '') from elements where id_elem = 'M7A'"))
+            Assert.Equal("1|M7A|", Base.Valeur("select niv || @p0 || pn1 || @p0 || coalesce(pn2, @p1) from elements where id_elem = @p2", "|", "", "M7A"))
         Finally
             Fermer(d)
         End Try
@@ -686,20 +686,20 @@ Public Class EnvironnementTests
             t.TxtTiers0.Text = "FAB10"
             t.ChkNature1.Checked = True
             t.CmdVA0.PerformClick()
-            Base.Valeur("update pieces set nom_fab = 'FAB10' where id_piece = 'PM10'")
+            Base.Valeur("update pieces set nom_fab = @p0 where id_piece = @p1", "FAB10", "PM10")
             t.TlbTiers.Items(2).PerformClick()
             t.TxtTiers0.Text = "fab11"
             t.CmdVA0.PerformClick()
-            Assert.Equal("FAB11", Base.Valeur("select nom_fab from pieces where id_piece = 'PM10'"))
-            Assert.Null(Base.Valeur("select id_tiers from tiers where id_tiers = 'FAB10'"))
+            Assert.Equal("FAB11", Base.Valeur("select nom_fab from pieces where id_piece = @p0", "PM10"))
+            Assert.Null(Base.Valeur("select id_tiers from tiers where id_tiers = @p0", "FAB10"))
             t.TlbTiers.Items(2).PerformClick()
             t.ChkNature1.Checked = False
             t.CmdVA0.PerformClick()
-            Assert.Null(Base.Valeur("select nom_fab from pieces where id_piece = 'PM10'"))
-            Base.Valeur("update pieces set nom_fab = 'FAB11' where id_piece = 'PM10'")
+            Assert.Null(Base.Valeur("select nom_fab from pieces where id_piece = @p0", "PM10"))
+            Base.Valeur("update pieces set nom_fab = @p0 where id_piece = @p1", "FAB11", "PM10")
             Ui.Answer(Ui.Reply("cmdVA"), Sub() t.TlbTiers.Items(4).PerformClick())
-            Assert.Null(Base.Valeur("select id_tiers from tiers where id_tiers = 'FAB11'"))
-            Assert.Null(Base.Valeur("select nom_fab from pieces where id_piece = 'PM10'"))
+            Assert.Null(Base.Valeur("select id_tiers from tiers where id_tiers = @p0", "FAB11"))
+            Assert.Null(Base.Valeur("select nom_fab from pieces where id_piece = @p0", "PM10"))
         Finally
             Fermer(t)
         End Try
@@ -726,8 +726,8 @@ Public Class EnvironnementTests
     ' S5 rule: renaming a technician carries the new code over to his part withdrawals.
     <Fact>
     Public Sub S5_TechnicianRenameCarriesOverToWithdrawals()
-        Base.Valeur("insert into intervenants values ('T5A', 'Dupont', null, null, 1, null, null, null)")
-        Base.Valeur("insert into pieces_sorties (id_piece, dh_sortie, qte, id_interv) values ('P5A', now(), 1, 'T5A')")
+        Base.Valeur("insert into intervenants values (@p0, @p1, null, null, @p2, null, null, null)", "T5A", "Dupont", 1)
+        Base.Valeur("insert into pieces_sorties (id_piece, dh_sortie, qte, id_interv) values (@p0, now(), @p1, @p2)", "P5A", 1, "T5A")
         Principale.CmdEnvi1.PerformClick()
         Dim i = Ouverte(Of FrmIntervenants)()
         Try
@@ -735,8 +735,8 @@ Public Class EnvironnementTests
             i.TlbInterv.Items(2).PerformClick()
             i.TxtInterv0.Text = "t5b"
             i.CmdVA0.PerformClick()
-            Assert.Equal("Dupont", Base.Valeur("select nom_int from intervenants where id_int = 'T5B'"))
-            Assert.Equal("T5B", Base.Valeur("select id_interv from pieces_sorties where id_piece = 'P5A'"))
+            Assert.Equal("Dupont", Base.Valeur("select nom_int from intervenants where id_int = @p0", "T5B"))
+            Assert.Equal("T5B", Base.Valeur("select id_interv from pieces_sorties where id_piece = @p0", "P5A"))
         Finally
             Fermer(i)
         End Try
@@ -755,7 +755,7 @@ Public Class EnvironnementTests
                           g.__TlbFonctions_1_Button1.PerformClick()
                           g.CmdVA0.PerformClick()
                       End Sub, Sub() t.TlbFct1_Button1.PerformClick())
-            Assert.Equal(1L, Base.Valeur("select count(*) from catalogues where id_tiers = 'FOUR13B'"))
+            Assert.Equal(1L, Base.Valeur("select count(*) from catalogues where id_tiers = @p0", "FOUR13B"))
         Finally
             Fermer(t)
         End Try
@@ -764,7 +764,7 @@ Public Class EnvironnementTests
     ' S15 error path: a ticked line for a part that does not exist, with part creation off, is not imported and stays in the grid.
     <Fact>
     Public Sub S15_UnknownPartIsNotImportedWithoutCreation()
-        Base.Valeur("insert into tiers (id_tiers, nom_tiers, suiviq, fourni, fabri, transport, points_tiers) values ('FOUR15B', 'Quinze bis', 0, 1, 0, 0, 10)")
+        Base.Valeur("insert into tiers (id_tiers, nom_tiers, suiviq, fourni, fabri, transport, points_tiers) values (@p0, @p1, @p2, @p3, @p2, @p2, @p4)", "FOUR15B", "Quinze bis", 0, 1, 10)
         File.WriteAllText(Path.Combine(Base.Dossier, "FOUR15B.xml"), "<Catalogue><Ligne><id_piece>P15X</id_piece><des_piece>Inconnue</des_piece><prix_cat>2</prix_cat><v_remise>0</v_remise><v_tva>20</v_tva><delai>1</delai></Ligne></Catalogue>")
         Dim t = Tiers()
         Try
@@ -779,8 +779,8 @@ Public Class EnvironnementTests
                           i.TlbButton1.PerformClick()
                       End Sub)
             Assert.Equal(1, reste)
-            Assert.Null(Base.Valeur("select id_piece from catalogues where id_tiers = 'FOUR15B'"))
-            Assert.Null(Base.Valeur("select id_piece from pieces where id_piece = 'P15X'"))
+            Assert.Null(Base.Valeur("select id_piece from catalogues where id_tiers = @p0", "FOUR15B"))
+            Assert.Null(Base.Valeur("select id_piece from pieces where id_piece = @p0", "P15X"))
         Finally
             Fermer(t)
         End Try
@@ -811,7 +811,7 @@ Public Class EnvironnementTests
                           g.C1FGPiEquip.Item(1, 1) = "2"
                           g.CmdVA0.PerformClick()
                       End Sub, Sub() p.TlbFct2_Button1.PerformClick())
-            Assert.Equal(2D, Base.Valeur("select qte from pieces_elem where id_piece = 'P9W' and id_elem = 'S9W'"))
+            Assert.Equal(2D, Base.Valeur("select qte from pieces_elem where id_piece = @p0 and id_elem = @p1", "P9W", "S9W"))
         Finally
             Fermer(p)
         End Try
@@ -821,7 +821,7 @@ Public Class EnvironnementTests
     <Fact>
     Public Sub S13_SupplierIsAddedToPartSuppliers()
         Piece("P13S", "Douille")
-        Base.Valeur("insert into tiers (id_tiers, nom_tiers, suiviq, fourni, fabri, transport, points_tiers) values ('FOUR13S', 'Treize S', 0, 1, 0, 0, 10)")
+        Base.Valeur("insert into tiers (id_tiers, nom_tiers, suiviq, fourni, fabri, transport, points_tiers) values (@p0, @p1, @p2, @p3, @p2, @p2, @p4)", "FOUR13S", "Treize S", 0, 1, 10)
         Dim p = Pieces("P13S")
         Try
             Ui.Answer(Sub(g As FrmChoixGrille)
@@ -830,7 +830,7 @@ Public Class EnvironnementTests
                           g.C1FGFoConnus.Item(1, 1) = "6.5"
                           g.CmdVA0.PerformClick()
                       End Sub, Sub() p.TlbFct1_Button1.PerformClick())
-            Assert.Equal("6.5|" & vgDevise, Base.Valeur("select prix_cat || '|' || devise from catalogues where id_piece = 'P13S' and id_tiers = 'FOUR13S'"))
+            Assert.Equal("6.5|" & vgDevise, Base.Valeur("select prix_cat || @p0 || devise from catalogues where id_piece = @p1 and id_tiers = @p2", "|", "P13S", "FOUR13S"))
         Finally
             Fermer(p)
         End Try
@@ -840,8 +840,8 @@ Public Class EnvironnementTests
     ' S16 (print and delete): an audit prints as report 5 for its supplier and date; deleting it brings the supplier's score back to the initial 10.
     <Fact>
     Public Sub S16_AuditPrintsAndItsDeletionResetsTheScore()
-        Base.Valeur("insert into tiers (id_tiers, nom_tiers, suiviq, fourni, fabri, transport, points_tiers) values ('FOUR16P', 'Seize P', 1, 1, 0, 0, 25)")
-        Base.Valeur("insert into audits values ('FOUR16P', '2026-03-04 10:30:00', 'Visite', 'ADS', 15, 15)")
+        Base.Valeur("insert into tiers (id_tiers, nom_tiers, suiviq, fourni, fabri, transport, points_tiers) values (@p0, @p1, @p2, @p2, @p3, @p3, @p4)", "FOUR16P", "Seize P", 1, 0, 25)
+        Base.Valeur("insert into audits values (@p0, @p1, @p2, @p3, @p4, @p4)", "FOUR16P", #3/4/2026 10:30:00#, "Visite", "ADS", 15)
         vgBoolNotationUtilisee = True
         Dim t = Tiers()
         Try
@@ -855,8 +855,8 @@ Public Class EnvironnementTests
             Dim ligne = File.ReadAllLines("Impressions.txt").Last()
             Assert.StartsWith("IdFonction=5" & vbTab, ligne)
             Assert.Contains("ParamCourt=({audits.id_tiers}=""FOUR16P"" AND {audits.dh_audit}=date(""2026,03,04""))", ligne)
-            Assert.Null(Base.Valeur("select objet from audits where id_tiers = 'FOUR16P'"))
-            Assert.Equal(10D, Base.Valeur("select points_tiers from tiers where id_tiers = 'FOUR16P'"))
+            Assert.Null(Base.Valeur("select objet from audits where id_tiers = @p0", "FOUR16P"))
+            Assert.Equal(10D, Base.Valeur("select points_tiers from tiers where id_tiers = @p0", "FOUR16P"))
         Finally
             Fermer(t)
         End Try
@@ -866,17 +866,17 @@ Public Class EnvironnementTests
     ' S4 rule: deleting a part family from the tree clears it from the parts that were in it.
     <Fact>
     Public Sub S4_DeletedPartFamilyIsClearedFromParts()
-        Base.Valeur("insert into grf_pieces values ('GRD', 'Groupe D')")
-        Base.Valeur("insert into fpieces values ('GRD', 'FD1', 'Famille D1', null)")
+        Base.Valeur("insert into grf_pieces values (@p0, @p1)", "GRD", "Groupe D")
+        Base.Valeur("insert into fpieces values (@p0, @p1, @p2, null)", "GRD", "FD1", "Famille D1")
         Piece("PD4", "Joint D")
-        Base.Valeur("update pieces set id_grfp = 'GRD', id_fp = 'FD1' where id_piece = 'PD4'")
+        Base.Valeur("update pieces set id_grfp = @p0, id_fp = @p1 where id_piece = @p2", "GRD", "FD1", "PD4")
         Parametre(Of FrmDArboElem)("P6", Sub(a)
                                              a.TRVDArbo.SelectedNode = a.TRVDArbo.Nodes.Find("K2K1GRDFD1", True)(0)
                                              Ui.Answer(Ui.Reply("cmdVA"), Sub() a.TlbDElem.Items(6).PerformClick())
                                          End Sub)
-        Assert.Null(Base.Valeur("select id_fp from fpieces where id_grfp = 'GRD'"))
-        Assert.Equal("GRD", Base.Valeur("select id_grfp from grf_pieces where id_grfp = 'GRD'"))
-        Assert.Equal("||", Base.Valeur("select coalesce(id_grfp, '') || '|' || coalesce(id_fp, '') || '|' from pieces where id_piece = 'PD4'"))
+        Assert.Null(Base.Valeur("select id_fp from fpieces where id_grfp = @p0", "GRD"))
+        Assert.Equal("GRD", Base.Valeur("select id_grfp from grf_pieces where id_grfp = @p0", "GRD"))
+        Assert.Equal("||", Base.Valeur("select coalesce(id_grfp, @p0) || @p1 || coalesce(id_fp, @p0) || @p1 from pieces where id_piece = @p2", "", "|", "PD4"))
         Fermer()
     End Sub
 
@@ -884,8 +884,8 @@ Public Class EnvironnementTests
     ' S11 rules: a contact renamed in FrmEditionLigne is updated under its old name; a deleted contact leaves the supplier and its grid.
     <Fact>
     Public Sub S11_ContactIsRenamedThenDeleted()
-        Base.Valeur("insert into tiers (id_tiers, nom_tiers, suiviq, fourni, fabri, transport, points_tiers) values ('FOUR11B', 'Onze bis', 0, 1, 0, 0, 10)")
-        Base.Valeur("insert into contacts (id_tiers, nom_ct, prenom_ct) values ('FOUR11B', 'Martin', 'Luc')")
+        Base.Valeur("insert into tiers (id_tiers, nom_tiers, suiviq, fourni, fabri, transport, points_tiers) values (@p0, @p1, @p2, @p3, @p2, @p2, @p4)", "FOUR11B", "Onze bis", 0, 1, 10)
+        Base.Valeur("insert into contacts (id_tiers, nom_ct, prenom_ct) values (@p0, @p1, @p2)", "FOUR11B", "Martin", "Luc")
         Dim t = Tiers()
         Try
             ChoisirLigne(t.C1FGTiers, "FOUR11B")
@@ -894,10 +894,10 @@ Public Class EnvironnementTests
                           e.TxtTaches44.Text = "Moreau"
                           e.CmdVA0.PerformClick()
                       End Sub, Sub() t.TlbContacts.Items(2).PerformClick())
-            Assert.Equal("Luc", Base.Valeur("select prenom_ct from contacts where id_tiers = 'FOUR11B' and nom_ct = 'Moreau'"))
-            Assert.Equal(1L, Base.Valeur("select count(*) from contacts where id_tiers = 'FOUR11B'"))
+            Assert.Equal("Luc", Base.Valeur("select prenom_ct from contacts where id_tiers = @p0 and nom_ct = @p1", "FOUR11B", "Moreau"))
+            Assert.Equal(1L, Base.Valeur("select count(*) from contacts where id_tiers = @p0", "FOUR11B"))
             Ui.Answer(Ui.Reply("cmdVA"), Sub() t.TlbContacts.Items(4).PerformClick())
-            Assert.Equal(0L, Base.Valeur("select count(*) from contacts where id_tiers = 'FOUR11B'"))
+            Assert.Equal(0L, Base.Valeur("select count(*) from contacts where id_tiers = @p0", "FOUR11B"))
             Assert.Equal(1, t.C1FGContacts.Rows.Count)
         Finally
             Fermer(t)
@@ -908,9 +908,9 @@ Public Class EnvironnementTests
     ' S12 rule: a trade moved back out of the chosen list is taken off the supplier (the list replaces its trades).
     <Fact>
     Public Sub S12_TradeRemovedFromSupplier()
-        Base.Valeur("insert into metiers_tiers values ('MT12C', 'Peinture')")
-        Base.Valeur("insert into tiers (id_tiers, nom_tiers, suiviq, fourni, fabri, transport, points_tiers) values ('FOUR12B', 'Douze bis', 0, 1, 0, 0, 10)")
-        Base.Valeur("insert into metiers_de values ('FOUR12B', 'MT12C')")
+        Base.Valeur("insert into metiers_tiers values (@p0, @p1)", "MT12C", "Peinture")
+        Base.Valeur("insert into tiers (id_tiers, nom_tiers, suiviq, fourni, fabri, transport, points_tiers) values (@p0, @p1, @p2, @p3, @p2, @p2, @p4)", "FOUR12B", "Douze bis", 0, 1, 10)
+        Base.Valeur("insert into metiers_de values (@p0, @p1)", "FOUR12B", "MT12C")
         Dim t = Tiers()
         Try
             ChoisirLigne(t.C1FGTiers, "FOUR12B")
@@ -919,7 +919,7 @@ Public Class EnvironnementTests
                           m.CmdSelect1.PerformClick()
                           m.CmdVA0.PerformClick()
                       End Sub, Sub() t.TlbFct0_Button1.PerformClick())
-            Assert.Equal(0L, Base.Valeur("select count(*) from metiers_de where id_tiers = 'FOUR12B'"))
+            Assert.Equal(0L, Base.Valeur("select count(*) from metiers_de where id_tiers = @p0", "FOUR12B"))
         Finally
             Fermer(t)
         End Try
@@ -929,7 +929,7 @@ Public Class EnvironnementTests
     ' S10 (search): FrmChercheTiers filtered on part of the town lists only the matching supplier, and choosing it shows it in FrmTiers.
     <Fact>
     Public Sub S10_SupplierIsFoundByTown()
-        Base.Valeur("insert into tiers (id_tiers, nom_tiers, ville, suiviq, fourni, fabri, transport, points_tiers) values ('FOURGR', 'Alpes', 'Grenoble', 0, 1, 0, 0, 10), ('FOURLI', 'Nord', 'Lille', 0, 1, 0, 0, 10)")
+        Base.Valeur("insert into tiers (id_tiers, nom_tiers, ville, suiviq, fourni, fabri, transport, points_tiers) values (@p0, @p1, @p2, @p3, @p4, @p3, @p3, @p5), (@p6, @p7, @p8, @p3, @p4, @p3, @p3, @p5)", "FOURGR", "Alpes", "Grenoble", 0, 1, 10, "FOURLI", "Nord", "Lille")
         Dim t = Tiers()
         Try
             Dim trouves As New List(Of String)

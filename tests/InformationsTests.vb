@@ -39,7 +39,7 @@ Public Class InformationsTests
     <Fact>
     Public Sub S64_UnreadCountReadAndSendMessage()
         Base.Valeur("delete from messages")
-        Base.Valeur("insert into messages values (date_trunc('second', now()::timestamp) - interval '1 hour', 'Bonjour', 'DUPONT Jean', 'ADS ADS', 0, 1)")
+        Base.Valeur("insert into messages values (date_trunc(@p0, now()::timestamp) - @p1::interval, @p2, @p3, @p4, @p5, @p6)", "second", "1 hour", "Bonjour", "DUPONT Jean", "ADS ADS", 0, 1)
         Dim p = Base.Connecter()
         Dim f As FrmMessages = Nothing
         Try
@@ -49,16 +49,15 @@ Public Class InformationsTests
             Application.DoEvents()
             f = Application.OpenForms.OfType(Of FrmMessages)().Last()
             Assert.Equal("Bonjour", f.TxtMess1.Text)
-            Assert.Equal(1, CInt(Base.Valeur("select etat_mess from messages where emetteur='DUPONT Jean'")))
-            Modales.Repondre(Sub(c)
-                                 Dim cm = CType(c, FrmCreaMess)
-                                 cm.LstvUtil.FocusedItem = cm.LstvUtil.Items(0)
-                                 cm.CmdSelect0.PerformClick()
-                                 cm.TxtMess1.Text = "Inventaire demain"
-                                 cm.CmdVA0.PerformClick()
-                             End Sub, Sub() f.TlbMess.Items(0).PerformClick())
+            Assert.Equal(1, CInt(Base.Valeur("select etat_mess from messages where emetteur=@p0", "DUPONT Jean")))
+            Ui.Answer(Sub(cm As FrmCreaMess)
+                          cm.LstvUtil.FocusedItem = cm.LstvUtil.Items(0)
+                          cm.CmdSelect0.PerformClick()
+                          cm.TxtMess1.Text = "Inventaire demain"
+                          cm.CmdVA0.PerformClick()
+                      End Sub, Sub() f.TlbMess.Items(0).PerformClick())
             ' Sent to oneself, the new message heads the received list on reload, so it is shown and marked read at once.
-            Assert.Equal("ADS ADS:1:1", Base.Valeur("select desti || ':' || etat_mess || ':' || priorite from messages where message='Inventaire demain' and emetteur='ADS ADS'"))
+            Assert.Equal("ADS ADS:1:1", Base.Valeur("select desti || @p0 || etat_mess || @p0 || priorite from messages where message=@p1 and emetteur=@p2", ":", "Inventaire demain", "ADS ADS"))
             Assert.Equal(2, f.LstvRecus.Items.Count)
             Assert.Equal(1, f.LstvEmis.Items.Count)
         Finally
@@ -70,9 +69,9 @@ Public Class InformationsTests
     ' and shows the order lines charged to it; renewing it chains April-June.
     <Fact>
     Public Sub S65_NewBudgetShowsSpendAndRenews()
-        Base.Valeur("insert into cptes_imp values ('CPT65', null, 'Entretien', null)")
-        Base.Valeur("insert into commandes (n_cde, etat_cde) values ('C65', 1)")
-        Base.Valeur("insert into lignes (n_cde, id_ligne, id_piece, id_cptimp, date_inf, date_sup, type_ligne, mt_prev, mt_actu) values ('C65', 1, 'P65', 'CPT65', '2026-01-01', '2026-03-31', 0, 100, 120)")
+        Base.Valeur("insert into cptes_imp values (@p0, null, @p1, null)", "CPT65", "Entretien")
+        Base.Valeur("insert into commandes (n_cde, etat_cde) values (@p0, @p1)", "C65", 1)
+        Base.Valeur("insert into lignes (n_cde, id_ligne, id_piece, id_cptimp, date_inf, date_sup, type_ligne, mt_prev, mt_actu) values (@p0, @p1, @p2, @p3, @p4, @p5, @p6, @p7, @p8)", "C65", 1, "P65", "CPT65", #1/1/2026#, #3/31/2026#, 0, 100, 120)
         Dim p As FrmPrincipale = Nothing
         Dim f = Ouvrir(Of FrmBudgets)(Function(x) x.CmdPrinci4, Function(x) x.CmdAnalyses0, p)
         Try
@@ -82,15 +81,15 @@ Public Class InformationsTests
             f.TxtBudgets1.Text = AfficheDate(0, New Date(2026, 3, 31))
             f.TxtBudgets4.Text = "1000"
             f.CmdVA0.PerformClick()
-            Assert.Equal("1:1000:0:3", Base.Valeur("select etat_bud || ':' || val_prev::int || ':' || val_dep::int || ':' || nbmois from budgets_cdes where id_cptimp='CPT65' and date_inf='2026-01-01' and date_sup='2026-03-31'"))
+            Assert.Equal("1:1000:0:3", Base.Valeur("select etat_bud || @p0 || val_prev::int || @p0 || val_dep::int || @p0 || nbmois from budgets_cdes where id_cptimp=@p1 and date_inf=@p2 and date_sup=@p3", ":", "CPT65", #1/1/2026#, #3/31/2026#))
             Assert.Equal(2, f.C1FGDepenses.Rows.Count)
             Assert.Equal("C65", f.C1FGDepenses(1, 0))
             f.TlbBudgets.Items(4).PerformClick()
             Assert.Equal(AfficheDate(0, New Date(2026, 4, 1)), f.TxtBudgets0.Text)
             Assert.Equal(AfficheDate(0, New Date(2026, 6, 30)), f.TxtBudgets1.Text)
             f.CmdVA0.PerformClick()
-            Assert.Equal(2L, Base.Valeur("select count(*) from budgets_cdes where id_cptimp='CPT65'"))
-            Assert.Equal(1L, Base.Valeur("select count(*) from budgets_cdes where date_inf='2026-04-01' and date_sup='2026-06-30' and nbmois=3"))
+            Assert.Equal(2L, Base.Valeur("select count(*) from budgets_cdes where id_cptimp=@p0", "CPT65"))
+            Assert.Equal(1L, Base.Valeur("select count(*) from budgets_cdes where date_inf=@p0 and date_sup=@p1 and nbmois=@p2", #4/1/2026#, #6/30/2026#, 3))
         Finally
             Fermer(f, p)
         End Try
@@ -100,9 +99,9 @@ Public Class InformationsTests
     ' and prints report 23 with that date range.
     <Fact>
     Public Sub S66_HistoryListsRecentMovementsAndPrints()
-        Base.Valeur("insert into pieces (id_piece, des_piece, qte_stock, gest_stock, politique, qt_pcde, qt_cde) values ('P66', 'Courroie', 0, 1, 0, 0, 0)")
-        Base.Valeur("insert into mvts_pieces (id_piece, objet, date_ev, qte, vstock_res, prix, typemouv) values ('P66', 'Sortie recente', now() - interval '10 days', -2, 3, 5, 1)")
-        Base.Valeur("insert into mvts_pieces (id_piece, objet, date_ev, qte, vstock_res, prix, typemouv) values ('P66', 'Sortie ancienne', now() - interval '100 days', -1, 5, 5, 1)")
+        Base.Valeur("insert into pieces (id_piece, des_piece, qte_stock, gest_stock, politique, qt_pcde, qt_cde) values (@p0, @p1, @p2, @p3, @p2, @p2, @p2)", "P66", "Courroie", 0, 1)
+        Base.Valeur("insert into mvts_pieces (id_piece, objet, date_ev, qte, vstock_res, prix, typemouv) values (@p0, @p1, now() - @p2::interval, @p3, @p4, @p5, @p6)", "P66", "Sortie recente", "10 days", -2, 3, 5, 1)
+        Base.Valeur("insert into mvts_pieces (id_piece, objet, date_ev, qte, vstock_res, prix, typemouv) values (@p0, @p1, now() - @p2::interval, @p3, @p4, @p4, @p5)", "P66", "Sortie ancienne", "100 days", -1, 5, 1)
         Dim fichier = Path.Combine(Base.Dossier, "Impressions.txt")
         File.Delete(fichier)
         Dim p As FrmPrincipale = Nothing
@@ -124,12 +123,12 @@ Public Class InformationsTests
     ' S63: the dashboard counts late orders, overrun budgets, parts to order, unmet requests, pending withdrawals and open DS.
     <Fact>
     Public Sub S63_DashboardCountsEachAlert()
-        Base.Valeur("insert into commandes (n_cde, etat_cde, dlivrdem) values ('C63A', 1, now() - interval '5 days'), ('C63B', 5, now() - interval '5 days'), ('C63C', 1, now() + interval '5 days')")
-        Base.Valeur("insert into budgets_cdes values ('B63', '2026-01-01', '2026-12-31', 1, 100, 150, null, 12, 0), ('B63', '2025-01-01', '2025-12-31', 1, 100, 50, null, 12, 0)")
-        Base.Valeur("insert into pieces (id_piece, qte_stock, gest_stock, politique, qt_pcde, qt_cde, qt_da) values ('P63A', 0, 1, 0, 0, 0, 4), ('P63B', 0, 1, 0, 0, 0, 0)")
-        Base.Valeur("insert into dempieces values ('P63A', now(), 5, null, 0, 'ADS ADS', null, null, null, 2, 0), ('P63B', now(), 1, null, 0, 'ADS ADS', null, null, null, 1, 0)")
-        Base.Valeur("insert into pieces_sorties (id_piece, dh_sortie, qte) values ('P63A', now(), 1)")
-        Base.Valeur("insert into ds (id_elem, num_ds, etat) values ('E1', 'DS1', 1), ('E1', 'DS2', 2)")
+        Base.Valeur("insert into commandes (n_cde, etat_cde, dlivrdem) values (@p0, @p1, now() - @p2::interval), (@p3, @p4, now() - @p2::interval), (@p5, @p1, now() + @p2::interval)", "C63A", 1, "5 days", "C63B", 5, "C63C")
+        Base.Valeur("insert into budgets_cdes values (@p0, @p1, @p2, @p3, @p4, @p5, null, @p6, @p7), (@p0, @p8, @p9, @p3, @p4, @p10, null, @p6, @p7)", "B63", #1/1/2026#, #12/31/2026#, 1, 100, 150, 12, 0, #1/1/2025#, #12/31/2025#, 50)
+        Base.Valeur("insert into pieces (id_piece, qte_stock, gest_stock, politique, qt_pcde, qt_cde, qt_da) values (@p0, @p1, @p2, @p1, @p1, @p1, @p3), (@p4, @p1, @p2, @p1, @p1, @p1, @p1)", "P63A", 0, 1, 4, "P63B")
+        Base.Valeur("insert into dempieces values (@p0, now(), @p1, null, @p2, @p3, null, null, null, @p4, @p2), (@p5, now(), @p6, null, @p2, @p3, null, null, null, @p6, @p2)", "P63A", 5, 0, "ADS ADS", 2, "P63B", 1)
+        Base.Valeur("insert into pieces_sorties (id_piece, dh_sortie, qte) values (@p0, now(), @p1)", "P63A", 1)
+        Base.Valeur("insert into ds (id_elem, num_ds, etat) values (@p0, @p1, @p2), (@p0, @p3, @p4)", "E1", "DS1", 1, "DS2", 2)
         Dim p As FrmPrincipale = Nothing
         Dim f = Ouvrir(Of FrmEtats)(Function(x) x.CmdPrinci3, Function(x) x.CmdInfo0, p)
         Try
@@ -144,8 +143,8 @@ Public Class InformationsTests
     ' the chart button opens the chart window and the print button asks report 24 for that date range.
     <Fact>
     Public Sub S67_ConsumptionReportChartAndPrint()
-        Base.Valeur("insert into elements (id_elem, pn1, des_elem, niv, utilisable) values ('USINE', null, 'Usine', 1, 1), ('POMPE', 'USINE', 'Pompe', 2, 1)")
-        Base.Valeur("insert into lignes_bs (id_elem, num_bs, nl_bs, id_piece, qte_bs, qs_bs, etat, ddate, cout) values ('POMPE', 'BS1', 1, 'P67', 1, 1, 1, now() - interval '3 days', 40), ('POMPE', 'BS1', 2, 'P67', 1, 1, 1, now() - interval '2 days', 2.5), ('POMPE', 'BS0', 1, 'P67', 1, 1, 1, now() - interval '400 days', 99)")
+        Base.Valeur("insert into elements (id_elem, pn1, des_elem, niv, utilisable) values (@p0, null, @p1, @p2, @p2), (@p3, @p0, @p4, @p5, @p2)", "USINE", "Usine", 1, "POMPE", "Pompe", 2)
+        Base.Valeur("insert into lignes_bs (id_elem, num_bs, nl_bs, id_piece, qte_bs, qs_bs, etat, ddate, cout) values (@p0, @p1, @p2, @p3, @p2, @p2, @p2, now() - @p4::interval, @p5), (@p0, @p1, @p6, @p3, @p2, @p2, @p2, now() - @p7::interval, @p8), (@p0, @p9, @p2, @p3, @p2, @p2, @p2, now() - @p10::interval, @p11)", "POMPE", "BS1", 1, "P67", "3 days", 40, 2, "2 days", 2.5D, "BS0", "400 days", 99)
         Dim fichier = Path.Combine(Base.Dossier, "Impressions.txt")
         File.Delete(fichier)
         Dim p As FrmPrincipale = Nothing
@@ -177,8 +176,8 @@ Public Class InformationsTests
     ' confirming is gone.
     <Fact>
     Public Sub S65_EndBeforeStartRefusedAndDeleteRemoves()
-        Base.Valeur("insert into cptes_imp values ('ACPTX', null, 'Divers', null)")
-        Base.Valeur("insert into budgets_cdes values ('ACPTX', '2025-01-01', '2025-06-30', 1, 500, 0, null, 6, 0)")
+        Base.Valeur("insert into cptes_imp values (@p0, null, @p1, null)", "ACPTX", "Divers")
+        Base.Valeur("insert into budgets_cdes values (@p0, @p1, @p2, @p3, @p4, @p5, null, @p6, @p5)", "ACPTX", #1/1/2025#, #6/30/2025#, 1, 500, 0, 6)
         Dim p As FrmPrincipale = Nothing
         Dim f = Ouvrir(Of FrmBudgets)(Function(x) x.CmdPrinci4, Function(x) x.CmdAnalyses0, p)
         Try
@@ -186,12 +185,14 @@ Public Class InformationsTests
             f.TxtBudgets2.Text = "ACPTX"
             f.TxtBudgets0.Text = AfficheDate(0, New Date(2026, 5, 1))
             f.TxtBudgets1.Text = AfficheDate(0, New Date(2026, 4, 1))
-            Assert.Equal(LireChaine(26), Modales.LireMessage(Sub() f.CmdVA0.PerformClick()))
-            Assert.Equal(1L, Base.Valeur("select count(*) from budgets_cdes where id_cptimp='ACPTX'"))
+            Dim textes As New List(Of String)
+            Ui.Answer(Ui.Reply("CmdOK", textes), Sub() f.CmdVA0.PerformClick())
+            Assert.Equal({LireChaine(26)}, textes)
+            Assert.Equal(1L, Base.Valeur("select count(*) from budgets_cdes where id_cptimp=@p0", "ACPTX"))
             f.CmdVA1.PerformClick()
             Assert.Equal("ACPTX", f.TxtBudgets2.Text) ' first in the list, so shown
-            Modales.Repondre(Sub(d) Ui.Click(d, "cmdVA"), Sub() f.TlbBudgets.Items(6).PerformClick())
-            Assert.Equal(0L, Base.Valeur("select count(*) from budgets_cdes where id_cptimp='ACPTX'"))
+            Ui.Answer(Ui.Reply("cmdVA"), Sub() f.TlbBudgets.Items(6).PerformClick())
+            Assert.Equal(0L, Base.Valeur("select count(*) from budgets_cdes where id_cptimp=@p0", "ACPTX"))
         Finally
             Fermer(f, p)
         End Try
@@ -202,15 +203,15 @@ Public Class InformationsTests
     <Fact>
     Public Sub S64_PurgeSentAndDeleteReceived()
         Base.Valeur("delete from messages")
-        Base.Valeur("insert into messages values (date_trunc('second', now()::timestamp) - interval '3 days', 'Ancien', 'ADS ADS', 'DUPONT Jean', 0, 1), (date_trunc('second', now()::timestamp), 'Recent', 'ADS ADS', 'DUPONT Jean', 0, 1), (date_trunc('second', now()::timestamp) - interval '1 day', 'Recu', 'DUPONT Jean', 'ADS ADS', 1, 1)")
+        Base.Valeur("insert into messages values (date_trunc(@p0, now()::timestamp) - @p1::interval, @p2, @p3, @p4, @p5, @p6), (date_trunc(@p0, now()::timestamp), @p7, @p3, @p4, @p5, @p6), (date_trunc(@p0, now()::timestamp) - @p8::interval, @p9, @p4, @p3, @p6, @p6)", "second", "3 days", "Ancien", "ADS ADS", "DUPONT Jean", 0, 1, "Recent", "1 day", "Recu")
         Dim p As FrmPrincipale = Nothing
         Dim f = Ouvrir(Of FrmMessages)(Function(x) x.CmdPrinci3, Function(x) x.CmdInfo1, p)
         Try
-            Modales.Repondre(Sub(d) Ui.Click(d, "cmdVA"), Sub() f.TlbMess.Items(2).PerformClick())
-            Assert.Null(Base.Valeur("select message from messages where message='Recu'"))
+            Ui.Answer(Ui.Reply("cmdVA"), Sub() f.TlbMess.Items(2).PerformClick())
+            Assert.Null(Base.Valeur("select message from messages where message=@p0", "Recu"))
             f.TabCMessages.SelectedIndex = 1
-            Modales.Repondre(Sub(d) CType(d, FrmLectDate).CmdVA0.PerformClick(), Sub() f.TlbMess.Items(4).PerformClick())
-            Assert.Equal("Recent", Base.Valeur("select string_agg(message, ';') from messages"))
+            Ui.Answer(Sub(d As FrmLectDate) d.CmdVA0.PerformClick(), Sub() f.TlbMess.Items(4).PerformClick())
+            Assert.Equal("Recent", Base.Valeur("select string_agg(message, @p0) from messages", ";"))
         Finally
             Fermer(f, p)
         End Try
@@ -219,8 +220,8 @@ Public Class InformationsTests
     ' S67: split by month, each month of the range is a column headed month/year and the cost lands in its month.
     <Fact>
     Public Sub S67_MonthlySplitPutsCostInItsMonth()
-        Base.Valeur("insert into elements (id_elem, pn1, des_elem, niv, utilisable) values ('ATELIER', null, 'Atelier', 1, 1), ('TOUR', 'ATELIER', 'Tour', 2, 1)")
-        Base.Valeur("insert into lignes_bs (id_elem, num_bs, nl_bs, id_piece, qte_bs, qs_bs, etat, ddate, cout) values ('TOUR', 'BSM', 1, 'P67', 1, 1, 1, '2026-03-10', 10), ('TOUR', 'BSM', 2, 'P67', 1, 1, 1, '2026-05-20', 7)")
+        Base.Valeur("insert into elements (id_elem, pn1, des_elem, niv, utilisable) values (@p0, null, @p1, @p2, @p2), (@p3, @p0, @p4, @p5, @p2)", "ATELIER", "Atelier", 1, "TOUR", "Tour", 2)
+        Base.Valeur("insert into lignes_bs (id_elem, num_bs, nl_bs, id_piece, qte_bs, qs_bs, etat, ddate, cout) values (@p0, @p1, @p2, @p3, @p2, @p2, @p2, @p4, @p5), (@p0, @p1, @p6, @p3, @p2, @p2, @p2, @p7, @p8)", "TOUR", "BSM", 1, "P67", #3/10/2026#, 10, 2, #5/20/2026#, 7)
         Dim p As FrmPrincipale = Nothing
         Dim f = Ouvrir(Of FrmBilans)(Function(x) x.CmdPrinci4, Function(x) x.CmdAnalyses2, p)
         Dim a As FrmAfficheBilans = Nothing
@@ -229,12 +230,8 @@ Public Class InformationsTests
             f.ChkMois.Checked = True
             f.TxtDate0.Text = AfficheDate(0, New Date(2026, 3, 1))
             f.TxtDate1.Text = AfficheDate(0, New Date(2026, 5, 31))
-            Dim message As String = Nothing ' message 755 when the report can't be built
-            Modales.Repondre(Sub(m)
-                                 message = m.Controls.Find("TxtMessage", True)(0).Text
-                                 Ui.Click(m, "CmdOK")
-                             End Sub, Sub() f.CmdVA0.PerformClick())
-            Assert.Null(message)
+            ' No message (755 when the report can't be built).
+            Ui.Answer(Nothing, Sub() f.CmdVA0.PerformClick())
             Application.DoEvents()
             a = Application.OpenForms.OfType(Of FrmAfficheBilans)().Last()
             Assert.Equal("3/2026|4/2026|5/2026", a.C1FGBilans(0, 1) & "|" & a.C1FGBilans(0, 2) & "|" & a.C1FGBilans(0, 3))
@@ -251,8 +248,8 @@ Public Class InformationsTests
     ' the print asks for that part as well.
     <Fact>
     Public Sub S66_PartFilterNarrowsListAndPrint()
-        Base.Valeur("insert into pieces (id_piece, des_piece, qte_stock, gest_stock, politique, qt_pcde, qt_cde) values ('P66B', 'Filtre', 0, 1, 0, 0, 0), ('P66C', 'Joint', 0, 1, 0, 0, 0)")
-        Base.Valeur("insert into mvts_pieces (id_piece, objet, date_ev, qte, vstock_res, prix, typemouv) values ('P66B', 'B', now() - interval '1 day', 1, 1, 1, 1), ('P66C', 'C', now() - interval '1 day', 1, 1, 1, 1)")
+        Base.Valeur("insert into pieces (id_piece, des_piece, qte_stock, gest_stock, politique, qt_pcde, qt_cde) values (@p0, @p1, @p2, @p3, @p2, @p2, @p2), (@p4, @p5, @p2, @p3, @p2, @p2, @p2)", "P66B", "Filtre", 0, 1, "P66C", "Joint")
+        Base.Valeur("insert into mvts_pieces (id_piece, objet, date_ev, qte, vstock_res, prix, typemouv) values (@p0, @p1, now() - @p2::interval, @p3, @p3, @p3, @p3), (@p4, @p5, now() - @p2::interval, @p3, @p3, @p3, @p3)", "P66B", "B", "1 day", 1, "P66C", "C")
         Dim fichier = Path.Combine(Base.Dossier, "Impressions.txt")
         File.Delete(fichier)
         Dim p As FrmPrincipale = Nothing
@@ -274,10 +271,10 @@ Public Class InformationsTests
     ' the received-messages print asks report 21 for the user's messages of the shown message's day.
     <Fact>
     Public Sub S65_S64_PrintsAskReports22And21()
-        Base.Valeur("insert into cptes_imp values ('AAPRINT', null, 'Impression', null)")
-        Base.Valeur("insert into budgets_cdes values ('AAPRINT', '2026-02-01', '2026-02-28', 1, 10, 0, null, 1, 0)")
+        Base.Valeur("insert into cptes_imp values (@p0, null, @p1, null)", "AAPRINT", "Impression")
+        Base.Valeur("insert into budgets_cdes values (@p0, @p1, @p2, @p3, @p4, @p5, null, @p3, @p5)", "AAPRINT", #2/1/2026#, #2/28/2026#, 1, 10, 0)
         Base.Valeur("delete from messages")
-        Base.Valeur("insert into messages values ('2026-12-01 10:00:00', 'Bonjour', 'DUPONT Jean', 'ADS ADS', 1, 1)")
+        Base.Valeur("insert into messages values (@p0, @p1, @p2, @p3, @p4, @p4)", #12/1/2026 10:00:00#, "Bonjour", "DUPONT Jean", "ADS ADS", 1)
         Dim fichier = Path.Combine(Base.Dossier, "Impressions.txt")
         File.Delete(fichier)
         Dim p As FrmPrincipale = Nothing
@@ -306,15 +303,14 @@ Public Class InformationsTests
         Base.Valeur("delete from messages")
         Dim p As FrmPrincipale = Nothing
         Dim f = Ouvrir(Of FrmMessages)(Function(x) x.CmdPrinci3, Function(x) x.CmdInfo1, p)
-        Dim refus As String = Nothing
+        Dim refus As New List(Of String)
         Try
-            Modales.Repondre(Sub(c)
-                                 Dim cm = CType(c, FrmCreaMess)
-                                 cm.TxtMess1.Text = "Sans destinataire"
-                                 refus = Modales.LireMessage(Sub() cm.CmdVA0.PerformClick())
-                                 cm.CmdVA1.PerformClick()
-                             End Sub, Sub() f.TlbMess.Items(0).PerformClick())
-            Assert.Equal(LireChaine(26), refus)
+            Ui.Answer(Sub(cm As FrmCreaMess)
+                          cm.TxtMess1.Text = "Sans destinataire"
+                          Ui.Answer(Ui.Reply("CmdOK", refus), Sub() cm.CmdVA0.PerformClick())
+                          cm.CmdVA1.PerformClick()
+                      End Sub, Sub() f.TlbMess.Items(0).PerformClick())
+            Assert.Equal({LireChaine(26)}, refus)
             Assert.Equal(0L, Base.Valeur("select count(*) from messages"))
         Finally
             Fermer(f, p)

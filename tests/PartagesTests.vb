@@ -9,26 +9,26 @@ Public Class BasePartages
 
     Public Sub New()
         MyBase.New("adstocks_tests_partages")
-        Valeur("insert into magasins values ('M1', null, 'Magasin central')")
-        Valeur("insert into ad_stockage values ('M1', 'A1', 'Allee 1')")
-        Valeur("insert into pieces values ('P-100', null, null, null, null, null, 'Roulement 6204', '1234567890128', null, null, null, '6204-2RS', 12.5, 4, 0, 1, 0, 0, 0, 0, 0, 0, now(), null, 'M1', 'A1', 0, 0, 1, 1, null, 0, 0)")
-        Valeur("insert into stock values ('P-100', 'M1', 'A1', 4)")
+        Valeur("insert into magasins values (@p0, null, @p1)", "M1", "Magasin central")
+        Valeur("insert into ad_stockage values (@p0, @p1, @p2)", "M1", "A1", "Allee 1")
+        Valeur("insert into pieces values (@p0, null, null, null, null, null, @p1, @p2, null, null, null, @p3, @p4, @p5, @p6, @p7, @p6, @p6, @p6, @p6, @p6, @p6, now(), null, @p8, @p9, @p6, @p6, @p7, @p7, null, @p6, @p6)", "P-100", "Roulement 6204", "1234567890128", "6204-2RS", 12.5D, 4, 0, 1, "M1", "A1")
+        Valeur("insert into stock values (@p0, @p1, @p2, @p3)", "P-100", "M1", "A1", 4)
         ' A lot-tracked part, out of stock, whose last lot went out.
-        Valeur("insert into pieces values ('P-200', null, null, null, null, null, 'Joint torique', null, null, null, null, null, 2, 0, 0, 1, 0, 0, 0, 0, 0, 0, now(), null, 'M1', 'A1', 0, 0, 1, 1, null, 1, 0)")
-        Valeur("insert into mvts_pieces values ('P-200', 'Sortie', now() - interval '2 days', -3, 0, 2, 'E1', null, null, 'M1', 'A1', 'ADS', null, null, 2, null, 'L-7', '2027-06-30')")
-        Valeur("insert into elements values ('E1', 'E1', null, null, null, null, null, null, null, null, 'SEC-1', 'Pompe 1', 1, 'Pompe de relevage', 0, 1, '2020-05-01', 'RC-7', null, null)")
-        Valeur("insert into elements values ('E2', 'E1', 'E2', null, null, null, null, null, null, null, null, 'Moteur pompe 1', 2, null, 0, 1, null, null, null, null)")
-        Valeur("insert into pieces_elem values ('P-100', 'E1', 2, 'palier')")
-        Valeur("insert into bs values ('E1', 'BS-1', 'EXT-9', 'Remplacement roulement', 'urgent', now(), now() + interval '7 days', null, 1, 0, 'DUPONT', 0, null, 0, 0, null)")
-        Valeur("insert into lignes_bs values ('E1', 'BS-1', 1, 'P-100', 2, 'cote moteur', 1, 0, null, 'M1', 'A1', 0, null)")
-        Valeur("insert into mvts_pieces values ('P-100', 'Sortie BS', now() - interval '1 day', -1, 4, 12.5, 'E1', null, null, 'M1', 'A1', 'ADS', null, 'BS-1', 2, null, null, null)")
+        Valeur("insert into pieces values (@p0, null, null, null, null, null, @p1, null, null, null, null, null, @p2, @p3, @p3, @p4, @p3, @p3, @p3, @p3, @p3, @p3, now(), null, @p5, @p6, @p3, @p3, @p4, @p4, null, @p4, @p3)", "P-200", "Joint torique", 2, 0, 1, "M1", "A1")
+        Valeur("insert into mvts_pieces values (@p0, @p1, now() - @p2::interval, @p3, @p4, @p5, @p6, null, null, @p7, @p8, @p9, null, null, @p5, null, @p10, @p11)", "P-200", "Sortie", "2 days", -3, 0, 2, "E1", "M1", "A1", "ADS", "L-7", #6/30/2027#)
+        Valeur("insert into elements values (@p0, @p0, null, null, null, null, null, null, null, null, @p1, @p2, @p3, @p4, @p5, @p3, @p6, @p7, null, null)", "E1", "SEC-1", "Pompe 1", 1, "Pompe de relevage", 0, #5/1/2020#, "RC-7")
+        Valeur("insert into elements values (@p0, @p1, @p0, null, null, null, null, null, null, null, null, @p2, @p3, null, @p4, @p5, null, null, null, null)", "E2", "E1", "Moteur pompe 1", 2, 0, 1)
+        Valeur("insert into pieces_elem values (@p0, @p1, @p2, @p3)", "P-100", "E1", 2, "palier")
+        Valeur("insert into bs values (@p0, @p1, @p2, @p3, @p4, now(), now() + @p5::interval, null, @p6, @p7, @p8, @p7, null, @p7, @p7, null)", "E1", "BS-1", "EXT-9", "Remplacement roulement", "urgent", "7 days", 1, 0, "DUPONT")
+        Valeur("insert into lignes_bs values (@p0, @p1, @p2, @p3, @p4, @p5, @p2, @p6, null, @p7, @p8, @p6, null)", "E1", "BS-1", 1, "P-100", 2, "cote moteur", 0, "M1", "A1")
+        Valeur("insert into mvts_pieces values (@p0, @p1, now() - @p2::interval, @p3, @p4, @p5, @p6, null, null, @p7, @p8, @p9, null, @p10, @p11, null, null, null)", "P-100", "Sortie BS", "1 day", -1, 4, 12.5D, "E1", "M1", "A1", "ADS", "BS-1", 2)
         ' Barcodes in use, and one label model: Code 128B, A4 portrait, 4 rows of 1 label 180 x 50 mm,
         ' margins 10 mm, rows 5 mm apart, bars 20 mm high, bars on slot 2 between the coded text (1) and
         ' the id (3), designation (4) and address (5).
-        Valeur("update configuration set util_cb = 1")
-        Valeur("insert into mod_cb values ('LARGE', 1, 1, 1, 0, 4, 1, 180, 50, 10, 10, 0, 5, 20, 2, 1, 3, 4, 0, 5, 0)")
+        Valeur("update configuration set util_cb = @p0", 1)
+        Valeur("insert into mod_cb values (@p0, @p1, @p1, @p1, @p2, @p3, @p1, @p4, @p5, @p6, @p6, @p2, @p7, @p8, @p9, @p1, @p10, @p3, @p2, @p7, @p2)", "LARGE", 1, 0, 4, 180, 50, 10, 5, 20, 2, 3)
         ' A second model, two such labels a row: wider than an A4 sheet.
-        Valeur("insert into mod_cb values ('TROP-LARGE', 2, 1, 1, 0, 1, 2, 180, 50, 10, 10, 5, 0, 20, 2, 1, 3, 4, 0, 5, 0)")
+        Valeur("insert into mod_cb values (@p0, @p1, @p2, @p2, @p3, @p2, @p1, @p4, @p5, @p6, @p6, @p7, @p3, @p8, @p1, @p2, @p9, @p10, @p3, @p7, @p3)", "TROP-LARGE", 2, 1, 0, 180, 50, 10, 5, 20, 3, 4)
     End Sub
 End Class
 
@@ -83,31 +83,6 @@ Public Class PartagesTests
         Next
     End Function
 
-    ''' <summary>Runs action while a timer answers the first modal form of type T that shows (another modal may be under it).</summary>
-    Private Shared Sub Repondre(Of T As Form)(answer As Action(Of T), action As Action)
-        Repondre(Function(f) TypeOf f Is T, Sub(f) answer(CType(f, T)), action)
-    End Sub
-
-    ''' <summary>The same for the first modal form matching quelle that shows, no other modal form over it.</summary>
-    Private Shared Sub Repondre(quelle As Func(Of Form, Boolean), answer As Action(Of Form), action As Action)
-        Dim minuterie As New Timer With {.Interval = 50}
-        AddHandler minuterie.Tick, Sub()
-                                       For Each f In Application.OpenForms.Cast(Of Form)().ToList()
-                                           If quelle(f) And f.Modal And f.Visible And f.Enabled Then
-                                               minuterie.Stop()
-                                               answer(f)
-                                               Exit For
-                                           End If
-                                       Next
-                                   End Sub
-        minuterie.Start()
-        Try
-            action()
-        Finally
-            minuterie.Dispose()
-        End Try
-    End Sub
-
     ''' <summary>Clicks the item of the right-click menu the program attached to a form.</summary>
     Private Shared Sub Menu(f As Form, item As ToolStripItem)
         f.ContextMenuStrip.Items(f.ContextMenuStrip.Items.IndexOf(item)).PerformClick()
@@ -155,8 +130,7 @@ Public Class PartagesTests
         Try
             Dim titre = "", pages As List(Of Bitmap) = Nothing
             ClicDroit(f.C1FGPieces)
-            Ui.Answer(Sub(m)
-                          Dim d = CType(m, PrintPreviewDialog)
+            Ui.Answer(Sub(d As PrintPreviewDialog)
                           titre = d.Text
                           pages = Rendu(d.Document)
                           d.Close()
@@ -177,14 +151,14 @@ Public Class PartagesTests
         Try
             Dim titre = "", designation = "", stock = "", prevu = "", histo = ""
             ClicDroit(f.C1FGPieces)
-            Repondre(Of FrmInformationPiece)(Sub(fi)
-                                                 titre = fi.Text
-                                                 designation = fi.TxtPieces1.Text
-                                                 stock = fi.C1FGStocks(1, 1) & "/" & fi.C1FGStocks(1, 2) & "=" & fi.C1FGStocks(1, 0)
-                                                 prevu = fi.C1FGPrevi(1, 4) & " " & fi.C1FGPrevi(1, 3) & " " & fi.C1FGPrevi(1, 1)
-                                                 histo = fi.C1FGHisto(1, 4) & " " & fi.C1FGHisto(1, 1) & " " & fi.C1FGHisto.Cols.Count
-                                                 fi.TlbPieces.Items(2).PerformClick()
-                                             End Sub, Sub() Menu(f, p.MnuPiecesF1))
+            Ui.Answer(Sub(fi As FrmInformationPiece)
+                          titre = fi.Text
+                          designation = fi.TxtPieces1.Text
+                          stock = fi.C1FGStocks(1, 1) & "/" & fi.C1FGStocks(1, 2) & "=" & fi.C1FGStocks(1, 0)
+                          prevu = fi.C1FGPrevi(1, 4) & " " & fi.C1FGPrevi(1, 3) & " " & fi.C1FGPrevi(1, 1)
+                          histo = fi.C1FGHisto(1, 4) & " " & fi.C1FGHisto(1, 1) & " " & fi.C1FGHisto.Cols.Count
+                          fi.TlbPieces.Items(2).PerformClick()
+                      End Sub, Sub() Menu(f, p.MnuPiecesF1))
             Assert.Equal(LireChaine(302) & " P-100", titre)
             Assert.Equal("Roulement 6204", designation)
             Assert.Equal("M1/A1=4", stock)
@@ -230,16 +204,16 @@ Public Class PartagesTests
             Dim copies = "", imprimantes As New List(Of String)
             Imprimante.PrintController = apercu
             AddHandler Imprimante.EndPrint, copie
-            Repondre(Of FrmCBarres)(Sub(cb)
-                                        Activer(cb)
-                                        copies = cb.C1FGPieces(1, 0) & " " & cb.C1FGPieces(1, 3)
-                                        Repondre(Of FrmCBImprime)(Sub(imp)
-                                                                      imprimantes.AddRange(imp.CboPrinter.Items.Cast(Of String)())
-                                                                      imp.TxtVNum.Text = "1"
-                                                                      imp.CmdVA0.PerformClick()
-                                                                  End Sub, Sub() cb.TlbPieces.Items(2).PerformClick())
-                                        cb.TlbPieces.Items(4).PerformClick()
-                                    End Sub, Sub() f.TlbPieces.Items(12).PerformClick())
+            Ui.Answer(Sub(cb As FrmCBarres)
+                          Activer(cb)
+                          copies = cb.C1FGPieces(1, 0) & " " & cb.C1FGPieces(1, 3)
+                          Ui.Answer(Sub(imp As FrmCBImprime)
+                                        imprimantes.AddRange(imp.CboPrinter.Items.Cast(Of String)())
+                                        imp.TxtVNum.Text = "1"
+                                        imp.CmdVA0.PerformClick()
+                                    End Sub, Sub() cb.TlbPieces.Items(2).PerformClick())
+                          cb.TlbPieces.Items(4).PerformClick()
+                      End Sub, Sub() f.TlbPieces.Items(12).PerformClick())
             Assert.Equal("P-100 4.00", copies)
             Assert.Contains("PDF", imprimantes)
             ' 4 labels after 1 skipped slot: rows 2 to 4 of the first sheet, row 1 of the second.
@@ -267,7 +241,7 @@ Public Class PartagesTests
         Dim f = OuvrirBS(p)
         Dim fi As FrmImageEquip = Nothing
         Try
-            Base.Valeur("update elements set f_image = @p0 where id_elem = 'E1'", New Uri(Path.Combine(Base.Dossier, "pompe.png")).AbsoluteUri)
+            Base.Valeur("update elements set f_image = @p0 where id_elem = @p1", New Uri(Path.Combine(Base.Dossier, "pompe.png")).AbsoluteUri, "E1")
             ClicDroit(f.C1FGBS)
             Menu(f, p.MnuBSF2)
             Application.DoEvents()
@@ -275,7 +249,7 @@ Public Class PartagesTests
             Assert.Equal("E1", fi.Text)
             Assert.True(fi.ObjWeb.Visible)
         Finally
-            Base.Valeur("update elements set f_image = null where id_elem = 'E1'")
+            Base.Valeur("update elements set f_image = null where id_elem = @p0", "E1")
             Fermer(p, fi, f)
         End Try
     End Sub
@@ -306,18 +280,18 @@ Public Class PartagesTests
         Dim f = OuvrirPieces(p)
         Try
             Dim titre = "", etiquette As Bitmap = Nothing
-            Repondre(Of FrmCBarres)(Sub(cb)
-                                        Activer(cb)
-                                        Repondre(Of FrmCBAperPap)(Sub(pap)
-                                                                      titre = pap.Text
-                                                                      pap.Close()
-                                                                  End Sub,
-                                                                  Sub() Repondre(Of FrmCBAperCodeBarres)(Sub(ap)
-                                                                                                             etiquette = New Bitmap(ap.ctlCB.ImageCB)
-                                                                                                             ap.Close()
-                                                                                                         End Sub, Sub() cb.TlbPieces.Items(0).PerformClick()))
-                                        cb.TlbPieces.Items(4).PerformClick()
-                                    End Sub, Sub() f.TlbPieces.Items(12).PerformClick())
+            Ui.Answer(Sub(cb As FrmCBarres)
+                          Activer(cb)
+                          Ui.Answer(Sub(pap As FrmCBAperPap)
+                                        titre = pap.Text
+                                        pap.Close()
+                                    End Sub, Sub() cb.TlbPieces.Items(0).PerformClick(),
+                                    Sub(ap As FrmCBAperCodeBarres)
+                                        etiquette = New Bitmap(ap.ctlCB.ImageCB)
+                                        ap.Close()
+                                    End Sub)
+                          cb.TlbPieces.Items(4).PerformClick()
+                      End Sub, Sub() f.TlbPieces.Items(12).PerformClick())
             Assert.Equal("LARGE", titre)
             Assert.Equal("211214" & "111323" & "141221" & "213113" & "124112" & "134111" & "141122" & "241211" & "114212" & "112412" & "2331112",
                          Barres(etiquette, 34, 123))
@@ -329,7 +303,7 @@ Public Class PartagesTests
     ' S68: from the staff form, staff badges print one a person (id above the bars, name below), from the first slot.
     <Fact>
     Public Sub BadgesIntervenants_UnParPersonneDesLePremierEmplacement()
-        Base.Valeur("insert into intervenants values ('T01', 'DUPONT', 'Jean', null, 1, null, null, null) on conflict do nothing")
+        Base.Valeur("insert into intervenants values (@p0, @p1, @p2, null, @p3, null, null, null) on conflict do nothing", "T01", "DUPONT", "Jean", 1)
         Dim p = Base.Connecter()
         Dim apercu As New PreviewPrintController, pages As New List(Of Bitmap), fi As Form = Nothing
         Dim copie As PrintEventHandler = Sub(s, e)
@@ -346,12 +320,12 @@ Public Class PartagesTests
             Dim ligne = ""
             Imprimante.PrintController = apercu
             AddHandler Imprimante.EndPrint, copie
-            Repondre(Of FrmCBarres)(Sub(cb)
-                                        Activer(cb)
-                                        ligne = cb.C1FGPieces(1, 0) & "|" & cb.C1FGPieces(1, 2) & "|" & cb.C1FGPieces(1, 3)
-                                        Repondre(Of FrmCBImprime)(Sub(imp) imp.CmdVA0.PerformClick(), Sub() cb.TlbPieces.Items(2).PerformClick())
-                                        cb.TlbPieces.Items(4).PerformClick()
-                                    End Sub, Sub() fInt.TlbInterv.Items(6).PerformClick())
+            Ui.Answer(Sub(cb As FrmCBarres)
+                          Activer(cb)
+                          ligne = cb.C1FGPieces(1, 0) & "|" & cb.C1FGPieces(1, 2) & "|" & cb.C1FGPieces(1, 3)
+                          Ui.Answer(Sub(imp As FrmCBImprime) imp.CmdVA0.PerformClick(), Sub() cb.TlbPieces.Items(2).PerformClick())
+                          cb.TlbPieces.Items(4).PerformClick()
+                      End Sub, Sub() fInt.TlbInterv.Items(6).PerformClick())
             Assert.Equal("T01|DUPONT Jean|1", ligne)
             Assert.Equal(1, pages.Count)
             Assert.True(Encre(pages(0), New Rectangle(40, 40, 700, 190)) > 500)
@@ -375,14 +349,14 @@ Public Class PartagesTests
             Application.DoEvents()
             fd = Application.OpenForms.OfType(Of FrmDestinations)().Last()
             Dim filtre = "", lignes As New List(Of String)
-            Repondre(Of FrmCBarres)(Sub(cb)
-                                        Activer(cb)
-                                        filtre = cb.TxtFiltreVisible.Text
-                                        For r = 1 To cb.C1FGPieces.Rows.Count - 1
-                                            lignes.Add(cb.C1FGPieces(r, 0) & "|" & cb.C1FGPieces(r, 2) & "|" & cb.C1FGPieces(r, 3))
-                                        Next
-                                        cb.TlbPieces.Items(4).PerformClick()
-                                    End Sub, Sub() fd.TlbMenuElements.Items(12).PerformClick())
+            Ui.Answer(Sub(cb As FrmCBarres)
+                          Activer(cb)
+                          filtre = cb.TxtFiltreVisible.Text
+                          For r = 1 To cb.C1FGPieces.Rows.Count - 1
+                              lignes.Add(cb.C1FGPieces(r, 0) & "|" & cb.C1FGPieces(r, 2) & "|" & cb.C1FGPieces(r, 3))
+                          Next
+                          cb.TlbPieces.Items(4).PerformClick()
+                      End Sub, Sub() fd.TlbMenuElements.Items(12).PerformClick())
             Assert.StartsWith("E1 - ", filtre)
             Assert.Equal({"E1|Pompe 1|1", "E2|Moteur pompe 1|1"}, lignes)
         Finally
@@ -417,22 +391,18 @@ Public Class PartagesTests
         Dim p As FrmPrincipale = Nothing
         Dim f = OuvrirPieces(p)
         Try
-            Dim texte = "", ok = True
-            Repondre(Of FrmCBarres)(Sub(cb)
-                                        Activer(cb)
-                                        cb.CboModeles.SelectedIndex = cb.CboModeles.Items.IndexOf("TROP-LARGE")
-                                        Repondre(Of FrmCBImprime)(Sub(imp)
-                                                                      ok = imp.CmdVA0.Enabled
-                                                                      imp.CmdVA1.PerformClick()
-                                                                  End Sub,
-                                                                  Sub() Repondre(Function(m) m.Name = "FrmMessageRes",
-                                                                                 Sub(m)
-                                                                                     texte = m.Controls.Find("TxtMessage", True)(0).Text
-                                                                                     Ui.Click(m, "CmdOK")
-                                                                                 End Sub, Sub() cb.TlbPieces.Items(2).PerformClick()))
-                                        cb.TlbPieces.Items(4).PerformClick()
-                                    End Sub, Sub() f.TlbPieces.Items(12).PerformClick())
-            Assert.Equal(LireChaine(568), texte)
+            Dim textes As New List(Of String), ok = True
+            Ui.Answer(Sub(cb As FrmCBarres)
+                          Activer(cb)
+                          cb.CboModeles.SelectedIndex = cb.CboModeles.Items.IndexOf("TROP-LARGE")
+                          Ui.Answer(Ui.Reply("CmdOK", textes), Sub() cb.TlbPieces.Items(2).PerformClick(),
+                                    Sub(imp As FrmCBImprime)
+                                        ok = imp.CmdVA0.Enabled
+                                        imp.CmdVA1.PerformClick()
+                                    End Sub)
+                          cb.TlbPieces.Items(4).PerformClick()
+                      End Sub, Sub() f.TlbPieces.Items(12).PerformClick())
+            Assert.Equal({LireChaine(568)}, textes)
             Assert.False(ok)
         Finally
             Fermer(p, f)
@@ -448,11 +418,11 @@ Public Class PartagesTests
             Dim lots = False, histo = ""
             f.C1FGPieces.Row = 2
             ClicDroit(f.C1FGPieces)
-            Repondre(Of FrmInformationPiece)(Sub(fi)
-                                                 lots = fi.chkLots.Checked
-                                                 histo = fi.C1FGHisto.Cols.Count & " " & fi.C1FGHisto(1, 1) & " " & fi.C1FGHisto(1, 8) & " " & fi.C1FGHisto(1, 9)
-                                                 fi.TlbPieces.Items(2).PerformClick()
-                                             End Sub, Sub() Menu(f, p.MnuPiecesF1))
+            Ui.Answer(Sub(fi As FrmInformationPiece)
+                          lots = fi.chkLots.Checked
+                          histo = fi.C1FGHisto.Cols.Count & " " & fi.C1FGHisto(1, 1) & " " & fi.C1FGHisto(1, 8) & " " & fi.C1FGHisto(1, 9)
+                          fi.TlbPieces.Items(2).PerformClick()
+                      End Sub, Sub() Menu(f, p.MnuPiecesF1))
             Assert.Equal("P-200", vgIdPiece_Info)
             Assert.True(lots)
             Assert.Equal("10 -3 L-7 " & AfficheDate(0, New Date(2027, 6, 30)), histo)
@@ -478,13 +448,13 @@ Public Class PartagesTests
         Try
             Dim titre = "", champs = "", piece = "", bs = ""
             ClicDroit(f.C1FGBS)
-            Repondre(Of FrmInformationEquip)(Sub(fe)
-                                                 titre = fe.Text
-                                                 champs = fe.TxtChEquip1.Text & "|" & fe.TxtChEquip2.Text & "|" & fe.TxtChEquip3.Text & "|" & fe.TxtChEquip8.Text
-                                                 piece = fe.C1FGPieces(1, 0) & " " & fe.C1FGPieces(1, 1)
-                                                 bs = fe.C1FGBS(1, 0) & " " & fe.C1FGBS(1, 2)
-                                                 fe.TlbEquip.Items(2).PerformClick()
-                                             End Sub, Sub() Menu(f, p.MnuBSF1))
+            Ui.Answer(Sub(fe As FrmInformationEquip)
+                          titre = fe.Text
+                          champs = fe.TxtChEquip1.Text & "|" & fe.TxtChEquip2.Text & "|" & fe.TxtChEquip3.Text & "|" & fe.TxtChEquip8.Text
+                          piece = fe.C1FGPieces(1, 0) & " " & fe.C1FGPieces(1, 1)
+                          bs = fe.C1FGBS(1, 0) & " " & fe.C1FGBS(1, 2)
+                          fe.TlbEquip.Items(2).PerformClick()
+                      End Sub, Sub() Menu(f, p.MnuBSF1))
             Assert.Equal(LireChaine(785) & " E1", titre)
             Assert.Equal("Pompe 1|SEC-1|Pompe de relevage|RC-7", champs)
             Assert.Equal("P-100 2", piece)
@@ -502,16 +472,16 @@ Public Class PartagesTests
         Try
             Dim titre = "", designation = "", utilisable = False
             ClicDroit(f.C1FGBS)
-            Repondre(Of FrmInformationEquip)(Sub(fe)
-                                                 Repondre(Of FrmChercheEquip)(Sub(ch)
-                                                                                  ch.C1FGDesti.Row = 2
-                                                                                  ch.CmdVA0.PerformClick()
-                                                                              End Sub, Sub() fe.TlbEquip.Items(0).PerformClick())
-                                                 titre = fe.Text
-                                                 designation = fe.TxtChEquip1.Text
-                                                 utilisable = fe.Enabled
-                                                 fe.TlbEquip.Items(2).PerformClick()
-                                             End Sub, Sub() Menu(f, p.MnuBSF1))
+            Ui.Answer(Sub(fe As FrmInformationEquip)
+                          Ui.Answer(Sub(ch As FrmChercheEquip)
+                                        ch.C1FGDesti.Row = 2
+                                        ch.CmdVA0.PerformClick()
+                                    End Sub, Sub() fe.TlbEquip.Items(0).PerformClick())
+                          titre = fe.Text
+                          designation = fe.TxtChEquip1.Text
+                          utilisable = fe.Enabled
+                          fe.TlbEquip.Items(2).PerformClick()
+                      End Sub, Sub() Menu(f, p.MnuBSF1))
             Assert.Equal(LireChaine(785) & " E2", titre)
             Assert.Equal("Moteur pompe 1", designation)
             Assert.True(utilisable)
@@ -528,12 +498,12 @@ Public Class PartagesTests
         Try
             Dim entete = "", ligne = "", histo = ""
             ClicDroit(f.C1FGBS)
-            Repondre(Of FrmInfoBS)(Sub(fb)
-                                       entete = fb.TxtModop0.Text & "|" & fb.TxtModop1.Text & "|" & fb.TxtModop2.Text & "|" & fb.TxtModop3.Text & "|" & fb.TxtModop4.Text & "|" & fb.TxtModop10.Text
-                                       ligne = fb.C1FGLignes(1, 1) & " " & fb.C1FGLignes(1, 2) & " " & fb.C1FGLignes(1, 3) & " " & fb.C1FGLignes(1, 4)
-                                       histo = fb.C1FGHisto(1, 1) & " " & fb.C1FGHisto(1, 2)
-                                       fb.TlbBS.Items(0).PerformClick()
-                                   End Sub, Sub() Menu(f, p.MnuBSF3))
+            Ui.Answer(Sub(fb As FrmInfoBS)
+                          entete = fb.TxtModop0.Text & "|" & fb.TxtModop1.Text & "|" & fb.TxtModop2.Text & "|" & fb.TxtModop3.Text & "|" & fb.TxtModop4.Text & "|" & fb.TxtModop10.Text
+                          ligne = fb.C1FGLignes(1, 1) & " " & fb.C1FGLignes(1, 2) & " " & fb.C1FGLignes(1, 3) & " " & fb.C1FGLignes(1, 4)
+                          histo = fb.C1FGHisto(1, 1) & " " & fb.C1FGHisto(1, 2)
+                          fb.TlbBS.Items(0).PerformClick()
+                      End Sub, Sub() Menu(f, p.MnuBSF3))
             Assert.Equal("BS-1|E1|EXT-9|Remplacement roulement|DUPONT|" & LireChaine(171), entete)
             Assert.Equal("P-100 Roulement 6204 2 1", ligne)
             Assert.Equal("P-100 -1", histo)

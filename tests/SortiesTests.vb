@@ -9,19 +9,19 @@ Public Class BaseSorties
 
     ''' <summary>An equipment E, a stock-managed part P (price 2, default location M/A) with qte in stock at M/A, and P in E's parts list.</summary>
     Public Sub Preparer(suffixe As String, qte As Decimal)
-        Valeur("insert into elements(id_elem,des_elem,niv,utilisable) values(@p0,@p1,0,1)", "E" & suffixe, "Equipement " & suffixe)
-        Valeur("insert into magasins values(@p0,null,'') on conflict do nothing", "M")
-        Valeur("insert into ad_stockage values(@p0,@p1,'') on conflict do nothing", "M", "A")
-        Valeur("insert into pieces(id_piece,des_piece,prix,qte_stock,gest_stock,politique,seuil,qt_da,qt_pcde,qt_cde,defmag,defadr,aveclot) values(@p0,@p1,2,@p2,1,0,0,0,0,0,'M','A',0)", "P" & suffixe, "Piece " & suffixe, qte)
-        Valeur("insert into stock values(@p0,'M','A',@p1)", "P" & suffixe, qte)
-        Valeur("insert into pieces_elem values(@p0,@p1,1,'')", "P" & suffixe, "E" & suffixe)
+        Valeur("insert into elements(id_elem,des_elem,niv,utilisable) values(@p0,@p1,@p2,@p3)", "E" & suffixe, "Equipement " & suffixe, 0, 1)
+        Valeur("insert into magasins values(@p0,null,@p1) on conflict do nothing", "M", "")
+        Valeur("insert into ad_stockage values(@p0,@p1,@p2) on conflict do nothing", "M", "A", "")
+        Valeur("insert into pieces(id_piece,des_piece,prix,qte_stock,gest_stock,politique,seuil,qt_da,qt_pcde,qt_cde,defmag,defadr,aveclot) values(@p0,@p1,@p3,@p2,@p4,@p5,@p5,@p5,@p5,@p5,@p6,@p7,@p5)", "P" & suffixe, "Piece " & suffixe, qte, 2, 1, 0, "M", "A")
+        Valeur("insert into stock values(@p0,@p2,@p3,@p1)", "P" & suffixe, qte, "M", "A")
+        Valeur("insert into pieces_elem values(@p0,@p1,@p2,@p3)", "P" & suffixe, "E" & suffixe, 1, "")
     End Sub
 
     ''' <summary>Prepare, then an open BS "BS"+suffixe created today on E with line 1 asking qteBS of P, qsBS of them already issued.</summary>
     Public Sub PreparerBS(suffixe As String, stock As Decimal, qteBS As Decimal, qsBS As Decimal)
         Preparer(suffixe, stock)
-        Valeur("insert into bs values(@p0,@p1,null,'Objet',null,current_date,current_date,null,0,@p2,null,1,null,0,0,null)", "E" & suffixe, "BS" & suffixe, If(qsBS > 0, 1, 0))
-        Valeur("insert into lignes_bs values(@p0,@p1,1,@p2,@p3,'Objet',@p4,@p5,current_date,null,null,@p6,null)", "E" & suffixe, "BS" & suffixe, "P" & suffixe, qteBS, qsBS, If(qsBS > 0, 1, 0), qsBS * 2)
+        Valeur("insert into bs values(@p0,@p1,null,@p3,null,current_date,current_date,null,@p4,@p2,null,@p5,null,@p4,@p4,null)", "E" & suffixe, "BS" & suffixe, If(qsBS > 0, 1, 0), "Objet", 0, 1)
+        Valeur("insert into lignes_bs values(@p0,@p1,@p7,@p2,@p3,@p8,@p4,@p5,current_date,null,null,@p6,null)", "E" & suffixe, "BS" & suffixe, "P" & suffixe, qteBS, qsBS, If(qsBS > 0, 1, 0), qsBS * 2, 1, "Objet")
     End Sub
 End Class
 
@@ -33,47 +33,6 @@ Public Class SortiesTests
 
     Public Sub New(base As BaseSorties)
         Me.Base = base
-    End Sub
-
-    ''' <summary>Runs action while a timer answers each modal form as it opens, in order, with the next of reponses; a modal beyond them is closed and named in the failure.</summary>
-    Private Shared Sub Modaux(action As Action, ParamArray reponses() As Action(Of Form))
-        Dim vus As New HashSet(Of Form), n = 0, enTrop = "", debut = Now
-        Dim t As New System.Windows.Forms.Timer With {.Interval = 50}
-        AddHandler t.Tick, Sub()
-                               For Each f As Form In Application.OpenForms
-                                   If f.Modal AndAlso f.Visible AndAlso Not vus.Contains(f) Then
-                                       vus.Add(f)
-                                       Dim r = If(n < reponses.Length, reponses(n), Nothing)
-                                       n += 1
-                                       ' Answered from the form's own queue, outside the tick, so a modal it opens is answered in turn.
-                                       f.BeginInvoke(New MethodInvoker(Sub()
-                                                                           Try
-                                                                               If r Is Nothing Then Throw New Exception("en trop")
-                                                                               r(f)
-                                                                           Catch e As Exception
-                                                                               enTrop &= f.Name & ":" & f.Controls.Find("TxtMessage", True).Select(Function(c) c.Text).FirstOrDefault() & " " & e.Message & " | "
-                                                                               f.Close()
-                                                                           End Try
-                                                                       End Sub))
-                                       Exit For
-                                   End If
-                               Next
-                               If (Now - debut).TotalSeconds > 20 Then
-                                   For Each f In Application.OpenForms.OfType(Of Form)().Where(Function(x) x.Modal AndAlso x.Visible).ToList()
-                                       enTrop &= "bloque:" & f.Name & " | "
-                                       f.Close()
-                                   Next
-                               End If
-                           End Sub
-        t.Start()
-        Try
-            action()
-        Finally
-            t.Stop()
-            t.Dispose()
-        End Try
-        Assert.Equal("", enTrop)
-        Assert.Equal(reponses.Length, n)
     End Sub
 
     ''' <summary>Runs a step of a modal form on its queue, after a nested modal it opened has ended.</summary>
@@ -164,32 +123,30 @@ Public Class SortiesTests
         Dim avant = Impressions().Length
         Dim g = OuvrirBS()
         Try
-            Modaux(Sub() g.TlbOTs.Items(0).PerformClick(),
-                   Sub(f)
-                       Assert.Equal("FrmCreaBS", f.Name)
-                       Ctl(Of TextBox)(f, "TxtMoDop2").Text = "E52"
-                       Ctl(Of TextBox)(f, "TxtMoDop3").Text = "Vidange"
-                       Ctl(Of Button)(f, "CmdVa0").PerformClick()
-                   End Sub,
-                   Sub(f)
-                       Dim s = CType(f, FrmSortiePiecesBS)
-                       s.C1FGPGene.Row = 1
-                       Assert.Equal("P52", s.C1FGPGene.Item(1, 0))
-                       s.__TlbFonctions_1_Button1.PerformClick()
-                       Assert.Equal(2, s.C1FGBS.Rows.Count)
-                       Apres(s, Sub() s._TlbLignes_Button1.PerformClick())
-                   End Sub,
-                   Nombre("3"),
-                   Oui)
-            Dim bs = CStr(Base.Valeur("select num_bs from bs where id_elem='E52'"))
+            Ui.Answer(Sub(f)
+                          Assert.Equal("FrmCreaBS", f.Name)
+                          Ctl(Of TextBox)(f, "TxtMoDop2").Text = "E52"
+                          Ctl(Of TextBox)(f, "TxtMoDop3").Text = "Vidange"
+                          Ctl(Of Button)(f, "CmdVa0").PerformClick()
+                      End Sub, Sub() g.TlbOTs.Items(0).PerformClick(),
+                      Sub(s As FrmSortiePiecesBS)
+                          s.C1FGPGene.Row = 1
+                          Assert.Equal("P52", s.C1FGPGene.Item(1, 0))
+                          s.__TlbFonctions_1_Button1.PerformClick()
+                          Assert.Equal(2, s.C1FGBS.Rows.Count)
+                          Apres(s, Sub() s._TlbLignes_Button1.PerformClick())
+                      End Sub,
+                      Nombre("3"),
+                      Oui)
+            Dim bs = CStr(Base.Valeur("select num_bs from bs where id_elem=@p0", "E52"))
             Assert.Equal("BS " & Format(Today, "dd/MM/yy") & "-" & CInt(Base.Valeur("select dnum_bs from configuration")), bs)
-            Assert.Equal(1, CInt(Base.Valeur("select etat from bs where id_elem='E52'")))
-            Assert.Equal("Vidange", Base.Valeur("select objet from bs where id_elem='E52'"))
-            Assert.Equal(3D, CDec(Base.Valeur("select qs_bs from lignes_bs where id_elem='E52' and id_piece='P52'")))
-            Assert.Equal(7D, CDec(Base.Valeur("select qte_stockee from stock where id_piece='P52'")))
-            Assert.Equal(7D, CDec(Base.Valeur("select qte_stock from pieces where id_piece='P52'")))
-            Assert.Equal(-3D, CDec(Base.Valeur("select qte from mvts_pieces where id_piece='P52' and numbs=@p0", bs)))
-            Assert.Equal(3D, CDec(Base.Valeur("select qte_sort from adr_bs where id_elem='E52'")))
+            Assert.Equal(1, CInt(Base.Valeur("select etat from bs where id_elem=@p0", "E52")))
+            Assert.Equal("Vidange", Base.Valeur("select objet from bs where id_elem=@p0", "E52"))
+            Assert.Equal(3D, CDec(Base.Valeur("select qs_bs from lignes_bs where id_elem=@p0 and id_piece=@p1", "E52", "P52")))
+            Assert.Equal(7D, CDec(Base.Valeur("select qte_stockee from stock where id_piece=@p0", "P52")))
+            Assert.Equal(7D, CDec(Base.Valeur("select qte_stock from pieces where id_piece=@p0", "P52")))
+            Assert.Equal(-3D, CDec(Base.Valeur("select qte from mvts_pieces where id_piece=@p1 and numbs=@p0", bs, "P52")))
+            Assert.Equal(3D, CDec(Base.Valeur("select qte_sort from adr_bs where id_elem=@p0", "E52")))
             Dim lignes = Impressions()
             Assert.Equal(avant + 1, lignes.Length)
             Assert.StartsWith("IdFonction=14" & vbTab, lignes.Last())
@@ -209,27 +166,24 @@ Public Class SortiesTests
             Choisir(g, "BS55")
             g.CmdLigne.PerformClick()
             g.C1FGPieces.Row = 1
-            Modaux(Sub() g._TlbFonctions_Button1.PerformClick(),
-                   Sub(f)
-                       Dim c = CType(f, FrmCreaAdrBS)
-                       Assert.Equal("4", c.TxtAdrBS5.Text)
-                       c._TlbFonctions_Button1.PerformClick()
-                       Apres(c, Sub()
-                                    Assert.Equal(2, c.C1FGAdrBS.Rows.Count)
-                                    c.CmdVa1.PerformClick()
-                                End Sub)
-                   End Sub,
-                   Sub(f)
-                       Dim e = CType(f, FrmEditionAdrBS)
-                       Assert.Equal("M", e.C1FGSortie.Item(e.C1FGSortie.Row, 1))
-                       e.TxtLigne0.Text = "4"
-                       e.CmdVa0.PerformClick()
-                   End Sub)
-            Assert.Equal(4D, CDec(Base.Valeur("select qs_bs from lignes_bs where num_bs='BS55'")))
-            Assert.Equal(8D, CDec(Base.Valeur("select cout from lignes_bs where num_bs='BS55'")))
-            Assert.Equal(6D, CDec(Base.Valeur("select qte_stockee from stock where id_piece='P55'")))
-            Assert.Equal(4D, CDec(Base.Valeur("select qte_sort from adr_bs where num_bs='BS55' and id_mag='M' and id_adr='A'")))
-            Assert.Equal(1S, Base.Valeur("select etat from bs where num_bs='BS55'"))
+            Ui.Answer(Sub(c As FrmCreaAdrBS)
+                          Assert.Equal("4", c.TxtAdrBS5.Text)
+                          c._TlbFonctions_Button1.PerformClick()
+                          Apres(c, Sub()
+                                       Assert.Equal(2, c.C1FGAdrBS.Rows.Count)
+                                       c.CmdVa1.PerformClick()
+                                   End Sub)
+                      End Sub, Sub() g._TlbFonctions_Button1.PerformClick(),
+                      Sub(e As FrmEditionAdrBS)
+                          Assert.Equal("M", e.C1FGSortie.Item(e.C1FGSortie.Row, 1))
+                          e.TxtLigne0.Text = "4"
+                          e.CmdVa0.PerformClick()
+                      End Sub)
+            Assert.Equal(4D, CDec(Base.Valeur("select qs_bs from lignes_bs where num_bs=@p0", "BS55")))
+            Assert.Equal(8D, CDec(Base.Valeur("select cout from lignes_bs where num_bs=@p0", "BS55")))
+            Assert.Equal(6D, CDec(Base.Valeur("select qte_stockee from stock where id_piece=@p0", "P55")))
+            Assert.Equal(4D, CDec(Base.Valeur("select qte_sort from adr_bs where num_bs=@p0 and id_mag=@p1 and id_adr=@p2", "BS55", "M", "A")))
+            Assert.Equal(1S, Base.Valeur("select etat from bs where num_bs=@p0", "BS55"))
             Assert.Equal(4D, CDec(g.C1FGPieces.Item(1, 4)))
         Finally
             Fermer(g)
@@ -244,15 +198,14 @@ Public Class SortiesTests
         Dim g = OuvrirBS()
         Try
             Cocher(g, "BS54a", "BS54b")
-            Dim modifier As Action(Of Form) = Sub(f)
-                                                  Dim c = CType(f, FrmCreaBS)
+            Dim modifier As Action(Of Form) = Sub(c As FrmCreaBS)
                                                   c.TxtMoDop3.Text = "Modifie " & c.TxtMoDop0.Text
                                                   c.CmdVa0.PerformClick()
                                               End Sub
             Dim quitter As Action(Of Form) = Sub(f) CType(f, FrmSortiePiecesBS)._TlbLignes_Button1.PerformClick()
-            Modaux(Sub() g.TlbOTs.Items(4).PerformClick(), modifier, quitter, modifier, quitter)
-            Assert.Equal("Modifie BS54a", Base.Valeur("select objet from bs where num_bs='BS54a'"))
-            Assert.Equal("Modifie BS54b", Base.Valeur("select objet from bs where num_bs='BS54b'"))
+            Ui.Answer(modifier, Sub() g.TlbOTs.Items(4).PerformClick(), quitter, modifier, quitter)
+            Assert.Equal("Modifie BS54a", Base.Valeur("select objet from bs where num_bs=@p0", "BS54a"))
+            Assert.Equal("Modifie BS54b", Base.Valeur("select objet from bs where num_bs=@p0", "BS54b"))
             Choisir(g, "BS54b")
             Assert.Equal("Modifie BS54b", g.C1FGBS.Item(g.C1FGBS.Row, 6))
         Finally
@@ -268,9 +221,9 @@ Public Class SortiesTests
         Dim g = OuvrirBS()
         Try
             Cocher(g, "BS58a", "BS58b")
-            Modaux(Sub() g.TlbOTs.Items(10).PerformClick(), Oui, Msg(189))
-            Assert.Equal(0L, Base.Valeur("select count(*) from bs where num_bs='BS58a'"))
-            Assert.Equal(1L, Base.Valeur("select count(*) from bs where num_bs='BS58b'"))
+            Ui.Answer(Oui, Sub() g.TlbOTs.Items(10).PerformClick(), Msg(189))
+            Assert.Equal(0L, Base.Valeur("select count(*) from bs where num_bs=@p0", "BS58a"))
+            Assert.Equal(1L, Base.Valeur("select count(*) from bs where num_bs=@p0", "BS58b"))
             Assert.Equal(-1, g.C1FGBS.FindRow("BS58a", 1, 4, True))
         Finally
             Fermer(g)
@@ -281,19 +234,19 @@ Public Class SortiesTests
     <Fact>
     Public Sub S59_CloseThenReactivateABS()
         Base.PreparerBS("59", 10, 2, 2)
-        Base.Valeur("update lignes_bs set ddate=current_date-3 where num_bs='BS59'")
+        Base.Valeur("update lignes_bs set ddate=current_date-@p0 where num_bs=@p1", 3, "BS59")
         Dim g = OuvrirBS()
         Try
             Choisir(g, "BS59")
-            Modaux(Sub() g.TlbOTs.Items(12).PerformClick(), Oui)
-            Assert.Equal(2S, Base.Valeur("select etat from bs where num_bs='BS59'"))
-            Assert.Equal(Today.AddDays(-3), Base.Valeur("select dfin_bs from bs where num_bs='BS59'"))
-            Assert.Equal(2S, Base.Valeur("select etat from lignes_bs where num_bs='BS59'"))
+            Ui.Answer(Oui, Sub() g.TlbOTs.Items(12).PerformClick())
+            Assert.Equal(2S, Base.Valeur("select etat from bs where num_bs=@p0", "BS59"))
+            Assert.Equal(Today.AddDays(-3), Base.Valeur("select dfin_bs from bs where num_bs=@p0", "BS59"))
+            Assert.Equal(2S, Base.Valeur("select etat from lignes_bs where num_bs=@p0", "BS59"))
             Cliquer(g.ChkEtat2)
             Choisir(g, "BS59")
-            Modaux(Sub() g.TlbOTs.Items(12).PerformClick(), Oui)
-            Assert.Equal(1S, Base.Valeur("select etat from bs where num_bs='BS59'"))
-            Assert.Equal(1S, Base.Valeur("select etat from lignes_bs where num_bs='BS59'"))
+            Ui.Answer(Oui, Sub() g.TlbOTs.Items(12).PerformClick())
+            Assert.Equal(1S, Base.Valeur("select etat from bs where num_bs=@p0", "BS59"))
+            Assert.Equal(1S, Base.Valeur("select etat from lignes_bs where num_bs=@p0", "BS59"))
         Finally
             Fermer(g)
         End Try
@@ -306,10 +259,10 @@ Public Class SortiesTests
         Dim g = OuvrirBS()
         Try
             Choisir(g, "BS56")
-            Modaux(Sub() g.TlbOTs.Items(6).PerformClick(), Oui)
-            Assert.Equal(5D, CDec(Base.Valeur("select qs_bs from lignes_bs where num_bs='BS56'")))
-            Assert.Equal(6D, CDec(Base.Valeur("select qte_stockee from stock where id_piece='P56'")))
-            Assert.Equal(-4D, CDec(Base.Valeur("select qte from mvts_pieces where numbs='BS56'")))
+            Ui.Answer(Oui, Sub() g.TlbOTs.Items(6).PerformClick())
+            Assert.Equal(5D, CDec(Base.Valeur("select qs_bs from lignes_bs where num_bs=@p0", "BS56")))
+            Assert.Equal(6D, CDec(Base.Valeur("select qte_stockee from stock where id_piece=@p0", "P56")))
+            Assert.Equal(-4D, CDec(Base.Valeur("select qte from mvts_pieces where numbs=@p0", "BS56")))
             Assert.Equal(LireChaine(159), g.C1FGBS.Item(g.C1FGBS.Row, 3))
         Finally
             Fermer(g)
@@ -320,17 +273,17 @@ Public Class SortiesTests
     <Fact>
     Public Sub S57_ReturnAllToStock()
         Base.PreparerBS("57", 6, 4, 4)
-        Base.Valeur("insert into adr_bs values('E57','BS57',1,'M','A',4,current_date,2)")
+        Base.Valeur("insert into adr_bs values(@p0,@p1,@p2,@p3,@p4,@p5,current_date,@p6)", "E57", "BS57", 1, "M", "A", 4, 2)
         Dim g = OuvrirBS()
         Try
             Choisir(g, "BS57")
-            Modaux(Sub() g.TlbOTs.Items(8).PerformClick(), Oui)
-            Assert.Equal(0D, CDec(Base.Valeur("select qs_bs from lignes_bs where num_bs='BS57'")))
-            Assert.Equal(10D, CDec(Base.Valeur("select qte_stockee from stock where id_piece='P57'")))
-            Assert.Equal(10D, CDec(Base.Valeur("select qte_stock from pieces where id_piece='P57'")))
-            Assert.Equal(0L, Base.Valeur("select count(*) from adr_bs where num_bs='BS57'"))
-            Assert.Equal(0S, Base.Valeur("select etat from bs where num_bs='BS57'"))
-            Assert.Equal(4D, CDec(Base.Valeur("select qte from mvts_pieces where numbs='BS57' and typemouv=11")))
+            Ui.Answer(Oui, Sub() g.TlbOTs.Items(8).PerformClick())
+            Assert.Equal(0D, CDec(Base.Valeur("select qs_bs from lignes_bs where num_bs=@p0", "BS57")))
+            Assert.Equal(10D, CDec(Base.Valeur("select qte_stockee from stock where id_piece=@p0", "P57")))
+            Assert.Equal(10D, CDec(Base.Valeur("select qte_stock from pieces where id_piece=@p0", "P57")))
+            Assert.Equal(0L, Base.Valeur("select count(*) from adr_bs where num_bs=@p0", "BS57"))
+            Assert.Equal(0S, Base.Valeur("select etat from bs where num_bs=@p0", "BS57"))
+            Assert.Equal(4D, CDec(Base.Valeur("select qte from mvts_pieces where numbs=@p0 and typemouv=@p1", "BS57", 11)))
         Finally
             Fermer(g)
         End Try
@@ -338,8 +291,8 @@ Public Class SortiesTests
 
     ''' <summary>A request (DS) num on E+suffixe in state etat, due in 7 days, asking qte of P+suffixe.</summary>
     Private Sub PreparerDS(suffixe As String, num As String, etat As Short, qte As Decimal)
-        Base.Valeur("insert into ds values(@p0,@p1,null,'Objet DS',null,current_date,current_date+7,null,null,2,null,@p2,null)", "E" & suffixe, num, etat)
-        Base.Valeur("insert into lignes_ds values(@p0,@p1,1,@p2,@p3,'Ligne DS',0,null,null)", "E" & suffixe, num, "P" & suffixe, qte)
+        Base.Valeur("insert into ds values(@p0,@p1,null,@p3,null,current_date,current_date+@p4,null,null,@p5,null,@p2,null)", "E" & suffixe, num, etat, "Objet DS", 7, 2)
+        Base.Valeur("insert into lignes_ds values(@p0,@p1,@p4,@p2,@p3,@p5,@p6,null,null)", "E" & suffixe, num, "P" & suffixe, qte, 1, "Ligne DS", 0)
     End Sub
 
     ' S51: a request is copied with its lines under a new number, printed, then deleted.
@@ -360,17 +313,17 @@ Public Class SortiesTests
             d.TlbMoDop.Items(4).PerformClick()
             d.TxtMoDop0.Text = "ds51 copie"
             d.CmdVA0.PerformClick()
-            Assert.Equal("Objet DS", Base.Valeur("select objet from ds where num_ds='DS51 COPIE' and id_elem='E51'"))
-            Assert.Equal(3D, CDec(Base.Valeur("select qte_ds from lignes_ds where num_ds='DS51 COPIE' and id_piece='P51'")))
+            Assert.Equal("Objet DS", Base.Valeur("select objet from ds where num_ds=@p0 and id_elem=@p1", "DS51 COPIE", "E51"))
+            Assert.Equal(3D, CDec(Base.Valeur("select qte_ds from lignes_ds where num_ds=@p0 and id_piece=@p1", "DS51 COPIE", "P51")))
             Assert.Equal("DS51 COPIE", d.TxtMoDop0.Text)
             Assert.Equal(2, d.C1FGPieces.Rows.Count)
             d.TlbMoDop.Items(8).PerformClick()
             Assert.Equal(avant + 1, Impressions().Length)
             Assert.StartsWith("IdFonction=15" & vbTab, Impressions().Last())
             Assert.Contains("ParamCourt=({ds.id_elem}=""E51"" AND {ds.num_ds}=""DS51 COPIE"")", Impressions().Last())
-            Modaux(Sub() d.TlbMoDop.Items(6).PerformClick(), Oui)
-            Assert.Equal(0L, Base.Valeur("select count(*) from ds where num_ds='DS51 COPIE'"))
-            Assert.Equal(1L, Base.Valeur("select count(*) from ds where num_ds='DS51'"))
+            Ui.Answer(Oui, Sub() d.TlbMoDop.Items(6).PerformClick())
+            Assert.Equal(0L, Base.Valeur("select count(*) from ds where num_ds=@p0", "DS51 COPIE"))
+            Assert.Equal(1L, Base.Valeur("select count(*) from ds where num_ds=@p0", "DS51"))
         Finally
             Fermer(d)
         End Try
@@ -383,30 +336,27 @@ Public Class SortiesTests
         PreparerDS("53", "DS53", 1, 3)
         Dim g = OuvrirBS()
         Try
-            Modaux(Sub() g.TlbOTs.Items(2).PerformClick(),
-                   Sub(f)
-                       Dim r = CType(f, FrmRechDS)
-                       r.C1FGDS.Row = r.C1FGDS.FindRow("DS53", 1, 2, True)
-                       r.C1FGDS.Col = 0
-                       Cliquer(r.C1FGDS)
-                       Assert.True(CBool(r.C1FGDS.Item(r.C1FGDS.Row, 0)))
-                       r.CmdVA0.PerformClick()
-                   End Sub,
-                   Sub(f)
-                       Dim c = CType(f, FrmCreaBS)
-                       Assert.Equal("E53", c.TxtMoDop2.Text)
-                       Assert.Equal("Objet DS", c.TxtMoDop3.Text)
-                       c.CmdVa0.PerformClick()
-                   End Sub,
-                   Nombre("2"),
-                   Sub(f) CType(f, FrmSortiePiecesBS)._TlbLignes_Button1.PerformClick(),
-                   Non)
+            Ui.Answer(Sub(r As FrmRechDS)
+                          r.C1FGDS.Row = r.C1FGDS.FindRow("DS53", 1, 2, True)
+                          r.C1FGDS.Col = 0
+                          Cliquer(r.C1FGDS)
+                          Assert.True(CBool(r.C1FGDS.Item(r.C1FGDS.Row, 0)))
+                          r.CmdVA0.PerformClick()
+                      End Sub, Sub() g.TlbOTs.Items(2).PerformClick(),
+                      Sub(c As FrmCreaBS)
+                          Assert.Equal("E53", c.TxtMoDop2.Text)
+                          Assert.Equal("Objet DS", c.TxtMoDop3.Text)
+                          c.CmdVa0.PerformClick()
+                      End Sub,
+                      Nombre("2"),
+                      Sub(f) CType(f, FrmSortiePiecesBS)._TlbLignes_Button1.PerformClick(),
+                      Non)
             Assert.True(g.Enabled) ' usable again once the dialogs it opened are gone
-            Assert.Equal("DS53", Base.Valeur("select numds from bs where id_elem='E53'"))
-            Assert.Equal(2S, Base.Valeur("select col11 from bs where id_elem='E53'"))
-            Assert.Equal(6D, CDec(Base.Valeur("select qte_bs from lignes_bs where id_elem='E53' and id_piece='P53'")))
-            Assert.Equal(2S, Base.Valeur("select etat from ds where num_ds='DS53'"))
-            Assert.Equal(Today, Base.Valeur("select dlanc from ds where num_ds='DS53'"))
+            Assert.Equal("DS53", Base.Valeur("select numds from bs where id_elem=@p0", "E53"))
+            Assert.Equal(2S, Base.Valeur("select col11 from bs where id_elem=@p0", "E53"))
+            Assert.Equal(6D, CDec(Base.Valeur("select qte_bs from lignes_bs where id_elem=@p0 and id_piece=@p1", "E53", "P53")))
+            Assert.Equal(2S, Base.Valeur("select etat from ds where num_ds=@p0", "DS53"))
+            Assert.Equal(Today, Base.Valeur("select dlanc from ds where num_ds=@p0", "DS53"))
         Finally
             Fermer(g)
         End Try
@@ -436,7 +386,7 @@ Public Class SortiesTests
     <Fact>
     Public Sub S50_PlanningUpToADate()
         Base.PreparerBS("50", 10, 2, 0)
-        Base.Valeur("update bs set dldem=current_date+7 where num_bs='BS50'")
+        Base.Valeur("update bs set dldem=current_date+@p0 where num_bs=@p1", 7, "BS50")
         PreparerDS("50", "DS50", 1, 3)
         Dim avant = Impressions().Length
         Principale = Base.Connecter()
@@ -444,15 +394,13 @@ Public Class SortiesTests
         Principale.CmdAcqui0.PerformClick()
         Dim p = Application.OpenForms.OfType(Of FrmPlanning)().Last()
         Try
-            Modaux(Sub() p.TlbPlan.Items(0).PerformClick(),
-                   Sub(f)
-                       Dim d = CType(f, FrmLectDate)
-                       d.TxtVDate.Text = AfficheDate(0, Today.AddDays(14))
-                       d.CmdVA0.PerformClick()
-                   End Sub)
+            Ui.Answer(Sub(d As FrmLectDate)
+                          d.TxtVDate.Text = AfficheDate(0, Today.AddDays(14))
+                          d.CmdVA0.PerformClick()
+                      End Sub, Sub() p.TlbPlan.Items(0).PerformClick())
             Assert.True(p.Enabled)
-            Assert.Equal(-3D, CDec(Base.Valeur("select qte_mvt from besoins where id_piece='P50' and type_bes=0 and num_doc='DS50'")))
-            Assert.Equal(-2D, CDec(Base.Valeur("select qte_mvt from besoins where id_piece='P50' and type_bes=1 and num_doc='BS50'")))
+            Assert.Equal(-3D, CDec(Base.Valeur("select qte_mvt from besoins where id_piece=@p0 and type_bes=@p1 and num_doc=@p2", "P50", 0, "DS50")))
+            Assert.Equal(-2D, CDec(Base.Valeur("select qte_mvt from besoins where id_piece=@p0 and type_bes=@p1 and num_doc=@p2", "P50", 1, "BS50")))
             Dim limite = CDate(p.TxtDate1.Text)
             Assert.Equal(DayOfWeek.Sunday, limite.DayOfWeek)
             Assert.InRange(limite, Today.AddDays(14), Today.AddDays(20))
@@ -470,7 +418,7 @@ Public Class SortiesTests
 
     ''' <summary>Opens the pending withdrawals (FrmImpPieces) from the BS list's toolbar; reponses answer the modals opening meanwhile.</summary>
     Private Function OuvrirSorties(g As FrmGestionBS, ParamArray reponses() As Action(Of Form)) As FrmImpPieces
-        Modaux(Sub() g.TlbOTs.Items(14).PerformClick(), reponses)
+        Ui.Answer(reponses.FirstOrDefault(), Sub() g.TlbOTs.Items(14).PerformClick(), reponses.Skip(1).ToArray())
         Return Application.OpenForms.OfType(Of FrmImpPieces)().Last()
     End Function
 
@@ -480,7 +428,7 @@ Public Class SortiesTests
         Base.PreparerBS("60", 10, 1, 0)
         Dim quand = Now.AddHours(-1)
         quand = quand.AddTicks(-(quand.Ticks Mod TimeSpan.TicksPerSecond))
-        Base.Valeur("insert into pieces_sorties values('P60',@p0,'Retrait',2,null,'E60','M','A','BS60')", quand)
+        Base.Valeur("insert into pieces_sorties values(@p1,@p0,@p2,@p3,null,@p4,@p5,@p6,@p7)", quand, "P60", "Retrait", 2, "E60", "M", "A", "BS60")
         Dim g = OuvrirBS()
         Dim s As FrmImpPieces = Nothing
         Try
@@ -488,10 +436,10 @@ Public Class SortiesTests
             s.C1FGPieces.Row = s.C1FGPieces.FindRow("P60", 1, 1, True)
             s.C1FGPieces.Col = 0
             Cliquer(s.C1FGPieces)
-            Modaux(Sub() s.TlbPlan.Items(8).PerformClick(), Oui)
-            Assert.Equal(2D, CDec(Base.Valeur("select qs_bs from lignes_bs where num_bs='BS60' and nl_bs=2 and id_piece='P60'")))
-            Assert.Equal(8D, CDec(Base.Valeur("select qte_stockee from stock where id_piece='P60'")))
-            Assert.Equal(0L, Base.Valeur("select count(*) from pieces_sorties where id_piece='P60'"))
+            Ui.Answer(Oui, Sub() s.TlbPlan.Items(8).PerformClick())
+            Assert.Equal(2D, CDec(Base.Valeur("select qs_bs from lignes_bs where num_bs=@p0 and nl_bs=@p1 and id_piece=@p2", "BS60", 2, "P60")))
+            Assert.Equal(8D, CDec(Base.Valeur("select qte_stockee from stock where id_piece=@p0", "P60")))
+            Assert.Equal(0L, Base.Valeur("select count(*) from pieces_sorties where id_piece=@p0", "P60"))
             Assert.Equal(-1, s.C1FGPieces.FindRow("P60", 1, 1, True))
         Finally
             Fermer(s)
@@ -503,8 +451,8 @@ Public Class SortiesTests
     <Fact>
     Public Sub S61_ImportAScannerFile()
         Base.Preparer("61", 10)
-        Base.Valeur("update pieces set cbarres='CB61' where id_piece='P61'")
-        Base.Valeur("update elements set id_second='S61' where id_elem='E61'")
+        Base.Valeur("update pieces set cbarres=@p0 where id_piece=@p1", "CB61", "P61")
+        Base.Valeur("update elements set id_second=@p0 where id_elem=@p1", "S61", "E61")
         Base.Valeur("delete from pieces_sorties")
         Dim fichier = Path.Combine(Base.Dossier, "AdS_SortiesPieces61.txt")
         File.WriteAllLines(fichier, {"Export AdStocks", "PC_INT61" & vbTab & "S61" & vbTab & Today.ToShortDateString() & vbTab & "10:30:00", "CB61" & vbTab & "2"})
@@ -515,18 +463,16 @@ Public Class SortiesTests
         Dim s As FrmImpPieces = Nothing
         Try
             s = OuvrirSorties(g, Msg(216))
-            Modaux(Sub() s.TlbPlan.Items(0).PerformClick(),
-                   Sub(f)
-                       Dim i = CType(f, FrmISCB_AdStocks)
-                       i.TxtFichier.Text = fichier
-                       i.CmdVA0.PerformClick()
-                       Apres(i, Sub() If i.Visible Then i.Close())
-                   End Sub,
-                   Msg(847))
-            Assert.Equal(2D, CDec(Base.Valeur("select qte from pieces_sorties where id_piece='P61'")))
-            Assert.Equal("INT61", Base.Valeur("select id_interv from pieces_sorties where id_piece='P61'"))
-            Assert.Equal("E61", Base.Valeur("select element from pieces_sorties where id_piece='P61'"))
-            Assert.Equal(Today.AddHours(10.5), Base.Valeur("select dh_sortie from pieces_sorties where id_piece='P61'"))
+            Ui.Answer(Sub(i As FrmISCB_AdStocks)
+                          i.TxtFichier.Text = fichier
+                          i.CmdVA0.PerformClick()
+                          Apres(i, Sub() If i.Visible Then i.Close())
+                      End Sub, Sub() s.TlbPlan.Items(0).PerformClick(),
+                      Msg(847))
+            Assert.Equal(2D, CDec(Base.Valeur("select qte from pieces_sorties where id_piece=@p0", "P61")))
+            Assert.Equal("INT61", Base.Valeur("select id_interv from pieces_sorties where id_piece=@p0", "P61"))
+            Assert.Equal("E61", Base.Valeur("select element from pieces_sorties where id_piece=@p0", "P61"))
+            Assert.Equal(Today.AddHours(10.5), Base.Valeur("select dh_sortie from pieces_sorties where id_piece=@p0", "P61"))
             Assert.False(File.Exists(fichier))
             Assert.Single(Directory.GetFiles(Base.Dossier, "AdStocks_CB_*.sav"))
             Assert.True(s.C1FGPieces.FindRow("P61", 1, 1, True) > 0)
@@ -540,18 +486,16 @@ Public Class SortiesTests
     <Fact>
     Public Sub NewBS_UnusableEquipmentIsRefused()
         Base.Preparer("X", 10)
-        Base.Valeur("update elements set utilisable=0 where id_elem='EX'")
+        Base.Valeur("update elements set utilisable=@p0 where id_elem=@p1", 0, "EX")
         Dim g = OuvrirBS()
         Try
-            Modaux(Sub() g.TlbOTs.Items(0).PerformClick(),
-                   Sub(f)
-                       Dim c = CType(f, FrmCreaBS)
-                       c.TxtMoDop2.Text = "EX"
-                       c.CmdVa0.PerformClick()
-                       Apres(c, Sub() c.CmdVa1.PerformClick())
-                   End Sub,
-                   Msg(402))
-            Assert.Equal(0L, Base.Valeur("select count(*) from bs where id_elem='EX'"))
+            Ui.Answer(Sub(c As FrmCreaBS)
+                          c.TxtMoDop2.Text = "EX"
+                          c.CmdVa0.PerformClick()
+                          Apres(c, Sub() c.CmdVa1.PerformClick())
+                      End Sub, Sub() g.TlbOTs.Items(0).PerformClick(),
+                      Msg(402))
+            Assert.Equal(0L, Base.Valeur("select count(*) from bs where id_elem=@p0", "EX"))
         Finally
             Fermer(g)
         End Try
@@ -561,17 +505,17 @@ Public Class SortiesTests
     <Fact>
     Public Sub ClosedBS_IssueModifyAndDeleteGiveMessage181()
         Base.PreparerBS("C", 10, 2, 0)
-        Base.Valeur("update bs set etat=2 where num_bs='BSC'")
+        Base.Valeur("update bs set etat=@p0 where num_bs=@p1", 2, "BSC")
         Dim g = OuvrirBS()
         Try
             Cliquer(g.ChkEtat2)
             Choisir(g, "BSC")
-            Modaux(Sub() g.TlbOTs.Items(6).PerformClick(), Msg(181))
-            Modaux(Sub() g.TlbOTs.Items(4).PerformClick(), Msg(181))
+            Ui.Answer(Msg(181), Sub() g.TlbOTs.Items(6).PerformClick())
+            Ui.Answer(Msg(181), Sub() g.TlbOTs.Items(4).PerformClick())
             Choisir(g, "BSC")
-            Modaux(Sub() g.TlbOTs.Items(10).PerformClick(), Msg(181))
-            Assert.Equal(2S, Base.Valeur("select etat from bs where num_bs='BSC'"))
-            Assert.Equal(0D, CDec(Base.Valeur("select qs_bs from lignes_bs where num_bs='BSC'")))
+            Ui.Answer(Msg(181), Sub() g.TlbOTs.Items(10).PerformClick())
+            Assert.Equal(2S, Base.Valeur("select etat from bs where num_bs=@p0", "BSC"))
+            Assert.Equal(0D, CDec(Base.Valeur("select qs_bs from lignes_bs where num_bs=@p0", "BSC")))
         Finally
             Fermer(g)
         End Try
@@ -584,10 +528,10 @@ Public Class SortiesTests
         Dim g = OuvrirBS()
         Try
             Choisir(g, "BSB")
-            Modaux(Sub() g.TlbOTs.Items(6).PerformClick(), Oui, Msg(529))
-            Assert.Equal(3D, CDec(Base.Valeur("select qs_bs from lignes_bs where num_bs='BSB'")))
-            Assert.Equal(0L, Base.Valeur("select count(*) from stock where id_piece='PB'"))
-            Assert.Equal(0D, CDec(Base.Valeur("select qte_stock from pieces where id_piece='PB'")))
+            Ui.Answer(Oui, Sub() g.TlbOTs.Items(6).PerformClick(), Msg(529))
+            Assert.Equal(3D, CDec(Base.Valeur("select qs_bs from lignes_bs where num_bs=@p0", "BSB")))
+            Assert.Equal(0L, Base.Valeur("select count(*) from stock where id_piece=@p0", "PB"))
+            Assert.Equal(0D, CDec(Base.Valeur("select qte_stock from pieces where id_piece=@p0", "PB")))
         Finally
             Fermer(g)
         End Try
@@ -597,14 +541,14 @@ Public Class SortiesTests
     <Fact>
     Public Sub ReturnAll_WithoutAnyLocationWarns()
         Base.PreparerBS("G", 10, 2, 2)
-        Base.Valeur("update pieces set defmag=null, defadr=null where id_piece='PG'")
+        Base.Valeur("update pieces set defmag=null, defadr=null where id_piece=@p0", "PG")
         Dim g = OuvrirBS()
         Try
             Choisir(g, "BSG")
-            Modaux(Sub() g.TlbOTs.Items(8).PerformClick(), Oui, Msg(528))
-            Assert.Equal(2D, CDec(Base.Valeur("select qs_bs from lignes_bs where num_bs='BSG'")))
-            Assert.Equal(1S, Base.Valeur("select etat from bs where num_bs='BSG'"))
-            Assert.Equal(10D, CDec(Base.Valeur("select qte_stockee from stock where id_piece='PG'")))
+            Ui.Answer(Oui, Sub() g.TlbOTs.Items(8).PerformClick(), Msg(528))
+            Assert.Equal(2D, CDec(Base.Valeur("select qs_bs from lignes_bs where num_bs=@p0", "BSG")))
+            Assert.Equal(1S, Base.Valeur("select etat from bs where num_bs=@p0", "BSG"))
+            Assert.Equal(10D, CDec(Base.Valeur("select qte_stockee from stock where id_piece=@p0", "PG")))
         Finally
             Fermer(g)
         End Try
@@ -618,15 +562,13 @@ Public Class SortiesTests
         Dim s As FrmImpPieces = Nothing
         Try
             s = OuvrirSorties(g, Msg(216))
-            Modaux(Sub() s.TlbPlan.Items(8).PerformClick(), Msg(768))
-            Modaux(Sub() s.TlbPlan.Items(0).PerformClick(),
-                   Sub(f)
-                       Dim i = CType(f, FrmISCB_AdStocks)
-                       i.TxtFichier.Text = Path.Combine(Base.Dossier, "absent.txt")
-                       i.CmdVA0.PerformClick()
-                       Apres(i, Sub() i.CmdVA1.PerformClick())
-                   End Sub,
-                   Msg(848))
+            Ui.Answer(Msg(768), Sub() s.TlbPlan.Items(8).PerformClick())
+            Ui.Answer(Sub(i As FrmISCB_AdStocks)
+                          i.TxtFichier.Text = Path.Combine(Base.Dossier, "absent.txt")
+                          i.CmdVA0.PerformClick()
+                          Apres(i, Sub() i.CmdVA1.PerformClick())
+                      End Sub, Sub() s.TlbPlan.Items(0).PerformClick(),
+                      Msg(848))
             Assert.Equal(0L, Base.Valeur("select count(*) from pieces_sorties"))
             Assert.Equal(1, s.C1FGPieces.Rows.Count)
         Finally
@@ -642,20 +584,18 @@ Public Class SortiesTests
         Dim g = OuvrirBS()
         Try
             Choisir(g, "BSD")
-            Modaux(Sub() g.TlbOTs.Items(4).PerformClick(),
-                   Sub(f) CType(f, FrmCreaBS).CmdVa0.PerformClick(),
-                   Sub(f)
-                       Dim s = CType(f, FrmSortiePiecesBS)
-                       s.C1FGPGene.Row = s.C1FGPGene.FindRow("PD", 1, 0, True)
-                       s.__TlbFonctions_1_Button1.PerformClick()
-                       Apres(s, Sub() s._TlbLignes_Button1.PerformClick())
-                   End Sub,
-                   Nombre("15"),
-                   Msg(604))
-            Assert.Equal(15D, CDec(Base.Valeur("select qte_bs from lignes_bs where num_bs='BSD' and nl_bs=2")))
-            Assert.Equal(0D, CDec(Base.Valeur("select qs_bs from lignes_bs where num_bs='BSD' and nl_bs=2")))
-            Assert.Equal(0S, Base.Valeur("select etat from lignes_bs where num_bs='BSD' and nl_bs=2"))
-            Assert.Equal(10D, CDec(Base.Valeur("select qte_stockee from stock where id_piece='PD'")))
+            Ui.Answer(Sub(f) CType(f, FrmCreaBS).CmdVa0.PerformClick(), Sub() g.TlbOTs.Items(4).PerformClick(),
+                      Sub(s As FrmSortiePiecesBS)
+                          s.C1FGPGene.Row = s.C1FGPGene.FindRow("PD", 1, 0, True)
+                          s.__TlbFonctions_1_Button1.PerformClick()
+                          Apres(s, Sub() s._TlbLignes_Button1.PerformClick())
+                      End Sub,
+                      Nombre("15"),
+                      Msg(604))
+            Assert.Equal(15D, CDec(Base.Valeur("select qte_bs from lignes_bs where num_bs=@p0 and nl_bs=@p1", "BSD", 2)))
+            Assert.Equal(0D, CDec(Base.Valeur("select qs_bs from lignes_bs where num_bs=@p0 and nl_bs=@p1", "BSD", 2)))
+            Assert.Equal(0S, Base.Valeur("select etat from lignes_bs where num_bs=@p0 and nl_bs=@p1", "BSD", 2))
+            Assert.Equal(10D, CDec(Base.Valeur("select qte_stockee from stock where id_piece=@p0", "PD")))
         Finally
             Fermer(g)
         End Try
@@ -670,22 +610,19 @@ Public Class SortiesTests
             Choisir(g, "BSE")
             g.CmdLigne.PerformClick()
             g.C1FGPieces.Row = 1
-            Modaux(Sub() g._TlbFonctions_Button1.PerformClick(),
-                   Sub(f)
-                       Dim c = CType(f, FrmCreaAdrBS)
-                       c._TlbFonctions_Button1.PerformClick()
-                       Apres(c, Sub() c.CmdVa1.PerformClick())
-                   End Sub,
-                   Sub(f)
-                       Dim e = CType(f, FrmEditionAdrBS)
-                       e.TxtLigne0.Text = "20"
-                       e.CmdVa0.PerformClick()
-                       Apres(e, Sub() e.CmdVa1.PerformClick())
-                   End Sub,
-                   Msg(238))
-            Assert.Equal(0D, CDec(Base.Valeur("select qs_bs from lignes_bs where num_bs='BSE'")))
-            Assert.Equal(10D, CDec(Base.Valeur("select qte_stockee from stock where id_piece='PE'")))
-            Assert.Equal(0L, Base.Valeur("select count(*) from adr_bs where num_bs='BSE'"))
+            Ui.Answer(Sub(c As FrmCreaAdrBS)
+                          c._TlbFonctions_Button1.PerformClick()
+                          Apres(c, Sub() c.CmdVa1.PerformClick())
+                      End Sub, Sub() g._TlbFonctions_Button1.PerformClick(),
+                      Sub(e As FrmEditionAdrBS)
+                          e.TxtLigne0.Text = "20"
+                          e.CmdVa0.PerformClick()
+                          Apres(e, Sub() e.CmdVa1.PerformClick())
+                      End Sub,
+                      Msg(238))
+            Assert.Equal(0D, CDec(Base.Valeur("select qs_bs from lignes_bs where num_bs=@p0", "BSE")))
+            Assert.Equal(10D, CDec(Base.Valeur("select qte_stockee from stock where id_piece=@p0", "PE")))
+            Assert.Equal(0L, Base.Valeur("select count(*) from adr_bs where num_bs=@p0", "BSE"))
         Finally
             Fermer(g)
         End Try
@@ -695,29 +632,27 @@ Public Class SortiesTests
     <Fact>
     Public Sub LocationReturn_PutsThePartsBackAndReopensTheLine()
         Base.PreparerBS("R", 6, 4, 4)
-        Base.Valeur("insert into adr_bs values('ER','BSR',1,'M','A',4,current_date,2)")
+        Base.Valeur("insert into adr_bs values(@p0,@p1,@p2,@p3,@p4,@p5,current_date,@p6)", "ER", "BSR", 1, "M", "A", 4, 2)
         Dim g = OuvrirBS()
         Try
             Choisir(g, "BSR")
             g.CmdLigne.PerformClick()
             g.C1FGPieces.Row = 1
-            Modaux(Sub() g._TlbFonctions_Button1.PerformClick(),
-                   Sub(f)
-                       Dim c = CType(f, FrmCreaAdrBS)
-                       c.C1FGAdrBS.Row = 1
-                       c._TlbFonctions_Button5.PerformClick()
-                       Apres(c, Sub()
-                                    Assert.Equal(1, c.C1FGAdrBS.Rows.Count)
-                                    c.CmdVa1.PerformClick()
-                                End Sub)
-                   End Sub,
-                   Oui)
-            Assert.Equal(0D, CDec(Base.Valeur("select qs_bs from lignes_bs where num_bs='BSR'")))
-            Assert.Equal(0D, CDec(Base.Valeur("select cout from lignes_bs where num_bs='BSR'")))
-            Assert.Equal(0S, Base.Valeur("select etat from lignes_bs where num_bs='BSR'"))
-            Assert.Equal(0S, Base.Valeur("select etat from bs where num_bs='BSR'"))
-            Assert.Equal(10D, CDec(Base.Valeur("select qte_stockee from stock where id_piece='PR'")))
-            Assert.Equal(0L, Base.Valeur("select count(*) from adr_bs where num_bs='BSR'"))
+            Ui.Answer(Sub(c As FrmCreaAdrBS)
+                          c.C1FGAdrBS.Row = 1
+                          c._TlbFonctions_Button5.PerformClick()
+                          Apres(c, Sub()
+                                       Assert.Equal(1, c.C1FGAdrBS.Rows.Count)
+                                       c.CmdVa1.PerformClick()
+                                   End Sub)
+                      End Sub, Sub() g._TlbFonctions_Button1.PerformClick(),
+                      Oui)
+            Assert.Equal(0D, CDec(Base.Valeur("select qs_bs from lignes_bs where num_bs=@p0", "BSR")))
+            Assert.Equal(0D, CDec(Base.Valeur("select cout from lignes_bs where num_bs=@p0", "BSR")))
+            Assert.Equal(0S, Base.Valeur("select etat from lignes_bs where num_bs=@p0", "BSR"))
+            Assert.Equal(0S, Base.Valeur("select etat from bs where num_bs=@p0", "BSR"))
+            Assert.Equal(10D, CDec(Base.Valeur("select qte_stockee from stock where id_piece=@p0", "PR")))
+            Assert.Equal(0L, Base.Valeur("select count(*) from adr_bs where num_bs=@p0", "BSR"))
         Finally
             Fermer(g)
         End Try
@@ -739,9 +674,9 @@ Public Class SortiesTests
             Cliquer(d.C1FGDS)
             d.TlbMoDop.Items(4).PerformClick()
             d.TxtMoDop0.Text = "DSK2"
-            Modaux(Sub() d.CmdVA0.PerformClick(), Msg(26))
+            Ui.Answer(Msg(26), Sub() d.CmdVA0.PerformClick())
             Assert.True(d.CmdVA0.Visible)
-            Assert.Equal(1L, Base.Valeur("select count(*) from lignes_ds where num_ds='DSK2'"))
+            Assert.Equal(1L, Base.Valeur("select count(*) from lignes_ds where num_ds=@p0", "DSK2"))
             d.CmdVA1.PerformClick()
             Assert.False(d.CmdVA0.Visible)
             Assert.True(d.TlbMoDop.Enabled)
@@ -755,13 +690,13 @@ Public Class SortiesTests
     Public Sub CloseBSFromARequest_ClosesTheRequest()
         Base.PreparerBS("Q", 10, 1, 1)
         PreparerDS("Q", "DSQ", 2, 1)
-        Base.Valeur("update bs set numds='DSQ', col11=2 where num_bs='BSQ'")
+        Base.Valeur("update bs set numds=@p0, col11=@p1 where num_bs=@p2", "DSQ", 2, "BSQ")
         Dim g = OuvrirBS()
         Try
             Choisir(g, "BSQ")
-            Modaux(Sub() g.TlbOTs.Items(12).PerformClick(), Oui)
-            Assert.Equal(2S, Base.Valeur("select etat from bs where num_bs='BSQ'"))
-            Assert.Equal(3S, Base.Valeur("select etat from ds where num_ds='DSQ'"))
+            Ui.Answer(Oui, Sub() g.TlbOTs.Items(12).PerformClick())
+            Assert.Equal(2S, Base.Valeur("select etat from bs where num_bs=@p0", "BSQ"))
+            Assert.Equal(3S, Base.Valeur("select etat from ds where num_ds=@p0", "DSQ"))
             Assert.Equal(-1, g.C1FGBS.FindRow("BSQ", 1, 4, True))
         Finally
             Fermer(g)
@@ -772,21 +707,21 @@ Public Class SortiesTests
     <Fact>
     Public Sub LineWithoutStockManagement_TotalTypedIssuesOrReturnsTheDifference()
         Base.PreparerBS("N", 0, 5, 0)
-        Base.Valeur("update pieces set gest_stock=0 where id_piece='PN'")
+        Base.Valeur("update pieces set gest_stock=@p0 where id_piece=@p1", 0, "PN")
         Dim g = OuvrirBS()
         Try
             Choisir(g, "BSN")
             g.CmdLigne.PerformClick()
             g.C1FGPieces.Row = 1
-            Modaux(Sub() g._TlbFonctions_Button1.PerformClick(), Nombre("3"))
-            Assert.Equal(3D, CDec(Base.Valeur("select qs_bs from lignes_bs where num_bs='BSN'")))
-            Assert.Equal(6D, CDec(Base.Valeur("select cout from lignes_bs where num_bs='BSN'")))
-            Assert.Equal(-3D, CDec(Base.Valeur("select qte from mvts_pieces where numbs='BSN' and typemouv=10")))
+            Ui.Answer(Nombre("3"), Sub() g._TlbFonctions_Button1.PerformClick())
+            Assert.Equal(3D, CDec(Base.Valeur("select qs_bs from lignes_bs where num_bs=@p0", "BSN")))
+            Assert.Equal(6D, CDec(Base.Valeur("select cout from lignes_bs where num_bs=@p0", "BSN")))
+            Assert.Equal(-3D, CDec(Base.Valeur("select qte from mvts_pieces where numbs=@p0 and typemouv=@p1", "BSN", 10)))
             g.C1FGPieces.Row = 1
-            Modaux(Sub() g._TlbFonctions_Button1.PerformClick(), Nombre("1"))
-            Assert.Equal(1D, CDec(Base.Valeur("select qs_bs from lignes_bs where num_bs='BSN'")))
-            Assert.Equal(2D, CDec(Base.Valeur("select cout from lignes_bs where num_bs='BSN'")))
-            Assert.Equal(2D, CDec(Base.Valeur("select qte from mvts_pieces where numbs='BSN' and typemouv=11")))
+            Ui.Answer(Nombre("1"), Sub() g._TlbFonctions_Button1.PerformClick())
+            Assert.Equal(1D, CDec(Base.Valeur("select qs_bs from lignes_bs where num_bs=@p0", "BSN")))
+            Assert.Equal(2D, CDec(Base.Valeur("select cout from lignes_bs where num_bs=@p0", "BSN")))
+            Assert.Equal(2D, CDec(Base.Valeur("select qte from mvts_pieces where numbs=@p0 and typemouv=@p1", "BSN", 11)))
             Assert.Equal(1D, CDec(g.C1FGPieces.Item(1, 4)))
             Assert.True(g.Enabled)
         Finally

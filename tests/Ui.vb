@@ -60,7 +60,7 @@ Public Module Ui
             t.Stop()
             t.Dispose()
         End Try
-        Assert.Equal("", erreurs)
+        Assert.True(erreurs = "", erreurs)
         Assert.Equal(reponses.Count, n)
     End Sub
 
