@@ -5,19 +5,21 @@ Imports System.Threading
 
 Public Module Ui
 
+    ''' <summary>Mono's mark that a form has loaded and raised Shown (the last step of showing it).</summary>
+    Private ReadOnly Montree As Reflection.FieldInfo = GetType(Form).GetField("shown_raised", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
+
     ''' <summary>
     ''' Runs action while a timer answers, in turn, each new modal form that shows (the newest first) with answer, then with
-    ''' each of more (Nothing: none expected). A form is answered once its Shown event has come (or a few ticks after it was
-    ''' seen, when it came before), so a DoEvents in its Load doesn't answer it half-loaded, and from its own queue, so a form
-    ''' an answer opens gets the next answer. Forms beyond the answers are left to an inner Answer; one still open after 20 s
-    ''' is closed, so a test cannot hang. A failed answer closes its form; it, a form closed so or an answer unused fails.
+    ''' each of more (Nothing: none expected). A form is answered once it has loaded and raised Shown, so a DoEvents in its
+    ''' Load doesn't answer it half-loaded, and from its own queue, so a form an answer opens gets the next answer. Forms
+    ''' beyond the answers are left to an inner Answer; one still open after 20 s is closed, so a test cannot hang.
+    ''' A failed answer closes its form; it, a form closed so or an answer unused fails the test.
     ''' </summary>
     Public Sub Answer(answer As Action(Of Form), action As Action, ParamArray more() As Action(Of Form))
         Dim reponses = {answer}.Concat(more).Where(Function(r) r IsNot Nothing).ToList()
         Dim ouvertes = Function() Application.OpenForms.Cast(Of Form)().Where(Function(x) x.Modal AndAlso x.Visible).ToList()
         ' Forms already shown, then those answered, are left alone while they stay visible.
         Dim vus = ouvertes()
-        Dim attente As New Dictionary(Of Form, Integer), montrees As New HashSet(Of Form)
         Dim n = 0, erreurs = "", fin = Now.AddSeconds(20)
         Dim t As New System.Windows.Forms.Timer With {.Interval = 50}
         AddHandler t.Tick, Sub()
@@ -32,15 +34,7 @@ Public Module Ui
                                End If
                                If n >= reponses.Count Then Return
                                Dim f = visibles.LastOrDefault(Function(x) Not vus.Contains(x))
-                               If f Is Nothing Then Return
-                               If Not attente.ContainsKey(f) Then
-                                   attente(f) = 0
-                                   AddHandler f.Shown, Sub() montrees.Add(f)
-                                   Return
-                               End If
-                               attente(f) += 1
-                               If Not montrees.Contains(f) AndAlso attente(f) < 6 Then Return
-                               attente.Remove(f)
+                               If f Is Nothing OrElse Not CBool(Montree.GetValue(f)) Then Return
                                vus.Add(f)
                                Dim r = reponses(n)
                                n += 1
