@@ -197,7 +197,7 @@ Public Class AdminJobsTests
         Sql("update configuration set limsuprhisto=@p0", #1/1/2012#)
         Sql("insert into mvts_pieces (id_piece,date_ev) values (@p1,@p0)", #3/1/2012#, "T4")
         Sql("insert into bs (id_elem,num_bs,dldem,etat) values (@p1,@p2,@p0,@p3)", #3/1/2012#, "T4", "1", 2)
-        Sql("create function t4_refus() returns trigger language plpgsql as $$ begin raise exception 'bs locked'; end $$")
+        Sql("create function t4_refus() returns trigger language plpgsql as $$ begin raise exception using message = tg_name; end $$")
         Sql("create trigger t4_refus before delete on bs for each row execute function t4_refus()")
         Try
             Menu(2)
@@ -205,7 +205,7 @@ Public Class AdminJobsTests
             admin.TxtPurge2.Text = Jour(#1/1/2013#)
             Ui.Answer(Ui.Reply("CmdOuiNon0", Textes), Sub() admin.CmdVA0.PerformClick(), Ui.Reply("CmdOK", Textes))
             Assert.Equal(2, Textes.Count)
-            Assert.Contains("bs locked", Textes(1))
+            Assert.Contains("t4_refus", Textes(1))
         Finally
             Sql("drop trigger t4_refus on bs")
             Sql("drop function t4_refus()")
