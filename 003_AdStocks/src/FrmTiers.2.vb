@@ -110,7 +110,7 @@ Partial Friend Class FrmTiers
         'Initialiser les images des différentes barres d'outils
         Call Obj_Res_AdStocks.InitBouton(Me.CmdVA0, 2, 0, 0)
         Call Obj_Res_AdStocks.InitBouton(Me.CmdVA1, 3, 0, 0)
-        Call Obj_Res_AdStocks.InitBouton(Me.CmdChTiers, 46, 0, 295)
+        Call Obj_Res_AdStocks.InitBouton(Me.CmdChTiers, 46, 0, 898)
 
 
         'Recherche à efefctuer sur les clients
@@ -202,13 +202,13 @@ Partial Friend Class FrmTiers
         LblTiers7.Text = LireChaine(96) ' ville
         LblTiers8.Text = LireChaine(97) 'Pays 
         LblTiers9.Text = LireChaine(31) 'Tél
-        LblTiers10.Text = LireChaine(98) 'Fax
+        LblTiers10.Text = LireChaine(98) 'Délai de livraison
         LblTiers11.Text = LireChaine(435) ' email
-        LblTiers12.Text = LireChaine(99) 'Devise
-        LblTiers13.Text = LireChaine(100) 'Autorisation credit client
-        LblTiers14.Text = LireChaine(101) 'Litige
-        LblTiers15.Text = LireChaine(102) 'code pays TVA
-        LblTiers16.Text = LireChaine(103) 'code TVA intra com
+        LblTiers12.Text = LireChaine(99) 'Conditions de paiement
+        LblTiers13.Text = LireChaine(100) 'Conditions de livraison
+        LblTiers14.Text = LireChaine(101) 'Remise
+        LblTiers15.Text = LireChaine(102) 'TVA
+        LblTiers16.Text = LireChaine(103) 'Devise
         LblTiers17.Text = LireChaine(797) 'Code tva
         LblTiers18.Text = LireChaine(610) 'REMISE 1
         LblTiers19.Text = LireChaine(611) 'REMISE 2
