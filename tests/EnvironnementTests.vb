@@ -959,7 +959,7 @@ Public Class EnvironnementTests
         For Each mt In {"MTZ1", "MTZ2"}
             Base.Valeur("insert into metiers_tiers values (@p0, @p1)", mt, "Metier " & mt)
         Next
-        Base.Valeur("insert into tiers (id_tiers, nom_tiers, suiviq, fourni, fabri, transport, points_tiers) values (@p0, @p1, 0, 1, 0, 0, 10)", "FOURZ", "Metier Z")
+        Base.Valeur("insert into tiers (id_tiers, nom_tiers, suiviq, fourni, fabri, transport, points_tiers) values (@p0, @p1, @p2, @p3, @p2, @p2, @p4)", "FOURZ", "Metier Z", 0, 1, 10)
         Base.Valeur("insert into metiers_de values (@p0, @p1)", "FOURZ", "MTZ2")
         Dim t = Tiers()
         Try
