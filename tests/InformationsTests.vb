@@ -330,13 +330,11 @@ Public Class InformationsTests
         Dim actif = False
         Try
             f.TabCMessages.SelectedIndex = 1
-            Ui.Answer(Sub(d)
-                          Dim l = CType(d, FrmLectDate)
-                          ' The picker opens over the purge date window, which Ui.Answer would find first.
-                          Modales.Repondre(Sub(s)
-                                               CType(s.Controls.Find("DateTimePicker1", True)(0), DateTimePicker).Value = Today.AddDays(-2)
-                                               Ui.Click(s, "cmdVA")
-                                           End Sub, Sub() GetType(Control).GetMethod("OnDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(l.TxtVDate, {EventArgs.Empty}))
+            Ui.Answer(Sub(l As FrmLectDate)
+                          Ui.Answer(Sub(s)
+                                        CType(s.Controls.Find("DateTimePicker1", True)(0), DateTimePicker).Value = Today.AddDays(-2)
+                                        Ui.Click(s, "cmdVA")
+                                    End Sub, Sub() GetType(Control).GetMethod("OnDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(l.TxtVDate, {EventArgs.Empty}))
                           actif = l.Enabled
                           ' Under Mono a disabled window ignores its buttons and Close: DialogResult ends it, so the test fails instead of waiting.
                           If actif Then l.CmdVA0.PerformClick() Else l.DialogResult = DialogResult.Cancel
