@@ -340,7 +340,7 @@ Public Class InformationsTests
                           If actif Then l.CmdVA0.PerformClick() Else l.DialogResult = DialogResult.Cancel
                       End Sub, Sub() f.TlbMess.Items(4).PerformClick())
             Assert.True(actif)
-            Assert.Equal("J-1", Base.Valeur("select string_agg(message, ';') from messages"))
+            Assert.Equal("J-1", Base.Valeur("select string_agg(message, @p0) from messages", ";"))
         Finally
             Fermer(f, p)
         End Try
