@@ -282,3 +282,27 @@ create table adr_bs (id_elem varchar(50), num_bs varchar(50), nl_bs integer, id_
 
 create table messages (date_emis timestamp(0), message text, emetteur varchar(101), desti varchar(101),
                        etat_mess smallint, priorite smallint);   -- no key: duplicates are normal
+
+-- ===================== foreign keys the code's deletes rely on =====================
+-- "on delete cascade" where the code deletes only the header and expects its lines gone; a plain
+-- key where the code's error path handles the refusal. "on update cascade" where the code renames
+-- a header's key and keeps (then reads) its lines under the new key.
+-- S16 modifying an audit deletes it and re-inserts its scores; S16 delete; A5 purge of audits.
+alter table notes_audit add foreign key (id_tiers, dh_audit) references audits (id_tiers, dh_audit) on delete cascade;
+-- S36 order delete (frmcommandes) and A5 purge; an order's number is renamed in FRMENTETECDE.
+alter table lignes add foreign key (n_cde) references commandes (n_cde) on delete cascade on update cascade;
+-- S51 DS delete; a DS's number and equipment are renamed in FrmDS.
+alter table lignes_ds add foreign key (num_ds, id_elem) references ds (num_ds, id_elem) on delete cascade on update cascade;
+-- S58 BS delete and A4 purge; a BS's equipment is changed in FrmCreaBS.
+alter table lignes_bs add foreign key (num_bs, id_elem) references bs (num_bs, id_elem) on delete cascade on update cascade;
+-- A BS line's issue places go with the line (FrmSortiePiecesBS deletes a line only); FrmCreaAdrBS renumbers a line.
+alter table adr_bs add foreign key (num_bs, id_elem, nl_bs) references lignes_bs (num_bs, id_elem, nl_bs)
+  on delete cascade on update cascade;
+-- S45 inventory delete.
+alter table lignes_inv add foreign key (id_inv) references inventaires (id_inv) on delete cascade;
+-- S65 a budget used by orders is refused, and FrmBudgets asks whether to detach them; budgets are
+-- renamed (account or dates) in FrmBudgets and FrmDElem with the orders kept.
+alter table commandes add foreign key (id_cptimp, date_inf, date_sup) references budgets_cdes (id_cptimp, date_inf, date_sup)
+  on update cascade;
+alter table lignes add foreign key (id_cptimp, date_inf, date_sup) references budgets_cdes (id_cptimp, date_inf, date_sup)
+  on update cascade;
