@@ -266,6 +266,7 @@ Public Class AchatsTests
             Modales(Sub(f)
                     End Sub, Sub() cdes.TlbCdes.Items(6).PerformClick())
             Assert.Equal(0L, Base.Valeur("select count(*) from commandes where n_cde='C36'"))
+            Assert.Equal(0L, Base.Valeur("select count(*) from lignes where n_cde=@p0", "C36"))
             Assert.Equal(0D, Base.Nombre("select qt_cde from pieces where id_piece='PC36'"))
             Assert.Equal(-1, cdes.C1FGCdes.FindRow("C36", 1, 1, True))
         Finally

@@ -150,6 +150,8 @@ Public Class AdminJobsTests
         Sql("insert into mvts_pieces (id_piece,date_ev) values ('A4',@p0),('A4',@p1)", #3/1/2001#, #3/1/2003#)
         Sql("insert into dempieces (id_piece,d_besoin,qt_cde,qte_recue) values ('A4',@p0,0,0),('A4',@p1,0,0)", #3/1/2001#, #3/1/2003#)
         Sql("insert into bs (id_elem,num_bs,dldem,etat) values ('A4','1',@p0,2),('A4','2',@p0,1),('A4','3',@p1,2)", #3/1/2001#, #3/1/2003#)
+        Sql("insert into lignes_bs (id_elem,num_bs,nl_bs,qs_bs,etat,cout) values (@p0,@p1,@p2,@p3,@p4,@p3),(@p0,@p5,@p2,@p3,@p4,@p3)", "A4", "1", 1, 0, 2, "3")
+        Sql("insert into adr_bs (id_elem,num_bs,nl_bs,id_mag,id_adr) values (@p0,@p1,@p2,@p3,@p3)", "A4", "1", 1, "M")
         Menu(2)
         Assert.Equal(Jour(#1/1/2001#), admin.TxtPurge0.Text)
         admin.ChkPurge0.Checked = True
@@ -162,6 +164,9 @@ Public Class AdminJobsTests
         Assert.Equal(#3/1/2003#, Sql("select date_ev from mvts_pieces where id_piece='A4'"))
         Assert.Equal(#3/1/2003#, Sql("select d_besoin from dempieces where id_piece='A4'"))
         Assert.Equal("2,3", Sql("select string_agg(num_bs,',' order by num_bs) from bs where id_elem='A4'"))
+        ' The purged slip's lines and issue places went with it.
+        Assert.Equal("3", Sql("select string_agg(num_bs,',') from lignes_bs where id_elem=@p0", "A4"))
+        Assert.Equal(0, Nombre("select count(*) from adr_bs where id_elem=@p0", "A4"))
         Assert.Equal(#1/1/2002#, Sql("select limsuprhisto from configuration"))
         Assert.Equal(Jour(#1/1/2002#), admin.TxtPurge0.Text)
         Assert.False(admin.ChkPurge0.Checked)
@@ -174,6 +179,8 @@ Public Class AdminJobsTests
         Sql("insert into commandes (n_cde,dcde,etat_cde) values ('A5-1',@p0,5),('A5-2',@p0,4),('A5-3',@p1,6)", #3/1/2001#, #3/1/2003#)
         Sql("insert into budgets_cdes (id_cptimp,date_inf,date_sup) values ('A5',@p0,@p0),('A5',@p0,@p1)", #3/1/2001#, #3/1/2003#)
         Sql("insert into audits (id_tiers,dh_audit) values ('A5',@p0),('A5',@p1)", #3/1/2001#, #3/1/2003#)
+        Sql("insert into lignes (n_cde,id_ligne,type_ligne) values (@p0,@p2,@p3),(@p1,@p2,@p3)", "A5-1", "A5-2", 1, 0)
+        Sql("insert into notes_audit (id_tiers,dh_audit,id_matiere) values (@p0,@p1,@p0),(@p0,@p2,@p0)", "A5", #3/1/2001#, #3/1/2003#)
         Menu(2)
         Assert.Equal(Jour(#1/1/2001#), admin.TxtPurge1.Text)
         admin.ChkPurge1.Checked = True
@@ -183,6 +190,9 @@ Public Class AdminJobsTests
         Assert.Equal("A5-2,A5-3", Sql("select string_agg(n_cde,',' order by n_cde) from commandes where n_cde like 'A5%'"))
         Assert.Equal(#3/1/2003#, Sql("select date_sup from budgets_cdes where id_cptimp='A5'"))
         Assert.Equal(#3/1/2003#, Sql("select dh_audit from audits where id_tiers='A5'"))
+        ' The purged order's lines and audit's scores went with them.
+        Assert.Equal("A5-2", Sql("select string_agg(n_cde,',') from lignes where n_cde like @p0", "A5%"))
+        Assert.Equal(#3/1/2003#, Sql("select dh_audit from notes_audit where id_tiers=@p0", "A5"))
         Assert.Equal(#1/1/2002#, Sql("select limsuprcde from configuration"))
     End Sub
 

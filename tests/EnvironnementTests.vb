@@ -909,6 +909,7 @@ Public Class EnvironnementTests
     Public Sub S16_AuditPrintsAndItsDeletionResetsTheScore()
         Base.Valeur("insert into tiers (id_tiers, nom_tiers, suiviq, fourni, fabri, transport, points_tiers) values ('FOUR16P', 'Seize P', 1, 1, 0, 0, 25)")
         Base.Valeur("insert into audits values ('FOUR16P', '2026-03-04 10:30:00', 'Visite', 'ADS', 15, 15)")
+        Base.Valeur("insert into notes_audit (id_tiers, dh_audit, id_matiere) values (@p0, @p1, @p2)", "FOUR16P", #3/4/2026 10:30:00 AM#, "QUAL")
         vgBoolNotationUtilisee = True
         Dim t = Tiers()
         Try
@@ -923,6 +924,7 @@ Public Class EnvironnementTests
             Assert.StartsWith("IdFonction=5" & vbTab, ligne)
             Assert.Contains("ParamCourt=({audits.id_tiers}=""FOUR16P"" AND {audits.dh_audit}=date(""2026,03,04""))", ligne)
             Assert.Null(Base.Valeur("select objet from audits where id_tiers = 'FOUR16P'"))
+            Assert.Null(Base.Valeur("select id_matiere from notes_audit where id_tiers = @p0", "FOUR16P"))
             Assert.Equal(10D, Base.Valeur("select points_tiers from tiers where id_tiers = 'FOUR16P'"))
         Finally
             Fermer(t)
@@ -1014,6 +1016,42 @@ Public Class EnvironnementTests
             Assert.Equal({"FOURGR"}, trouves)
             Assert.Equal("FOURGR", t.TxtTiers0.Text)
             Assert.Equal("Alpes", t.TxtTiers1.Text)
+        Finally
+            Fermer(t)
+        End Try
+    End Sub
+
+    ' S16 (modify): an audit modified from FrmNotation gets its scores replaced and its note recomputed (criterion MODIF,
+    ' coefficient 1: score 6 becomes 4, the supplier's score the initial 10 plus 4), and the window stays open.
+    <Fact>
+    Public Sub S16_ModifiedAuditReplacesItsScores()
+        Dim audit = New Date(2026, 3, 5, 9, 15, 0)
+        Base.Valeur("insert into matieres (id_matiere, des_mat, v_coef) values (@p0, @p1, @p2)", "MODIF", "Modification", 1)
+        Base.Valeur("insert into tiers (id_tiers, nom_tiers, suiviq, fourni, fabri, transport, points_tiers) values (@p0, @p1, @p2, @p2, @p3, @p3, @p4)", "FOUR16M", "Seize M", 1, 0, 16)
+        Base.Valeur("insert into audits values (@p0, @p1, @p2, @p3, @p4, @p4)", "FOUR16M", audit, "Visite", "ADS", 6)
+        Base.Valeur("insert into notes_audit values (@p0, @p1, @p2, @p3, @p3, @p4, @p5)", "FOUR16M", audit, "MODIF", 6, "", 1)
+        vgBoolNotationUtilisee = True
+        Dim t = Tiers()
+        Try
+            ChoisirLigne(t.C1FGTiers, "FOUR16M")
+            Dim etat = ""
+            Repondre(Of FrmNotation)(Sub(n)
+                                         Try
+                                             Repondre(Of FrmEditNote)(Sub(e)
+                                                                          ' Other criteria of this base are scored 0.
+                                                                          For r = 1 To e.C1FGNote.Rows.Count - 1
+                                                                              e.C1FGNote.Item(r, 2) = If(CStr(e.C1FGNote.Item(r, 0)) = "MODIF", "4", "0")
+                                                                          Next
+                                                                          Oui(Sub() e.CmdVa0.PerformClick())
+                                                                      End Sub, Sub() n.TlbNotation.Items(2).PerformClick())
+                                             etat = n.Visible & "|" & n.TxtNote.Text & "|" & n.LstvNotation.Items.Count
+                                         Finally
+                                             n.Close()
+                                         End Try
+                                     End Sub, Sub() t.TlbFct2_Button1.PerformClick())
+            Assert.Equal("True|14|1", etat)
+            Assert.Equal(4D, Base.Valeur("select note_audit from audits where id_tiers = @p0", "FOUR16M"))
+            Assert.Equal("4", Base.Valeur("select string_agg(note_saisie::text, ',') from notes_audit where id_tiers = @p0 and id_matiere = @p1", "FOUR16M", "MODIF"))
         Finally
             Fermer(t)
         End Try

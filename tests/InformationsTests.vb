@@ -72,7 +72,6 @@ Public Class InformationsTests
     Public Sub S65_NewBudgetShowsSpendAndRenews()
         Base.Valeur("insert into cptes_imp values ('CPT65', null, 'Entretien', null)")
         Base.Valeur("insert into commandes (n_cde, etat_cde) values ('C65', 1)")
-        Base.Valeur("insert into lignes (n_cde, id_ligne, id_piece, id_cptimp, date_inf, date_sup, type_ligne, mt_prev, mt_actu) values ('C65', 1, 'P65', 'CPT65', '2026-01-01', '2026-03-31', 0, 100, 120)")
         Dim p As FrmPrincipale = Nothing
         Dim f = Ouvrir(Of FrmBudgets)(Function(x) x.CmdPrinci4, Function(x) x.CmdAnalyses0, p)
         Try
@@ -83,6 +82,9 @@ Public Class InformationsTests
             f.TxtBudgets4.Text = "1000"
             f.CmdVA0.PerformClick()
             Assert.Equal("1:1000:0:3", Base.Valeur("select etat_bud || ':' || val_prev::int || ':' || val_dep::int || ':' || nbmois from budgets_cdes where id_cptimp='CPT65' and date_inf='2026-01-01' and date_sup='2026-03-31'"))
+            ' The line is charged to the budget once it exists (the database refuses a line on a missing budget), then the budget is clicked again.
+            Base.Valeur("insert into lignes (n_cde, id_ligne, id_piece, id_cptimp, date_inf, date_sup, type_ligne, mt_prev, mt_actu) values ('C65', 1, 'P65', 'CPT65', '2026-01-01', '2026-03-31', 0, 100, 120)")
+            GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f.C1FGBud, {EventArgs.Empty})
             Assert.Equal(2, f.C1FGDepenses.Rows.Count)
             Assert.Equal("C65", f.C1FGDepenses(1, 0))
             f.TlbBudgets.Items(4).PerformClick()
@@ -145,6 +147,7 @@ Public Class InformationsTests
     <Fact>
     Public Sub S67_ConsumptionReportChartAndPrint()
         Base.Valeur("insert into elements (id_elem, pn1, des_elem, niv, utilisable) values ('USINE', null, 'Usine', 1, 1), ('POMPE', 'USINE', 'Pompe', 2, 1)")
+        Base.Valeur("insert into bs (id_elem, num_bs, etat) values (@p0, @p1, @p3), (@p0, @p2, @p3)", "POMPE", "BS1", "BS0", 1)
         Base.Valeur("insert into lignes_bs (id_elem, num_bs, nl_bs, id_piece, qte_bs, qs_bs, etat, ddate, cout) values ('POMPE', 'BS1', 1, 'P67', 1, 1, 1, now() - interval '3 days', 40), ('POMPE', 'BS1', 2, 'P67', 1, 1, 1, now() - interval '2 days', 2.5), ('POMPE', 'BS0', 1, 'P67', 1, 1, 1, now() - interval '400 days', 99)")
         Dim fichier = Path.Combine(Base.Dossier, "Impressions.txt")
         File.Delete(fichier)
@@ -220,6 +223,7 @@ Public Class InformationsTests
     <Fact>
     Public Sub S67_MonthlySplitPutsCostInItsMonth()
         Base.Valeur("insert into elements (id_elem, pn1, des_elem, niv, utilisable) values ('ATELIER', null, 'Atelier', 1, 1), ('TOUR', 'ATELIER', 'Tour', 2, 1)")
+        Base.Valeur("insert into bs (id_elem, num_bs, etat) values (@p0, @p1, @p2)", "TOUR", "BSM", 1)
         Base.Valeur("insert into lignes_bs (id_elem, num_bs, nl_bs, id_piece, qte_bs, qs_bs, etat, ddate, cout) values ('TOUR', 'BSM', 1, 'P67', 1, 1, 1, '2026-03-10', 10), ('TOUR', 'BSM', 2, 'P67', 1, 1, 1, '2026-05-20', 7)")
         Dim p As FrmPrincipale = Nothing
         Dim f = Ouvrir(Of FrmBilans)(Function(x) x.CmdPrinci4, Function(x) x.CmdAnalyses2, p)
@@ -316,6 +320,40 @@ Public Class InformationsTests
                              End Sub, Sub() f.TlbMess.Items(0).PerformClick())
             Assert.Equal(LireChaine(26), refus)
             Assert.Equal(0L, Base.Valeur("select count(*) from messages"))
+        Finally
+            Fermer(f, p)
+        End Try
+    End Sub
+
+    ' S65 (delete a used budget): the database refuses the delete, so question 595 comes; No keeps the budget with its
+    ' order and line charged to it, Yes detaches them and deletes the budget.
+    <Fact>
+    Public Sub S65_UsedBudgetDeleteAsksWhetherToDetachItsOrders()
+        Dim debut = New Date(2026, 7, 1), fin = New Date(2026, 9, 30)
+        Base.Valeur("insert into cptes_imp (id_cptimp, objet) values (@p0, @p1)", "AAA65", "Outillage")
+        Base.Valeur("insert into budgets_cdes (id_cptimp, date_inf, date_sup, etat_bud, val_prev, val_dep, nbmois) values (@p0, @p1, @p2, @p3, @p4, @p4, @p5)", "AAA65", debut, fin, 1, 0, 3)
+        Base.Valeur("insert into commandes (n_cde, id_cptimp, date_inf, date_sup, etat_cde) values (@p0, @p1, @p2, @p3, @p4)", "C65U", "AAA65", debut, fin, 1)
+        Base.Valeur("insert into lignes (n_cde, id_ligne, id_cptimp, date_inf, date_sup, type_ligne) values (@p0, @p4, @p1, @p2, @p3, @p4)", "C65U", "AAA65", debut, fin, 1)
+        Dim p As FrmPrincipale = Nothing
+        Dim f = Ouvrir(Of FrmBudgets)(Function(x) x.CmdPrinci4, Function(x) x.CmdAnalyses0, p)
+        Try
+            Assert.Equal("AAA65", f.TxtBudgets2.Text) ' first in the list, so shown
+            For Each oui In {False, True}
+                ' The delete's confirmation is answered Yes, question 595 with oui.
+                Dim questions = 0
+                Dim repondre As Action(Of Form) = Sub(d)
+                                                      Dim question = d.Controls.Find("lblTexte", True)(0).Text.Contains(LireChaine(595))
+                                                      If question Then questions += 1
+                                                      Ui.Click(d, If(question AndAlso Not oui, "CmdAN", "cmdVA"))
+                                                  End Sub
+                Ui.Answer(repondre, Sub() Ui.Answer(repondre, Sub() f.TlbBudgets.Items(6).PerformClick()))
+                Assert.Equal(1, questions)
+                Dim restants = If(oui, 0L, 1L)
+                Assert.Equal(restants, Base.Valeur("select count(*) from budgets_cdes where id_cptimp=@p0", "AAA65"))
+                Assert.Equal(restants, Base.Valeur("select count(*) from commandes where id_cptimp=@p0", "AAA65"))
+                Assert.Equal(restants, Base.Valeur("select count(*) from lignes where id_cptimp=@p0", "AAA65"))
+            Next
+            Assert.Equal(1L, Base.Valeur("select count(*) from lignes where n_cde=@p0 and date_inf is null", "C65U"))
         Finally
             Fermer(f, p)
         End Try

@@ -305,6 +305,7 @@ Public Class InventaireTests
     <Fact>
     Public Sub S47_ClosedInventoryRefusedThenDeleted()
         Inventaire("INVCLOS")
+        Base.Valeur("insert into lignes_inv (id_inv, id_linv) values (@p0, @p1)", "INVCLOS", 1)
         Base.Valeur("update inventaires set etat_inv=1 where id_inv='INVCLOS'")
         Dim p As FrmPrincipale = Nothing
         Dim f = Ouvrir(Of FrmInventaire)(Function(x) x.CmdPiec3, p)
@@ -313,6 +314,7 @@ Public Class InventaireTests
             Assert.Equal(LireChaine(549), Modales.LireMessage(Sub() f.TlbInventaire.Items(2).PerformClick()))
             Modales.Repondre(Sub(d) Ui.Click(d, "cmdVA"), Sub() f.TlbInventaire.Items(4).PerformClick())
             Assert.Null(Base.Valeur("select id_inv from inventaires where id_inv='INVCLOS'"))
+            Assert.Null(Base.Valeur("select id_inv from lignes_inv where id_inv=@p0", "INVCLOS"))
             Assert.DoesNotContain(Enumerable.Range(1, f.C1FGInvent.Rows.Count - 1), Function(r) CStr(f.C1FGInvent.Item(r, 1)) = "INVCLOS")
         Finally
             Fermer(f, p)

@@ -270,6 +270,7 @@ Public Class SortiesTests
             Cocher(g, "BS58a", "BS58b")
             Modaux(Sub() g.TlbOTs.Items(10).PerformClick(), Oui, Msg(189))
             Assert.Equal(0L, Base.Valeur("select count(*) from bs where num_bs='BS58a'"))
+            Assert.Equal(0L, Base.Valeur("select count(*) from lignes_bs where num_bs=@p0", "BS58a"))
             Assert.Equal(1L, Base.Valeur("select count(*) from bs where num_bs='BS58b'"))
             Assert.Equal(-1, g.C1FGBS.FindRow("BS58a", 1, 4, True))
         Finally
@@ -370,6 +371,7 @@ Public Class SortiesTests
             Assert.Contains("ParamCourt=({ds.id_elem}=""E51"" AND {ds.num_ds}=""DS51 COPIE"")", Impressions().Last())
             Modaux(Sub() d.TlbMoDop.Items(6).PerformClick(), Oui)
             Assert.Equal(0L, Base.Valeur("select count(*) from ds where num_ds='DS51 COPIE'"))
+            Assert.Equal(0L, Base.Valeur("select count(*) from lignes_ds where num_ds=@p0", "DS51 COPIE"))
             Assert.Equal(1L, Base.Valeur("select count(*) from ds where num_ds='DS51'"))
         Finally
             Fermer(d)
