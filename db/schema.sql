@@ -298,6 +298,9 @@ alter table lignes_bs add foreign key (num_bs, id_elem) references bs (num_bs, i
 -- A BS line's issue places go with the line (FrmSortiePiecesBS deletes a line only); FrmCreaAdrBS renumbers a line.
 alter table adr_bs add foreign key (num_bs, id_elem, nl_bs) references lignes_bs (num_bs, id_elem, nl_bs)
   on delete cascade on update cascade;
+-- Modifying an audit (S16) finds each of its scores' criterion in the edit grid, so a used criterion's delete
+-- (FrmDElem, message 73) is refused; a renamed criterion (FrmDElem) carries its scores.
+alter table notes_audit add foreign key (id_matiere) references matieres (id_matiere) on update cascade;
 -- S45 inventory delete.
 alter table lignes_inv add foreign key (id_inv) references inventaires (id_inv) on delete cascade;
 -- S65 a budget used by orders is refused, and FrmBudgets asks whether to detach them; budgets are

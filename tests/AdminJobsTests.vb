@@ -180,6 +180,7 @@ Public Class AdminJobsTests
         Sql("insert into budgets_cdes (id_cptimp,date_inf,date_sup) values ('A5',@p0,@p0),('A5',@p0,@p1)", #3/1/2001#, #3/1/2003#)
         Sql("insert into audits (id_tiers,dh_audit) values ('A5',@p0),('A5',@p1)", #3/1/2001#, #3/1/2003#)
         Sql("insert into lignes (n_cde,id_ligne,type_ligne) values (@p0,@p2,@p3),(@p1,@p2,@p3)", "A5-1", "A5-2", 1, 0)
+        Sql("insert into matieres (id_matiere) values (@p0)", "A5")
         Sql("insert into notes_audit (id_tiers,dh_audit,id_matiere) values (@p0,@p1,@p0),(@p0,@p2,@p0)", "A5", #3/1/2001#, #3/1/2003#)
         Menu(2)
         Assert.Equal(Jour(#1/1/2001#), admin.TxtPurge1.Text)

@@ -909,7 +909,6 @@ Public Class EnvironnementTests
     Public Sub S16_AuditPrintsAndItsDeletionResetsTheScore()
         Base.Valeur("insert into tiers (id_tiers, nom_tiers, suiviq, fourni, fabri, transport, points_tiers) values ('FOUR16P', 'Seize P', 1, 1, 0, 0, 25)")
         Base.Valeur("insert into audits values ('FOUR16P', '2026-03-04 10:30:00', 'Visite', 'ADS', 15, 15)")
-        Base.Valeur("insert into notes_audit (id_tiers, dh_audit, id_matiere) values (@p0, @p1, @p2)", "FOUR16P", #3/4/2026 10:30:00 AM#, "QUAL")
         vgBoolNotationUtilisee = True
         Dim t = Tiers()
         Try
@@ -924,7 +923,6 @@ Public Class EnvironnementTests
             Assert.StartsWith("IdFonction=5" & vbTab, ligne)
             Assert.Contains("ParamCourt=({audits.id_tiers}=""FOUR16P"" AND {audits.dh_audit}=date(""2026,03,04""))", ligne)
             Assert.Null(Base.Valeur("select objet from audits where id_tiers = 'FOUR16P'"))
-            Assert.Null(Base.Valeur("select id_matiere from notes_audit where id_tiers = @p0", "FOUR16P"))
             Assert.Equal(10D, Base.Valeur("select points_tiers from tiers where id_tiers = 'FOUR16P'"))
         Finally
             Fermer(t)
@@ -1021,8 +1019,9 @@ Public Class EnvironnementTests
         End Try
     End Sub
 
-    ' S16 (modify): an audit modified from FrmNotation gets its scores replaced and its note recomputed (criterion MODIF,
-    ' coefficient 1: score 6 becomes 4, the supplier's score the initial 10 plus 4), and the window stays open.
+    ' S16 (modify, delete): an audit modified from FrmNotation gets its scores replaced and its note recomputed (criterion
+    ' MODIF, coefficient 1: score 6 becomes 4, the supplier's score the initial 10 plus 4), and the window stays open;
+    ' deleted, its scores go with it.
     <Fact>
     Public Sub S16_ModifiedAuditReplacesItsScores()
         Dim audit = New Date(2026, 3, 5, 9, 15, 0)
@@ -1044,16 +1043,19 @@ Public Class EnvironnementTests
                                                                           Next
                                                                           Oui(Sub() e.CmdVa0.PerformClick())
                                                                       End Sub, Sub() n.TlbNotation.Items(2).PerformClick())
-                                             etat = n.Visible & "|" & n.TxtNote.Text & "|" & n.LstvNotation.Items.Count
+                                             etat = n.Visible & "|" & n.TxtNote.Text & "|" & n.LstvNotation.Items.Count & "|" &
+                                                 Base.Valeur("select note_audit || '|' || string_agg(note_saisie::text, ',') from audits join notes_audit using (id_tiers, dh_audit) where id_tiers = @p0 and id_matiere = @p1 group by note_audit", "FOUR16M", "MODIF")
+                                             Oui(Sub() n.TlbNotation.Items(4).PerformClick())
                                          Finally
                                              n.Close()
                                          End Try
                                      End Sub, Sub() t.TlbFct2_Button1.PerformClick())
-            Assert.Equal("True|14|1", etat)
-            Assert.Equal(4D, Base.Valeur("select note_audit from audits where id_tiers = @p0", "FOUR16M"))
-            Assert.Equal("4", Base.Valeur("select string_agg(note_saisie::text, ',') from notes_audit where id_tiers = @p0 and id_matiere = @p1", "FOUR16M", "MODIF"))
+            Assert.Equal("True|14|1|4|4", etat)
+            Assert.Equal(0L, Base.Valeur("select count(*) from notes_audit where id_tiers = @p0", "FOUR16M"))
         Finally
             Fermer(t)
+            ' The criterion would show in the other audits' edit grids.
+            Base.Valeur("delete from matieres where id_matiere = @p0", "MODIF")
         End Try
     End Sub
 
