@@ -1019,9 +1019,9 @@ Public Class EnvironnementTests
         End Try
     End Sub
 
-    ' S16 (modify, delete): an audit modified from FrmNotation gets its scores replaced and its note recomputed (criterion
-    ' MODIF, coefficient 1: score 6 becomes 4, the supplier's score the initial 10 plus 4), and the window stays open;
-    ' deleted, its scores go with it.
+    ' S16 (modify, delete): the audit's criterion MODIF can't be deleted while scored (message 73); the audit modified from
+    ' FrmNotation gets its scores replaced and its note recomputed (coefficient 1: score 6 becomes 4, the supplier's score
+    ' the initial 10 plus 4), and the window stays open; deleted, its scores go with it.
     <Fact>
     Public Sub S16_ModifiedAuditReplacesItsScores()
         Dim audit = New Date(2026, 3, 5, 9, 15, 0)
@@ -1029,6 +1029,12 @@ Public Class EnvironnementTests
         Base.Valeur("insert into tiers (id_tiers, nom_tiers, suiviq, fourni, fabri, transport, points_tiers) values (@p0, @p1, @p2, @p2, @p3, @p3, @p4)", "FOUR16M", "Seize M", 1, 0, 16)
         Base.Valeur("insert into audits values (@p0, @p1, @p2, @p3, @p4, @p4)", "FOUR16M", audit, "Visite", "ADS", 6)
         Base.Valeur("insert into notes_audit values (@p0, @p1, @p2, @p3, @p3, @p4, @p5)", "FOUR16M", audit, "MODIF", 6, "", 1)
+        Dim refus As List(Of String) = Nothing
+        Parametre(Of FrmDElem)("P27", Sub(d)
+                                          d.LstDElem.SelectedItem = "MODIF"
+                                          refus = MessagesDe(Sub() Oui(Sub() d.TlbDElem.Items(4).PerformClick()))
+                                      End Sub)
+        Assert.Equal({LireChaine(73)}, refus)
         vgBoolNotationUtilisee = True
         Dim t = Tiers()
         Try
