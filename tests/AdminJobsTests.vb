@@ -127,6 +127,8 @@ Public Class AdminJobsTests
         Sql("insert into mvts_pieces (id_piece,date_ev) values (@p2,@p0),(@p2,@p1)", #3/1/2001#, #3/1/2003#, "A4")
         Sql("insert into dempieces (id_piece,d_besoin,qt_cde,qte_recue) values (@p2,@p0,@p3,@p3),(@p2,@p1,@p3,@p3)", #3/1/2001#, #3/1/2003#, "A4", 0)
         Sql("insert into bs (id_elem,num_bs,dldem,etat) values (@p2,@p3,@p0,@p4),(@p2,@p5,@p0,@p6),(@p2,@p7,@p1,@p4)", #3/1/2001#, #3/1/2003#, "A4", "1", 2, "2", 1, "3")
+        Sql("insert into lignes_bs (id_elem,num_bs,nl_bs,qs_bs,etat,cout) values (@p0,@p1,@p2,@p3,@p4,@p3),(@p0,@p5,@p2,@p3,@p4,@p3)", "A4", "1", 1, 0, 2, "3")
+        Sql("insert into adr_bs (id_elem,num_bs,nl_bs,id_mag,id_adr) values (@p0,@p1,@p2,@p3,@p3)", "A4", "1", 1, "M")
         Menu(2)
         Assert.Equal(Jour(#1/1/2001#), admin.TxtPurge0.Text)
         admin.ChkPurge0.Checked = True
@@ -139,6 +141,9 @@ Public Class AdminJobsTests
         Assert.Equal(#3/1/2003#, Sql("select date_ev from mvts_pieces where id_piece=@p0", "A4"))
         Assert.Equal(#3/1/2003#, Sql("select d_besoin from dempieces where id_piece=@p0", "A4"))
         Assert.Equal("2,3", Sql("select string_agg(num_bs,@p0 order by num_bs) from bs where id_elem=@p1", ",", "A4"))
+        ' The purged slip's lines and issue places went with it.
+        Assert.Equal("3", Sql("select string_agg(num_bs,@p0) from lignes_bs where id_elem=@p1", ",", "A4"))
+        Assert.Equal(0, Nombre("select count(*) from adr_bs where id_elem=@p0", "A4"))
         Assert.Equal(#1/1/2002#, Sql("select limsuprhisto from configuration"))
         Assert.Equal(Jour(#1/1/2002#), admin.TxtPurge0.Text)
         Assert.False(admin.ChkPurge0.Checked)
@@ -151,6 +156,9 @@ Public Class AdminJobsTests
         Sql("insert into commandes (n_cde,dcde,etat_cde) values (@p2,@p0,@p3),(@p4,@p0,@p5),(@p6,@p1,@p7)", #3/1/2001#, #3/1/2003#, "A5-1", 5, "A5-2", 4, "A5-3", 6)
         Sql("insert into budgets_cdes (id_cptimp,date_inf,date_sup) values (@p2,@p0,@p0),(@p2,@p0,@p1)", #3/1/2001#, #3/1/2003#, "A5")
         Sql("insert into audits (id_tiers,dh_audit) values (@p2,@p0),(@p2,@p1)", #3/1/2001#, #3/1/2003#, "A5")
+        Sql("insert into lignes (n_cde,id_ligne,type_ligne) values (@p0,@p2,@p3),(@p1,@p2,@p3)", "A5-1", "A5-2", 1, 0)
+        Sql("insert into matieres (id_matiere) values (@p0)", "A5")
+        Sql("insert into notes_audit (id_tiers,dh_audit,id_matiere) values (@p0,@p1,@p0),(@p0,@p2,@p0)", "A5", #3/1/2001#, #3/1/2003#)
         Menu(2)
         Assert.Equal(Jour(#1/1/2001#), admin.TxtPurge1.Text)
         admin.ChkPurge1.Checked = True
@@ -160,6 +168,9 @@ Public Class AdminJobsTests
         Assert.Equal("A5-2,A5-3", Sql("select string_agg(n_cde,@p0 order by n_cde) from commandes where n_cde like @p1", ",", "A5%"))
         Assert.Equal(#3/1/2003#, Sql("select date_sup from budgets_cdes where id_cptimp=@p0", "A5"))
         Assert.Equal(#3/1/2003#, Sql("select dh_audit from audits where id_tiers=@p0", "A5"))
+        ' The purged order's lines and audit's scores went with them.
+        Assert.Equal("A5-2", Sql("select string_agg(n_cde,@p0) from lignes where n_cde like @p1", ",", "A5%"))
+        Assert.Equal(#3/1/2003#, Sql("select dh_audit from notes_audit where id_tiers=@p0", "A5"))
         Assert.Equal(#1/1/2002#, Sql("select limsuprcde from configuration"))
     End Sub
 

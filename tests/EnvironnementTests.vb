@@ -989,4 +989,50 @@ Public Class EnvironnementTests
         End Try
     End Sub
 
+    ' S16 (modify, delete): the audit's criterion MODIF can't be deleted while scored (message 73); the audit modified from
+    ' FrmNotation gets its scores replaced and its note recomputed (coefficient 1: score 6 becomes 4, the supplier's score
+    ' the initial 10 plus 4), and the window stays open; deleted, its scores go with it.
+    <Fact>
+    Public Sub S16_ModifiedAuditReplacesItsScores()
+        Dim audit = New Date(2026, 3, 5, 9, 15, 0)
+        Base.Valeur("insert into matieres (id_matiere, des_mat, v_coef) values (@p0, @p1, @p2)", "MODIF", "Modification", 1)
+        Base.Valeur("insert into tiers (id_tiers, nom_tiers, suiviq, fourni, fabri, transport, points_tiers) values (@p0, @p1, @p2, @p2, @p3, @p3, @p4)", "FOUR16M", "Seize M", 1, 0, 16)
+        Base.Valeur("insert into audits values (@p0, @p1, @p2, @p3, @p4, @p4)", "FOUR16M", audit, "Visite", "ADS", 6)
+        Base.Valeur("insert into notes_audit values (@p0, @p1, @p2, @p3, @p3, @p4, @p5)", "FOUR16M", audit, "MODIF", 6, "", 1)
+        Dim refus As New List(Of String)
+        Parametre(Of FrmDElem)("P27", Sub(d)
+                                          d.LstDElem.SelectedItem = "MODIF"
+                                          Ui.Answer(Ui.Reply("cmdVA"), Sub() d.TlbDElem.Items(4).PerformClick(), Ui.Reply("CmdOK", refus))
+                                      End Sub)
+        Assert.Equal({LireChaine(73)}, refus)
+        vgBoolNotationUtilisee = True
+        Dim t = Tiers()
+        Try
+            ChoisirLigne(t.C1FGTiers, "FOUR16M")
+            Dim etat = ""
+            Ui.Answer(Sub(n As FrmNotation)
+                          Try
+                              Ui.Answer(Sub(e As FrmEditNote)
+                                            ' Other criteria of this base are scored 0.
+                                            For r = 1 To e.C1FGNote.Rows.Count - 1
+                                                e.C1FGNote.Item(r, 2) = If(CStr(e.C1FGNote.Item(r, 0)) = "MODIF", "4", "0")
+                                            Next
+                                            Ui.Answer(Ui.Reply("cmdVA"), Sub() e.CmdVa0.PerformClick())
+                                        End Sub, Sub() n.TlbNotation.Items(2).PerformClick())
+                              etat = n.Visible & "|" & n.TxtNote.Text & "|" & n.LstvNotation.Items.Count & "|" &
+                                  Base.Valeur("select note_audit || @p2 || string_agg(note_saisie::text, @p3) from audits join notes_audit using (id_tiers, dh_audit) where id_tiers = @p0 and id_matiere = @p1 group by note_audit", "FOUR16M", "MODIF", "|", ",")
+                              Ui.Answer(Ui.Reply("cmdVA"), Sub() n.TlbNotation.Items(4).PerformClick())
+                          Finally
+                              n.Close()
+                          End Try
+                      End Sub, Sub() t.TlbFct2_Button1.PerformClick())
+            Assert.Equal("True|14|1|4|4", etat)
+            Assert.Equal(0L, Base.Valeur("select count(*) from notes_audit where id_tiers = @p0", "FOUR16M"))
+        Finally
+            Fermer(t)
+            ' The criterion would show in the other audits' edit grids.
+            Base.Valeur("delete from matieres where id_matiere = @p0", "MODIF")
+        End Try
+    End Sub
+
 End Class

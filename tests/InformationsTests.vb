@@ -71,7 +71,6 @@ Public Class InformationsTests
     Public Sub S65_NewBudgetShowsSpendAndRenews()
         Base.Valeur("insert into cptes_imp values (@p0, null, @p1, null)", "CPT65", "Entretien")
         Base.Valeur("insert into commandes (n_cde, etat_cde) values (@p0, @p1)", "C65", 1)
-        Base.Valeur("insert into lignes (n_cde, id_ligne, id_piece, id_cptimp, date_inf, date_sup, type_ligne, mt_prev, mt_actu) values (@p0, @p1, @p2, @p3, @p4, @p5, @p6, @p7, @p8)", "C65", 1, "P65", "CPT65", #1/1/2026#, #3/31/2026#, 0, 100, 120)
         Dim p As FrmPrincipale = Nothing
         Dim f = Ouvrir(Of FrmBudgets)(Function(x) x.CmdPrinci4, Function(x) x.CmdAnalyses0, p)
         Try
@@ -82,6 +81,9 @@ Public Class InformationsTests
             f.TxtBudgets4.Text = "1000"
             f.CmdVA0.PerformClick()
             Assert.Equal("1:1000:0:3", Base.Valeur("select etat_bud || @p0 || val_prev::int || @p0 || val_dep::int || @p0 || nbmois from budgets_cdes where id_cptimp=@p1 and date_inf=@p2 and date_sup=@p3", ":", "CPT65", #1/1/2026#, #3/31/2026#))
+            ' The line is charged to the budget once it exists (the database refuses a line on a missing budget), then the budget is clicked again.
+            Base.Valeur("insert into lignes (n_cde, id_ligne, id_piece, id_cptimp, date_inf, date_sup, type_ligne, mt_prev, mt_actu) values (@p0, @p1, @p2, @p3, @p4, @p5, @p6, @p7, @p8)", "C65", 1, "P65", "CPT65", #1/1/2026#, #3/31/2026#, 0, 100, 120)
+            GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f.C1FGBud, {EventArgs.Empty})
             Assert.Equal(2, f.C1FGDepenses.Rows.Count)
             Assert.Equal("C65", f.C1FGDepenses(1, 0))
             f.TlbBudgets.Items(4).PerformClick()
@@ -144,6 +146,7 @@ Public Class InformationsTests
     <Fact>
     Public Sub S67_ConsumptionReportChartAndPrint()
         Base.Valeur("insert into elements (id_elem, pn1, des_elem, niv, utilisable) values (@p0, null, @p1, @p2, @p2), (@p3, @p0, @p4, @p5, @p2)", "USINE", "Usine", 1, "POMPE", "Pompe", 2)
+        Base.Valeur("insert into bs (id_elem, num_bs, etat) values (@p0, @p1, @p3), (@p0, @p2, @p3)", "POMPE", "BS1", "BS0", 1)
         Base.Valeur("insert into lignes_bs (id_elem, num_bs, nl_bs, id_piece, qte_bs, qs_bs, etat, ddate, cout) values (@p0, @p1, @p2, @p3, @p2, @p2, @p2, now() - @p4::interval, @p5), (@p0, @p1, @p6, @p3, @p2, @p2, @p2, now() - @p7::interval, @p8), (@p0, @p9, @p2, @p3, @p2, @p2, @p2, now() - @p10::interval, @p11)", "POMPE", "BS1", 1, "P67", "3 days", 40, 2, "2 days", 2.5D, "BS0", "400 days", 99)
         Dim fichier = Path.Combine(Base.Dossier, "Impressions.txt")
         File.Delete(fichier)
@@ -221,6 +224,7 @@ Public Class InformationsTests
     <Fact>
     Public Sub S67_MonthlySplitPutsCostInItsMonth()
         Base.Valeur("insert into elements (id_elem, pn1, des_elem, niv, utilisable) values (@p0, null, @p1, @p2, @p2), (@p3, @p0, @p4, @p5, @p2)", "ATELIER", "Atelier", 1, "TOUR", "Tour", 2)
+        Base.Valeur("insert into bs (id_elem, num_bs, etat) values (@p0, @p1, @p2)", "TOUR", "BSM", 1)
         Base.Valeur("insert into lignes_bs (id_elem, num_bs, nl_bs, id_piece, qte_bs, qs_bs, etat, ddate, cout) values (@p0, @p1, @p2, @p3, @p2, @p2, @p2, @p4, @p5), (@p0, @p1, @p6, @p3, @p2, @p2, @p2, @p7, @p8)", "TOUR", "BSM", 1, "P67", #3/10/2026#, 10, 2, #5/20/2026#, 7)
         Dim p As FrmPrincipale = Nothing
         Dim f = Ouvrir(Of FrmBilans)(Function(x) x.CmdPrinci4, Function(x) x.CmdAnalyses2, p)
@@ -341,6 +345,40 @@ Public Class InformationsTests
                       End Sub, Sub() f.TlbMess.Items(4).PerformClick())
             Assert.True(actif)
             Assert.Equal("J-1", Base.Valeur("select string_agg(message, @p0) from messages", ";"))
+        Finally
+            Fermer(f, p)
+        End Try
+    End Sub
+
+    ' S65 (delete a used budget): the database refuses the delete, so question 595 comes; No keeps the budget with its
+    ' order and line charged to it, Yes detaches them and deletes the budget.
+    <Fact>
+    Public Sub S65_UsedBudgetDeleteAsksWhetherToDetachItsOrders()
+        Dim debut = New Date(2026, 7, 1), fin = New Date(2026, 9, 30)
+        Base.Valeur("insert into cptes_imp (id_cptimp, objet) values (@p0, @p1)", "AAA65", "Outillage")
+        Base.Valeur("insert into budgets_cdes (id_cptimp, date_inf, date_sup, etat_bud, val_prev, val_dep, nbmois) values (@p0, @p1, @p2, @p3, @p4, @p4, @p5)", "AAA65", debut, fin, 1, 0, 3)
+        Base.Valeur("insert into commandes (n_cde, id_cptimp, date_inf, date_sup, etat_cde) values (@p0, @p1, @p2, @p3, @p4)", "C65U", "AAA65", debut, fin, 1)
+        Base.Valeur("insert into lignes (n_cde, id_ligne, id_cptimp, date_inf, date_sup, type_ligne) values (@p0, @p4, @p1, @p2, @p3, @p4)", "C65U", "AAA65", debut, fin, 1)
+        Dim p As FrmPrincipale = Nothing
+        Dim f = Ouvrir(Of FrmBudgets)(Function(x) x.CmdPrinci4, Function(x) x.CmdAnalyses0, p)
+        Try
+            Assert.Equal("AAA65", f.TxtBudgets2.Text) ' first in the list, so shown
+            For Each oui In {False, True}
+                ' The delete's confirmation is answered Yes, question 595 with oui.
+                Dim questions = 0
+                Dim repondre As Action(Of Form) = Sub(d)
+                                                      Dim question = d.Controls.Find("lblTexte", True)(0).Text.Contains(LireChaine(595))
+                                                      If question Then questions += 1
+                                                      Ui.Click(d, If(question AndAlso Not oui, "CmdAN", "cmdVA"))
+                                                  End Sub
+                Ui.Answer(repondre, Sub() f.TlbBudgets.Items(6).PerformClick(), repondre)
+                Assert.Equal(1, questions)
+                Dim restants = If(oui, 0L, 1L)
+                Assert.Equal(restants, Base.Valeur("select count(*) from budgets_cdes where id_cptimp=@p0", "AAA65"))
+                Assert.Equal(restants, Base.Valeur("select count(*) from commandes where id_cptimp=@p0", "AAA65"))
+                Assert.Equal(restants, Base.Valeur("select count(*) from lignes where id_cptimp=@p0", "AAA65"))
+            Next
+            Assert.Equal(1L, Base.Valeur("select count(*) from lignes where n_cde=@p0 and date_inf is null", "C65U"))
         Finally
             Fermer(f, p)
         End Try

@@ -223,6 +223,7 @@ Public Class SortiesTests
             Cocher(g, "BS58a", "BS58b")
             Ui.Answer(Oui, Sub() g.TlbOTs.Items(10).PerformClick(), Msg(189))
             Assert.Equal(0L, Base.Valeur("select count(*) from bs where num_bs=@p0", "BS58a"))
+            Assert.Equal(0L, Base.Valeur("select count(*) from lignes_bs where num_bs=@p0", "BS58a"))
             Assert.Equal(1L, Base.Valeur("select count(*) from bs where num_bs=@p0", "BS58b"))
             Assert.Equal(-1, g.C1FGBS.FindRow("BS58a", 1, 4, True))
         Finally
@@ -323,6 +324,7 @@ Public Class SortiesTests
             Assert.Contains("ParamCourt=({ds.id_elem}=""E51"" AND {ds.num_ds}=""DS51 COPIE"")", Impressions().Last())
             Ui.Answer(Oui, Sub() d.TlbMoDop.Items(6).PerformClick())
             Assert.Equal(0L, Base.Valeur("select count(*) from ds where num_ds=@p0", "DS51 COPIE"))
+            Assert.Equal(0L, Base.Valeur("select count(*) from lignes_ds where num_ds=@p0", "DS51 COPIE"))
             Assert.Equal(1L, Base.Valeur("select count(*) from ds where num_ds=@p0", "DS51"))
         Finally
             Fermer(d)
