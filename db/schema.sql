@@ -19,10 +19,10 @@ create table configuration (
   devise        varchar(5)   not null,   -- 0  default currency code (vgDevise)      [name unknown]
   util_cb       smallint     not null,   -- 1  0 no barcode, 1 use, 2 use+manage
   util_sign     smallint     not null,   -- 2
-  gest_acha     smallint,                -- 3  (placement arbitrary) admin value 2..5
+  col3          smallint,                -- 3  unknown / unused
   gest_rech     smallint     not null,   -- 4  vgUtilRechanges
   gest_stoc     smallint     not null,   -- 5  start-up/licence state (0 first run, 1 active)
-  nb_deci       smallint,                -- 6  display decimals (null -> 3)          [name unknown]
+  gest_acha     smallint,                -- 6  display decimals (null -> 3), the Admin's value 2..5
   tit_em_cde    varchar(255),            -- 7  (placement arbitrary)
   sign_mail     text,                    -- 8  (placement arbitrary)
   modele_pj     varchar(255),            -- 9  "zone d'echange" folder (vgZoneEchange) [inferred]
