@@ -123,10 +123,10 @@ Partial Friend Class FrmChoixGrille
                 C1FGFoConnus.Cols(1).Caption = LireChaine(LC_AdStocks.RAdStocks_114) 'nom tiers
                 C1FGFoConnus.Cols(2).Caption = LireChaine(LC_AdStocks.RAdStocks_101) 'remise
                 C1FGFoConnus.Cols(3).Caption = LireChaine(LC_AdStocks.RAdStocks_103) 'devise
-                C1FGFoConnus.Cols(4).Caption = LireChaine(LC_AdStocks.RAdStocks_321) 'element
+                C1FGFoConnus.Cols(4).Caption = LireChaine(LC_AdStocks.RAdStocks_321) 'délai
                 C1FGFoConnus.Cols(5).Caption = LireChaine(LC_AdStocks.RAdStocks_300) 'repere
                 C1FGFoConnus.Cols(6).Caption = LireChaine(LC_AdStocks.RAdStocks_123) 'ref
-                C1FGFoConnus.Cols(7).Caption = LireChaine(LC_AdStocks.RAdStocks_338) 'unite
+                C1FGFoConnus.Cols(7).Caption = LireChaine(LC_AdStocks.RAdStocks_338) 'coefficient
                 C1FGFoConnus.Cols(8).Caption = LireChaine(LC_AdStocks.RAdStocks_102) 'TVA
                 C1FGFoConnus.Cols(9).Caption = LireChaine(LC_AdStocks.RAdStocks_31) 'commentaires
                 Init_C1FG(C1FGFoConnus, 2)
@@ -258,10 +258,10 @@ Partial Friend Class FrmChoixGrille
                 C1FGPieces.Cols(2).Caption = LireChaine(LC_AdStocks.RAdStocks_114) 'Prix d`achat
                 C1FGPieces.Cols(3).Caption = LireChaine(LC_AdStocks.RAdStocks_101) 'Remise
                 C1FGPieces.Cols(4).Caption = LireChaine(LC_AdStocks.RAdStocks_103) 'devise
-                C1FGPieces.Cols(5).Caption = LireChaine(LC_AdStocks.RAdStocks_321) 'designation grappe
+                C1FGPieces.Cols(5).Caption = LireChaine(LC_AdStocks.RAdStocks_321) 'délai
                 C1FGPieces.Cols(6).Caption = LireChaine(LC_AdStocks.RAdStocks_300) 'id travail
                 C1FGPieces.Cols(7).Caption = LireChaine(LC_AdStocks.RAdStocks_123) 'code article
-                C1FGPieces.Cols(8).Caption = LireChaine(LC_AdStocks.RAdStocks_338) 'repere
+                C1FGPieces.Cols(8).Caption = LireChaine(LC_AdStocks.RAdStocks_338) 'coefficient
                 C1FGPieces.Cols(9).Caption = LireChaine(LC_AdStocks.RAdStocks_102) 'TVA
                 C1FGPieces.Cols(10).Caption = LireChaine(LC_AdStocks.RAdStocks_31) ' catalogue
                 ' Data types are set before Init_C1FG and the fill, so the loaded values take

@@ -60,7 +60,7 @@ Partial Friend Class FrmContenuCde
         C1FGLignes.Cols(8).Caption = LireChaine(123) 'unité
         C1FGLignes.Cols(9).Caption = LireChaine(338) 'conversion
         C1FGLignes.Cols(10).Caption = LireChaine(31) 'Date livraison Prévue
-        C1FGLignes.Cols(11).Caption = LireChaine(896) 'compte imputation
+        C1FGLignes.Cols(11).Caption = LireChaine(896) 'Livraison prévue
         C1FGLignes.Cols(12).Caption = LireChaine(436) 'emetteur
         'alignements
         C1FGLignes.Cols(0).TextAlign = C1.Win.C1FlexGrid.TextAlignEnum.CenterCenter

@@ -109,14 +109,14 @@ Friend Class FrmGestionBS
 
         C1FGBS.Cols(1).Caption = LireChaine(248) 'Etat
         C1FGBS.Cols(2).Caption = strTabVocab(0) 'Elément
-        C1FGBS.Cols(3).Caption = LireChaine(427) 'Dem
+        C1FGBS.Cols(3).Caption = LireChaine(427) 'Etat
         C1FGBS.Cols(4).Caption = strTabVocab(11) 'BS
         C1FGBS.Cols(5).Caption = LireChaine(183) 'Prio
         C1FGBS.Cols(6).Caption = LireChaine(314) 'Objet
         C1FGBS.Cols(7).Caption = strTabVocab(17) 'DS
         C1FGBS.Cols(8).Caption = LireChaine(79) 'N° externe
         C1FGBS.Cols(9).Caption = LireChaine(176) 'Date souhaitée
-        C1FGBS.Cols(10).Caption = LireChaine(313) 'Soldé le
+        C1FGBS.Cols(10).Caption = LireChaine(313) 'Demandeur
         C1FGBS.Cols(1).TextAlign = C1.Win.C1FlexGrid.TextAlignEnum.CenterCenter
         C1FGBS.Cols(9).TextAlign = C1.Win.C1FlexGrid.TextAlignEnum.CenterCenter
 

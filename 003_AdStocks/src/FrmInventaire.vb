@@ -64,9 +64,9 @@ Friend Class FrmInventaire
                 Case 0 : vSql = LireChaine(309) 'Global
                 Case 1 : vSql = LireChaine(120) 'Fréquence d'inventaire
                 Case 2 : vSql = strTabVocab(8)  'Famille
-                Case 3 : vSql = LireChaine(573) 'Tri
-                Case 4 : vSql = LireChaine(553) 'Page de comptage
-                Case 5 : vSql = LireChaine(552) 'Piece
+                Case 3 : vSql = LireChaine(573) 'Import d'un fichier
+                Case 4 : vSql = LireChaine(553) 'Photo du stock
+                Case 5 : vSql = LireChaine(552) 'Tous les magasins
             End Select
 
             'Selon le mode d'affichage de l'inventaire

@@ -105,10 +105,10 @@ Friend Class FrmLigneCde
             LblPieces6.Text = LireChaine(123) 'Unite
             LblPieces7.Text = LireChaine(338) 'Coeff
             LblPieces8.Text = LireChaine(31) 'Date de livraison
-            LblPieces9.Text = LireChaine(896) 'Mt total prévisionnel
+            LblPieces9.Text = LireChaine(896) 'Livraison prévue
             LblPieces10.Text = LireChaine(436) 'Mt facturé
             LblPieces11.Text = LireChaine(478) 'Qte facturée
-            LblPieces12.Text = LireChaine(447) 'Qte restant à recevoir
+            LblPieces12.Text = LireChaine(447) 'Mt facturé
 
             TxtPieces1.Text = vgIdPiece
 
@@ -182,10 +182,10 @@ Friend Class FrmLigneCde
             LblPieces24.Text = LireChaine(102) 'TVA
             LblPieces17.Text = LireChaine(101) 'Remise
             LblPieces18.Text = LireChaine(31) 'Date de livraison
-            LblPieces19.Text = LireChaine(896) 'Mt total prévisionnel
+            LblPieces19.Text = LireChaine(896) 'Livraison prévue
             LblPieces20.Text = LireChaine(436) 'Mt facturé
             LblPieces21.Text = LireChaine(478) 'Qte facturée
-            LblPieces22.Text = LireChaine(447) 'Qte restant à recevoir
+            LblPieces22.Text = LireChaine(447) 'Mt facturé
 
             RdbType0.Text = LireChaine(479)
             RdbType1.Text = LireChaine(480)

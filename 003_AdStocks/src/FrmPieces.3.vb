@@ -41,7 +41,7 @@ Partial Friend Class FrmPieces
         LblPieces20.Text = LireChaine(102)
         LblPieces22.Text = strTabVocab(2)
         LblPieces23.Text = strTabVocab(3)
-        LblPieces24.Text = CStr(LireChaine(895)) 'Kits
+        LblPieces24.Text = CStr(LireChaine(895)) 'Compte comptable
 
         'LES BOUTONS
         RdbGStock0.Text = LireChaine(124) 'Non stockée
@@ -80,7 +80,7 @@ Partial Friend Class FrmPieces
         C1FGLots.Cols(2).Caption = strTabVocab(2) 'stock
         C1FGLots.Cols(3).Caption = strTabVocab(3) 'libelle
         C1FGLots.Cols(4).Caption = LireChaine(235) 'quantité disponible
-        C1FGLots.Cols(5).Caption = LireChaine(434) 'labo
+        C1FGLots.Cols(5).Caption = LireChaine(434) 'date de réception
         C1FGLots.Cols(6).Caption = LireChaine(326) 'quantite
 
         Init_C1FG(C1FGLots, 1)
@@ -92,7 +92,7 @@ Partial Friend Class FrmPieces
         C1FGFourni.Cols(1).Caption = LireChaine(300) 'Libelle compte
         C1FGFourni.Cols(2).Caption = LireChaine(114) 'Libele comptable
         C1FGFourni.Cols(3).Caption = LireChaine(103) 'Devise
-        C1FGFourni.Cols(4).Caption = LireChaine(321) 'Prix HT
+        C1FGFourni.Cols(4).Caption = LireChaine(321) 'Délai
         C1FGFourni.Cols(5).Caption = LireChaine(31) 'Designation
         Init_C1FG(C1FGFourni, 1)
 

@@ -209,10 +209,10 @@ Partial Friend Class FrmTiers
         LblTiers14.Text = LireChaine(101) 'Remise
         LblTiers15.Text = LireChaine(102) 'TVA
         LblTiers16.Text = LireChaine(103) 'Devise
-        LblTiers17.Text = LireChaine(797) 'Code tva
-        LblTiers18.Text = LireChaine(610) 'REMISE 1
-        LblTiers19.Text = LireChaine(611) 'REMISE 2
-        LblTiers20.Text = LireChaine(612) 'REMISE 3
+        LblTiers17.Text = LireChaine(797) 'Note qualité
+        LblTiers18.Text = LireChaine(610) 'N° SIRET
+        LblTiers19.Text = LireChaine(611) 'Code APE
+        LblTiers20.Text = LireChaine(612) 'N° TVA intracom.
 
         Me.ChkQualite.Text = LireChaine(465)
         Me.ChkNature0.Text = LireChaine(104)
