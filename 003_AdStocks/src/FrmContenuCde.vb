@@ -165,7 +165,7 @@ Partial Friend Class FrmContenuCde
             C1FGPGene.Cols.Count = 8
 
 			C1FGPGene.Cols(4).Caption = LireChaine(116) 'À commander
-			C1FGPGene.Cols(5).Caption = LireChaine(472) 'Quantité a commander
+			C1FGPGene.Cols(5).Caption = LireChaine(472) 'Prix moyen
 			'6 prix
 			C1FGPGene.Cols(6).Caption = LireChaine(121) 'Code-barres
 			C1FGPGene.Cols(7).Caption = LireChaine(35) 'Réf Fabricant
@@ -190,7 +190,7 @@ Partial Friend Class FrmContenuCde
 				
 			ElseIf RdbFiltre2.Checked = True Then 
 				C1FGPGene.Cols(4).Caption = LireChaine(116) 'À commander
-				C1FGPGene.Cols(5).Caption = LireChaine(472) 'Quantité a commander
+				C1FGPGene.Cols(5).Caption = LireChaine(472) 'Prix moyen
 				
                 stWhere = stWhere & "qt_da > 0"
                 OuvrirDataSet("select id_piece,des_piece,qte_stock,seuil,qt_da,prix from pieces " & stWhere & " order by id_piece", adoPG)
