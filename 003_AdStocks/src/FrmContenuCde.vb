@@ -60,7 +60,7 @@ Partial Friend Class FrmContenuCde
         C1FGLignes.Cols(8).Caption = LireChaine(123) 'unité
         C1FGLignes.Cols(9).Caption = LireChaine(338) 'conversion
         C1FGLignes.Cols(10).Caption = LireChaine(31) 'Date livraison Prévue
-        C1FGLignes.Cols(11).Caption = LireChaine(896) 'compte imputation
+        C1FGLignes.Cols(11).Caption = LireChaine(896) 'Livraison prévue
         C1FGLignes.Cols(12).Caption = LireChaine(436) 'emetteur
         'alignements
         C1FGLignes.Cols(0).TextAlign = C1.Win.C1FlexGrid.TextAlignEnum.CenterCenter
@@ -165,7 +165,7 @@ Partial Friend Class FrmContenuCde
             C1FGPGene.Cols.Count = 8
 
 			C1FGPGene.Cols(4).Caption = LireChaine(116) 'À commander
-			C1FGPGene.Cols(5).Caption = LireChaine(472) 'Quantité a commander
+			C1FGPGene.Cols(5).Caption = LireChaine(472) 'Prix moyen
 			'6 prix
 			C1FGPGene.Cols(6).Caption = LireChaine(121) 'Code-barres
 			C1FGPGene.Cols(7).Caption = LireChaine(35) 'Réf Fabricant
@@ -190,7 +190,7 @@ Partial Friend Class FrmContenuCde
 				
 			ElseIf RdbFiltre2.Checked = True Then 
 				C1FGPGene.Cols(4).Caption = LireChaine(116) 'À commander
-				C1FGPGene.Cols(5).Caption = LireChaine(472) 'Quantité a commander
+				C1FGPGene.Cols(5).Caption = LireChaine(472) 'Prix moyen
 				
                 stWhere = stWhere & "qt_da > 0"
                 OuvrirDataSet("select id_piece,des_piece,qte_stock,seuil,qt_da,prix from pieces " & stWhere & " order by id_piece", adoPG)
