@@ -79,11 +79,6 @@ Public Class AchatsTests
         Assert.True(cdes.C1FGCdes.Row > 0, n & " listed")
     End Sub
 
-    ''' <summary>A user's click on a control (a check box toggles and raises Click; a grid raises Click on its current cell).</summary>
-    Private Shared Sub Cocher(c As Control)
-        GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
-    End Sub
-
     ''' <summary>Chooses value in a combo as a user does: types it and leaves the box.</summary>
     Private Shared Sub Choisir(c As Control, valeur As String, suivant As Control)
         c.Focus()
@@ -229,7 +224,7 @@ Public Class AchatsTests
             Assert.Equal(5D, Base.Nombre("select etat_cde from commandes where n_cde=@p0", "C37"))
             Assert.Equal(0D, Base.Nombre("select qt_cde from pieces where id_piece=@p0", "PC37"))
             Assert.Equal(0D, Base.Nombre("select qt_alivrer from lignes where n_cde=@p0", "C37"))
-            Cocher(cdes.ChkEtat5)
+            Ui.ClickOn(cdes.ChkEtat5)
             Selectionner(cdes, "C37")
             Ui.Answer(Ui.Reply("cmdVA", Textes), Sub() cdes.TlbCdes.Items(8).PerformClick())
             Assert.Equal(3D, Base.Nombre("select etat_cde from commandes where n_cde=@p0", "C37"))
@@ -356,7 +351,7 @@ Public Class AchatsTests
                           Etapes(l, Sub()
                                         l.C1FGLignes.Row = 1
                                         l.C1FGLignes.Col = 0
-                                        Cocher(l.C1FGLignes)
+                                        Ui.ClickOn(l.C1FGLignes)
                                         l.TlbFonctions.Items(2).PerformClick()
                                     End Sub,
                                  Sub() l.TlbLignes.Items(2).PerformClick())
@@ -389,7 +384,7 @@ Public Class AchatsTests
         Dim p As FrmPrincipale = Nothing
         Dim cdes = OuvrirCommandes(p)
         Try
-            Cocher(cdes.ChkEtat5)
+            Ui.ClickOn(cdes.ChkEtat5)
             Selectionner(cdes, "C34")
             Ui.Answer(Sub(m As FrmModifCdeSoldee)
                           Choisir(m.C1Cbo_CC, "CC1", m.TxtCde6)
@@ -582,7 +577,7 @@ Public Class AchatsTests
         Dim p As FrmPrincipale = Nothing
         Dim cdes = OuvrirCommandes(p)
         Try
-            Cocher(cdes.ChkEtat5)
+            Ui.ClickOn(cdes.ChkEtat5)
             Selectionner(cdes, "CG0")
             Ui.Answer(Ui.Reply("CmdOK", Textes), Sub()
                                  cdes.TlbCdes.Items(8).PerformClick()

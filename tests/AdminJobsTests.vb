@@ -1,5 +1,4 @@
 Imports System.Drawing
-Imports System.Reflection
 Imports Npgsql
 Imports Adm = Admin_AdStocks
 
@@ -57,11 +56,6 @@ Public Class AdminJobsTests
 
     Private Sub Menu(i As Integer)
         admin.TlbPrincipale.Items(i).PerformClick()
-    End Sub
-
-    ''' <summary>A click on a label, as the mouse gives it (labels have no PerformClick).</summary>
-    Private Shared Sub Cliquer(c As Control)
-        GetType(Control).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(c, {EventArgs.Empty})
     End Sub
 
     ''' <summary>Picks a user in the list as a click does: focus and selection.</summary>
@@ -311,7 +305,7 @@ Public Class AdminJobsTests
         Assert.Equal(Color.Green, admin.LblDroitsM1_1.ForeColor)
         Assert.Equal(Color.Blue, admin.LblDroitsM1_2.ForeColor)
         ' Rights can't be changed while only consulting.
-        Cliquer(admin.LblDroitsM1_0)
+        Ui.ClickOn(admin.LblDroitsM1_0)
         Assert.Equal(Color.Red, admin.LblDroitsM1_0.ForeColor)
     End Sub
 
@@ -330,10 +324,10 @@ Public Class AdminJobsTests
         admin.ChkIdUtil2.Checked = True
         admin.TxtUtil6.Text = "1500"
         ' Green -> red on one right, green -> red -> blue on another, and the whole menu-5 group to red.
-        Cliquer(admin.LblDroitsM1_1)
-        Cliquer(admin.LblDroitsM2_0)
-        Cliquer(admin.LblDroitsM2_0)
-        Cliquer(admin.LblTitreDroit4)
+        Ui.ClickOn(admin.LblDroitsM1_1)
+        Ui.ClickOn(admin.LblDroitsM2_0)
+        Ui.ClickOn(admin.LblDroitsM2_0)
+        Ui.ClickOn(admin.LblTitreDroit4)
         admin.CmdVA0.PerformClick()
         Assert.Equal("PW8A8NOM|A8NOM|Anne|PW8|1|0|0|anne@ici|0|1|1500|1",
                      Sql("select concat_ws(@p0,id_util,nom,prenom,mdp,langage,col5,dr_admin,email,logi,imprime,ca_sign,col14) from utilisateurs where nom=@p1", "|", "A8NOM"))
@@ -354,7 +348,7 @@ Public Class AdminJobsTests
         admin.TxtUtil3.Text = "0999"
         admin.ChkIdUtil3.Checked = True
         admin.ChkIdUtil2.Checked = False
-        Cliquer(admin.LblDroitsM3_2)
+        Ui.ClickOn(admin.LblDroitsM3_2)
         admin.CmdVA0.PerformClick()
         Assert.Equal(0, Nombre("select count(*) from utilisateurs where id_util=@p0", "PWA9NOM"))
         Assert.Equal("NEUFA9NOM|NEUF|0999|1|-1",

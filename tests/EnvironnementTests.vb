@@ -41,11 +41,6 @@ Public Class EnvironnementTests
         Return r
     End Function
 
-    ''' <summary>A user's double-click on a control.</summary>
-    Private Shared Sub DoubleCliquer(c As Control)
-        GetType(Control).GetMethod("OnDoubleClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
-    End Sub
-
     ''' <summary>Opens FrmParametres from the menu and double-clicks its entry key; dialog(form) works the editor it opens modally.</summary>
     Private Sub Parametre(Of T As Form)(cle As String, dialog As Action(Of T))
         Principale.CmdEnvi0.PerformClick()
@@ -59,7 +54,7 @@ Public Class EnvironnementTests
                           Finally
                               f.Close()
                           End Try
-                      End Sub, Sub() DoubleCliquer(p.LstvParam))
+                      End Sub, Sub() Ui.DoubleClickOn(p.LstvParam))
         Finally
             p.Close()
         End Try
@@ -116,17 +111,13 @@ Public Class EnvironnementTests
         End Try
     End Sub
 
-    ''' <summary>A user's click on a control.</summary>
-    Private Shared Sub Cliquer(c As Control)
-        GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
-    End Sub
 
     ''' <summary>Clicks the grid row whose column col holds valeur.</summary>
     Private Shared Sub ChoisirLigne(g As C1.Win.C1FlexGrid.C1FlexGrid, valeur As String, Optional col As Integer = 0)
         For r = 1 To g.Rows.Count - 1
             If CStr(g.Item(r, col)) = valeur Then
                 g.Row = r
-                Cliquer(g)
+                Ui.ClickOn(g)
                 Return
             End If
         Next
@@ -534,7 +525,7 @@ Public Class EnvironnementTests
                       Sub(i As fmrImportCatXML)
                           i.chkCrea.Checked = True
                           CliquerCellule(i.C1FGImport, 1, 0)
-                          DoubleCliquer(i.C1FGImport)
+                          Ui.DoubleClickOn(i.C1FGImport)
                           i.TlbAjout_Button1.PerformClick()
                           catalogue = i.C1FGCat.Rows.Count - 1
                           i.TlbButton1.PerformClick()
@@ -775,7 +766,7 @@ Public Class EnvironnementTests
             Ui.Answer(Sub(l As FrmLienFichier) l.CmdVA0.PerformClick(), Sub() t.TlbFct1_Button3.PerformClick(),
                       Sub(i As fmrImportCatXML)
                           CliquerCellule(i.C1FGImport, 1, 0)
-                          DoubleCliquer(i.C1FGImport)
+                          Ui.DoubleClickOn(i.C1FGImport)
                           i.TlbAjout_Button1.PerformClick()
                           reste = i.C1FGImport.Rows.Count - 1
                           i.TlbButton1.PerformClick()
@@ -939,7 +930,7 @@ Public Class EnvironnementTests
                           c.TxtChamp.Text = "renob"
                           c.RdbSup0.Checked = True
                           c.RdbFiltre3.Checked = True
-                          Cliquer(c.RdbFiltre3)
+                          Ui.ClickOn(c.RdbFiltre3)
                           For r = 1 To c.C1FGTiers.Rows.Count - 1
                               trouves.Add(CStr(c.C1FGTiers.Item(r, 0)))
                           Next

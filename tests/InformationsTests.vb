@@ -83,7 +83,7 @@ Public Class InformationsTests
             Assert.Equal("1:1000:0:3", Base.Valeur("select etat_bud || @p0 || val_prev::int || @p0 || val_dep::int || @p0 || nbmois from budgets_cdes where id_cptimp=@p1 and date_inf=@p2 and date_sup=@p3", ":", "CPT65", #1/1/2026#, #3/31/2026#))
             ' The line is charged to the budget once it exists (the database refuses a line on a missing budget), then the budget is clicked again.
             Base.Valeur("insert into lignes (n_cde, id_ligne, id_piece, id_cptimp, date_inf, date_sup, type_ligne, mt_prev, mt_actu) values (@p0, @p1, @p2, @p3, @p4, @p5, @p6, @p7, @p8)", "C65", 1, "P65", "CPT65", #1/1/2026#, #3/31/2026#, 0, 100, 120)
-            GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f.C1FGBud, {EventArgs.Empty})
+            Ui.ClickOn(f.C1FGBud)
             Assert.Equal(2, f.C1FGDepenses.Rows.Count)
             Assert.Equal("C65", f.C1FGDepenses(1, 0))
             f.TlbBudgets.Items(4).PerformClick()
@@ -338,7 +338,7 @@ Public Class InformationsTests
                           Ui.Answer(Sub(s)
                                         CType(s.Controls.Find("DateTimePicker1", True)(0), DateTimePicker).Value = Today.AddDays(-2)
                                         Ui.Click(s, "cmdVA")
-                                    End Sub, Sub() GetType(Control).GetMethod("OnDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(l.TxtVDate, {EventArgs.Empty}))
+                                    End Sub, Sub() Ui.DoubleClickOn(l.TxtVDate))
                           actif = l.Enabled
                           ' Under Mono a disabled window ignores its buttons and Close: DialogResult ends it, so the test fails instead of waiting.
                           If actif Then l.CmdVA0.PerformClick() Else l.DialogResult = DialogResult.Cancel

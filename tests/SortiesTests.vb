@@ -99,11 +99,6 @@ Public Class SortiesTests
         Next
     End Sub
 
-    ''' <summary>A user's click on a control (a check box toggles; Click is raised).</summary>
-    Private Shared Sub Cliquer(c As Control)
-        GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
-    End Sub
-
     Private Sub Fermer(f As Form)
         If f IsNot Nothing Then f.Close()
         If Principale IsNot Nothing Then Principale.Hide()
@@ -243,7 +238,7 @@ Public Class SortiesTests
             Assert.Equal(2S, Base.Valeur("select etat from bs where num_bs=@p0", "BS59"))
             Assert.Equal(Today.AddDays(-3), Base.Valeur("select dfin_bs from bs where num_bs=@p0", "BS59"))
             Assert.Equal(2S, Base.Valeur("select etat from lignes_bs where num_bs=@p0", "BS59"))
-            Cliquer(g.ChkEtat2)
+            Ui.ClickOn(g.ChkEtat2)
             Choisir(g, "BS59")
             Ui.Answer(Oui, Sub() g.TlbOTs.Items(12).PerformClick())
             Assert.Equal(1S, Base.Valeur("select etat from bs where num_bs=@p0", "BS59"))
@@ -309,7 +304,7 @@ Public Class SortiesTests
         Dim d = Application.OpenForms.OfType(Of FrmDS)().Last()
         Try
             d.C1FGDS.Row = d.C1FGDS.FindRow("DS51", 1, 1, True)
-            Cliquer(d.C1FGDS)
+            Ui.ClickOn(d.C1FGDS)
             Assert.Equal("E51", d.TxtMoDop2.Text)
             d.TlbMoDop.Items(4).PerformClick()
             d.TxtMoDop0.Text = "ds51 copie"
@@ -341,7 +336,7 @@ Public Class SortiesTests
             Ui.Answer(Sub(r As FrmRechDS)
                           r.C1FGDS.Row = r.C1FGDS.FindRow("DS53", 1, 2, True)
                           r.C1FGDS.Col = 0
-                          Cliquer(r.C1FGDS)
+                          Ui.ClickOn(r.C1FGDS)
                           Assert.True(CBool(r.C1FGDS.Item(r.C1FGDS.Row, 0)))
                           r.CmdVA0.PerformClick()
                       End Sub, Sub() g.TlbOTs.Items(2).PerformClick(),
@@ -437,7 +432,7 @@ Public Class SortiesTests
             s = OuvrirSorties(g)
             s.C1FGPieces.Row = s.C1FGPieces.FindRow("P60", 1, 1, True)
             s.C1FGPieces.Col = 0
-            Cliquer(s.C1FGPieces)
+            Ui.ClickOn(s.C1FGPieces)
             Ui.Answer(Oui, Sub() s.TlbPlan.Items(8).PerformClick())
             Assert.Equal(2D, CDec(Base.Valeur("select qs_bs from lignes_bs where num_bs=@p0 and nl_bs=@p1 and id_piece=@p2", "BS60", 2, "P60")))
             Assert.Equal(8D, CDec(Base.Valeur("select qte_stockee from stock where id_piece=@p0", "P60")))
@@ -510,7 +505,7 @@ Public Class SortiesTests
         Base.Valeur("update bs set etat=@p0 where num_bs=@p1", 2, "BSC")
         Dim g = OuvrirBS()
         Try
-            Cliquer(g.ChkEtat2)
+            Ui.ClickOn(g.ChkEtat2)
             Choisir(g, "BSC")
             Ui.Answer(Msg(181), Sub() g.TlbOTs.Items(6).PerformClick())
             Ui.Answer(Msg(181), Sub() g.TlbOTs.Items(4).PerformClick())
@@ -673,7 +668,7 @@ Public Class SortiesTests
         Dim d = Application.OpenForms.OfType(Of FrmDS)().Last()
         Try
             d.C1FGDS.Row = d.C1FGDS.FindRow("DSK", 1, 1, True)
-            Cliquer(d.C1FGDS)
+            Ui.ClickOn(d.C1FGDS)
             d.TlbMoDop.Items(4).PerformClick()
             d.TxtMoDop0.Text = "DSK2"
             Ui.Answer(Msg(26), Sub() d.CmdVA0.PerformClick())
@@ -744,7 +739,7 @@ Public Class SortiesTests
             Ui.Answer(Sub(s)
                           CType(s.Controls.Find("DateTimePicker1", True)(0), DateTimePicker).Value = Today.AddDays(-5)
                           Ui.Click(s, "cmdVA")
-                      End Sub, Sub() GetType(Control).GetMethod("OnDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(g.TxtDate0, {EventArgs.Empty}))
+                      End Sub, Sub() Ui.DoubleClickOn(g.TxtDate0))
             Dim nums = Enumerable.Range(1, g.C1FGBS.Rows.Count - 1).Select(Function(r) CStr(g.C1FGBS.Item(r, 4))).ToList()
             Assert.Contains("BSD6B", nums)
             Assert.DoesNotContain("BSD6A", nums)

@@ -66,6 +66,16 @@ Public Module Ui
                End Sub
     End Function
 
+    ''' <summary>A user's click on a control, as the mouse gives it (a check box toggles; a grid raises Click on its current cell; labels have no PerformClick).</summary>
+    Public Sub ClickOn(c As Control)
+        GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
+    End Sub
+
+    ''' <summary>A user's double-click on a control.</summary>
+    Public Sub DoubleClickOn(c As Control)
+        GetType(Control).GetMethod("OnDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
+    End Sub
+
     ''' <summary>Clicks the button of the dialog named name.</summary>
     Public Sub Click(f As Form, name As String)
         CType(f.Controls.Find(name, True)(0), Button).PerformClick()
