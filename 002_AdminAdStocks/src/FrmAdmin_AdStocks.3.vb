@@ -209,7 +209,7 @@ erreur:
         LblVocab14.Text = LireChaine(185)
         LblVocab15.Text = LireChaine(186)
         LblVocab16.Text = LireChaine(187)
-        LblVocab17.Text = LireChaine(188) 'bons de sortie
+        LblVocab17.Text = LireChaine(188) 'retours
 
         LblParam1.Text = LireChaine(39)
         LblParam2.Text = LireChaine(80)

@@ -7,7 +7,7 @@ Friend Class FrmAjoutStock
         Obj_Res_AdStocks.InitBouton(CmdVA0, 2, 0, 0) : Obj_Res_AdStocks.InitBouton(CmdVA1, 3, 0, 0)
 
         Me.Text = LireChaine(291) 'Modification d'une pièce
-        LblPieces0.Text = LireChaine(204) 'Quantité
+        LblPieces0.Text = LireChaine(204) 'Nom de la pièce
         LblPieces1.Text = LireChaine(114) 'Prix de la pièce
 
         OuvrirDataSet("select prix from pieces where id_piece=" & FcStr(vgIdPiece), Table)

@@ -31,7 +31,7 @@ Friend Class FrmAnalysesCdes
 		
         Obj_Res_AdStocks.InitToolStrip(TlbPannes, 2, New Short() {0, 2}, New Short() {80, 27}, New Short() {646, 22})
         'On initialise le Grid
-        C1FGBilans.Cols(1).Caption = LireChaine(657) 'Montant des commandes
+        C1FGBilans.Cols(1).Caption = LireChaine(657) 'Mois/Année
         C1FGBilans.Cols(2).Caption = LireChaine(658) '"Montant ht"
         C1FGBilans.Cols(3).Caption = LireChaine(623) '"Soldes prévis."
         Init_C1FG(C1FGBilans, 3)
@@ -51,8 +51,8 @@ Friend Class FrmAnalysesCdes
         RdbFiltre5.Text = LireChaine(741) & " " & strTabVocab(9) '"Groupe de produits
         RdbType0.Text = LireChaine(655) '"Engagé"
         RdbType1.Text = LireChaine(656) '"Livré"
-        LblTotaux0.Text = LireChaine(660) '"Total HT"
-        LblTotaux1.Text = LireChaine(661) '"Total avec frais"
+        LblTotaux0.Text = LireChaine(660) '"Prévision"
+        LblTotaux1.Text = LireChaine(661) '"Engagé"
         AffichesCdes()
     End Sub
 	
@@ -366,8 +366,8 @@ GraphErr:
 		' budget query does not filter by order state.
 		If RdbFiltre3.Checked Then
 			C1FGBilans(0, 1) = LireChaine(658) ' "Montant ht"
-			C1FGBilans(0, 2) = LireChaine(256) '"Montant prévu"
-            LblTotaux0.Text = LireChaine(660) '"Total HT"
+			C1FGBilans(0, 2) = LireChaine(256) '"Ecarts budgétaires"
+            LblTotaux0.Text = LireChaine(660) '"Prévision"
 			LblTotaux1.Text = LireChaine(624) '"Ecarts"
             C1FGBilans.Cols(3).Visible = True
             FraType.Visible = False
@@ -378,13 +378,13 @@ GraphErr:
 			' Sauf le total de la colonne engagés
             If RdbFiltre4.Checked Or RdbFiltre5.Checked Then
                 LblTotaux0.Text = LireChaine(648) '"Engagé ht - Remise"
-                LblTotaux1.Text = LireChaine(649) '"Livré HT - remise"
+                LblTotaux1.Text = LireChaine(649) '"Engagé - livraisons soldées"
                 C1FGBilans(0, 1) = LireChaine(775) 'Montant engagé
-                C1FGBilans(0, 2) = LireChaine(266) '"Montant livré"
+                C1FGBilans(0, 2) = LireChaine(266) '"Prières de livrer"
             Else
-                LblTotaux0.Text = LireChaine(660) '"Total HT"
-                LblTotaux1.Text = LireChaine(661) '"Total avec frais"
-                C1FGBilans(0, 1) = LireChaine(657) 'Montant des commandes
+                LblTotaux0.Text = LireChaine(660) '"Prévision"
+                LblTotaux1.Text = LireChaine(661) '"Engagé"
+                C1FGBilans(0, 1) = LireChaine(657) 'Mois/Année
                 C1FGBilans(0, 2) = LireChaine(658) '"Montant ht"
             End If
         End If

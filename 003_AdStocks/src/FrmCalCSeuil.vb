@@ -87,7 +87,7 @@ Public Class FrmCalCSeuil
 		C1FGSeuil.Cols(8).Caption = LireChaine(835)
 		C1FGSeuil.Cols(9).Caption = LireChaine(836)
 		C1FGSeuil.Cols(10).Caption = LireChaine(837)
-		C1FGSeuil.Cols(11).Caption = LireChaine(841) '"Seuil proposé"
+		C1FGSeuil.Cols(11).Caption = LireChaine(841) '"Qté"
 		Init_C1FG(C1FGSeuil, 2)
 		C1FGSeuil.ExtendLastCol = False
 		

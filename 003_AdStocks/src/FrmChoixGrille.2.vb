@@ -44,7 +44,7 @@ Partial Friend Class FrmChoixGrille
                 C1FGPG0.Cols(2).Caption = strTabVocab(0) 'Addition
                 C1FGPG0.Cols(3).Caption = strTabVocab(3) 'Soustraction
                 C1FGPG0.Cols(4).Caption = LireChaine(LC_AdStocks.RAdStocks_35) 'unité
-                C1FGPG0.Cols(5).Caption = LireChaine(LC_AdStocks.RAdStocks_121) 'Code-barres
+                C1FGPG0.Cols(5).Caption = LireChaine(LC_AdStocks.RAdStocks_121) 'Commentaire
                 Init_C1FG(C1FGPG0, 2)
 
                 C1FGPDS.Cols(0).Caption = LireChaine(LC_AdStocks.RAdStocks_174) & strTabVocab(3) 'objet soust
@@ -87,7 +87,7 @@ Partial Friend Class FrmChoixGrille
                 C1FGPGene.Cols(0).Caption = strTabVocab(VA_Pieces) 'Réf pièce
                 C1FGPGene.Cols(1).Caption = LireChaine(LC_AdStocks.RAdStocks_29) 'Désignation
                 C1FGPGene.Cols(2).Caption = LireChaine(LC_AdStocks.RAdStocks_35) 'unité
-                C1FGPGene.Cols(3).Caption = LireChaine(LC_AdStocks.RAdStocks_121) 'Code-barres
+                C1FGPGene.Cols(3).Caption = LireChaine(LC_AdStocks.RAdStocks_121) 'Commentaire
                 Init_C1FG(C1FGPGene, 2)
 
                 C1FGPieces.Cols(0).Caption = LireChaine(LC_AdStocks.RAdStocks_183) 'repere
@@ -121,13 +121,13 @@ Partial Friend Class FrmChoixGrille
                 Init_C1FG(C1FGFourni, 2)
                 C1FGFoConnus.Cols(0).Caption = LireChaine(LC_AdStocks.RAdStocks_84) 'id tiers
                 C1FGFoConnus.Cols(1).Caption = LireChaine(LC_AdStocks.RAdStocks_114) 'nom tiers
-                C1FGFoConnus.Cols(2).Caption = LireChaine(LC_AdStocks.RAdStocks_101) 'remise
-                C1FGFoConnus.Cols(3).Caption = LireChaine(LC_AdStocks.RAdStocks_103) 'devise
-                C1FGFoConnus.Cols(4).Caption = LireChaine(LC_AdStocks.RAdStocks_321) 'délai
+                C1FGFoConnus.Cols(2).Caption = LireChaine(LC_AdStocks.RAdStocks_101) 'ref siretravail
+                C1FGFoConnus.Cols(3).Caption = LireChaine(LC_AdStocks.RAdStocks_103) 'equipement
+                C1FGFoConnus.Cols(4).Caption = LireChaine(LC_AdStocks.RAdStocks_321) 'element
                 C1FGFoConnus.Cols(5).Caption = LireChaine(LC_AdStocks.RAdStocks_300) 'repere
                 C1FGFoConnus.Cols(6).Caption = LireChaine(LC_AdStocks.RAdStocks_123) 'ref
-                C1FGFoConnus.Cols(7).Caption = LireChaine(LC_AdStocks.RAdStocks_338) 'coefficient
-                C1FGFoConnus.Cols(8).Caption = LireChaine(LC_AdStocks.RAdStocks_102) 'TVA
+                C1FGFoConnus.Cols(7).Caption = LireChaine(LC_AdStocks.RAdStocks_338) 'unite
+                C1FGFoConnus.Cols(8).Caption = LireChaine(LC_AdStocks.RAdStocks_102) 'prix
                 C1FGFoConnus.Cols(9).Caption = LireChaine(LC_AdStocks.RAdStocks_31) 'commentaires
                 Init_C1FG(C1FGFoConnus, 2)
                 ' The supplier case is gated by the fourth character of DroitsTLBEnvi, not by the
@@ -178,7 +178,7 @@ Partial Friend Class FrmChoixGrille
                 C1FGPG1.Cols(2).Caption = strTabVocab(0) 'Addition
                 C1FGPG1.Cols(3).Caption = strTabVocab(3) 'Soustraction
                 C1FGPG1.Cols(4).Caption = LireChaine(LC_AdStocks.RAdStocks_35) 'unité
-                C1FGPG1.Cols(5).Caption = LireChaine(LC_AdStocks.RAdStocks_121) 'Code-barres
+                C1FGPG1.Cols(5).Caption = LireChaine(LC_AdStocks.RAdStocks_121) 'Commentaire
                 Init_C1FG(C1FGPG1, 2)
 
                 C1FGPDAM.Cols(0).Caption = strTabVocab(VA_Pieces) 'Reference Piece
@@ -213,7 +213,7 @@ Partial Friend Class FrmChoixGrille
                 C1FGPGene.Cols(0).Caption = strTabVocab(VA_Pieces) 'Réf pièce
                 C1FGPGene.Cols(1).Caption = LireChaine(LC_AdStocks.RAdStocks_29) 'Désignation
                 C1FGPGene.Cols(2).Caption = LireChaine(LC_AdStocks.RAdStocks_35) 'unité
-                C1FGPGene.Cols(3).Caption = LireChaine(LC_AdStocks.RAdStocks_121) 'Code-barres
+                C1FGPGene.Cols(3).Caption = LireChaine(LC_AdStocks.RAdStocks_121) 'Commentaire
                 Init_C1FG(C1FGPGene, 2)
 
                 C1FGPieces.Cols(0).Caption = LireChaine(LC_AdStocks.RAdStocks_204) 'quantite
@@ -247,7 +247,7 @@ Partial Friend Class FrmChoixGrille
                 C1FGPGene.Cols(0).Caption = strTabVocab(VA_Pieces) 'Réf pièce
                 C1FGPGene.Cols(1).Caption = LireChaine(LC_AdStocks.RAdStocks_29) 'Désignation
                 C1FGPGene.Cols(2).Caption = LireChaine(LC_AdStocks.RAdStocks_35) 'unité
-                C1FGPGene.Cols(3).Caption = LireChaine(LC_AdStocks.RAdStocks_121) 'Code-barres
+                C1FGPGene.Cols(3).Caption = LireChaine(LC_AdStocks.RAdStocks_121) 'Commentaire
                 Init_C1FG(C1FGPGene, 2)
 
                 ' The count must be raised before the captions below, because columns 4 to 10 are
@@ -256,13 +256,13 @@ Partial Friend Class FrmChoixGrille
                 C1FGPieces.Cols(0).Caption = strTabVocab(VA_Pieces) 'id piece
                 C1FGPieces.Cols(1).Caption = LireChaine(LC_AdStocks.RAdStocks_29) 'designation piece
                 C1FGPieces.Cols(2).Caption = LireChaine(LC_AdStocks.RAdStocks_114) 'Prix d`achat
-                C1FGPieces.Cols(3).Caption = LireChaine(LC_AdStocks.RAdStocks_101) 'Remise
-                C1FGPieces.Cols(4).Caption = LireChaine(LC_AdStocks.RAdStocks_103) 'devise
-                C1FGPieces.Cols(5).Caption = LireChaine(LC_AdStocks.RAdStocks_321) 'délai
+                C1FGPieces.Cols(3).Caption = LireChaine(LC_AdStocks.RAdStocks_101) 'Prix HT/TTC 
+                C1FGPieces.Cols(4).Caption = LireChaine(LC_AdStocks.RAdStocks_103) 'tiers
+                C1FGPieces.Cols(5).Caption = LireChaine(LC_AdStocks.RAdStocks_321) 'designation grappe
                 C1FGPieces.Cols(6).Caption = LireChaine(LC_AdStocks.RAdStocks_300) 'id travail
                 C1FGPieces.Cols(7).Caption = LireChaine(LC_AdStocks.RAdStocks_123) 'code article
-                C1FGPieces.Cols(8).Caption = LireChaine(LC_AdStocks.RAdStocks_338) 'coefficient
-                C1FGPieces.Cols(9).Caption = LireChaine(LC_AdStocks.RAdStocks_102) 'TVA
+                C1FGPieces.Cols(8).Caption = LireChaine(LC_AdStocks.RAdStocks_338) 'repere
+                C1FGPieces.Cols(9).Caption = LireChaine(LC_AdStocks.RAdStocks_102) 'unité
                 C1FGPieces.Cols(10).Caption = LireChaine(LC_AdStocks.RAdStocks_31) ' catalogue
                 ' Data types are set before Init_C1FG and the fill, so the loaded values take
                 ' these types.

@@ -55,12 +55,12 @@ Partial Friend Class FrmContenuCde
         C1FGLignes.Cols(3).Caption = strTabVocab(15) 'Numéro de la pièce
         C1FGLignes.Cols(4).Caption = LireChaine(29) 'Désignation
         C1FGLignes.Cols(5).Caption = LireChaine(114) 'Réf Fabricant
-        C1FGLignes.Cols(6).Caption = LireChaine(101) 'Remise
-        C1FGLignes.Cols(7).Caption = LireChaine(102) 'TVA
+        C1FGLignes.Cols(6).Caption = LireChaine(101) 'Prix
+        C1FGLignes.Cols(7).Caption = LireChaine(102) 'remise
         C1FGLignes.Cols(8).Caption = LireChaine(123) 'unité
         C1FGLignes.Cols(9).Caption = LireChaine(338) 'conversion
         C1FGLignes.Cols(10).Caption = LireChaine(31) 'Date livraison Prévue
-        C1FGLignes.Cols(11).Caption = LireChaine(896) 'Livraison prévue
+        C1FGLignes.Cols(11).Caption = LireChaine(896) 'compte imputation
         C1FGLignes.Cols(12).Caption = LireChaine(436) 'emetteur
         'alignements
         C1FGLignes.Cols(0).TextAlign = C1.Win.C1FlexGrid.TextAlignEnum.CenterCenter
@@ -164,10 +164,10 @@ Partial Friend Class FrmContenuCde
 		If RdbFiltre0.Checked = True Then 
             C1FGPGene.Cols.Count = 8
 
-			C1FGPGene.Cols(4).Caption = LireChaine(116) 'À commander
-			C1FGPGene.Cols(5).Caption = LireChaine(472) 'Prix moyen
+			C1FGPGene.Cols(4).Caption = LireChaine(116) 'Quantité de stock
+			C1FGPGene.Cols(5).Caption = LireChaine(472) 'Quantité a commander
 			'6 prix
-			C1FGPGene.Cols(6).Caption = LireChaine(121) 'Code-barres
+			C1FGPGene.Cols(6).Caption = LireChaine(121) 'Prix
 			C1FGPGene.Cols(7).Caption = LireChaine(35) 'Réf Fabricant
 			
             OuvrirDataSet("select id_piece,des_piece,qte_stock,seuil,qt_da,prix,cbarres,ref_fab from pieces " & stWhere & " order by id_piece", adoPG)
@@ -181,7 +181,7 @@ Partial Friend Class FrmContenuCde
 			End If
 			
 			If RdbFiltre1.Checked = True Then 
-				C1FGPGene.Cols(4).Caption = LireChaine(116) 'À commander
+				C1FGPGene.Cols(4).Caption = LireChaine(116) 'Quantité de stock
 				C1FGPGene.Cols(5).Caption = LireChaine(473) 'Prix du Catalogue
 				
                 stWhere = stWhere & "pieces.id_piece = catalogues.id_piece and catalogues.id_tiers=" & FcStr(vgIdTiers)
@@ -189,8 +189,8 @@ Partial Friend Class FrmContenuCde
 				
 				
 			ElseIf RdbFiltre2.Checked = True Then 
-				C1FGPGene.Cols(4).Caption = LireChaine(116) 'À commander
-				C1FGPGene.Cols(5).Caption = LireChaine(472) 'Prix moyen
+				C1FGPGene.Cols(4).Caption = LireChaine(116) 'Quantité de stock
+				C1FGPGene.Cols(5).Caption = LireChaine(472) 'Quantité a commander
 				
                 stWhere = stWhere & "qt_da > 0"
                 OuvrirDataSet("select id_piece,des_piece,qte_stock,seuil,qt_da,prix from pieces " & stWhere & " order by id_piece", adoPG)

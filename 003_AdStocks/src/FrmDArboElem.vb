@@ -36,22 +36,22 @@ Friend Class FrmDArboElem
 		LblDElem0.Text = LireChaine(28) 'Code
 		LblDElem1.Text = LireChaine(29) 'Désignation
 		If NumDElem = 1 Then
-			Me.Text = LireChaine(70) 'Groupes et familles d'éléments
-			Titre = 615 'Ajouter un groupe d'éléments
-			ITlb = 616 'Ajouter une famille d'éléments
+			Me.Text = LireChaine(70) 'Arborescence des éléments variables
+			Titre = 615 'Abandon de création d'élement variable
+			ITlb = 616 'Supprimer un élement variable
 		ElseIf NumDElem = 6 Then 
-			Me.Text = LireChaine(110) 'Groupes et familles de pièces
-			Titre = 617 'Ajouter un groupe de pièces
-			ITlb = 618 'Ajouter une famille de pièces
-			LblDElem2.Text = LireChaine(489) 'Compte d'imputation
+			Me.Text = LireChaine(110) 'Arborescence des pièces
+			Titre = 617 'Abandon de création de pièce
+			ITlb = 618 'Supprimer une pièce
+			LblDElem2.Text = LireChaine(489) 'Famille de pièce
 		ElseIf NumDElem = 10 Then 
-			Me.Text = LireChaine(138) 'Magasins et adresses de stockage
-			Titre = 71 'Ajouter un magasin
-			ITlb = 275 'Ajouter une adresse de stockage
+			Me.Text = LireChaine(138) 'Arborescence des adresses de stockage
+			Titre = 71 'Abandon de création d'adresse de stockage
+			ITlb = 275 'supprimer une adresse de stockage
 		ElseIf NumDElem = 19 Then 
 			Me.Text = LireChaine(260) 'Arborescence des imputations
-			Titre = 828 'Ajouter un groupe d'imputation
-			ITlb = 619 'Ajouter un compte d'imputation
+			Titre = 828 'Abandon de création de compte d'imputation
+			ITlb = 619 'supprimer un compte d'imputation
 		End If
 		
 		ImlDArbo.Images.Add(Obj_Res_AdStocks.LireResIcone((6)))

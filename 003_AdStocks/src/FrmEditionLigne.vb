@@ -53,7 +53,7 @@ Partial Friend Class FrmEditionLigne
                 lblTaches2.Text = LireChaine(205)  'Priorite
                 lblTaches1.Text = strTabVocab(15)  'Produit
                 lblTaches50.Text = LireChaine(29)  'Date
-                lblTaches0.Text = LireChaine(204)  'Quantité
+                lblTaches0.Text = LireChaine(204)  'Interlocuteur
                 lblTaches3.Text = LireChaine(314)  'Lieu
                 lblTaches4.Text = strTabVocab(2)  'Zone
                 lblTaches5.Text = strTabVocab(3)  'Secteur
@@ -64,12 +64,12 @@ Partial Friend Class FrmEditionLigne
             Case enumTypeCh.avibs
                 Text = LireChaine(562)
                 lblTaches6.Text = strTabVocab(15)      'Produit
-                lblTaches7.Text = LireChaine(230)      'Date de sortie
-                lblTaches8.Text = LireChaine(204)      'Quantité
-                lblTaches9.Text = LireChaine(403)      'N° de document
+                lblTaches7.Text = LireChaine(230)      'N° BS
+                lblTaches8.Text = LireChaine(204)      'Interlocuteur
+                lblTaches9.Text = LireChaine(403)      'Demandé le
                 lblTaches13.Text = strTabVocab(2)      'Zone
                 lblTaches14.Text = strTabVocab(3)      'Secteur
-                lblTaches15.Text = LireChaine(249)     'Intervenant
+                lblTaches15.Text = LireChaine(249)     'Qté (Déc)
                 lblTaches16.Text = strTabVocab(0)      'Affaire
 
                 'Remplissage du combo BS
@@ -95,10 +95,10 @@ Partial Friend Class FrmEditionLigne
                 LblLot1.Text = LireChaine(887)   'Lot 1
                 LblLot2.Text = LireChaine(888)   'Lot 2
                 LblLot3.Text = LireChaine(326)  'Nature
-                LblLot4.Text = LireChaine(434)  'Date de réception
+                LblLot4.Text = LireChaine(434)  'Volume
                 LblLot5.Text = strTabVocab(2)   'Zone
                 LblLot6.Text = strTabVocab(3)  'secteur
-                LblLot7.Text = LireChaine(235)  'Quantité disponible
+                LblLot7.Text = LireChaine(235)  'réf chantier
                 FraEdition3.Visible = True
 
             Case enumTypeCh.avipiece
@@ -107,31 +107,31 @@ Partial Friend Class FrmEditionLigne
                 lblPiece1.Text = LireChaine(29)  'date
                 lblPiece2.Text = LireChaine(115)  'commentaire...
                 lblPiece3.Text = LireChaine(471)  'type de pièce : contrôle, devis, avoir, facture acompte, prestation, facture
-                lblPiece4.Text = LireChaine(835)    'Consommation mensuelle
-                lblPiece5.Text = LireChaine(836)    'Délai moyen (jours)
-                lblPiece6.Text = LireChaine(837)    'Seuil calculé
-                lblPiece7.Text = LireChaine(841)    'Seuil proposé
+                lblPiece4.Text = LireChaine(835)    'Date de réception
+                lblPiece5.Text = LireChaine(836)    'Date re lettre
+                lblPiece6.Text = LireChaine(837)    'Renouvel 100%
+                lblPiece7.Text = LireChaine(841)    'Date validation
                 FraEdition10.Visible = True
 
             Case enumTypeCh.artrapide
                 Text = LireChaine(220)  'création de tâches rapide
-                lblTaches10.Text = LireChaine(219)  'pièce
-                lblTaches11.Text = LireChaine(204)  'quantité
+                lblTaches10.Text = LireChaine(219)  'objet
+                lblTaches11.Text = LireChaine(204)  'interlocuteur
                 lblTaches12.Text = LireChaine(31)   'date limite
                 FraEdition1.Visible = True
 
             Case enumTypeCh.artid
                 ' Shares its group and captions with the quick-task kind. Only the title and the
                 ' second caption differ.
-                Text = LireChaine(336)  'pièce de l'équipement
-                lblTaches10.Text = LireChaine(219)  'pièce
+                Text = LireChaine(336)  'création de rai
+                lblTaches10.Text = LireChaine(219)  'objet
                 lblTaches11.Text = LireChaine(183)  'demandeur
                 lblTaches12.Text = LireChaine(31)   'date limite
                 FraEdition1.Visible = True
 
             ' These two kinds share one group, and all captions except lblTaches18 are the same.
             Case enumTypeCh.tach, enumTypeCh.evt
-                Text = LireChaine(341)  'Ligne de catalogue
+                Text = LireChaine(341)  'Tache
                 ' Only one of the two kinds sharing this case gets the other caption. The test
                 ' compares the raw number, so it must stay equal to that kind's enum value, or the
                 ' Else caption is always used.
@@ -141,13 +141,13 @@ Partial Friend Class FrmEditionLigne
                     lblTaches18.Text = LireChaine(28)  'Date
                 End If
                 lblTaches19.Text = LireChaine(114)   'Durée
-                lblTaches20.Text = LireChaine(101)   'Remise
-                lblTaches21.Text = LireChaine(103)   'Devise
-                lblTaches22.Text = LireChaine(321)   'Délai
+                lblTaches20.Text = LireChaine(101)   'Affaire
+                lblTaches21.Text = LireChaine(103)   'Objet
+                lblTaches22.Text = LireChaine(321)   'Texte journal
                 lblTaches23.Text = LireChaine(300)   'Type texte
                 lblTaches24.Text = LireChaine(123)   'Motif
-                lblTaches25.Text = LireChaine(338)   'Coefficient
-                lblTaches26.Text = LireChaine(102)   'TVA
+                lblTaches25.Text = LireChaine(338)   'Coût passé
+                lblTaches26.Text = LireChaine(102)   'Coût prévu
                 lblTaches27.Text = LireChaine(31)   'Date Limite
 
                 ' Only the task and event kinds fill these two lists. Each one is loaded from its
@@ -160,16 +160,16 @@ Partial Friend Class FrmEditionLigne
             Case enumTypeCh.tacheFollowTask
                 Text = LireChaine(342)  'Affectation
                 lblTaches28.Text = strTabVocab(0)   'affaire
-                lblTaches29.Text = LireChaine(204)   'Quantité
+                lblTaches29.Text = LireChaine(204)   'Interlocuteur
                 lblTaches30.Text = LireChaine(31)   'date limite
                 FraEdition5.Visible = True
 
             ' These two kinds share one group and identical captions. Only the title tells them
             ' apart.
             Case enumTypeCh.tachInEvt, enumTypeCh.evtFollowTask
-                Text = LireChaine(764)  'Demande de pièce
-                lblTaches60.Text = LireChaine(219)  'Pièce
-                lblTaches61.Text = LireChaine(204)  'Quantité
+                Text = LireChaine(764)  'Evènement
+                lblTaches60.Text = LireChaine(219)  'Objet
+                lblTaches61.Text = LireChaine(204)  'Tiers
                 lblTaches62.Text = LireChaine(314)  'Lieu
                 lblTaches63.Text = LireChaine(183)  'Responsable
                 lblTaches64.Text = strTabVocab(0)   'Affaire
@@ -180,7 +180,7 @@ Partial Friend Class FrmEditionLigne
             Case enumTypeCh.act, enumTypeCh.mailing
                 Me.Text = LireChaine(562)
                 lblTaches33.Text = LireChaine(28)   'Date
-                lblTaches32.Text = LireChaine(121)  'Code-barres
+                lblTaches32.Text = LireChaine(121)  'commercial
                 lblTaches31.Text = LireChaine(29)   'Tiers
                 lblTaches34.Text = LireChaine(558)  'Interlocuteurs
                 lblTaches35.Text = LireChaine(309)  'Adresse client
@@ -205,11 +205,11 @@ Partial Friend Class FrmEditionLigne
             Case enumTypeCh.aff
                 Text = LireChaine(582)  'Affaires
                 lblTaches44.Text = LireChaine(28)   'Date
-                lblTaches39.Text = LireChaine(121)  'Code-barres
+                lblTaches39.Text = LireChaine(121)  'commercial
                 lblTaches40.Text = LireChaine(29)   'Tiers
                 lblTaches41.Text = LireChaine(309)  'Libellé
-                lblTaches42.Text = LireChaine(580)  'Quantité en stock
-                lblTaches43.Text = LireChaine(581)  'Quantité comptée
+                lblTaches42.Text = LireChaine(580)  'Montant
+                lblTaches43.Text = LireChaine(581)  'Statut
                 FraEdition7.Visible = True
 
             Case enumTypeCh.travaux

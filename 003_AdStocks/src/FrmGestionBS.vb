@@ -109,14 +109,14 @@ Friend Class FrmGestionBS
 
         C1FGBS.Cols(1).Caption = LireChaine(248) 'Etat
         C1FGBS.Cols(2).Caption = strTabVocab(0) 'Elément
-        C1FGBS.Cols(3).Caption = LireChaine(427) 'Etat
+        C1FGBS.Cols(3).Caption = LireChaine(427) 'Dem
         C1FGBS.Cols(4).Caption = strTabVocab(11) 'BS
         C1FGBS.Cols(5).Caption = LireChaine(183) 'Prio
         C1FGBS.Cols(6).Caption = LireChaine(314) 'Objet
         C1FGBS.Cols(7).Caption = strTabVocab(17) 'DS
-        C1FGBS.Cols(8).Caption = LireChaine(79) 'N° externe
-        C1FGBS.Cols(9).Caption = LireChaine(176) 'Date souhaitée
-        C1FGBS.Cols(10).Caption = LireChaine(313) 'Demandeur
+        C1FGBS.Cols(8).Caption = LireChaine(79) 'Serv
+        C1FGBS.Cols(9).Caption = LireChaine(176) 'Lancé le
+        C1FGBS.Cols(10).Caption = LireChaine(313) 'Soldé le
         C1FGBS.Cols(1).TextAlign = C1.Win.C1FlexGrid.TextAlignEnum.CenterCenter
         C1FGBS.Cols(9).TextAlign = C1.Win.C1FlexGrid.TextAlignEnum.CenterCenter
 
@@ -157,7 +157,7 @@ Friend Class FrmGestionBS
         End If
 
         ChkEtat0.Text = LireChaine(171) 'Ouvert
-        ChkEtat1.Text = LireChaine(159) 'en cours
+        ChkEtat1.Text = LireChaine(159) 'accepté
         ChkEtat2.Text = LireChaine(173) 'soldé
 
         RemplirC1Combo(C1Cbo_Dem, LireChaine(313), "intervenants", 3, LireChaine(28) & ";" & LireChaine(88) & ";" & LireChaine(142), "id_int,nom_int,prenom_int", "where present=1", "id_int", True, True, False, False)
@@ -258,7 +258,7 @@ Friend Class FrmGestionBS
                     Case 0
                         strLibEtat = LireChaine(171) ' Ouvert
                     Case 1
-                        strLibEtat = LireChaine(159) ' en cours
+                        strLibEtat = LireChaine(159) ' accepté
                     Case 2
                         strLibEtat = LireChaine(173) ' soldé
                 End Select
@@ -919,7 +919,7 @@ Friend Class FrmGestionBS
                 Else
                     Beep()
                 End If
-            Case 14 'Sorties en attente
+            Case 14 'Imprimer les stocks
                 Dim FrmIP As New FrmImpPieces
 
                 FrmIP.Prechargement()
@@ -1185,7 +1185,7 @@ Friend Class FrmGestionBS
         ' When at least one line was issued, only the state label in column 3 is changed. The
         ' other columns are not reread.
         If bLigneOK Then
-            C1FGBS.Item(C1FGBS.Row, 3) = LireChaine(159) 'En cours
+            C1FGBS.Item(C1FGBS.Row, 3) = LireChaine(159) 'Accepté
         End If
 
         If Not bTous Then

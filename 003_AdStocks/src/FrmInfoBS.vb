@@ -44,8 +44,8 @@ Friend Class FrmInfoBS
         With C1FGHisto
             .Cols(0).Caption = LireChaine(248) 'Date
             .Cols(1).Caption = LireChaine(219) 'Code pièce
-            .Cols(2).Caption = LireChaine(204) 'Quantité
-            .Cols(3).Caption = LireChaine(393) 'Stock résultant
+            .Cols(2).Caption = LireChaine(204) 'Description
+            .Cols(3).Caption = LireChaine(393) 'Qté
             .Cols(4).Caption = LireChaine(309)  'mag
             .Cols(5).Caption = LireChaine(91) 'Adresse
             .Cols(6).Caption = LireChaine(314)  'Commentaire

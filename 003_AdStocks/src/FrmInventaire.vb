@@ -62,16 +62,16 @@ Friend Class FrmInventaire
             'Selon le type d'inventaire
             Select Case NSql.Tables(0).Rows(i).Item(5)
                 Case 0 : vSql = LireChaine(309) 'Global
-                Case 1 : vSql = LireChaine(120) 'Fréquence d'inventaire
+                Case 1 : vSql = LireChaine(120) 'Rayon
                 Case 2 : vSql = strTabVocab(8)  'Famille
-                Case 3 : vSql = LireChaine(573) 'Import d'un fichier
-                Case 4 : vSql = LireChaine(553) 'Photo du stock
-                Case 5 : vSql = LireChaine(552) 'Tous les magasins
+                Case 3 : vSql = LireChaine(573) 'Tri
+                Case 4 : vSql = LireChaine(553) 'Page de comptage
+                Case 5 : vSql = LireChaine(552) 'Piece
             End Select
 
             'Selon le mode d'affichage de l'inventaire
             Select Case NSql.Tables(0).Rows(i).Item(8)
-                Case 0 : vMode_inv = LireChaine(159)  'En cours
+                Case 0 : vMode_inv = LireChaine(159)  'Affichage lettre
                 Case 1 : vMode_inv = LireChaine(173)  'Affichage num
             End Select
 
@@ -206,7 +206,7 @@ Friend Class FrmInventaire
         For i = 0 To NSql.Tables(0).Rows.Count - 1
             'Selon état de la ligne
             Select Case NSql.Tables(0).Rows(i).Item(4)
-                Case 0 : vEtat_linv = LireChaine(159)  'En cours
+                Case 0 : vEtat_linv = LireChaine(159)  'Affichage Lettre
                 Case 1 : vEtat_linv = LireChaine(173)  'Affichage Num
             End Select
 

@@ -99,16 +99,16 @@ Friend Class FrmLigneCde
             LblPieces25.Text = LireChaine(29) 'Designation
             LblPieces2.Text = LireChaine(204) 'Qte commandée
             LblPieces3.Text = LireChaine(114) 'Prix unitaire
-            LblPieces23.Text = LireChaine(102)  'TVA
-            LblPieces4.Text = LireChaine(101)  'Remise
+            LblPieces23.Text = LireChaine(102)  'Remise
+            LblPieces4.Text = LireChaine(101)  'TVA
             LblPieces5.Text = LireChaine(300) 'Ref tiers
             LblPieces6.Text = LireChaine(123) 'Unite
             LblPieces7.Text = LireChaine(338) 'Coeff
             LblPieces8.Text = LireChaine(31) 'Date de livraison
-            LblPieces9.Text = LireChaine(896) 'Livraison prévue
+            LblPieces9.Text = LireChaine(896) 'Mt total prévisionnel
             LblPieces10.Text = LireChaine(436) 'Mt facturé
             LblPieces11.Text = LireChaine(478) 'Qte facturée
-            LblPieces12.Text = LireChaine(447) 'Mt facturé
+            LblPieces12.Text = LireChaine(447) 'Qte restant à recevoir
 
             TxtPieces1.Text = vgIdPiece
 
@@ -179,13 +179,13 @@ Friend Class FrmLigneCde
             LblPieces14.Text = LireChaine(29) 'Designation
             LblPieces15.Text = LireChaine(204) 'Volume
             LblPieces16.Text = LireChaine(114) 'Prix unitaire
-            LblPieces24.Text = LireChaine(102) 'TVA
-            LblPieces17.Text = LireChaine(101) 'Remise
+            LblPieces24.Text = LireChaine(102) 'Remise
+            LblPieces17.Text = LireChaine(101) 'TVA
             LblPieces18.Text = LireChaine(31) 'Date de livraison
-            LblPieces19.Text = LireChaine(896) 'Livraison prévue
+            LblPieces19.Text = LireChaine(896) 'Mt total prévisionnel
             LblPieces20.Text = LireChaine(436) 'Mt facturé
             LblPieces21.Text = LireChaine(478) 'Qte facturée
-            LblPieces22.Text = LireChaine(447) 'Mt facturé
+            LblPieces22.Text = LireChaine(447) 'Qte restant à recevoir
 
             RdbType0.Text = LireChaine(479)
             RdbType1.Text = LireChaine(480)

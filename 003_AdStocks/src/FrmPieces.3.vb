@@ -41,20 +41,20 @@ Partial Friend Class FrmPieces
         LblPieces20.Text = LireChaine(102)
         LblPieces22.Text = strTabVocab(2)
         LblPieces23.Text = strTabVocab(3)
-        LblPieces24.Text = CStr(LireChaine(895)) 'Compte comptable
+        LblPieces24.Text = CStr(LireChaine(895)) 'Kits
 
         'LES BOUTONS
-        RdbGStock0.Text = LireChaine(124) 'Non stockée
-        RdbGStock1.Text = LireChaine(125) 'Stockée, seuil
-        RdbPol0.Text = LireChaine(126) 'A l'unité
-        RdbPol1.Text = LireChaine(127) 'Par multiple de
-        RdbPol2.Text = LireChaine(128) 'Jusqu'au niveau
+        RdbGStock0.Text = LireChaine(124) 'Automatique
+        RdbGStock1.Text = LireChaine(125) 'Manuelle
+        RdbPol0.Text = LireChaine(126) 'IN
+        RdbPol1.Text = LireChaine(127) 'OUT
+        RdbPol2.Text = LireChaine(128) 'Aucune
         chkImmo.Text = LireChaine(882) 'Immobilisation
         chkLots.Text = CStr(LireChaine(886))
 
         'GESTION DES ONGLETS
         TabPage1.Text = LireChaine(196) 'GENERALITE
-        TabPage2.Text = LireChaine(197) 'GESTION
+        TabPage2.Text = LireChaine(197) 'MAGASIN / COMMANDE
         TabPage3.Text = LireChaine(333) 'CARACTERISTIQUE TECH.
         TabPage4.Text = LireChaine(276) 'STOCK
         TabPage5.Text = LireChaine(334) 'PHRASE DE DESIGNATION
@@ -68,7 +68,7 @@ Partial Friend Class FrmPieces
         Init_C1FG(C1FGRech, 1)
         LblStock.Text = LireChaine(276) 'Stocks
 
-        C1FGStocks.Cols(0).Caption = LireChaine(204) 'Quantité
+        C1FGStocks.Cols(0).Caption = LireChaine(204) 'Code Magasin
         C1FGStocks.Cols(1).Caption = LireChaine(309) 'Libelle 
         C1FGStocks.Cols(2).Caption = LireChaine(91) 'Quantite
         Init_C1FG(C1FGStocks, 1)
@@ -79,8 +79,8 @@ Partial Friend Class FrmPieces
         C1FGLots.Cols(1).Caption = LireChaine(888)
         C1FGLots.Cols(2).Caption = strTabVocab(2) 'stock
         C1FGLots.Cols(3).Caption = strTabVocab(3) 'libelle
-        C1FGLots.Cols(4).Caption = LireChaine(235) 'quantité disponible
-        C1FGLots.Cols(5).Caption = LireChaine(434) 'date de réception
+        C1FGLots.Cols(4).Caption = LireChaine(235) 'date
+        C1FGLots.Cols(5).Caption = LireChaine(434) 'labo
         C1FGLots.Cols(6).Caption = LireChaine(326) 'quantite
 
         Init_C1FG(C1FGLots, 1)
@@ -91,8 +91,8 @@ Partial Friend Class FrmPieces
         C1FGFourni.Cols(0).Caption = LireChaine(104) 'N° compte
         C1FGFourni.Cols(1).Caption = LireChaine(300) 'Libelle compte
         C1FGFourni.Cols(2).Caption = LireChaine(114) 'Libele comptable
-        C1FGFourni.Cols(3).Caption = LireChaine(103) 'Devise
-        C1FGFourni.Cols(4).Caption = LireChaine(321) 'Délai
+        C1FGFourni.Cols(3).Caption = LireChaine(103) 'Tarif HT
+        C1FGFourni.Cols(4).Caption = LireChaine(321) 'Prix HT
         C1FGFourni.Cols(5).Caption = LireChaine(31) 'Designation
         Init_C1FG(C1FGFourni, 1)
 

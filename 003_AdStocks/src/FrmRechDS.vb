@@ -32,7 +32,7 @@ Friend Class FrmRechDS
 
         C1FGDS.Cols.Item(1).Caption = strTabVocab(VC_DeviceName)   '"Equipements"
         C1FGDS.Cols.Item(2).Caption = strTabVocab(VC_DSNumIE)   '"N° DS intervention exploitant"
-        C1FGDS.Cols.Item(3).Caption = LireChaine(79)    'N° externe
+        C1FGDS.Cols.Item(3).Caption = LireChaine(79)    'Statut 
         C1FGDS.Cols.Item(4).Caption = LireChaine(314)   'Priorité 
         C1FGDS.Cols.Item(5).Caption = LireChaine(433)   'Date création DS
         C1FGDS.Cols.Item(6).Caption = LireChaine(183)   'Sigle DS - Objet

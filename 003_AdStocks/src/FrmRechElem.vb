@@ -47,7 +47,7 @@ Friend Class FrmRechElem
             'Titre 160=Outillage
             Me.Text = LireChaine(160)
         Else
-            'Titre 161=Choisir un élément
+            'Titre 161=Equipement
             Me.Text = LireChaine(161)
         End If
 
@@ -56,11 +56,11 @@ Friend Class FrmRechElem
         'Choisir
         Me.FraChoix.Text = LireChaine(74)
         'A partir de l'outillage ou de l'équipement sélectionnez
-        Me.RdbChoix0.Text = LireChaine(163) ' élément seul
-        Me.RdbChoix1.Text = LireChaine(164) ' élément et sous-éléments
+        Me.RdbChoix0.Text = LireChaine(163) ' outillage
+        Me.RdbChoix1.Text = LireChaine(164) ' Nature
         Me.RdbChoix2.Text = LireChaine(165) ' Groupe
         Me.RdbChoix3.Text = LireChaine(166) ' Famille
-        Me.RdbChoix4.Text = LireChaine(167) ' tous les éléments
+        Me.RdbChoix4.Text = LireChaine(167) ' Equipement
 
         ' initialisation colonne du C1FG equipement
         Me.C1FGEquip.Cols(0).Caption = LireChaine(150)  'Code

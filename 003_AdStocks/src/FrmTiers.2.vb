@@ -202,17 +202,17 @@ Partial Friend Class FrmTiers
         LblTiers7.Text = LireChaine(96) ' ville
         LblTiers8.Text = LireChaine(97) 'Pays 
         LblTiers9.Text = LireChaine(31) 'Tél
-        LblTiers10.Text = LireChaine(98) 'Délai de livraison
+        LblTiers10.Text = LireChaine(98) 'Fax
         LblTiers11.Text = LireChaine(435) ' email
-        LblTiers12.Text = LireChaine(99) 'Conditions de paiement
-        LblTiers13.Text = LireChaine(100) 'Conditions de livraison
-        LblTiers14.Text = LireChaine(101) 'Remise
-        LblTiers15.Text = LireChaine(102) 'TVA
-        LblTiers16.Text = LireChaine(103) 'Devise
-        LblTiers17.Text = LireChaine(797) 'Note qualité
-        LblTiers18.Text = LireChaine(610) 'N° SIRET
-        LblTiers19.Text = LireChaine(611) 'Code APE
-        LblTiers20.Text = LireChaine(612) 'N° TVA intracom.
+        LblTiers12.Text = LireChaine(99) 'Devise
+        LblTiers13.Text = LireChaine(100) 'Autorisation credit client
+        LblTiers14.Text = LireChaine(101) 'Litige
+        LblTiers15.Text = LireChaine(102) 'code pays TVA
+        LblTiers16.Text = LireChaine(103) 'code TVA intra com
+        LblTiers17.Text = LireChaine(797) 'Code tva
+        LblTiers18.Text = LireChaine(610) 'REMISE 1
+        LblTiers19.Text = LireChaine(611) 'REMISE 2
+        LblTiers20.Text = LireChaine(612) 'REMISE 3
 
         Me.ChkQualite.Text = LireChaine(465)
         Me.ChkNature0.Text = LireChaine(104)
