@@ -69,7 +69,7 @@ Module Constantes
         avivassistant = 1 ' FraEdition0
         avibs = 2 ' FraEdition13
         avilots = 3 ' FraEdition3
-        artrapide = 4 ' FraEdition1
+        artrapide = 12 ' FraEdition1, the parts of an element (FrmChoixGrille case 12: quantity)
         tach = 5 ' FraEdition4
         tacheFollowTask = 6 ' FraEdition5
         tachInEvt = 7 ' FraEdition8
@@ -77,7 +77,7 @@ Module Constantes
         mailing = 9
         aff = 10 ' FraEdition7
         avipiece = 11 ' FraEdition10
-        artid = 12
+        artid = 4 ' FraEdition1, the spare parts of a part (FrmChoixGrille case 4: priority)
         evt = 14
         travaux = 16 ' FraEdition9
         evtFollowTask = 17
