@@ -19,6 +19,7 @@ Public Class BasePartages
         Valeur("insert into elements values (@p0, @p0, null, null, null, null, null, null, null, null, @p1, @p2, @p3, @p4, @p5, @p3, @p6, @p7, null, null)", "E1", "SEC-1", "Pompe 1", 1, "Pompe de relevage", 0, #5/1/2020#, "RC-7")
         Valeur("insert into elements values (@p0, @p1, @p0, null, null, null, null, null, null, null, null, @p2, @p3, null, @p4, @p5, null, null, null, null)", "E2", "E1", "Moteur pompe 1", 2, 0, 1)
         Valeur("insert into pieces_elem values (@p0, @p1, @p2, @p3)", "P-100", "E1", 2, "palier")
+        Valeur("insert into rechanges values (@p0, @p1, @p2, @p3)", "P-100", "P-200", 1, "joint carter")
         Valeur("insert into bs values (@p0, @p1, @p2, @p3, @p4, now(), now() + @p5::interval, null, @p6, @p7, @p8, @p7, null, @p7, @p7, null)", "E1", "BS-1", "EXT-9", "Remplacement roulement", "urgent", "7 days", 1, 0, "DUPONT")
         Valeur("insert into lignes_bs values (@p0, @p1, @p2, @p3, @p4, @p5, @p2, @p6, null, @p7, @p8, @p6, null)", "E1", "BS-1", 1, "P-100", 2, "cote moteur", 0, "M1", "A1")
         Valeur("insert into mvts_pieces values (@p0, @p1, now() - @p2::interval, @p3, @p4, @p5, @p6, null, null, @p7, @p8, @p9, null, @p10, @p11, null, null, null)", "P-100", "Sortie BS", "1 day", -1, 4, 12.5D, "E1", "M1", "A1", "ADS", "BS-1", 2)
@@ -143,13 +144,13 @@ Public Class PartagesTests
         End Try
     End Sub
 
-    ' S69: the parts grid's right-click menu shows the part's info sheet: its fields, stock, planned BS exit and movements.
+    ' S69: the parts grid's right-click menu shows the part's info sheet: its fields, stock, spare parts, planned BS exit and movements.
     <Fact>
     Public Sub FichePiece_ChampsStockSortiesPrevuesEtMouvements()
         Dim p As FrmPrincipale = Nothing
         Dim f = OuvrirPieces(p)
         Try
-            Dim titre = "", designation = "", stock = "", prevu = "", histo = ""
+            Dim titre = "", designation = "", stock = "", prevu = "", histo = "", rechange = ""
             ClicDroit(f.C1FGPieces)
             Ui.Answer(Sub(fi As FrmInformationPiece)
                           titre = fi.Text
@@ -157,6 +158,7 @@ Public Class PartagesTests
                           stock = fi.C1FGStocks(1, 1) & "/" & fi.C1FGStocks(1, 2) & "=" & fi.C1FGStocks(1, 0)
                           prevu = fi.C1FGPrevi(1, 4) & " " & fi.C1FGPrevi(1, 3) & " " & fi.C1FGPrevi(1, 1)
                           histo = fi.C1FGHisto(1, 4) & " " & fi.C1FGHisto(1, 1) & " " & fi.C1FGHisto.Cols.Count
+                          rechange = fi.C1FGRechanges(1, 0) & " " & fi.C1FGRechanges(1, 1)
                           fi.TlbPieces.Items(2).PerformClick()
                       End Sub, Sub() Menu(f, p.MnuPiecesF1))
             Assert.Equal(LireChaine(302) & " P-100", titre)
@@ -164,6 +166,7 @@ Public Class PartagesTests
             Assert.Equal("M1/A1=4", stock)
             Assert.Equal("BS-1 E1 2", prevu)
             Assert.Equal("BS-1 -1 8", histo)
+            Assert.Equal("P-200 Joint torique", rechange)
         Finally
             Fermer(p, f)
         End Try

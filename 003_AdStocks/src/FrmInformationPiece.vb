@@ -224,7 +224,7 @@ Partial Friend Class FrmInformationPiece
             If rs.Tables(0).Rows(0).Item(31) = 1 Then chkLots.Checked = True Else chkLots.Checked = False
             rs.Dispose()
             'charger le C1flexgrid des rechanges
-            OuvrirDataSet("select id_rech,des_piece,priorite,commentaire from rechanges,pieces where pieces.id_piece=rechanges.id_piece and rechanges.id_piece=" & FcStr(vgIdPiece_Info) & " order by id_rech", rs)
+            OuvrirDataSet("select id_rech,des_piece,priorite,commentaire from rechanges,pieces where pieces.id_piece=rechanges.id_rech and rechanges.id_piece=" & FcStr(vgIdPiece_Info) & " order by id_rech", rs)
             ' Column 2 (priorite) is typed "S", the others text.
             RemplirC1FG_DS(C1FGRechanges, rs, 1, 0, 4, New Short() {0, 1, 2, 3}, New Char() {"T"c, "T"c, "S"c, "T"c}, True)
             rs.Dispose()
