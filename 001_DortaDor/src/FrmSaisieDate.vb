@@ -15,8 +15,8 @@ Friend Class FrmSaisieDate
         DateTimePicker3.CustomFormat = FormatDesHeures
         DateTimePicker1.Cursor = System.Windows.Forms.Cursors.Hand : DateTimePicker2.Cursor = System.Windows.Forms.Cursors.Hand
         DateTimePicker3.Cursor = System.Windows.Forms.Cursors.Hand
-        DateTimePicker1.Format = DateTimePickerFormat.Long : DateTimePicker2.Format = DateTimePickerFormat.Long
-        DateTimePicker3.Format = DateTimePickerFormat.Time
+        DateTimePicker1.Format = DateTimePickerFormat.Custom : DateTimePicker2.Format = DateTimePickerFormat.Custom
+        DateTimePicker3.Format = DateTimePickerFormat.Custom
     End Sub
 
     Private Sub cmdVA_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdVA.Click
