@@ -103,6 +103,7 @@ Public Class ClRAdStocks
         frmTmp.Text = TitreComplementAvant + My.Resources.ResourceManager.GetString("str" + (iLangue * 5000 + iTitre).ToString) + TitreComplementApres
         frmTmp.lblTexte.Text = MessageComplementAvant + My.Resources.ResourceManager.GetString("str" + (iLangue * 5000 + iTexte).ToString) + MessageComplementApres
         frmTmp.ShowDialog()
+        frmTmp.Dispose()
         ' Returns the shared ValidDialogue flag as it stands after the form closes. This method
         ' does not reset it beforehand.
         Return ValidDialogue
@@ -117,6 +118,7 @@ Public Class ClRAdStocks
         frmTmp.Text = LireResChaine(2)
         frmTmp.TxtMessage.Text = LireResChaine(i) + strSuite
         frmTmp.ShowDialog()
+        frmTmp.Dispose()
 
     End Sub
 
@@ -128,6 +130,7 @@ Public Class ClRAdStocks
         frmTmp.Text = LireResChaine(3)
         frmTmp.TxtMessage.Text = strMessageErreur
         frmTmp.ShowDialog()
+        frmTmp.Dispose()
 
     End Sub
 
