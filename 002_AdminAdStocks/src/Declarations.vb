@@ -355,10 +355,10 @@ L1:
     Public Function FcNum(ByVal VarChamp As String) As String
 
         Try
-            ' CSng parses with the current culture and ToString writes the value back the same
+            ' CDbl parses with the current culture and ToString writes the value back the same
             ' way, so a decimal comma has to be turned into a dot: "12,5" gives 12.5. Empty or
-            ' non-numeric text throws and ends as "null". The value is held at single precision.
-            FcNum = CSng(VarChamp).ToString
+            ' non-numeric text throws and ends as "null". The value is held at double precision.
+            FcNum = CDbl(VarChamp).ToString
             FcNum = FcNum.Replace(",", ".")
             FcNum = FcNum.Replace("'", "''")
 
