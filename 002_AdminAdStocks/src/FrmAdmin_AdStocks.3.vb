@@ -40,9 +40,9 @@ Partial Friend Class FrmAdmin_AdStocks
             ComDialogOpen.Title = LireChaine(11)
             ComDialogOpen.Filter = LireChaine(15)
             ComDialogOpen.FilterIndex = 1
-            ComDialogOpen.ShowDialog()
-
-            TxtBdd0.Text = ComDialogOpen.FileName
+            If ComDialogOpen.ShowDialog() = DialogResult.OK Then
+                TxtBdd0.Text = ComDialogOpen.FileName
+            End If
         Catch
         End Try
     End Sub
@@ -78,9 +78,9 @@ erreur:
         ComDialogOpen.Title = LireChaine(87)
         ComDialogOpen.Filter = LireChaine(88)
         ComDialogOpen.FilterIndex = 1
-        ComDialogOpen.ShowDialog()
-
-        TxtModImp1.Text = ComDialogOpen.FileName
+        If ComDialogOpen.ShowDialog() = DialogResult.OK Then
+            TxtModImp1.Text = ComDialogOpen.FileName
+        End If
 
         Exit Sub
 erreur:
@@ -349,7 +349,7 @@ erreur:
                 End If
             Case 4 '=== suppprimer
                 Dialogue(160, 161)
-                If ReponseOui Then
+                If ReponseOui AndAlso LstvCB.FocusedItem IsNot Nothing Then
                     ' Uses the focused list item as the model identifier.
                     ExecuteSQL("delete from mod_cb where id_modcb=" & FcStr(LstvCB.FocusedItem.Text))
                     ' The list is reloaded after the delete. If it is now empty the fields are
@@ -369,10 +369,12 @@ erreur:
                 ' is closed.
                 MyFrm = New FrmCBAperCodeBarres
                 MyFrm.ShowDialog()
+                MyFrm.Dispose()
                 '=== papier
                 Dim MyFrm2 As FrmCBAperPap
                 MyFrm2 = New FrmCBAperPap
                 MyFrm2.ShowDialog()
+                MyFrm2.Dispose()
 
         End Select
     End Sub
