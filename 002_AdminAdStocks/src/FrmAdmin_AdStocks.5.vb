@@ -192,7 +192,7 @@ Partial Friend Class FrmAdmin_AdStocks
 	''' </summary>
 	Private Sub SupprimeUtilisateur()
 		If PasDePrenom = True Then
-			ExecuteSQL("delete from utilisateurs where nom=" & FcStr(LstvUtil.FocusedItem.Text))
+			ExecuteSQL("delete from utilisateurs where nom=" & FcStr(LstvUtil.FocusedItem.Text) & " and (prenom is null or prenom='')")
 		Else
 			ExecuteSQL("delete from utilisateurs where nom=" & FcStr(LstvUtil.FocusedItem.Text) & " and prenom=" & FcStr(LstvUtil.FocusedItem.SubItems(1).Text))
 		End If
@@ -247,15 +247,15 @@ Partial Friend Class FrmAdmin_AdStocks
 		Dim TbUtil As System.Data.DataSet
 
 		' First looks the account up by name and first name. If that returns nothing, it falls
-		' back to the name alone and sets PasDePrenom, which later picks the matching delete
-		' query.
+		' back to the name with an empty first name and sets PasDePrenom, which later picks the
+		' matching delete query.
 		OuvrirDataSet("select * from utilisateurs where nom=" & FcStr(LstvUtil.FocusedItem.Text) & " and prenom=" & FcStr(LstvUtil.FocusedItem.SubItems(1).Text), TbUtil)
 
 		PasDePrenom = False
 		If TbUtil.Tables(0).Rows.Count = 0 Then
 			PasDePrenom = True
 			TbUtil.Dispose()
-			OuvrirDataSet("select * from utilisateurs where nom=" & FcStr(LstvUtil.FocusedItem.Text), TbUtil)
+			OuvrirDataSet("select * from utilisateurs where nom=" & FcStr(LstvUtil.FocusedItem.Text) & " and (prenom is null or prenom='')", TbUtil)
 		End If
 
 		TxtUtil0.Text = TbUtil.Tables(0).Rows(0).Item(1)
