@@ -29,7 +29,7 @@ Partial Friend Class FrmAdmin_AdStocks
     ''' <summary>
     ''' Order matters: AdStocks.old is deleted, AdStocks.ini is renamed to it, then a new
     ''' AdStocks.ini is written. On Error Resume Next lets a missing AdStocks.old, as on a first
-    ''' run, pass, and every other failure is skipped silently as well.
+    ''' run, pass; a failure while writing the new file is reported to the user.
     ''' </summary>
     Private Sub MiseAjourFichierIni()
         On Error Resume Next
@@ -46,6 +46,7 @@ Partial Friend Class FrmAdmin_AdStocks
         'Renommer l'ancien fichier 
         Fichier = FichierIni.GetFile("AdStocks.ini")
         Fichier.Move("AdStocks.old")
+        On Error GoTo ErreurIni
         'Creer l'enregistrement dans le fichier
         Fichier = FichierIni.CreateTextFile("AdStocks.ini", 2, 0)
         With Fichier
@@ -65,6 +66,9 @@ Partial Friend Class FrmAdmin_AdStocks
             .Write("[IMPR]" & StrLineFeed)
             .Close()
         End With
+        Exit Sub
+ErreurIni:
+        Call MessageErreur(Err.Number, Err.Description)
     End Sub
 
     ''' <summary>
