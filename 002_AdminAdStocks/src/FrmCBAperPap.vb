@@ -20,7 +20,7 @@ Friend Class FrmCBAperPap
     Private Sub FrmCBAperPap_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
 
         ' The Handles clause on PictPapier_Paint already subscribes it, so each Paint runs it
-        ' twice after this line; compteur lets only the first run draw.
+        ' twice after this line; both runs draw the same shapes.
         AddHandler PictPapier.Paint, AddressOf PictPapier_Paint
 
         compteur = 0
@@ -112,8 +112,8 @@ Friend Class FrmCBAperPap
         Dim objGraphics As Graphics
         objGraphics = e.Graphics
 
-        If compteur = 0 Then 'on ne dessine le contour qu'au premier affichage
-            compteur = compteur + 1 'pour ne pas dessiner à la fin de chaque inutilement
+        If compteur = 0 Then 'le contour est redessiné à chaque affichage
+            Dim j As Short = NbLignEtiq 'copie locale du nombre de lignes
             ' Page units to pixels, e.g. 351 / 826.77 ≈ 0.4245 for A4 portrait, so a 60 mm label
             ' is about 100 pixels wide.
             facteurcorrecteurx = PictPapier.Width / LargeurPapier
@@ -121,15 +121,15 @@ Friend Class FrmCBAperPap
             WLEtiq = LargeurEtiquette * facteurcorrecteurx
             HLEtiq = HauteurEtiquette * facteurcorrecteury
             deltaybis = MargeHauteChoisie * facteurcorrecteury
-            ' Consumes NbLignEtiq, which ends at 0, so any later pass would draw no labels.
-            Do While NbLignEtiq
+            ' Counts down a local copy, so NbLignEtiq is kept for later passes.
+            Do While j
                 deltaxbis = MargeGaucheChoisie * facteurcorrecteurx
                 For i = 1 To NbColEtiq
                     objGraphics.DrawRectangle(Pens.Green, deltaxbis, deltaybis, WLEtiq, HLEtiq)
                     deltaxbis = deltaxbis + ((LargeurEtiquette + EspaceInterColonnes) * facteurcorrecteurx)
                 Next
                 deltaybis = deltaybis + ((HauteurEtiquette + EspaceInterLignes) * facteurcorrecteury)
-                NbLignEtiq = NbLignEtiq - 1
+                j = j - 1
             Loop
             ' End points use unscaled page lengths, longer than the box, so the margin guides run
             ' to its edge and are clipped.
