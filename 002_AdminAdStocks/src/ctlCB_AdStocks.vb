@@ -38,8 +38,6 @@
     Public WriteOnly Property ChaineACodifier() As String
         Set(ByVal Value As String)
             strTexteACoder = Value
-            ' Only setting the text clears the cached pattern, so changing Codification after a
-            ' Dessiner has no effect until the text is set again.
             bChaineCodifie = False
         End Set
     End Property
@@ -48,6 +46,7 @@
         Set(ByVal Value As Short)
             ' 0 selects Code 39; every other value selects Code 128B.
             iTypeCodification = Value
+            bChaineCodifie = False
         End Set
     End Property
 
@@ -118,7 +117,9 @@
     Public WriteOnly Property HauteurBarre() As Single
         Set(ByVal Value As Single)
             ' Value is in millimetres, 25.4 per inch; e.g. 15 mm at 96 dpi is about 56.7 pixels.
-            HteurBarrespixels = Value * Me.CreateGraphics().DpiX / 25.4
+            Using g As System.Drawing.Graphics = Me.CreateGraphics()
+                HteurBarrespixels = Value * g.DpiX / 25.4
+            End Using
         End Set
     End Property
 
@@ -126,13 +127,17 @@
         Set(ByVal Value As Single)
             ' Height is an integer, so HauteurObjet keeps the rounded value read back, e.g. 30 mm
             ' at 96 dpi is 113.39 and stores 113.
-            Me.Height = Value * Me.CreateGraphics().DpiY / 25.4
+            Using g As System.Drawing.Graphics = Me.CreateGraphics()
+                Me.Height = Value * g.DpiY / 25.4
+            End Using
             HauteurObjet = Me.Height
         End Set
     End Property
     Public WriteOnly Property LargeurEtiquette() As Single
         Set(ByVal Value As Single)
-            Me.Width = Value * Me.CreateGraphics().DpiX / 25.4
+            Using g As System.Drawing.Graphics = Me.CreateGraphics()
+                Me.Width = Value * g.DpiX / 25.4
+            End Using
             LargeurObjet = Me.Width
         End Set
     End Property
@@ -186,8 +191,8 @@
             bChaineCodifie = True
         End If
 
-        Pic_ObjCB.Top = Me.Top
-        Pic_ObjCB.Left = Me.Left
+        Pic_ObjCB.Top = 0
+        Pic_ObjCB.Left = 0
         Pic_ObjCB.Height = Me.Height
         Pic_ObjCB.Width = Me.Width
 
