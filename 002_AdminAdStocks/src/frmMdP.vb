@@ -10,7 +10,7 @@ Friend Class frmMdP
 
         iLangage = 0
 
-        If Command().ToString = "1" Then iLangage = 0
+        If Command().ToString = "1" Then iLangage = 1
 
         ImgCle.Image = My.Resources.ico1.ToBitmap
         CmdVA0.Image = My.Resources.ico2.ToBitmap
