@@ -153,9 +153,8 @@ Partial Friend Class FrmEnteteCde
                                     End If
                                     ' Only request rows not yet fully covered (qt_cde<qte) are
                                     ' updated, and each of them receives the whole vol_cde.
-                                    ' vgDateCreaCde is the date kept from the previous save, not
-                                    ' TxtCde1.
-                                    ExecuteSQL("update dempieces set qt_cde=qt_cde+" & FcNum(vol_cde) & ",numcde=" & FcStr(TxtCde0.Text) & ",dcde=" & FcDate(1, vgDateCreaCde) & " where id_piece=" & FcStr(Rs.Tables(0).Rows(o).Item(0)) & " and qt_cde<qte")
+                                    ' dcde takes the order date entered in TxtCde1.
+                                    ExecuteSQL("update dempieces set qt_cde=qt_cde+" & FcNum(vol_cde) & ",numcde=" & FcStr(TxtCde0.Text) & ",dcde=" & FcDate(1, TxtCde1.Text) & " where id_piece=" & FcStr(Rs.Tables(0).Rows(o).Item(0)) & " and qt_cde<qte")
                                     Notation.Dispose()
                                 End If
                                 If Not IsDBNull(Rs.Tables(0).Rows(o).Item(6)) Then
@@ -195,6 +194,8 @@ Partial Friend Class FrmEnteteCde
                                 End If
                             Next
                             Rs.Dispose()
+                            ExecuteSQL("update budgets_cdes set etat_bud=2 where etat_bud=1")
+                            RecalculBudgets(False) 'raz montants engagés
                         End If
                     End If
                 Else
