@@ -180,7 +180,7 @@ Friend Class FrmAnalysesCdes
                         Else
                             OuvrirDataSet("select des_grfp from grf_pieces where id_grfp=" & FcStr(FDat.Tables(0).Rows(j).Item(0)), FDat1)
                             ' With no description, only the group code is shown.
-                            If IsDBNull(FDat1.Tables(0).Rows(0).Item(0)) Then
+                            If FDat1.Tables(0).Rows.Count = 0 OrElse IsDBNull(FDat1.Tables(0).Rows(0).Item(0)) Then
                                 fou = AfficheStr(FDat.Tables(0).Rows(j).Item(0))
                             Else
                                 fou = AfficheStr(FDat.Tables(0).Rows(j).Item(0) & " : " & FDat1.Tables(0).Rows(0).Item(0))
@@ -285,6 +285,8 @@ Friend Class FrmAnalysesCdes
                     Else
                         If RdbFiltre5.Checked Then
                             vGraphique.TitreDuBas = RdbFiltre5.Text
+                        ElseIf RdbFiltre4.Checked Then
+                            vGraphique.TitreDuBas = RdbFiltre4.Text
                         Else
                             vGraphique.TitreDuBas = RdbFiltre3.Text
                         End If
