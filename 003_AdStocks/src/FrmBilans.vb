@@ -64,7 +64,8 @@ Friend Class FrmBilans
         TxtFiltre.Text = "*"
 
         ' Runs RdbBilans0_Click so the level box starts visible.
-        RdbBilans0.PerformClick()
+        RdbBilans0.Checked = True
+        RdbBilans0_Click(RdbBilans0, System.EventArgs.Empty)
 
 	End Sub
 	
