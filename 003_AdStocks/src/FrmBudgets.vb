@@ -510,9 +510,11 @@ Suite:
         Catch ex As Exception
             r = 1
         End Try
-        C1FGBud.ShowCell(r, 1)
+        If C1FGBud.Rows.Count > 1 Then
+            C1FGBud.ShowCell(r, 1)
 
-        AfficheBud()
+            AfficheBud()
+        End If
 
         CmdVA0.Visible = False
         CmdVA1.Visible = False
@@ -625,6 +627,7 @@ Suite:
         CmdGrFam0.Enabled = True
         CmdGrFam1.Enabled = True
         NumActionEnCours = -1
+        GroupeEdit = ""
     End Sub
 
     Private Sub TabCBudgets_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TabCBudgets.SelectedIndexChanged
