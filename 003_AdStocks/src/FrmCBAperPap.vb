@@ -55,11 +55,6 @@ Friend Class FrmCBAperPap
         ' de la page papier  et de l'etiquette "convertis en pixels sans oublier de calculer avec la règle de 3
         ' le ratio de reduction du papier réeel au papier à l'ecran
         ' A - calcule le ratio de réduction 'RatioPg'
-        If compteur <> 0 Then
-        Else
-            ' Drawing happens only on the first Paint after Prechargement resets compteur to 0;
-            ' later Paint events skip the block entirely.
-            compteur = compteur + 1
             ' dans le cas du portrait RatioLargeur correspond à PW2 dans le cas du landscape, c'est à dire PH1 hauteur physique du papier
             '
             If (Imprimante.PrinterSettings.DefaultPageSettings.Landscape) Then
@@ -79,7 +74,8 @@ Friend Class FrmCBAperPap
             HautEtq = HauteurEtiquette * RatioHauteur
             y = MargeHauteChoisie * RatioHauteur
 
-            While NbLignEtiq <> 0
+            Dim NbLignes = NbLignEtiq
+            While NbLignes <> 0
                 ' réduire la marge (cbx, cby)
                 x = MargeGaucheChoisie * RatioLargeur
                 i = 1
@@ -94,15 +90,13 @@ Friend Class FrmCBAperPap
                     i = i + 1
                 End While
                 y = y + (HauteurEtiquette + EspaceInterLignes) * RatioHauteur
-                ' NbLignEtiq is counted down to zero here, so once the grid is drawn it no longer
-                ' holds the number of label rows.
-                NbLignEtiq = NbLignEtiq - 1
+                ' A local copy is counted down here, so NbLignEtiq still holds the number of label rows.
+                NbLignes = NbLignes - 1
             End While
             ' on dessine
 
             g.DrawLine(System.Drawing.Pens.Red, MargeGaucheChoisie * RatioLargeur, 0, MargeGaucheChoisie * RatioLargeur, HauteurPapier)
             g.DrawLine(System.Drawing.Pens.Red, 0, MargeHauteChoisie * RatioHauteur, LargeurPapier, MargeHauteChoisie * RatioHauteur)
 
-        End If
     End Sub
 End Class
