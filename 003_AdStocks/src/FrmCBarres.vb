@@ -62,6 +62,7 @@ Friend Class FrmCBarres
         vgParamMagAdr = 0
         Dim ChoixAdrMag As New FrmChoixAdrMag
         ChoixAdrMag.ShowDialog()
+        ChoixAdrMag.Dispose()
         If Not RetourValide Then Exit Sub
 
         TxtMag0.Text = vgIdMagasin
@@ -436,10 +437,10 @@ Friend Class FrmCBarres
 
                     'ReferenceCB
                     If EditionLigne.TxtTaches27.Text <> C1FGPieces(C1FGPieces.Row, 1) Then
-                        C1FGPieces(C1FGPieces.Row, 1) = EditionLigne.TxtTaches27.Text
                         If CBExisteDeja(0, FcStr(C1FGPieces(C1FGPieces.Row, 0)), FcStr(EditionLigne.TxtTaches27.Text)) Then
                             Obj_Res_AdStocks.Message(854, "")
                         Else
+                            C1FGPieces(C1FGPieces.Row, 1) = EditionLigne.TxtTaches27.Text
                             Dim Ch_Mod_Sql As String
                             Ch_Mod_Sql = "update pieces set cbarres=" & FcStr(EditionLigne.TxtTaches27.Text) & " where id_piece=" & FcStr(C1FGPieces(C1FGPieces.Row, 0))
                             ExecuteSQL(Ch_Mod_Sql)
@@ -594,9 +595,9 @@ Friend Class FrmCBarres
 
         ' Column 4 set to 0 means portrait; any other value means landscape.
         If Modele.Tables(0).Rows(0).Item(4) = 0 Then
-            Imprimante.PrinterSettings.DefaultPageSettings.Landscape = False
+            Imprimante.DefaultPageSettings.Landscape = False
         Else
-            Imprimante.PrinterSettings.DefaultPageSettings.Landscape = True 'Orientation Paysage
+            Imprimante.DefaultPageSettings.Landscape = True 'Orientation Paysage
         End If
 
         ' The labels are configured and printed only when PreparePapier accepts the template.
@@ -668,6 +669,11 @@ Friend Class FrmCBarres
                 PositHoriz = MargeGaucheChoisie + (iColEtiq - 1) * (LargeurEtiquette + EspaceInterColonnes)
                 PositVerti = MargeHauteChoisie + (iLignEtiq - 1) * (HauteurEtiquette + EspaceInterLignes)
 
+            End If
+
+            If C1FGPieces.Rows.Count <= 1 Then
+                Modele.Dispose()
+                Exit Sub
             End If
 
             shNumLigneGrille = 1 'La première ligne de la grille
@@ -742,6 +748,7 @@ Friend Class FrmCBarres
                     rect.Y = rect.Y + PositVerti
                     ObjFontAd = TrouveFonte(e.Graphics, ctlCB.EtiquetteImpr.TexteHaut, Objfont, rect.Size)
                     e.Graphics.DrawString(ctlCB.EtiquetteImpr.TexteHaut, ObjFontAd, Brushes.Black, rect, MyStringFormat)
+                    ObjFontAd.Dispose()
                 End If
 
                 If ctlCB.EtiquetteImpr.DessinCB.Width <> 0 Then
@@ -757,6 +764,7 @@ Friend Class FrmCBarres
                     rect.Y = rect.Y + PositVerti
                     ObjFontAd = TrouveFonte(e.Graphics, ctlCB.EtiquetteImpr.TexteBas, Objfont, rect.Size)
                     e.Graphics.DrawString(ctlCB.EtiquetteImpr.TexteBas, ObjFontAd, Brushes.Black, rect, MyStringFormat)
+                    ObjFontAd.Dispose()
                 End If
 
                 iNBCopieImprimee = iNBCopieImprimee + 1
@@ -780,6 +788,9 @@ Friend Class FrmCBarres
         ' The next sheet starts at the top row. The column was already reset to 1 by the row loop.
         iLignEtiq = 1
         PositVerti = MargeHauteChoisie
+
+        Objfont.Dispose()
+        MyStringFormat.Dispose()
 
     End Sub
 
