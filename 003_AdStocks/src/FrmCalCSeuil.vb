@@ -253,8 +253,6 @@ Public Class FrmCalCSeuil
 				dsPiece.Dispose()
 				C1FGSeuil.AutoSizeCols()
 				Dim sClStyle As CellStyle
-				' This is the same style object that TlbPlan_ButtonClick renames and recolours.
-				' Changes made there apply to every range that uses it.
 				sClStyle = C1FGSeuil.Styles.Item(CellStyleEnum.FirstCustomStyle)
 				sClStyle.Name = "FixeStyle"
 				sClStyle.BackColor = System.Drawing.Color.Beige
@@ -293,11 +291,8 @@ Public Class FrmCalCSeuil
 		Dim dcQtDa As Decimal
 		Dim dcNewSeuil As Decimal
 		Dim shRowTab As Short
-		Dim sClStyle As CellStyle
-		' Modifies the shared FirstCustomStyle object on every toolbar click.
-		sClStyle = C1FGSeuil.Styles.Item(CellStyleEnum.FirstCustomStyle)
-		sClStyle.Name = "ErreurStyle"
-		sClStyle.ForeColor = System.Drawing.Color.Red
+		Dim boErreur As Boolean
+		Dim boErreurLigne As Boolean
 		
 		' Commits a pending cell edit so column 11 is read with its latest value.
 		C1FGSeuil.FinishEditing()
@@ -313,6 +308,7 @@ Public Class FrmCalCSeuil
 						' statement after the failing one.
 						On Error GoTo L7
 						For shRowTab = 1 To C1FGSeuil.Rows.Count - 1
+							boErreurLigne = False
 							If IsNumeric(C1FGSeuil.Item(shRowTab, 11)) Then
 								dcNewSeuil = C1FGSeuil.Item(shRowTab, 11)
 								If dcNewSeuil < 0 Then
@@ -328,7 +324,7 @@ Public Class FrmCalCSeuil
 										dcQtDa = 0
 									End If
 									ExecuteSQL("update pieces set seuil=" & FcNum(dcNewSeuil) & ",qt_da=" & FcNum(dcQtDa) & " where id_piece=" & FcStr(C1FGSeuil.Item(shRowTab, 0)))
-									C1FGSeuil.Item(shRowTab, 4) = AfficheNum(5, dcNewSeuil)
+									If Not boErreurLigne Then C1FGSeuil.Item(shRowTab, 4) = AfficheNum(5, dcNewSeuil)
 								End If
 							End If
 L1:
@@ -336,7 +332,7 @@ L1:
 						' Applies to every part in the table, not just the listed rows.
 						ExecuteSQL("update pieces set qt_da=0 where qt_da<0 ")
 						Cursor.Current = Cursors.Default
-						Obj_Res_AdStocks.Message(810, "")
+						If Not boErreur Then Obj_Res_AdStocks.Message(810, "")
 					End If
 					' Set whenever rows exist, even if the confirmation was declined.
 					vgBoolCalcEcrPiece = True
@@ -357,7 +353,6 @@ L1:
 								End If
 							End If
 						End If
-					Else
 						If Not TxtMag0.Text = "*" Then
 							ObjImpression.ParamLong = ObjImpression.ParamLong + " and "
 							If TxtMag1.Text = "*" Then
@@ -365,9 +360,9 @@ L1:
 							Else
 								ObjImpression.ParamLong = ObjImpression.ParamLong + "({stock.id_adr} = """ + TxtMag1.Text + """ AND {stock.id_mag} = """ + TxtMag0.Text + """)"
 							End If
-						Else
-							ObjImpression.ParamLong = ObjImpression.ParamLong + " and ({pieces.id_piece} = """ + TxtPiece.Text + """)"
 						End If
+					Else
+						ObjImpression.ParamLong = ObjImpression.ParamLong + " and ({pieces.id_piece} = """ + TxtPiece.Text + """)"
 					End If
 					' ParamCourt restricts the print to the part on the selected grid row.
 					ObjImpression.ParamCourt = ObjImpression.ParamLong & " and ({mvts_pieces.id_piece} = """ & C1FGSeuil.Item(C1FGSeuil.Row, 0) & """)"
@@ -382,9 +377,11 @@ L1:
 		End Select
 		Exit Sub
 L7:
+		boErreur = True
+		boErreurLigne = True
 		Beep()
 		rg = C1FGSeuil.GetCellRange(1, 11, C1FGSeuil.Rows.Count - 1, 11)
-		rg.Style = sClStyle
+		rg.StyleNew.ForeColor = System.Drawing.Color.Red
 		
 		Resume Next
 	End Sub
