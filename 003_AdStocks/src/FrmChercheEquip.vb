@@ -21,7 +21,7 @@ Friend Class FrmChercheEquip
                     TxtFam1.Text = "*"
                 Else
                     TxtFam0.Text = ""
-                    TxtFam1.Text = ""
+                    TxtFam1.Text = "*"
                 End If
             End If
         End If
