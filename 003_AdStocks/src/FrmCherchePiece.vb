@@ -135,7 +135,7 @@ Friend Class FrmCherchePiece
 		If TxtFam0.Text <> "*" Then
 			' "*" means no filter. An empty TxtFam0 (the third choice in CmdFam) selects parts
 			' with no group.
-			If TxtFam1.Text <> "*" Then
+			If TxtFam1.Text <> "*" AndAlso TxtFam0.Text <> "" Then
 				Filtre = "where id_grfp=" & FcStr(TxtFam0.Text) & " and id_fp=" & FcStr(TxtFam1.Text)
 			Else
 				If TxtFam0.Text <> "" Then
