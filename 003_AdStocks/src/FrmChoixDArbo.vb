@@ -114,7 +114,7 @@ Friend Class FrmChoixDArbo
                     prnd.ImageIndex = 0
                     prnd.SelectedImageIndex = 0
                     For Ind = 0 To Ds.Tables(0).Rows.Count - 1
-                        Nodz = TRVDArbo.Nodes.Find("K1 * ", True)(0).Nodes.Add("K2K1 * " & Ds.Tables(0).Rows(Ind).Item(0), Ds.Tables(0).Rows(Ind).Item(0) & " - " & Ds.Tables(0).Rows(Ind).Item(1), 2, 2)
+                        Nodz = TRVDArbo.Nodes.Find("K1 * ", True)(0).Nodes.Add("K1 * " & Ds.Tables(0).Rows(Ind).Item(0), Ds.Tables(0).Rows(Ind).Item(0) & " - " & Ds.Tables(0).Rows(Ind).Item(1), 2, 2)
                     Next
                 Else
                     prnd.ImageIndex = 1
