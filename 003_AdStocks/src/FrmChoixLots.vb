@@ -31,6 +31,7 @@ Friend Class FrmChoixLots
         'remplir C1FlexGrid
         C1FGLots.AllowEditing = True
         C1FGLots.ExtendLastCol = False
+        AddHandler C1FGLots.Click, AddressOf C1FGLots_Click
 
         RemplirC1FGLots()
 
@@ -77,7 +78,7 @@ Friend Class FrmChoixLots
 
         For Ind As Short = 1 To C1FGLots.Rows.Count - 1
             If IsNumeric(C1FGLots(Ind, 0)) Then
-                SommeQte = SommeQte + CType(C1FGLots(Ind, 0), Single)
+                SommeQte = SommeQte + CType(C1FGLots(Ind, 0), Decimal)
             Else
                 ' Empty or non-numeric cells are reset to zero, so they add nothing to the total.
                 C1FGLots(Ind, 0) = "0" 'Réinit champs
