@@ -707,6 +707,9 @@ Partial Friend Class FrmContenuCde
         Catch Err As Exception
 
             Obj_Res_AdStocks.Message(348, Err.ToString)
+        Finally
+            If objMessage IsNot Nothing Then objMessage.Dispose()
+            If objSMTPMail IsNot Nothing Then objSMTPMail.Dispose()
         End Try
 
     End Sub
@@ -776,6 +779,7 @@ Partial Friend Class FrmContenuCde
                 vgIdTiers_Info = vgIdTiers
                 Dim instance As New frmInformationTiers
                 instance.ShowDialog()
+                instance.Dispose()
             Case 2
                 If C1FGLignes.Rows.Count = 1 Then
                     ExecuteSQL("update commandes set mt_cde=0 where n_cde=" _
@@ -965,6 +969,7 @@ Partial Friend Class FrmContenuCde
 		
 		frmcrea = New FrmCreaPieces
 		frmcrea.ShowDialog()
+		frmcrea.Dispose()
         RemplirC1FGPGene()
 		
 	End Sub
