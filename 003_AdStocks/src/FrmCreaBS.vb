@@ -43,7 +43,7 @@ Friend Class FrmCreaBS
         'recupere l'id de l'element
         'execute la requete
         OuvrirDataSet("select utilisable from elements where id_elem=" & FcStr(vgIdElem), rsElem)
-        If rsElem.Tables(0).Rows(0).Item(0) = 0 Then
+        If rsElem.Tables(0).Rows.Count > 0 AndAlso Not IsDBNull(rsElem.Tables(0).Rows(0).Item(0)) AndAlso rsElem.Tables(0).Rows(0).Item(0) = 0 Then
             Obj_Res_AdStocks.Message(402, "") 'elément inutilisable
             rsElem.Dispose()
         Else
