@@ -61,8 +61,7 @@ L0:
 		End If
 		
 		
-		' Set before building the count. A bad date goes to ErrInput before this line and leaves
-		' RetourValide unchanged.
+		' Set before building the count. The error paths below set it back to False.
 		RetourValide = True
 		' inventaire magasin ou global******************
 		If RdbType0.Checked = True Then
@@ -250,6 +249,7 @@ L0:
                         vgTypeInvent = 4
 						ii = 1
 						vgTransaction = vgConnexion.BeginTransaction
+						On Error GoTo ErrTrans
 						
 						' Only items with a default warehouse are included in this count.
 						OuvrirDataSet("select id_piece,qte_stock,defmag,defadr from pieces" & " where defmag is not null and gest_stock<>0", rs1)
@@ -286,12 +286,14 @@ ErrTrans:
         ' Rolls back only the transaction currently open. Work already committed by an earlier
         ' step is kept.
         vgTransaction.Rollback()
+        RetourValide = False
 		Obj_Res_AdStocks.Message(11, "")
 		
 		Exit Sub
 ErrInput: 
 		' Invalid input shows the same message as a failed write but touches no transaction, and
 		' the dialog stays open.
+		RetourValide = False
 		Obj_Res_AdStocks.Message(11, "")
 	End Sub
 	
