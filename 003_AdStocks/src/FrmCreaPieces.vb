@@ -37,15 +37,16 @@ Friend Class FrmCreaPieces
 	
 	Private Sub CmdImage_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles CmdImage.Click
 		
-		ComDImageOpen.FileName = TxtPieces5.Text
+		ComDImageOpen.FileName = TxtPieces15.Text
 		ComDImageOpen.Title = LireChaine(58)
 		ComDImageOpen.Filter = LireChaine(59)
 		ComDImageOpen.FilterIndex = 1
         ' If the dialog raises, the path is left unchanged. The current directory is always reset
         ' to RepertoireApplication afterwards, since the file dialog can change it.
         On Error GoTo L0
-        ComDImageOpen.ShowDialog()
-        TxtPieces15.Text = ComDImageOpen.FileName
+        If ComDImageOpen.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
+            TxtPieces15.Text = ComDImageOpen.FileName
+        End If
 L0: 
 		System.IO.Directory.SetCurrentDirectory(RepertoireApplication)
 		
