@@ -19,6 +19,7 @@ Friend Class FrmDArboElem
 			TxtDElem2.Text = ""
 		End If
 		EcrFam.Close()
+		EcrFam.Dispose()
 		NumDElem = 6
 	End Sub
 	
@@ -287,6 +288,7 @@ Friend Class FrmDArboElem
 					TRVDArbo.Nodes.Remove(NodeEnCours)
 					On Error Resume Next
 					If TRVDArbo.GetNodeCount(True) > 0 Then
+						NodeEnCours = TRVDArbo.Nodes(0)
 						TRVDArbo.SelectedNode = NodeEnCours
 						NodeEnCours.EnsureVisible()
 						AfficheApresSelection(NodeEnCours)
