@@ -157,8 +157,9 @@ Partial Friend Class FrmDElem
 				If NumActionEnCours = 0 Then
 					' The budget row is inserted only if VerifCpt returns True. VerifCpt first
 					' makes sure the account exists in cptes_imp. When it returns False, nothing
-					' is inserted and no message is shown.
-					If VerifCpt = True Then ExecuteSQL("insert into budgets_cdes values(" & FcStr(TxtDElem37.Text) & "," & FcDate(1, TxtDElem38.Text) & "," & FcDate(1, TxtDElem39.Text) & ",1,0,0,null,0,0)")
+					' is inserted and message 26 is shown.
+					If VerifCpt = False Then GoTo L1
+					ExecuteSQL("insert into budgets_cdes values(" & FcStr(TxtDElem37.Text) & "," & FcDate(1, TxtDElem38.Text) & "," & FcDate(1, TxtDElem39.Text) & ",1,0,0,null,0,0)")
 				Else
 					' A budget row is identified by its account together with its date range.
 					' vDateInf and vDateSup must therefore still hold the dates of the row being
