@@ -280,7 +280,7 @@ Partial Friend Class FrmDElem
                 End If
             Loop
 
-            Call AfficheDonnee()
+            If TrouvLigne Then Call AfficheDonnee()
 
         Catch ex As System.Exception
             ' Any error while locating or displaying a row is reported as a message and swallowed,
