@@ -123,8 +123,8 @@ Partial Friend Class FrmDElem
                                 Case 7, 21
                                     ExecuteSQL("delete from tiers where id_tiers=" & FcStr(TxtDElem7.Text))
                                 Case 9
-                                    ExecuteSQL("delete from u_stocks where id_unit=" & FcStr(TxtDElem11.Text))
                                     ExecuteSQL("update catalogues set id_unite=null where id_unite=" & FcStr(TxtDElem11.Text))
+                                    ExecuteSQL("delete from u_stocks where id_unit=" & FcStr(TxtDElem11.Text))
                                 Case 20
                                     ExecuteSQL("update magasins set id_zmag=null where id_zmag=" & FcStr(TxtDElem23.Text))
                                     ExecuteSQL("delete from zmag where id_zmag=" & FcStr(TxtDElem23.Text))
