@@ -160,6 +160,7 @@ Friend Class FrmDemandesPieces
                 System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.WaitCursor
                 Dim FrmEv As New FrmChoixGrille
                 FrmEv.ShowDialog()
+                FrmEv.Dispose()
                 System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.Default
                 If RetourValide Then AfficheDemandes()
 
