@@ -386,7 +386,7 @@ LbErr2:
 
         With Button
             ' Avant toutes choses
-            If C1FGDesti.Row > 1 Then
+            If C1FGDesti.Row > 0 Then
                 ' Actions work on TxtChEquip0, so the details are re-read first when they no
                 ' longer match the selected row.
                 If TxtChEquip0.Text <> C1FGDesti.Item(C1FGDesti.Row, 0) Then
@@ -534,7 +534,7 @@ LbErr2:
         ' NivOrig is the target's level. TabPn(1..NivOrig) receives the target's path, which
         ' becomes the prefix of every moved path.
         NivOrig = rstMesElem.Tables(0).Rows(0).Item(0)
-        For i = 1 To NivOrig
+        For i = 1 To Math.Min(NivOrig, CShort(6))
             TabPn(i) = rstMesElem.Tables(0).Rows(0).Item(i)
         Next i
         rstMesElem.Dispose()
@@ -894,6 +894,7 @@ LbErr2:
             ExecuteSQL("update dempieces set element=" & strIdElem & " where element=" & strAncNom)
             ExecuteSQL("update mvts_pieces set element=" & strIdElem & " where element=" & strAncNom)
             vgTransaction.Commit()
+            On Error GoTo LbErrQ
             ' The optional push of the section to all descendants runs after the commit,
             ' separately from the rename.
             If cboChEquip.SelectedIndex > 0 Then
@@ -976,6 +977,8 @@ LbErr2:
                     For k = 2 To 14 Step 2
                         TlbMenuElements.Items(k).Enabled = True
                     Next k
+                    FraElements1.Enabled = True
+                    FraElements2.Enabled = True
                     TlbFonctions0.Enabled = True
                     TlbFonctions1.Enabled = True
                     C1FGDesti.Row = 1
