@@ -96,9 +96,11 @@ Friend Class FrmEditionAdrBS
                             Else
                                 Objrs.Dispose()
                                 Obj_Res_AdStocks.Message(238, "")
+                                Exit Sub
                             End If
                         Else
                             Obj_Res_AdStocks.Message(238, "")
+                            Exit Sub
                         End If
                     Else
                         If RetourStockAdrBS(QteEcart * CDec(-1), TxtMag0.Text, TxtMag1.Text) Then
@@ -122,6 +124,8 @@ Friend Class FrmEditionAdrBS
                                 ModifEtatBS(vgIdElem)
                             End If
                             Objrs.Dispose()
+                        Else
+                            GoTo TraiteErreur
                         End If
                     End If
                 End If
