@@ -163,7 +163,12 @@ Partial Friend Class FrmEditionLigne
                     Exit Sub
                 Else
                     ' CShort rounds half to even, so 2.5 becomes 2 and 3.5 becomes 4. A value
-                    ' outside -32768..32767 raises OverflowException here.
+                    ' that rounds outside -32768..32767 is refused with message 26.
+                    Dim q As Decimal = Math.Round(CDec(TxtTaches29.Text))
+                    If q > Short.MaxValue Or q < Short.MinValue Then
+                        Obj_Res_AdStocks.Message(26)
+                        Exit Sub
+                    End If
                     TxtTaches29.Text = CInt(CShort(TxtTaches29.Text))
                 End If
 				
@@ -286,6 +291,7 @@ Partial Friend Class FrmEditionLigne
 			TxtMag0.Text = vgIdMagasin
 			TxtMag1.Text = vgIdAdresse
 		End If
+		FormChoixAdrMag.Dispose()
 	End Sub
 	Private Sub CmdMag1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CmdMag1.Click
 		vgParamMagAdr = 1
@@ -295,6 +301,7 @@ Partial Friend Class FrmEditionLigne
 			TxtMag2.Text = vgIdMagasin
 			TxtMag3.Text = vgIdAdresse
 		End If
+		FormChoixAdrMag.Dispose()
 	End Sub
 	Private Sub CmdMag2_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CmdMag2.Click
 		vgParamMagAdr = 1
@@ -304,6 +311,7 @@ Partial Friend Class FrmEditionLigne
 			TxtMag4.Text = vgIdMagasin
 			TxtMag5.Text = vgIdAdresse
 		End If
+		FormChoixAdrMag.Dispose()
 	End Sub
 	Private Sub CmdMag3_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdMag3.Click
 		vgParamMagAdr = 1
@@ -313,6 +321,7 @@ Partial Friend Class FrmEditionLigne
 			txtLot5.Text = vgIdMagasin
 			txtLot6.Text = vgIdAdresse
 		End If
+		FormChoixAdrMag.Dispose()
 	End Sub
 	Private Sub CboFK2_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CboFK2.SelectedIndexChanged
 		' Index 1 opens the editor for currencies. The list is then refilled and reset to index 0,
