@@ -102,8 +102,7 @@ Partial Class FrmEnteteCde
 			OuvrirDataSet("select n_cde,dcde from commandes order by dcde desc,n_cde desc", TabTmp)
 			i = 0
 			' Orders are scanned newest first, and the scan stops at the first candidate number
-			' that no order uses yet. If none is found, or an error occurs before any candidate is
-			' built, the result is "".
+			' that no order uses yet. If none is found, or an error occurs, the result is "".
 			While (i < TabTmp.Tables(0).Rows.Count) And (Not bTrouvePasDeuxiemeIncr)
 				bTrouveFinLigne = True
 				iLongueur = Len(TabTmp.Tables(0).Rows(i).Item(0))
@@ -137,6 +136,7 @@ Partial Class FrmEnteteCde
 				i = i + 1
 			End While
 		Catch
+			CalculNumCde = ""
 		End Try
 		TabTmp.Dispose()
 	End Function
