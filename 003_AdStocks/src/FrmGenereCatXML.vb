@@ -156,9 +156,11 @@ erLocal:
     End Function
 
     Private Sub EnvoiXMLSMTP(ByVal strSujet As String)
+        Dim SmtpMail As System.Net.Mail.SmtpClient = Nothing
+        Dim MailMsg As System.Net.Mail.MailMessage = Nothing
         Try
-            Dim SmtpMail As New System.Net.Mail.SmtpClient
-            Dim MailMsg As New System.Net.Mail.MailMessage
+            SmtpMail = New System.Net.Mail.SmtpClient
+            MailMsg = New System.Net.Mail.MailMessage
 
             SmtpMail.Host = ObjImpression.StructMessagerie.Serveur
             SmtpMail.Port = ObjImpression.StructMessagerie.NumPortSMTP
@@ -180,7 +182,7 @@ erLocal:
             Dim ajout As New System.Net.Mail.Attachment(Txtchemin.Text)
             MailMsg.Attachments.Add(ajout)
 
-            MailMsg.To.Add(Txtmail.Text)
+            MailMsg.To.Add(Txtmail.Text.Replace(";", ","))
             If vgEmailUtil <> "" Then
                 MailMsg.From = New Net.Mail.MailAddress(vgEmailUtil)
             End If
@@ -195,6 +197,9 @@ erLocal:
 
         Catch ex As Exception
             Obj_Res_AdStocks.Message(348, ex.ToString)
+        Finally
+            If MailMsg IsNot Nothing Then MailMsg.Dispose()
+            If SmtpMail IsNot Nothing Then SmtpMail.Dispose()
         End Try
     End Sub
 
