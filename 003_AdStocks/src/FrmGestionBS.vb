@@ -587,8 +587,9 @@ Friend Class FrmGestionBS
                                             SortirPieceMagAdr(vgIdPiece, dcQAjout, vgNLBS, "", "", "", Today, vgIdElem, VgDemandeur)
                                             ExecuteSQL("update lignes_bs set etat=1,qs_bs=qs_bs+" & FcNum(dcQAjout) & ",ddate=" & FcDate(1, Today) & ",cout=cout+" & FcNum(dcQAjout * dsMag.Tables(0).Rows(0).Item(0)) & " where num_bs= " & FcStr(vgNumBS) & " and id_elem=" & FcStr(vgIdElem) & " and nl_bs=" & vgNLBS)
                                             vgTransaction.Commit()
-                                        Catch
+                                        Catch ex As Exception
                                             vgTransaction.Rollback()
+                                            MsgBox(ex.Message)
                                         End Try
                                         dsMag.Dispose()
                                     Else 'Retours
@@ -789,7 +790,7 @@ Friend Class FrmGestionBS
 
                     Else
                         If vgActionBS = 1 Then
-                            FrmBS.Close()
+                            FrmD.Close()
                         End If
                     End If
                 End If
@@ -972,7 +973,7 @@ Friend Class FrmGestionBS
                         End If
                     End If
 
-                    If strReq2 Then ObjImpression.ParamLong = ObjImpression.ParamLong & ")"
+                    If strReq2 Then ObjImpression.ParamLong = ObjImpression.ParamLong & ")" Else ObjImpression.ParamLong = "True"
 
                     ' The report filter repeats the screen filters in report formula syntax. It
                     ' must be changed together with AfficheListeBS to print the same slips.
@@ -1073,11 +1074,12 @@ Friend Class FrmGestionBS
                         vgTransaction = vgConnexion.BeginTransaction
                         Try
                             SortirPieceMagAdr(dsTemp.Tables(0).Rows(i).Item(3), dcQte, dsTemp.Tables(0).Rows(i).Item(2), dsTemp.Tables(0).Rows(i).Item(9), dsTemp.Tables(0).Rows(i).Item(10), strTemp2, Today, strIdElem, strIntervenant) 'Insert dans mvtstock
-                            bLigneOK = True
                             ExecuteSQL("update lignes_bs set qs_bs=qs_bs+" & FcNum(dcQte) & ",etat=1,ddate=" & FcDate(1, Today) & ",cout=cout+" & FcNum(dcQte * ds.Tables(0).Rows(0).Item(0)) & " where num_bs= " & FcStr(strNumBS) & " and id_elem=" & FcStr(strIdElem) & " and nl_bs=" & dsTemp.Tables(0).Rows(i).Item(2))
                             vgTransaction.Commit()
+                            bLigneOK = True
                         Catch
                             vgTransaction.Rollback()
+                            bTous = False
                         End Try
 
                     Else
@@ -1099,11 +1101,12 @@ Friend Class FrmGestionBS
                         vgTransaction = vgConnexion.BeginTransaction
                         Try
                             SortirPieceMagAdr(dsTemp.Tables(0).Rows(i).Item(3), dcQte, dsTemp.Tables(0).Rows(i).Item(2), "", "", strTemp2, Today, strIdElem, strIntervenant) 'Insert dans mvtstock
-                            bLigneOK = True
                             ExecuteSQL("update lignes_bs set qs_bs=qs_bs+" & FcNum(dcQte) & ",etat=1,ddate=" & FcDate(1, Today) & ",cout=cout+" & FcNum(dcQte * ds.Tables(0).Rows(0).Item(2)) & " where num_bs= " & FcStr(strNumBS) & " and id_elem=" & FcStr(strIdElem) & " and nl_bs=" & dsTemp.Tables(0).Rows(i).Item(2))
                             vgTransaction.Commit()
+                            bLigneOK = True
                         Catch
                             vgTransaction.Rollback()
+                            bTous = False
                         End Try
                     Else
                         If Not IsDBNull(ds.Tables(0).Rows(0).Item(0)) Then 'Si magasin par défaut n'est pas null
@@ -1125,11 +1128,12 @@ Friend Class FrmGestionBS
                                 vgTransaction = vgConnexion.BeginTransaction
                                 Try
                                     SortirPieceMagAdr(dsTemp.Tables(0).Rows(i).Item(3), dcQte, dsTemp.Tables(0).Rows(i).Item(2), strTemp, strTemp2, strTemp3, Today, strIdElem, strIntervenant) 'Insert dans mvtstock
-                                    bLigneOK = True
                                     ExecuteSQL("update lignes_bs set qs_bs=qs_bs+" & FcNum(dcQte) & ",etat=1,ddate=" & FcDate(1, Today) & ",cout=cout+" & FcNum(dcQte * dcprixmoyen) & " where num_bs=" & FcStr(strNumBS) & " and id_elem=" & FcStr(strIdElem) & " and nl_bs=" & dsTemp.Tables(0).Rows(i).Item(2))
                                     vgTransaction.Commit()
+                                    bLigneOK = True
                                 Catch
                                     vgTransaction.Rollback()
+                                    bTous = False
                                 End Try
                             Else
                                 bTous = False
@@ -1160,11 +1164,12 @@ Friend Class FrmGestionBS
                                 vgTransaction = vgConnexion.BeginTransaction
                                 Try
                                     SortirPieceMagAdr(dsTemp.Tables(0).Rows(i).Item(3), dcQte, dsTemp.Tables(0).Rows(i).Item(2), strTemp, strTemp2, strTemp3, Today, strIdElem, strIntervenant) 'Insert dans mvtstock
-                                    bLigneOK = True
                                     ExecuteSQL("update lignes_bs set qs_bs=qs_bs+" & FcNum(dcQte) & ",etat=1,ddate=" & FcDate(1, Today) & ",cout=cout+" & FcNum(dcQte * dcprixmoyen) & " where num_bs=" & FcStr(strNumBS) & " and id_elem=" & FcStr(strIdElem) & " and nl_bs=" & dsTemp.Tables(0).Rows(i).Item(2))
                                     vgTransaction.Commit()
+                                    bLigneOK = True
                                 Catch
                                     vgTransaction.Rollback()
+                                    bTous = False
                                 End Try
 
                             Else
