@@ -32,6 +32,7 @@ Friend Class FrmHisto
             End If
         End If
         vFrmFam.Close()
+        vFrmFam.Dispose()
         If RetourValide Then AfficheMvts()
     End Sub
 
