@@ -69,6 +69,8 @@ Friend Class FrmISCB_AdStocks
                                 With rsComm.Tables(0).Rows(0)
                                     vaId = FcStr(.Item(0))
                                 End With
+                            Else
+                                vaId = "null"
                             End If
                             rsComm.Dispose()
                         End If
@@ -92,13 +94,14 @@ Friend Class FrmISCB_AdStocks
             vgTransaction.Commit()
         Catch
             vgTransaction.Rollback()
+            vaFichierEntree.Close()
             Obj_Res_AdStocks.Message(849S)
             Obj_Res_AdStocks.Message(850S, var(0))
             Exit Sub
         End Try
         vaFichierEntree.Close()
         vaFichierEntree = ff.GetFile(TxtFichier.Text)
-        vaRepertoire = "AdStocks_CB_" & Format(Now, "dd_MM_yyyy_hhmmss") & ".sav"
+        vaRepertoire = "AdStocks_CB_" & Format(Now, "dd_MM_yyyy_HHmmss") & ".sav"
         vaFichierEntree.Copy(vaRepertoire)
         vaFichierEntree.Delete()
         Obj_Res_AdStocks.Message(847S, vaRepertoire)
