@@ -71,8 +71,8 @@ Friend Class FrmInformationEquip
         StrIdElem = FcStr(vgIdElem_Info)
         Req = "select * from elements where id_elem=" & StrIdElem
         Call OuvrirDataSet(Req, RsTemp)
-        ' When no element row matches, none of the steps below run, and the fields and grids keep
-        ' what they showed before.
+        ' When no element row matches, none of the steps below run, and the fields, list and grids
+        ' are cleared instead.
         If RsTemp.Tables(0).Rows.Count > 0 Then
             TxtChEquip0.Text = RsTemp.Tables(0).Rows(0).Item(0)
             TxtChEquip1.Text = AfficheStr(RsTemp.Tables(0).Rows(0).Item(11))
@@ -87,10 +87,15 @@ Friend Class FrmInformationEquip
             If Not IsDBNull(RsTemp.Tables(0).Rows(0).Item(9)) Then
                 TxtChEquip15.Text = RsTemp.Tables(0).Rows(0).Item(9)
                 TxtChEquip14.Text = RsTemp.Tables(0).Rows(0).Item(8)
+            Else
+                TxtChEquip15.Text = ""
+                TxtChEquip14.Text = ""
             End If
 
             If Not IsDBNull(RsTemp.Tables(0).Rows(0).Item(7)) Then
                 TxtChEquip18.Text = RsTemp.Tables(0).Rows(0).Item(7)
+            Else
+                TxtChEquip18.Text = ""
             End If
             RsTemp.Dispose()
 
@@ -127,6 +132,22 @@ Friend Class FrmInformationEquip
 
             Call OuvrirDataSet("select num_bs,dcrea_bs,objet from bs where id_elem=" & StrIdElem & " order by num_bs", RsTemp)
             Call RemplirC1FG_DS(C1FGBS, RsTemp, 1, 0, 3, New Short() {0, 1, 2}, New Char() {"T"c, "D"c, "T"c}, True)
+        Else
+            TxtChEquip0.Text = ""
+            TxtChEquip1.Text = ""
+            TxtChEquip2.Text = ""
+            TxtChEquip3.Text = ""
+            TxtChEquip6.Text = ""
+            TxtChEquip8.Text = ""
+            TxtChEquip12.Text = ""
+            TxtChEquip13.Text = ""
+            TxtChEquip14.Text = ""
+            TxtChEquip15.Text = ""
+            TxtChEquip18.Text = ""
+            LstvFichiers.Items.Clear()
+            C1FGPieces.Rows.Count = 1
+            C1FGDS.Rows.Count = 1
+            C1FGBS.Rows.Count = 1
         End If
 
         ' RsTemp is reused for each query and disposed before the next one. This releases the last
