@@ -166,7 +166,7 @@ Partial Friend Class FrmInformationPiece
         Text = LireChaine(302) & " " & vgIdPiece_Info 'caption de la forme
         'lecture principale
         OuvrirDataSet("select * from pieces where id_piece=" & FcStr(vgIdPiece_Info), rs)
-        ' Any exception, such as no row for this id, stops the filling silently. Grids not reached
+        ' Any exception, such as no row for this id, stops the filling and is reported. Grids not reached
         ' yet keep what they showed before.
         Try
             TxtPieces0.Text = CStr(rs.Tables(0).Rows(0).Item(0)) 'id piece
@@ -321,6 +321,7 @@ Partial Friend Class FrmInformationPiece
                 .AutoSizeCols()
             End With
         Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation, Text)
         End Try
         rs.Dispose()
     End Sub
