@@ -248,6 +248,7 @@ Partial Friend Class FrmIntervenants
                 ' Withdrawals still filed under the old id are moved to the new one in the same
                 ' transaction, so renaming a person keeps their history linked.
                 ExecuteSQL("update pieces_sorties set id_interv=" + FcStr(TxtInterv0.Text) + " where id_interv=" + FcStr(ValCle))
+                ExecuteSQL("update mvts_pieces set id_interv=" + FcStr(TxtInterv0.Text) + " where id_interv=" + FcStr(ValCle))
             End If
             vgTransaction.Commit()
         Catch
