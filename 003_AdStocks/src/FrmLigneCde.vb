@@ -437,7 +437,7 @@ ErreurS:
 					Exit Sub
 				End Try
 
-                If lIdCptImp <> "null" And vgEtatCde >= 1 Then
+                If (lIdCptImp <> "null" Or (vgActionLigneCde = 1 And Len(CboBudget0.Tag) > 25)) And vgEtatCde >= 1 Then
                     ' These budget updates run after the commit, outside the transaction. Only
                     ' budgets still at etat_bud=1 move to 2, and only when vgEtatCde is at least
                     ' 1.
@@ -508,7 +508,7 @@ ErreurS:
 					
 					Exit Sub
 				End Try
-				If lIdCptImp <> "null" And vgEtatCde >= 1 Then
+				If (lIdCptImp <> "null" Or (vgActionLigneCde = 1 And Len(CboBudget1.Tag) > 25)) And vgEtatCde >= 1 Then
 					ExecuteSQL("update budgets_cdes set etat_bud=2 where id_cptimp=" & lIdCptImp & " and date_inf=" & lDateInf & " and date_sup=" & lDateSup & " and etat_bud=1")
 					'Recalcul de l'ancien budget
 					If vgActionLigneCde = 1 Then
@@ -560,7 +560,7 @@ ErreurS:
         End If
     End Sub
 
-    Private Sub CboBudget1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CboBudget1.Click
+    Private Sub CboBudget1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CboBudget1.SelectedIndexChanged
         If CboBudget1.SelectedIndex = 1 Then
             NumDElem = 25
             Dim frmElem As New FrmDElem
