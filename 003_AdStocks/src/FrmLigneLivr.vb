@@ -168,8 +168,8 @@ Friend Class FrmLigneLivr
 				OuvrirDataSet("select gest_stock,qte_stock,qt_cde,seuil,prix,aveclot from pieces where id_piece=" & FcStr(vgIdPiece), rs)
 				
 				' If stock is negative, only the part above zero reaches a location. Stock -5 and
-				' 12 received gives 7. At zero or below, the else branch at 1310 logs the movement
-				' with no location.
+				' 12 received gives 7. At zero or below, except for a slip issue, the else branch at
+				' 1310 logs the movement with no location.
 				If rs.Tables(0).Rows(0).Item(1) < 0 Then
 					dcqtls = dcvalu + rs.Tables(0).Rows(0).Item(1)
 				Else
@@ -210,7 +210,7 @@ Friend Class FrmLigneLivr
 				' together. On failure the form stays open and RetourValide is left unchanged.
 				vgTransaction = vgConnexion.BeginTransaction
 				Try 
-					If dcqtls > 0 Then
+					If dcqtls > 0 Or RdbPiece2.Checked Then
 						If Not RdbPiece2.Checked Then
 							If BooMvtMCN Then
 								OuvrirDataSet("select qte_stockee from stock where id_piece=" & FcStr(vgIdPiece) & " and id_mag=" & FcStr(TxtMag0.Text) & " and id_adr=" & FcStr(TxtMag1.Text), rs)
