@@ -181,7 +181,7 @@ Friend Class FrmLivraisons
                     Beep()
                 End If
 
-                FrmReceptMult.Close()
+                FrmReceptMult.Dispose()
 
             Case 4 'Réception
 
@@ -280,6 +280,7 @@ Friend Class FrmLivraisons
                 Dim FrmInfoTiers As frmInformationTiers
                 FrmInfoTiers = New frmInformationTiers
                 FrmInfoTiers.ShowDialog()
+                FrmInfoTiers.Dispose()
             Case 2 'valider livraison
                 ' The order status follows the check box: checked gives 4, otherwise 3. The load
                 ' step uses the same mapping in reverse.
