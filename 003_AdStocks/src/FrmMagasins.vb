@@ -128,6 +128,7 @@ Friend Class FrmMagasins
                                 End If
                                 vgTransaction.Commit()
 
+                                On Error Resume Next
                                 ' Runs after the commit, so it is not part of the stock
                                 ' transaction.
                                 If LoadFrmAjoutPiece.ChkEmpl.CheckState = CheckState.Checked Then
@@ -300,12 +301,8 @@ Friend Class FrmMagasins
                             ' keeping a zero row.
                             If vpd1 = 0 Then
                                 ExecuteSQL("delete from stock where id_adr=" & FcStr(vgIdAdresse) & " and id_mag=" & FcStr(vgIdMagasin) & " and id_piece=" & FcStr(vps1))
-                                ' The grid row is removed directly so the display matches the
-                                ' deleted stock row without a reload.
-                                C1FGStocks.RemoveItem(C1FGStocks.Row)
                             Else
                                 ExecuteSQL("update stock set qte_stockee=" & FcNum(vpd1) & " where id_adr=" & FcStr(vgIdAdresse) & " and id_mag=" & FcStr(vgIdMagasin) & " and id_piece=" & FcStr(vps1))
-                                C1FGStocks.Item(C1FGStocks.Row, 1) = AfficheNum(4, vpd1)
                             End If
                             ' The movement is the difference, so correcting 12 to 9 records -3.
                             If Not MajPiecesMvt(vps1, vpd1 - vpd, LireChaine(286) & " : " & LoadFrmLectNumExplic.TxtExplic.Text, NodeEnCours.Parent.Name, ExtCodeFamille(NodeEnCours), 8) Then
@@ -314,6 +311,13 @@ Friend Class FrmMagasins
                             vgTransaction.Commit()
 
                             On Error Resume Next
+                            ' The grid row is removed directly so the display matches the
+                            ' deleted stock row without a reload.
+                            If vpd1 = 0 Then
+                                C1FGStocks.RemoveItem(C1FGStocks.Row)
+                            Else
+                                C1FGStocks.Item(C1FGStocks.Row, 1) = AfficheNum(4, vpd1)
+                            End If
                             If Avec_Lot = 1 Then
                                 vgIdPiece = vps1
                                 vgDesignPiece = Design
@@ -354,10 +358,8 @@ Friend Class FrmMagasins
                                         ' moved leaves 7.
                                         If vpd1 = vpd Then
                                             ExecuteSQL("delete from stock where id_adr=" & FcStr(ExtCodeFamille(NodeEnCours)) & " and id_mag=" & FcStr(NodeEnCours.Parent.Name) & " and id_piece=" & FcStr(vps1))
-                                            C1FGStocks.RemoveItem(C1FGStocks.Row)
                                         Else
                                             ExecuteSQL("update stock set qte_stockee=" & FcNum(vpd - vpd1) & " where id_adr=" & FcStr(ExtCodeFamille(NodeEnCours)) & " and id_mag=" & FcStr(NodeEnCours.Parent.Name) & " and id_piece=" & FcStr(vps1))
-                                            C1FGStocks.Item(C1FGStocks.Row, 1) = AfficheNum(4, vpd - vpd1)
                                         End If
                                         OuvrirDataSet("select qte_stockee from stock where id_mag=" & FcStr(vgIdMagasin) & " and id_adr=" & FcStr(vgIdAdresse) & " and id_piece=" & FcStr(vps1), rsLib)
                                         If rsLib.Tables(0).Rows.Count > 0 Then
@@ -377,6 +379,11 @@ Friend Class FrmMagasins
                                         vgBoolCalcEcrPiece = True 'MAJ pour la liste Pieces
 
                                         On Error Resume Next
+                                        If vpd1 = vpd Then
+                                            C1FGStocks.RemoveItem(C1FGStocks.Row)
+                                        Else
+                                            C1FGStocks.Item(C1FGStocks.Row, 1) = AfficheNum(4, vpd - vpd1)
+                                        End If
                                         'Test si Piece à LOT
                                         If Avec_Lot = 1 Then
                                             vgIdPiece = vps1
@@ -798,6 +805,7 @@ MAGASINS_Erreur_Insertion:
                     End Try
                     TRVMagasins.Nodes.Remove(NodeEnCours)
                     If (TRVMagasins.GetNodeCount(True) > 0) Then
+                        NodeEnCours = TRVMagasins.Nodes.Item(0)
                         TRVMagasins.SelectedNode = NodeEnCours
                         NodeEnCours.EnsureVisible()
                         AfficheApresSelection(NodeEnCours)
