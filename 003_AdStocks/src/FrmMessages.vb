@@ -155,6 +155,7 @@ Friend Class FrmMessages
 			Case 0 'Creation
 				Dim f As New FrmCreaMess
 				f.ShowDialog()
+				f.Dispose()
                 If RetourValide Then
                     LectureMessages()
                 End If
@@ -195,8 +196,9 @@ Friend Class FrmMessages
                     LectureMessages()
                 End If
                 f.Close()
+                f.Dispose()
             Case 6 'Impression
-                If vgUtilImprime = 1 Then 'L'utilisateur est-il autorisé à imprimer ?
+                If vgUtilImprime = 1 AndAlso Not (TabCMessages.SelectedIndex = 0 AndAlso LstvRecus.FocusedItem Is Nothing) Then 'L'utilisateur est-il autorisé à imprimer ?
                     ObjImpression.IdFonction = 21
 					If TabCMessages.SelectedIndex = 0 Then
 						' The displayed date is reparsed with CDate and written as "yyyy,MM,dd" so
