@@ -6,6 +6,7 @@ Friend Class FrmModifLigneCde
 	Inherits System.Windows.Forms.Form
 	
 	Dim decPrixAvant, decRemiseAvant, decPrixApres, decRemiseApres As Decimal
+	Dim blnMajOk As Boolean
 	
 	Private Sub CmdVa0_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles CmdVA0.Click
 		Dim blnQteok, blnPrixok, blnRemiseok As Boolean
@@ -39,6 +40,7 @@ Friend Class FrmModifLigneCde
 				Else
 					MajLigne()
 				End If
+				If Not blnMajOk Then Exit Sub
 				vgFrmLigneLivr.TxtPieces2.Text = TxtPieces0.Text
 				vgFrmLigneLivr.TxtPieces18.Text = TxtPieces1.Text
 				vgFrmLigneLivr.TxtPieces19.Text = TxtPieces2.Text
@@ -95,10 +97,9 @@ Friend Class FrmModifLigneCde
 		On Error GoTo GestErr
 		ExecuteSQL("insert into mvts_pieces values(" & FcStr(vgIdPiece) & "," & FcStr(LireChaine(547) & " " & vgIdCde) & "," & FcDate(2, Now) & "," & FcNum(decQteCde) & _
 			"," & FcNum(decQteStock) & "," & FcNum(decPrix) & ",null," & FcStr(vgIdCde) & "," & Val(vgFrmLigneLivr.TxtPieces0.Text) & "," & FcStr(vgFrmLigneLivr.TxtMag0.Text) & "," & FcStr(vgFrmLigneLivr.TxtMag1.Text) & "," & "null,null,null,4,null,null,null)")
-		' The reversal is committed on its own. A failure from here on rolls back only the
-		' re-posting and the piece update, and returns False. The piece row itself is written
+		' The reversal, the re-posting and the piece update are committed together. A failure
+		' rolls back all of them, and returns False. The piece row itself is written
 		' once, after the re-post, using the values carried over in these variables.
-		vgTransaction.Commit()
 		decQteCde = decQteLivrDecl * decQteLivr
 		decPrix = (decPrixApres * (1 - decRemiseApres / 100) * vgValChange) / decQteLivrDecl
 		If blnGestStock = True Then
@@ -117,7 +118,6 @@ Friend Class FrmModifLigneCde
 			decPrixStock = decPrix
 			strSQLstock = ""
 		End If
-		vgTransaction = vgConnexion.BeginTransaction
 		ExecuteSQL("insert into mvts_pieces values(" & FcStr(vgIdPiece) & "," & FcStr(LireChaine(509) & " " & vgIdCde) & "," & FcDate(2, Now) & "," & FcNum(decQteCde) & _
 			"," & FcNum(decQteStock) & "," & FcNum(decPrix) & ",null," & FcStr(vgIdCde) & "," & Val(vgFrmLigneLivr.TxtPieces0.Text) & "," & FcStr(vgFrmLigneLivr.TxtMag0.Text) & "," & FcStr(vgFrmLigneLivr.TxtMag1.Text) & "," & "null,null,null,1,null,null,null)")
 		ExecuteSQL("update pieces set prix=" & FcNum(decPrixStock) & strSQLstock & " where id_piece=" & FcStr(vgIdPiece))
@@ -161,12 +161,14 @@ GestErr:
 		End If
 		rc.Dispose()
 		vgTransaction = vgConnexion.BeginTransaction
+		blnMajOk = False
 		On Error GoTo GestErr
 		ExecuteSQL("update lignes set vol_cde=" & FcNum(TxtPieces0.Text) & ",prix=" & FcNum(decPrixApres) & ",v_remise=" & FcNum(decRemiseApres) & ",qt_alivrer=" & FcNum(decQteAliv) & ",mt_prev=" & FcNum(CDec(TxtPieces0.Text) * decPrixApres * (1 - decRemiseApres / 100)) & " where n_cde=" & FcStr(vgIdCde) & " and id_ligne=" & Val(vgFrmLigneLivr.TxtPieces0.Text))
 		ExecuteSQL("update pieces set qt_cde=qt_cde+" & FcNum(decVarQte) & strQteDa & " where id_piece=" & FcStr(vgIdPiece))
 		ExecuteSQL("update catalogues set prix_cat=" & FcNum(decPrixApres) & ",v_remise=" & FcNum(decRemiseApres) & " where id_piece = " & FcStr(vgIdPiece) & " and id_tiers = " & FcStr(vgIdTiers))
 		vgTransaction.Commit()
 		vgBoolCalcEcrPiece = True
+		blnMajOk = True
 
 		' These updates run outside the transaction, and their errors are ignored.
 		On Error Resume Next
