@@ -138,6 +138,7 @@ Friend Class FrmNotation
                         vgActionNote = 0
                     End If
                     Call objNote.ShowDialog()
+                    objNote.Dispose()
                     ' The score is recalculated first, then the list is reloaded, which refocuses
                     ' the newest audit.
                     If RetourValide Then
