@@ -54,65 +54,79 @@ Friend Class FrmParametres
 				Dim F As New FrmDArboElem
 				F.ShowDialog()
 				F.Close()
+				F.Dispose()
 			Case "P2"
 				NumDElem = 2
 				Dim F As New FrmDElem
 				F.ShowDialog()
+				F.Dispose()
 			Case "P3"
 				NumDElem = 3
 				Dim F As New FrmDElem
 				F.ShowDialog()
+				F.Dispose()
 			Case "P4"
 				NumDElem = 4
 				Dim F As New FrmDElem
 				F.ShowDialog()
+				F.Dispose()
 			Case "P5"
 				NumDElem = 5
 				Dim F As New FrmDElem
 				F.ShowDialog()
+				F.Dispose()
 			Case "P6"
 				NumDElem = 6
 				SelectGroupe = False
 				Dim F As New FrmDArboElem
 				F.ShowDialog()
 				F.Close()
+				F.Dispose()
 			Case "P8"
 				NumDElem = 8
 				Dim F As New FrmDElem
 				F.ShowDialog()
+				F.Dispose()
 			Case "P9"
 				NumDElem = 9
 				Dim F As New FrmDElem
 				F.ShowDialog()
+				F.Dispose()
 			Case "P19" 'Groupes budgétaires
 				NumDElem = 19
 				SelectGroupe = False
 				Dim F As New FrmDArboElem
 				F.ShowDialog()
 				F.Close()
+				F.Dispose()
 			Case "P20" 'Comptes
 				NumDElem = 20
 				Dim F As New FrmDElem
 				F.ShowDialog()
+				F.Dispose()
 				
 			Case "P22" 'Centres de coût
 				NumDElem = 22
 				Dim F As New FrmDElem
 				F.ShowDialog()
+				F.Dispose()
 				
 			Case "P23" 'Familles arrets
 				NumDElem = 23
 				Dim F As New FrmDElem
 				F.ShowDialog()
+				F.Dispose()
 				
 			Case "P24"'Motifs arrets
 				NumDElem = 24
 				Dim F As New FrmDElem
 				F.ShowDialog()
+				F.Dispose()
 			Case "P27"'Gammes produit
 				NumDElem = 27
 				Dim F As New FrmDElem
 				F.ShowDialog()
+				F.Dispose()
 		End Select
 		
 	End Sub
