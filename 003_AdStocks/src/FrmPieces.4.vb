@@ -201,7 +201,7 @@ Partial Friend Class FrmPieces
 				If NumActionEnCours = 4 Then
 					TxtPieces7.Enabled = False
 					' CDec fails if the stock text is not numeric.
-					If (chkLots.Checked = True And CDec(TxtPieces7.Text) <> 0) Then
+					If (chkLots.Checked = True AndAlso IsNumeric(TxtPieces7.Text) AndAlso CDec(TxtPieces7.Text) <> 0) Then
 						chkLots.Enabled = False ' le lot existe déjà et le stock ne peut être modifié dans pieces
 					Else
 						chkLots.Enabled = True
