@@ -38,6 +38,7 @@ Partial Friend Class FrmPieces
             NumDElem = 7
             Dim NewFrm As New FrmDElem
             NewFrm.ShowDialog()
+            NewFrm.Dispose()
             RemplirCbo("tiers", "id_tiers", "where fabri=1", Me.CboDP0, True, False, True)
             CboDP0.SelectedIndex = 0
         End If
@@ -49,6 +50,7 @@ Partial Friend Class FrmPieces
             NumDElem = 8
             Dim NewFrm As New FrmDElem
             NewFrm.ShowDialog()
+            NewFrm.Dispose()
             RemplirCbo("frequences", "id_freq", "", Me.CboDP1, True, False, True)
             CboDP1.SelectedIndex = 0
         End If
@@ -65,6 +67,7 @@ Partial Friend Class FrmPieces
             NumDElem = 9
             Dim NewFrm As New FrmDElem
             NewFrm.ShowDialog()
+            NewFrm.Dispose()
             RemplirCbo("u_stocks", "id_unit", "", Me.CboDP2, True, False, True)
             CboDP2.SelectedIndex = 0
         End If
@@ -92,6 +95,7 @@ Partial Friend Class FrmPieces
             End If
         End If
         x.Close()
+        x.Dispose()
         ' The reload runs only after the chooser is closed, and only when it returned a valid
         ' choice.
         If RetourValide Then LecturePieces("")
@@ -109,6 +113,7 @@ Partial Friend Class FrmPieces
             TxtFam1.Text = x.LblChoix1.Text
         End If
         x.Close()
+        x.Dispose()
         If RetourValide Then LecturePieces("")
     End Sub
 
