@@ -117,12 +117,6 @@ Friend Class FrmPiecesACder
 
                             .IdFonction = 2
 
-                            If C1FGLignes.Row > 0 Then
-                                .ParamCourt = "({pieces.id_piece} = """ & C1FGLignes.Item(C1FGLignes.Row, 0) & """)"
-                            Else
-                                .ParamCourt = .ParamLong
-                            End If
-
                             If TxtFam0.Text <> "*" Then
 
                                 If TxtFam0.Text = "" Then
@@ -179,6 +173,12 @@ Friend Class FrmPiecesACder
 
                             End If
 
+                            If C1FGLignes.Row > 0 Then
+                                .ParamCourt = "({pieces.id_piece} = """ & C1FGLignes.Item(C1FGLignes.Row, 0) & """)"
+                            Else
+                                .ParamCourt = .ParamLong
+                            End If
+
                             .Titre = LireChaine(331)
 
                             .Imprime()
@@ -223,6 +223,7 @@ Friend Class FrmPiecesACder
         End If
 
         _FrmChoixDArbo.Close()
+        _FrmChoixDArbo.Dispose()
 
         ' The list is reloaded only when the choice was confirmed.
         If RetourValide Then
@@ -250,6 +251,7 @@ Friend Class FrmPiecesACder
         End If
 
         _FrmDArboElem.Close()
+        _FrmDArboElem.Dispose()
 
         If RetourValide Then
 
