@@ -141,7 +141,7 @@ PbParamBases:
 
         On Error Resume Next
         OuvrirDataSet("select f_image from elements where id_elem=" & FcStr(vgIdElem_Info), DataS)
-        If Not IsDBNull(DataS.Tables(0).Rows(0).Item(0)) Then
+        If DataS.Tables(0).Rows.Count > 0 AndAlso Not IsDBNull(DataS.Tables(0).Rows(0).Item(0)) Then
             Dim FrmVisuPha As New FrmImageEquip
             FrmVisuPha.Text = vgIdElem_Info
             FrmVisuPha.ObjWeb.Navigate(New Uri(CType(DataS.Tables(0).Rows(0)(0), String)))
@@ -413,7 +413,7 @@ PbParamBases:
             Case -2, 0 'Base ACCESS94 ou 97
                 strConnexion = "<JET_DB_PASSWORD>"
                 ObjImpression.CodeService = 3
-                If vgNomBdD.Length > 12 Then
+                If Path.IsPathRooted(vgNomBdD) Then
                     ObjImpression.BaseDeDonnees = vgNomBdD
                 Else
                     ObjImpression.BaseDeDonnees = Directory.GetCurrentDirectory() & "\" & vgNomBdD
@@ -442,7 +442,7 @@ PbParamBases:
                 ObjImpression.CodeService = 4
                 MdPStr2 = "<PWD_PART2>"
                 MdPStr4 = "<PWD_PART4>"
-                If vgNomBdD.Length > 12 Then
+                If Path.IsPathRooted(vgNomBdD) Then
                     ObjImpression.BaseDeDonnees = vgNomBdD
                 Else
                     ObjImpression.BaseDeDonnees = Directory.GetCurrentDirectory() & "\" & vgNomBdD
@@ -465,7 +465,7 @@ PbParamBases:
                 ObjImpression.Password = MdPStr1 & " " & MdPStr2 & MdPStr4
             Case -4, 4 'Base ACCESS2007 ACCDB
                 ObjImpression.CodeService = 0
-                If vgNomBdD.Length > 14 Then
+                If Path.IsPathRooted(vgNomBdD) Then
                     ObjImpression.BaseDeDonnees = vgNomBdD
                 Else
                     ObjImpression.BaseDeDonnees = Directory.GetCurrentDirectory() & "\" & vgNomBdD
