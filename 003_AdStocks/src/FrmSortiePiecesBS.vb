@@ -791,8 +791,9 @@ Friend Class FrmSortiePiecesBS
                                 " and id_elem = " & FcStr(vgIdElem) & _
                                 " and nl_bs=" & vgNLBS)
                                 vgTransaction.Commit()
-                            Catch
+                            Catch ex As Exception
                                 vgTransaction.Rollback()
+                                MsgBox(ex.Message)
                             End Try
                             RsCout.Dispose()
                         Else
