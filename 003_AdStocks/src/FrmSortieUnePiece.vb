@@ -88,9 +88,9 @@ Friend Class FrmSortieUnePiece
             End If
         End If
 		
-		' Index 0 means no work request. Any later entry ties the issue to strBS through vlNumPart
+		' An empty strBS means no work request. Otherwise the issue is tied to strBS through vlNumPart
 		' = 1 and vgNumBS.
-		If C1Cbo_BS.SelectedIndex > 0 Then
+		If strBS <> "" Then
 			vlNumPart = 1
 			vgNumBS = strBS
 		Else
