@@ -131,7 +131,7 @@ Partial Friend Class FrmTiers
     Private Function Fb_RechercheTiers(ByVal strDebutReq As String, ByVal strChaineCherchee As String) As Short
         Dim Rst As DataSet
         'Recherche de la chaine caractere
-        OuvrirDataSet(strDebutReq & FcStr(strChaineCherchee), Rst)
+        OuvrirDataSet(strDebutReq & FcStr(strChaineCherchee & "%") & " order by id_tiers", Rst)
         If Rst.Tables(0).Rows.Count > 0 Then
             Fb_RechercheTiers = 1
             ' vgIdTiers changes only when a match is found; with no match it keeps its previous
