@@ -32,6 +32,7 @@ Partial Friend Class FrmTiers
                     Dim frm As New FrmNotation
                     frm.Prechargement()
                     frm.ShowDialog()
+                    frm.Dispose()
                 Else
                     Beep()
                     Obj_Res_AdStocks.Message(823, "")
