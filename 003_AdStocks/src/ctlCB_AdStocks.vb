@@ -84,6 +84,7 @@ Public Class ctlCB_AdStocks
             ' 0 selects Code 39 and any other value selects Code 128B. The change only shows once
             ' the text is coded again.
             iTypeCodification = Value
+            bChaineCodifie = False
         End Set
     End Property
 
@@ -187,7 +188,9 @@ Public Class ctlCB_AdStocks
     Public WriteOnly Property HauteurBarre() As Decimal
         Set(ByVal Value As Decimal)
             'Value en mm => PIXELS ecran (dpiX)
-            HteurBarrespixels = Value * CreateGraphics.DpiX / 25.4
+            Using g As Graphics = CreateGraphics()
+                HteurBarrespixels = Value * g.DpiX / 25.4
+            End Using
         End Set
     End Property
 
@@ -195,7 +198,9 @@ Public Class ctlCB_AdStocks
     Public WriteOnly Property HauteurEtiquette() As Decimal
         Set(ByVal Value As Decimal)
             'Value en mm => PIXELS ecran (dpiY)
-            Height = Value * CreateGraphics.DpiY / 25.4
+            Using g As Graphics = CreateGraphics()
+                Height = Value * g.DpiY / 25.4
+            End Using
             ' Height is an Integer, so the converted value is rounded to the nearest pixel before
             ' it is stored. For example, 30 mm at 96 dpi gives 113.39, stored as 113. The DPI
             ' comes from the control's screen graphics, not from a printer.
@@ -207,7 +212,9 @@ Public Class ctlCB_AdStocks
     Public WriteOnly Property LargeurEtiquette() As Decimal
         Set(ByVal Value As Decimal)
             'Value en mm => PIXELS ecran (dpiX)
-            Width = Value * CreateGraphics.DpiX / 25.4
+            Using g As Graphics = CreateGraphics()
+                Width = Value * g.DpiX / 25.4
+            End Using
             ' Width is rounded the same way. For example, 50 mm at 96 dpi gives 188.98, stored as
             ' 189.
             LargeurObjet = Width
@@ -241,8 +248,8 @@ Public Class ctlCB_AdStocks
     Public Sub Dessiner()
         ' EtablirChaineCB runs first so that str_CB is current before the redraw event fires.
         EtablirChaineCB()
-        Pic_ObjCB.Top = Top
-        Pic_ObjCB.Left = Left
+        Pic_ObjCB.Top = 0
+        Pic_ObjCB.Left = 0
         Pic_ObjCB.Height = Height
         Pic_ObjCB.Width = Width
 
@@ -267,9 +274,8 @@ Public Class ctlCB_AdStocks
     'Son utilité est de ne pas refaire ce codage de chaine à chque redémarrage de dessin
     'Le code barres
     Private Sub EtablirChaineCB()
-        ' str_CB is rebuilt only when bChaineCodifie is False, and only the ChaineACodifier setter
-        ' clears it. Setting Codification alone keeps the previous pattern until the text is set
-        ' again.
+        ' str_CB is rebuilt only when bChaineCodifie is False, and only the ChaineACodifier and
+        ' Codification setters clear it.
         If bChaineCodifie = False Then
             Dim iCompteur As Short, ikey As Integer
             str_CB = ""
