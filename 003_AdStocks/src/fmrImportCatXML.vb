@@ -302,7 +302,7 @@ Friend Class fmrImportCatXML
                 End If
             End While
         Else
-            If Ajoutligne(C1FGImport.Row) = True Then
+            If C1FGImport.Row > 0 AndAlso Ajoutligne(C1FGImport.Row) = True Then
                 C1FGImport.RemoveItem(C1FGImport.Row)
                 Existe = True
             End If
@@ -431,7 +431,7 @@ Friend Class fmrImportCatXML
                     ExecuteSQL("delete from catalogues where id_tiers =" & FcStr(vgIdTiers) _
                     & " and id_piece =" & zPiece)
                     ExecuteSQL("insert into catalogues values(" & FcStr(vgIdTiers) & "," _
-                    & FcStr(C1FGImport.Item(iLigne, 2)) & "," _
+                    & zPiece & "," _
                     & FcNum(C1FGImport.Item(iLigne, 8)) & "," _
                     & FcNum(C1FGImport.Item(iLigne, 9)) & "," _
                     & zDevise & "," _
