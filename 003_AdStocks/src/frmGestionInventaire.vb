@@ -218,10 +218,12 @@ Friend Class FrmGestionInventaire
         Dim strCopie As String
         Dim strNomFichier As String
         Dim intPos As Short
+        Dim blnFichierOuvert As Boolean = False
 
         Try
             fso = CreateObject("Scripting.FileSystemObject")
             fichier = fso.OpenTextFile(vgNomFichierImport, 1, 0)
+            blnFichierOuvert = True
 
             ' The id is the date text plus the user name, cut to 20 characters.
             vlInventaire = Strings.Left(AfficheDate(1, Now) & "-" & vgNomUtil, 20)
@@ -306,6 +308,7 @@ Friend Class FrmGestionInventaire
                 End If
             End While
             fichier.Close()
+            blnFichierOuvert = False
 
             If Statut = 1 Then
                 'on archive le fichier
@@ -318,6 +321,7 @@ Friend Class FrmGestionInventaire
             End If
 
         Catch Err As Exception
+            If blnFichierOuvert Then fichier.Close()
             Obj_Res_AdStocks.Message(587, Err.Message)
             ' Any error disables validation on this screen.
             CmdVA0.Enabled = False
