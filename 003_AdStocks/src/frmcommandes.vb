@@ -388,6 +388,8 @@ pb:
 				
 				C1FGCdes.Item(C1FGCdes.Row, 8) = AdoLibre.Tables(0).Rows(0).Item(11) & " : " & AfficheDate(0, AdoLibre.Tables(0).Rows(0).Item(12)) & " - " & AfficheDate(0, AdoLibre.Tables(0).Rows(0).Item(13)) 'id_cptimp : date_inf - date_sup
 				
+			Else
+				C1FGCdes.Item(C1FGCdes.Row, 8) = ""
 			End If
 			C1FGCdes.Item(C1FGCdes.Row, 9) = AfficheNum(5, AdoLibre.Tables(0).Rows(0).Item(7)) 'mtcde
 			C1FGCdes.Item(C1FGCdes.Row, 10) = AfficheNum(5, AdoLibre.Tables(0).Rows(0).Item(16)) 'mtfact
@@ -1053,6 +1055,8 @@ pb:
 				If bLignesVisible Then
 					RemplirC1FGLignes()
 				End If
+			Else
+				C1FGLignes.Rows.Count = 1
 			End If
 			
 		End If
