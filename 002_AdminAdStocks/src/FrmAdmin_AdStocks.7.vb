@@ -7,7 +7,7 @@ Partial Friend Class FrmAdmin_AdStocks
         Dim numModele As Single
         Dim ds As DataSet
         Dim langue, drAdmin, logi, imprime, utilCB, gestRech, rspPlages, utilSign As Short
-        Dim caSign As Single
+        Dim caSign As Double
         Dim noeud As TreeNode
         Dim ancienIdUtil, nomNoeud, noteBonus, loiBonus, pointBonus, noteMalus, loiMalus, pointMalus As String
         Dim reserv1 As Integer
@@ -132,7 +132,7 @@ Partial Friend Class FrmAdmin_AdStocks
                 If ChkIdUtil1.CheckState = CheckState.Checked Then imprime = 1 Else imprime = 0
                 If ChkIdUtil3.CheckState = CheckState.Checked Then drAdmin = 1 Else drAdmin = 0
                 If ChkIdUtil2.CheckState = CheckState.Checked Then
-                    If IsNumeric(TxtUtil6.Text) = False Then caSign = -1 Else caSign = CSng(TxtUtil6.Text)
+                    If IsNumeric(TxtUtil6.Text) = False Then caSign = -1 Else caSign = CDbl(TxtUtil6.Text)
                 Else
                     caSign = -1
                 End If
