@@ -74,8 +74,9 @@ Friend Class FrmCBImprime
         lx = LargeurEtiquette * ratio
         ly = HauteurEtiquette * ratioH
         y = MargeHauteChoisie * ratioH
-        ' This loop counts NbLignEtiq down and leaves it at zero.
-        Do While Not NbLignEtiq = 0
+        ' A local copy is counted down, so NbLignEtiq still holds the number of label rows.
+        Dim NbLignes As Short = NbLignEtiq
+        Do While Not NbLignes = 0
             x = MargeGaucheChoisie * ratio
 
             For j = 1 To NbColEtiq
@@ -84,7 +85,7 @@ Friend Class FrmCBImprime
             Next
             y = y + ((HauteurEtiquette + EspaceInterLignes) * ratioH)
 
-            NbLignEtiq = NbLignEtiq - 1
+            NbLignes = NbLignes - 1
         Loop
 
 
