@@ -1412,7 +1412,9 @@ Erreur:
         Dim COba As Short = -1
         If ObjTxtFamille.Text <> "*" Then
             Dim Critere As String
-            If ObjTxtSousFamille.Text = "*" Then
+            If ObjTxtFamille.Text = "" Then
+                Critere = " id_grfp is null"
+            ElseIf ObjTxtSousFamille.Text = "*" Then
                 Critere = " id_grfp=" & FcStr(ObjTxtFamille.Text)
             Else : Critere = " id_grfp=" & FcStr(ObjTxtFamille.Text) & " and id_fp=" & FcStr(ObjTxtSousFamille.Text)
             End If

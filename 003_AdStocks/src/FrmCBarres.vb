@@ -308,7 +308,7 @@ Friend Class FrmCBarres
                 ' A family group of "*" adds no where clause and lists every part. An empty group
                 ' selects parts without a group, and a family of "*" keeps the whole group.
                 If TxtFam0.Text <> "*" Then
-                    If TxtFam1.Text <> "*" Then
+                    If TxtFam1.Text <> "*" AndAlso TxtFam0.Text <> "" Then
                         StWhere = "where id_grfp=" & FcStr(TxtFam0.Text) & " and id_fp=" & FcStr(TxtFam1.Text)
                     Else
                         If TxtFam0.Text <> "" Then
