@@ -64,7 +64,7 @@ Friend Class FrmLivrVersBS
             Else
                 ' strBS is only set in the work-order combo's LostFocus handler; IntBs tells
                 ' SortiePieceSurBS whether to book against it.
-                If C1Cbo_BS.SelectedIndex > 0 Then
+                If strBS <> "" Then
                     vgNumBS = strBS
                     IntBs = 1
                 Else
