@@ -91,6 +91,7 @@ Option Explicit On
             LireDate = ValeurFaux
         End If
         FrmDate.Close()
+        FrmDate.Dispose()
     End Function
 
     ''' <summary>
@@ -120,6 +121,7 @@ Option Explicit On
             LirePlage = ValeurFaux
         End If
         FrmDate.Close()
+        FrmDate.Dispose()
     End Function
 
 End Class

@@ -191,6 +191,7 @@ Module Declarations
         frmMessage.Text = LireChaine(3)
         frmMessage.lblTexte.Text = "N° " & strNumber & " : " & strDescription
         frmMessage.ShowDialog()
+        frmMessage.Dispose()
 
     End Sub
 
@@ -203,6 +204,7 @@ Module Declarations
         frmMessage.Text = LireChaine(2)
         frmMessage.lblTexte.Text = LireChaine(iVal)
         frmMessage.ShowDialog()
+        frmMessage.Dispose()
 
     End Sub
 

@@ -18,6 +18,7 @@ Public Class FrmCalCSeuil
 		Dim FrmChoixAdrMag As New FrmChoixAdrMag
 		
 		FrmChoixAdrMag.ShowDialog()
+		FrmChoixAdrMag.Dispose()
 		If RetourValide = True Then
 			TxtMag0.Text = vgIdMagasin
 			TxtMag1.Text = vgIdAdresse
@@ -52,6 +53,7 @@ Public Class FrmCalCSeuil
 			TxtPiece.Text = ""
 		End If
 		FrmChoixDArbo.Close()
+		FrmChoixDArbo.Dispose()
 		' RetourValide is read after the dialog closes, so it must not be changed by Close.
 		If RetourValide = True Then
 			CalcTableau(0)

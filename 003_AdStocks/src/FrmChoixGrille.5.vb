@@ -142,6 +142,7 @@ Partial Friend Class FrmChoixGrille
             Case 1, 7, 12, 14
                 Dim FrmCreaPieces1 As New FrmCreaPieces
                 FrmCreaPieces1.ShowDialog()
+                FrmCreaPieces1.Dispose()
                 RemplirGrPieces()
         End Select
     End Sub
@@ -179,6 +180,7 @@ Partial Friend Class FrmChoixGrille
         End If
         ' The dialog is closed only after its radio buttons have been read.
         FrmChoixDArboFP.Close()
+        FrmChoixDArboFP.Dispose()
 
         If RetourValide Then RemplirGrPieces()
     End Sub
@@ -194,6 +196,7 @@ Partial Friend Class FrmChoixGrille
             TxtFam1.Text = FrmDArboElem1.LblChoix1.Text
         End If
         FrmDArboElem1.Close()
+        FrmDArboElem1.Dispose()
 
         If RetourValide Then RemplirGrPieces()
     End Sub

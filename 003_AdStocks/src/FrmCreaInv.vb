@@ -11,6 +11,7 @@ Friend Class FrmCreaInv
 			TxtFam1.Text = TempForm.LblChoix1.Text
 		End If
 		TempForm.Close()
+		TempForm.Dispose()
 	End Sub
 	
 	Private Sub CmdFI_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles CmdFI.Click
@@ -33,6 +34,7 @@ L0:
         vgParamMagAdr = 0
         Dim TempForm As New FrmChoixAdrMag
 		TempForm.ShowDialog()
+		TempForm.Dispose()
 		If RetourValide = True Then
 			TxtMag0.Text = vgIdMagasin
 			TxtMag1.Text = vgIdAdresse

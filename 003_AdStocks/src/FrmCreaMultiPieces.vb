@@ -129,6 +129,7 @@ Friend Class FrmCreaMultiPieces
                 Me.TxtFam1.Text = ""
             End If
             Call vFrmDArboElem.Close()
+            vFrmDArboElem.Dispose()
         End If
 
     End Sub
@@ -163,6 +164,7 @@ Friend Class FrmCreaMultiPieces
                 Me.TxtAdr.Text = ""
             End If
             Call vFrmDArboElem.Close()
+            vFrmDArboElem.Dispose()
         End If
 
     End Sub
@@ -359,6 +361,7 @@ Friend Class FrmCreaMultiPieces
                 Me.C1FGPieces.Item(iLigne, 3) = vFrmDArboElem.LblChoix1.Text
             End If
             Call vFrmDArboElem.Close()
+            vFrmDArboElem.Dispose()
         Else
             If iCol = 6 Or iCol = 7 Then
                 Call ChoixMag(False)
@@ -367,6 +370,7 @@ Friend Class FrmCreaMultiPieces
                     Me.C1FGPieces.Item(iLigne, 7) = vFrmDArboElem.LblChoix1.Text
                 End If
                 Call vFrmDArboElem.Close()
+                vFrmDArboElem.Dispose()
             End If
         End If
 

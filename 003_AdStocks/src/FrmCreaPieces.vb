@@ -33,6 +33,7 @@ Friend Class FrmCreaPieces
 		End If
 		
 		f.Close()
+		f.Dispose()
 	End Sub
 	
 	Private Sub CmdImage_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles CmdImage.Click
@@ -75,6 +76,7 @@ L0:
 			End If
 		End If
 		f.Close()
+		f.Dispose()
 	End Sub
 	
 	Private Sub CmdPiece_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles CmdPiece.Click
@@ -779,6 +781,7 @@ Private Sub TxtPieces_TextChanged(ByVal eventSender As System.Object, ByVal even
             End If
         End If
         ChoixFamille.Close()
+        ChoixFamille.Dispose()
         If RetourValide Then LecturePieces("")
     End Sub
 
@@ -793,6 +796,7 @@ Private Sub TxtPieces_TextChanged(ByVal eventSender As System.Object, ByVal even
             TxtFam1.Text = DElem.LblChoix1.Text
         End If
         DElem.Close()
+        DElem.Dispose()
         If RetourValide Then LecturePieces("")
     End Sub
 

@@ -499,6 +499,7 @@ Erreur:
 
 
         oFrmChoixGrille.ShowDialog()
+        oFrmChoixGrille.Dispose()
         ' Reloads the lines only when the dialog reports a valid return.
         If RetourValide Then AfficheVSFPieces()
 

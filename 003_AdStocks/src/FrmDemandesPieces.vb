@@ -28,6 +28,7 @@ Friend Class FrmDemandesPieces
 		End If
 		
 		Evt.Close()
+		Evt.Dispose()
 		
 		If RetourValide Then AfficheDemandes()
 		
@@ -191,6 +192,7 @@ Friend Class FrmDemandesPieces
                         End Try
                     End If
                     FrmEv.Close()
+                    FrmEv.Dispose()
                 End If
 
             Case 4 'Suppression pièce DEMANDE

@@ -1072,6 +1072,7 @@ LbErrQ:
             TxtChEquip6.Text = ""
         End If
         MonFrm.Close()
+        MonFrm.Dispose()
     End Sub
 
     Private Sub __TlbFonctions_1_Button1_Click(ByVal sender As Object, ByVal e As EventArgs) Handles __TlbFonctions_1_Button1.Click
@@ -1081,6 +1082,7 @@ LbErrQ:
         MonFrm = New FrmChoixGrille
         MonFrm.strElem = TxtChEquip0.Text
         MonFrm.ShowDialog()
+        MonFrm.Dispose()
         If RetourValide Then
             AfficheVSFPieces()
         End If

@@ -62,6 +62,7 @@ Friend Class FrmEntrerPieces
 			End If
 		End If
 		FrmChFam.Close()
+		FrmChFam.Dispose()
 		
 	End Sub
 	
@@ -391,6 +392,7 @@ Friend Class FrmEntrerPieces
     Private Sub __TlbFonctions_2_Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles __TlbFonctions_2_Button1.Click
         Dim FrmCrePiece As New FrmCreaPieces
         FrmCrePiece.ShowDialog()
+        FrmCrePiece.Dispose()
         ' Reloads so a newly created part can appear in the list.
         AffichePiecesChoix()
     End Sub

@@ -490,6 +490,7 @@ Friend Class FrmLigneLivr
             TxtMag1.Text = ""
         End If
 		FromFrmDArboElem.Close()
+		FromFrmDArboElem.Dispose()
 	End Sub
 	
 	Private Sub RemplirC1FGBS()

@@ -47,6 +47,7 @@ Partial Friend Class FrmPieces
             TxtPieces4.Text = ""
         End If
         oFrmDArboElem.Close()
+        oFrmDArboElem.Dispose()
     End Sub
     Private Sub CmdImage_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles CmdImage.Click
 
@@ -92,6 +93,7 @@ L0:
             End If
         End If
         oFrmDArboElem.Close()
+        oFrmDArboElem.Dispose()
     End Sub
 #End Region
 

@@ -429,6 +429,7 @@ Partial Friend Class FrmPieces
                             vgParamMagAdr = 2
                             Dim FormchoixAdrMag As New FrmChoixAdrMag()
                             FormchoixAdrMag.ShowDialog()
+                            FormchoixAdrMag.Dispose()
 
                             '************************
 
@@ -544,6 +545,7 @@ Partial Friend Class FrmPieces
         Dim FormchoixGrille As New FrmChoixGrille
         FormchoixGrille.strPiece = TxtPieces0.Text
         FormchoixGrille.ShowDialog()
+        FormchoixGrille.Dispose()
         If RetourValide = True Then
             AfficheVsFRechanges()
         End If
@@ -554,6 +556,7 @@ Partial Friend Class FrmPieces
         Dim FormchoixGrille As New FrmChoixGrille
         FormchoixGrille.strPiece = TxtPieces0.Text
         FormchoixGrille.ShowDialog()
+        FormchoixGrille.Dispose()
         If RetourValide = True Then
             AfficheVSFFournisseurs()
         End If
@@ -564,6 +567,7 @@ Partial Friend Class FrmPieces
         Dim FormchoixGrille As New FrmChoixGrille
         FormchoixGrille.strPiece = TxtPieces0.Text
         FormchoixGrille.ShowDialog()
+        FormchoixGrille.Dispose()
         If RetourValide = True Then
             AfficheVSFelements()
         End If

@@ -198,6 +198,7 @@ Friend Class FrmPlanning
             End If
         End If
         FrmArbo.Close()
+        FrmArbo.Dispose()
 		
 		' The grid is refreshed only when the dialog was confirmed.
 		If RetourValide Then AffichePlanning(1)

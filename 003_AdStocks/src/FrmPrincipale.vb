@@ -134,6 +134,7 @@ PbParamBases:
     Public Sub MnuBSF1_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MnuBSF1.Click
         Dim Frm As New FrmInformationEquip
         Frm.ShowDialog()
+        Frm.Dispose()
     End Sub
 
     Public Sub MnuBSF2_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MnuBSF2.Click
@@ -155,17 +156,20 @@ PbParamBases:
     Public Sub MnuBSF3_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MnuBSF3.Click
         Dim Frm As New FrmInfoBS
         Frm.ShowDialog()
+        Frm.Dispose()
     End Sub
 
     'info tiers
     Private Sub MnuCdeItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MnuCdeItem1.Click
         Dim FrmInfoTiers As New frmInformationTiers
         FrmInfoTiers.ShowDialog()
+        FrmInfoTiers.Dispose()
     End Sub
 
     Public Sub MnuelementsF1_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MnuElementsF1.Click
         Dim Frm As New FrmInformationEquip
         Frm.ShowDialog()
+        Frm.Dispose()
     End Sub
 
     Public Sub MnuelementsF2_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MnuElementsF2.Click
@@ -197,6 +201,7 @@ PbParamBases:
     Public Sub MnuPiecesF1_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MnuPiecesF1.Click
         Dim Frm As New FrmInformationPiece
         Frm.ShowDialog()
+        Frm.Dispose()
     End Sub
 
     Public Sub MnuPiecesF2_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MnuPiecesF2.Click

@@ -159,6 +159,7 @@ Class FrmReceptMult
         End If
         ' Closed only after its chosen labels have been read.
         FArboElem.Close()
+        FArboElem.Dispose()
     End Sub
 
 

@@ -44,6 +44,7 @@ Friend Class FrmSortiePiecesBS
         vgParamMagAdr = 0
         Dim frmChxMag As New FrmChoixAdrMag
         frmChxMag.ShowDialog()
+        frmChxMag.Dispose()
         If RetourValide Then
             TxtMag0.Text = vgIdMagasin
             TxtMag1.Text = vgIdAdresse
@@ -78,6 +79,7 @@ Friend Class FrmSortiePiecesBS
         End If
         ' The radio buttons are read above, so Close must stay after them.
         FrmCDA.Close()
+        FrmCDA.Dispose()
     End Sub
 
 

@@ -319,6 +319,7 @@ L0:
             Dim Frm As New FrmChoixGrille
             Frm.strTiers = TxtTiers0.Text
             Frm.ShowDialog()
+            Frm.Dispose()
             ' The catalogue is refreshed only when the grid dialog was confirmed.
             If RetourValide Then AfficheCatalogue()
         End If

@@ -580,6 +580,7 @@ pb:
 							Dim FrmDEF As New FrmNotation
 							FrmDEF.Prechargement()
 							FrmDEF.ShowDialog()
+							FrmDEF.Dispose()
 						Else
 							Beep()
 							Obj_Res_AdStocks.Message(823, "")
