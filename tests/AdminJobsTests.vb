@@ -371,6 +371,13 @@ Public Class AdminJobsTests
         Assert.Equal("Ida", Sql("select prenom from utilisateurs where nom=@p0", "A10NOM"))
         Assert.Equal(avant - 1, Nombre("select count(*) from utilisateurs"))
         Assert.Equal(avant - 1, admin.LstvUtil.Items.Count)
+        ' An account with no first name goes alone: its namesake with a first name stays.
+        AjouterUtil("RWA10", "A10NOM", "", "RW", New String("1"c, 60))
+        Menu(5)
+        ChoisirUtil("A10NOM", "")
+        Ui.Answer(Ui.Reply("CmdOuiNon0", Textes), Sub() admin.TlbUtil.Items(4).PerformClick())
+        Assert.Equal(0, Nombre("select count(*) from utilisateurs where id_util=@p0", "RWA10"))
+        Assert.Equal("Ida", Sql("select prenom from utilisateurs where nom=@p0", "A10NOM"))
     End Sub
 
     ' A signing limit is an amount: it is stored as typed, above 32767 and with decimals.
@@ -385,6 +392,12 @@ Public Class AdminJobsTests
         admin.TxtUtil6.Text = (45000.5).ToString()
         admin.CmdVA0.PerformClick()
         Assert.Equal(45000.5D, Sql("select ca_sign from utilisateurs where nom=@p0", "SIGNE"))
+        ' Changed to an amount of more than seven digits, it is kept to the cent.
+        ChoisirUtil("SIGNE", "Max")
+        admin.TlbUtil.Items(2).PerformClick()
+        admin.TxtUtil6.Text = (123456.78).ToString()
+        admin.CmdVA0.PerformClick()
+        Assert.Equal(123456.78D, Sql("select ca_sign from utilisateurs where nom=@p0", "SIGNE"))
     End Sub
 
     ' The user rules: missing name/first name/password gives 84, a taken name + first name gives 85 (create and modify),
