@@ -129,11 +129,14 @@ Public Class AchatsTests
         End Try
     End Sub
 
-    ' S33: an open order's header (remark) and its part line (5 instead of 3) are modified; the part's
-    ' quantity on order follows, the state stays (the confirmation is declined).
+    ' S33: an open order's header (remark) and its part line (5 instead of 3, budget cleared) are modified;
+    ' the part's quantity on order follows, the old budget no longer counts the line, the state stays (the
+    ' confirmation is declined).
     <Fact>
     Public Sub S33_ModifyOpenOrderHeaderAndLine()
         Base.Commande("C33", 1, 3)
+        Base.Valeur("insert into budgets_cdes values (@p0,current_date-30,current_date+30,@p1,@p2,@p3,'',@p1,@p1)", "B33", 1, 1000, 30)
+        Base.Valeur("update lignes set id_cptimp=@p0, date_inf=current_date-30, date_sup=current_date+30 where n_cde=@p1", "B33", "C33")
         Dim p As FrmPrincipale = Nothing
         Dim cdes = OuvrirCommandes(p)
         Try
@@ -151,6 +154,7 @@ Public Class AchatsTests
                       End Sub,
                       Sub(l As FrmLigneCde)
                           l.TxtPieces2.Text = "5"
+                          l.CboBudget0.SelectedIndex = 0
                           l.CmdVA0.PerformClick()
                       End Sub, Ui.Reply("CmdAN", Textes), Ui.Reply("CmdAN", Textes))
             Assert.Equal("urgent", Base.Valeur("select comm from commandes where n_cde=@p0", "C33"))
@@ -158,6 +162,7 @@ Public Class AchatsTests
             Assert.Equal(50D, Base.Nombre("select mt_cde from commandes where n_cde=@p0", "C33"))
             Assert.Equal(5D, Base.Nombre("select vol_cde from lignes where n_cde=@p0", "C33"))
             Assert.Equal(5D, Base.Nombre("select qt_cde from pieces where id_piece=@p0", "PC33"))
+            Assert.Equal(0D, Base.Nombre("select val_dep from budgets_cdes where id_cptimp=@p0", "B33"))
         Finally
             Fermer(p, cdes)
         End Try
@@ -294,6 +299,37 @@ Public Class AchatsTests
         End Try
     End Sub
 
+    ' S42 onto a slip: with the part's stock at -3, the 2 received go straight to the open slip's line for the part.
+    <Fact>
+    Public Sub S42_ReceiveOntoSlipWhileStockNegative()
+        Base.Commande("C42B", 2, 2)
+        Base.Valeur("update pieces set qte_stock=@p0 where id_piece=@p1", -3, "PC42B")
+        Base.Valeur("insert into elements (id_elem,des_elem,niv,utilisable) values (@p0,@p1,@p2,@p3)", "E42", "Presse", 0, 1)
+        Base.Valeur("insert into bs (id_elem,num_bs,etat) values (@p0,@p1,@p2)", "E42", "BS42", 0)
+        Base.Valeur("insert into lignes_bs (id_elem,num_bs,nl_bs,id_piece,qte_bs,qs_bs,etat,cout) values (@p0,@p1,@p2,@p3,@p4,@p5,@p5,@p5)", "E42", "BS42", 1, "PC42B", 2, 0)
+        Dim p As FrmPrincipale = Nothing
+        Dim cdes = OuvrirCommandes(p)
+        Try
+            Selectionner(cdes, "C42B")
+            Ui.Answer(Sub(l As FrmLivraisons)
+                          Etapes(l, Sub()
+                                        l.C1FGLignes.Row = 1
+                                        l.TlbFonctions.Items(4).PerformClick()
+                                    End Sub,
+                                 Sub() l.Close())
+                      End Sub, Sub() cdes.TlbCdes.Items(10).PerformClick(),
+                      Sub(r As FrmLigneLivr)
+                          r.RdbPiece2.PerformClick()
+                          r.TxtPieces6.Text = "2"
+                          r.CmdVA0.PerformClick()
+                      End Sub)
+            Assert.Empty(Textes)
+            Assert.Equal(2D, Base.Nombre("select qs_bs from lignes_bs where num_bs=@p0", "BS42"))
+        Finally
+            Fermer(p, cdes)
+        End Try
+    End Sub
+
     ' S39: the selected order is printed from the list: report 11, the order, the screen's filters, sent to the supplier's address.
     <Fact>
     Public Sub S39_PrintSelectedOrderWithScreenFilters()
@@ -314,13 +350,15 @@ Public Class AchatsTests
         End Try
     End Sub
 
-    ' S43: the parts to order (below threshold) are listed from the orders screen and the list printed for the selected part.
+    ' S43: the parts to order (below threshold) are listed from the orders screen and the list printed for the selected part;
+    ' listed again by open request, with no part selected, the list is printed for the parts it shows.
     <Fact>
     Public Sub S43_ListPartsToOrderAndPrint()
         Dim p As FrmPrincipale = Nothing
         Dim cdes = OuvrirCommandes(p)
         Dim liste As FrmPiecesACder = Nothing
         Base.Valeur("insert into pieces (id_piece,des_piece,prix,qte_stock,gest_stock,politique,seuil,qt_achat,qt_da,qt_pcde,qt_cde,aveclot,immo) values (@p0,@p1,@p2,@p2,@p2,@p3,@p4,@p3,@p5,@p3,@p3,@p3,@p2)", "P43", "Joint", 1, 0, 7, 6)
+        Base.Valeur("insert into dempieces values (@p0,current_date,@p1,@p2,@p3,@p4,null,null,null,@p3,@p3)", "P43", 2, "besoin", 0, "ADS")
         Try
             cdes.TlbCdes.Items(12).PerformClick()
             liste = Application.OpenForms.OfType(Of FrmPiecesACder)().Last()
@@ -332,6 +370,11 @@ Public Class AchatsTests
             liste.TlbLignes.Items(0).PerformClick()
             Assert.Equal("IdFonction=2" & vbTab  & "Titre=" & LireChaine(331) & vbTab & "ParamCourt=({pieces.id_piece} = ""P43"")" & vbTab & "ParamLong={pieces.qt_da}>0" & vbTab,
                          DerniereImpression().Substring(0, DerniereImpression().IndexOf("FormatFichier")))
+            liste.RdbFiltre1.PerformClick()
+            liste.TlbLignes.Items(0).PerformClick()
+            Dim champs = DerniereImpression().Split(CChar(vbTab))
+            Assert.Contains("{pieces.id_piece} = ""P43""", champs.First(Function(c) c.StartsWith("ParamLong=")))
+            Assert.Equal(champs.First(Function(c) c.StartsWith("ParamLong=")).Substring(10), champs.First(Function(c) c.StartsWith("ParamCourt=")).Substring(11))
         Finally
             Fermer(p, liste, cdes)
         End Try
@@ -613,8 +656,9 @@ Public Class AchatsTests
         End Try
     End Sub
 
-    ' An order being prepared (state 0) turned into a real one in its header: the part's planned quantity
-    ' becomes quantity on order, and the open request for the part is tied to the order.
+    ' An order being prepared (state 0) turned into a real one in its header, with its date changed: the
+    ' part's planned quantity becomes quantity on order, and the open request for the part is tied to the
+    ' order at the order's new date.
     <Fact>
     Public Sub PreparedOrderIssuedMovesPlannedQuantityToOrdered()
         Base.Commande("CP0", 0, 4)
@@ -624,6 +668,7 @@ Public Class AchatsTests
         Try
             Selectionner(cdes, "CP0")
             Ui.Answer(Sub(e As FrmEnteteCde)
+                          e.TxtCde1.Text = AfficheDate(0, Today.AddDays(-2))
                           e.RdbEtat1.Checked = True
                           e.CmdVA0.PerformClick()
                       End Sub, Sub() cdes.TlbCdes.Items(2).PerformClick(),
@@ -633,6 +678,31 @@ Public Class AchatsTests
             Assert.Equal(4D, Base.Nombre("select qt_cde from pieces where id_piece=@p0", "PCP0"))
             Assert.Equal("CP0", Base.Valeur("select numcde from dempieces where id_piece=@p0", "PCP0"))
             Assert.Equal(4D, Base.Nombre("select qt_cde from dempieces where id_piece=@p0", "PCP0"))
+            Assert.Equal(Today.AddDays(-2), Base.Valeur("select dcde from dempieces where id_piece=@p0", "PCP0"))
+        Finally
+            Fermer(p, cdes)
+        End Try
+    End Sub
+
+    ' An issued order (state 1) put back in preparation in its header: its line leaves the engaged amount
+    ' of its budget, which keeps only the other order's line.
+    <Fact>
+    Public Sub IssuedOrderBackToPreparedLeavesBudget()
+        Base.Commande("CB1", 1, 4)
+        Base.Commande("CB2", 2, 2)
+        Base.Valeur("insert into budgets_cdes values (@p0,current_date-30,current_date+30,@p1,@p2,@p3,'',@p1,@p1)", "B1", 1, 1000, 60)
+        Base.Valeur("update lignes set id_cptimp=@p0, date_inf=current_date-30, date_sup=current_date+30 where n_cde in (@p1,@p2)", "B1", "CB1", "CB2")
+        Dim p As FrmPrincipale = Nothing
+        Dim cdes = OuvrirCommandes(p)
+        Try
+            Selectionner(cdes, "CB1")
+            Ui.Answer(Sub(e As FrmEnteteCde)
+                          e.RdbEtat0.Checked = True
+                          e.CmdVA0.PerformClick()
+                      End Sub, Sub() cdes.TlbCdes.Items(2).PerformClick(),
+                      Sub(f As FrmContenuCde) f.Close())
+            Assert.Equal(0D, Base.Nombre("select etat_cde from commandes where n_cde=@p0", "CB1"))
+            Assert.Equal(20D, Base.Nombre("select val_dep from budgets_cdes where id_cptimp=@p0", "B1"))
         Finally
             Fermer(p, cdes)
         End Try
