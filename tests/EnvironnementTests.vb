@@ -511,11 +511,11 @@ Public Class EnvironnementTests
         Throw New Exception("cell not found")
     End Sub
 
-    ' S15: a supplier XML catalogue read through FrmLienFichier and fmrImportCatXML: the line ticked by a double-click in column 0 is imported, creating the missing part.
+    ' S15: a supplier XML catalogue read through FrmLienFichier and fmrImportCatXML: the line ticked by a double-click in column 0 is imported under its upper-cased code, creating the missing part.
     <Fact>
     Public Sub S15_XmlCatalogueIsImported()
         Base.Valeur("insert into tiers (id_tiers, nom_tiers, suiviq, fourni, fabri, transport, points_tiers) values (@p0, @p1, @p2, @p3, @p2, @p2, @p4)", "FOUR15", "Fournisseur quinze", 0, 1, 10)
-        File.WriteAllText(Path.Combine(Base.Dossier, "FOUR15.xml"), "<Catalogue><Ligne><ref_tiers>REF15</ref_tiers><id_piece>P15</id_piece><des_piece>Ressort</des_piece><prix_cat>4.25</prix_cat><v_remise>0</v_remise><v_tva>20</v_tva><delai>8</delai></Ligne>" &
+        File.WriteAllText(Path.Combine(Base.Dossier, "FOUR15.xml"), "<Catalogue><Ligne><ref_tiers>REF15</ref_tiers><id_piece>p15</id_piece><des_piece>Ressort</des_piece><prix_cat>4.25</prix_cat><v_remise>0</v_remise><v_tva>20</v_tva><delai>8</delai></Ligne>" &
                           "<Ligne><ref_tiers>REF15B</ref_tiers><id_piece>P15B</id_piece><des_piece>Non coché</des_piece><prix_cat>1</prix_cat></Ligne></Catalogue>")
         Dim t = Tiers()
         Try
@@ -531,6 +531,7 @@ Public Class EnvironnementTests
                           i.TlbButton1.PerformClick()
                       End Sub)
             Assert.Equal(1, catalogue)
+            Assert.Equal("P15", Base.Valeur("select string_agg(id_piece, @p1) from catalogues where id_tiers = @p0", "FOUR15", ","))
             Assert.Equal("REF15|4.25|8", Base.Valeur("select ref_tiers || @p2 || prix_cat || @p2 || delai from catalogues where id_tiers = @p0 and id_piece = @p1", "FOUR15", "P15", "|"))
             Assert.Equal("Ressort", Base.Valeur("select des_piece from pieces where id_piece = @p0", "P15"))
             Assert.Null(Base.Valeur("select id_piece from pieces where id_piece = @p0", "P15B"))
@@ -716,11 +717,12 @@ Public Class EnvironnementTests
         End Try
     End Sub
 
-    ' S5 rule: renaming a technician carries the new code over to his part withdrawals.
+    ' S5 rule: renaming a technician carries the new code over to his part withdrawals and his withdrawals history.
     <Fact>
     Public Sub S5_TechnicianRenameCarriesOverToWithdrawals()
         Base.Valeur("insert into intervenants values (@p0, @p1, null, null, @p2, null, null, null)", "T5A", "Dupont", 1)
         Base.Valeur("insert into pieces_sorties (id_piece, dh_sortie, qte, id_interv) values (@p0, now(), @p1, @p2)", "P5A", 1, "T5A")
+        Base.Valeur("insert into mvts_pieces (id_piece, objet, date_ev, qte, id_interv) values (@p0, @p1, now(), @p2, @p3)", "P5A", "sortie", 1, "T5A")
         Principale.CmdEnvi1.PerformClick()
         Dim i = Ouverte(Of FrmIntervenants)()
         Try
@@ -730,6 +732,7 @@ Public Class EnvironnementTests
             i.CmdVA0.PerformClick()
             Assert.Equal("Dupont", Base.Valeur("select nom_int from intervenants where id_int = @p0", "T5B"))
             Assert.Equal("T5B", Base.Valeur("select id_interv from pieces_sorties where id_piece = @p0", "P5A"))
+            Assert.Equal("T5B", Base.Valeur("select id_interv from mvts_pieces where id_piece = @p0", "P5A"))
         Finally
             Fermer(i)
         End Try

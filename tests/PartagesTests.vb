@@ -467,9 +467,11 @@ Public Class PartagesTests
         End Try
     End Sub
 
-    ' S70: the sheet's search button switches it to the equipment chosen in the search window, and the sheet stays usable.
+    ' S70: the sheet's search button switches it to the equipment chosen in the search window, listed by "no group" in the tree dialog, and the sheet stays usable.
     <Fact>
     Public Sub FicheEquipement_RechercheChangeDEquipement()
+        ' An equipment group, so the tree dialog can be confirmed; neither equipment is in it.
+        Base.Valeur("insert into gr_felem values (@p0, @p1)", "POMPES", "Pompes")
         Dim p As FrmPrincipale = Nothing
         Dim f = OuvrirBS(p)
         Try
@@ -477,6 +479,10 @@ Public Class PartagesTests
             ClicDroit(f.C1FGBS)
             Ui.Answer(Sub(fe As FrmInformationEquip)
                           Ui.Answer(Sub(ch As FrmChercheEquip)
+                                        Ui.Answer(Sub(c As FrmChoixDArbo)
+                                                      c.RdbChoix2.Checked = True
+                                                      c.CmdVA0.PerformClick()
+                                                  End Sub, Sub() ch.CmdFam.PerformClick())
                                         ch.C1FGDesti.Row = 2
                                         ch.CmdVA0.PerformClick()
                                     End Sub, Sub() fe.TlbEquip.Items(0).PerformClick())

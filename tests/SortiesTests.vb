@@ -444,15 +444,18 @@ Public Class SortiesTests
         End Try
     End Sub
 
-    ' S61: a scanner file is read into the pending withdrawals (part by barcode, equipment by its second id), then kept as AdStocks_CB_<date>.sav.
+    ' S61: a scanner file is read into the pending withdrawals (part by barcode, equipment by its second id, none when the id is unknown), then kept as AdStocks_CB_<date>.sav.
     <Fact>
     Public Sub S61_ImportAScannerFile()
         Base.Preparer("61", 10)
+        Base.Preparer("61X", 10)
         Base.Valeur("update pieces set cbarres=@p0 where id_piece=@p1", "CB61", "P61")
+        Base.Valeur("update pieces set cbarres=@p0 where id_piece=@p1", "CB61X", "P61X")
         Base.Valeur("update elements set id_second=@p0 where id_elem=@p1", "S61", "E61")
         Base.Valeur("delete from pieces_sorties")
         Dim fichier = Path.Combine(Base.Dossier, "AdS_SortiesPieces61.txt")
-        File.WriteAllLines(fichier, {"Export AdStocks", "PC_INT61" & vbTab & "S61" & vbTab & Today.ToShortDateString() & vbTab & "10:30:00", "CB61" & vbTab & "2"})
+        File.WriteAllLines(fichier, {"Export AdStocks", "PC_INT61" & vbTab & "S61" & vbTab & Today.ToShortDateString() & vbTab & "10:30:00", "CB61" & vbTab & "2",
+                                      "PC_INT61" & vbTab & "INCONNU" & vbTab & Today.ToShortDateString() & vbTab & "11:00:00", "CB61X" & vbTab & "1"})
         For Each f In Directory.GetFiles(Base.Dossier, "AdStocks_CB_*.sav")
             File.Delete(f)
         Next
@@ -469,6 +472,7 @@ Public Class SortiesTests
             Assert.Equal(2D, CDec(Base.Valeur("select qte from pieces_sorties where id_piece=@p0", "P61")))
             Assert.Equal("INT61", Base.Valeur("select id_interv from pieces_sorties where id_piece=@p0", "P61"))
             Assert.Equal("E61", Base.Valeur("select element from pieces_sorties where id_piece=@p0", "P61"))
+            Assert.Null(Base.Valeur("select element from pieces_sorties where id_piece=@p0", "P61X"))
             Assert.Equal(Today.AddHours(10.5), Base.Valeur("select dh_sortie from pieces_sorties where id_piece=@p0", "P61"))
             Assert.False(File.Exists(fichier))
             Assert.Single(Directory.GetFiles(Base.Dossier, "AdStocks_CB_*.sav"))
