@@ -301,7 +301,8 @@ Public Class InformationsTests
         End Try
     End Sub
 
-    ' S64: a message with no recipient chosen is refused with message 26 and nothing is sent.
+    ' S64: a message with no recipient chosen is refused with message 26 and nothing is sent; with no message
+    ' received, the print asks for nothing.
     <Fact>
     Public Sub S64_MessageWithoutRecipientGivesMessage26()
         Base.Valeur("delete from messages")
@@ -316,6 +317,11 @@ Public Class InformationsTests
                       End Sub, Sub() f.TlbMess.Items(0).PerformClick())
             Assert.Equal({LireChaine(26)}, refus)
             Assert.Equal(0L, Base.Valeur("select count(*) from messages"))
+            ' With no message received, the print asks for nothing.
+            Dim fichier = Path.Combine(Base.Dossier, "Impressions.txt")
+            File.Delete(fichier)
+            f.TlbMess.Items(6).PerformClick()
+            Assert.False(File.Exists(fichier))
         Finally
             Fermer(f, p)
         End Try

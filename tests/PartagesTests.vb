@@ -215,6 +215,9 @@ Public Class PartagesTests
                                         imp.TxtVNum.Text = "1"
                                         imp.CmdVA0.PerformClick()
                                     End Sub, Sub() cb.TlbPieces.Items(2).PerformClick())
+                          ' The order filter with no order chosen lists no part: printing then prints nothing.
+                          cb.RdbFiltre1.PerformClick()
+                          Ui.Answer(Sub(imp As FrmCBImprime) imp.CmdVA0.PerformClick(), Sub() cb.TlbPieces.Items(2).PerformClick())
                           cb.TlbPieces.Items(4).PerformClick()
                       End Sub, Sub() f.TlbPieces.Items(12).PerformClick())
             Assert.Equal("P-100 4.00", copies)

@@ -96,6 +96,21 @@ Public Class PiecesTests
         Assert.Contains("IdFonction=7" & vbTab, ligne)
         Assert.Contains("ParamCourt=({pieces.id_piece} = ""R19B"")" & vbTab, ligne)
         Assert.Contains("ParamLong=({pieces.id_grfp} = ""G19"" AND {pieces.id_fp} = ""F19"")" & vbTab, ligne)
+
+        ' The tree's third choice (no group) lists the parts with no group.
+        Dim listees As New List(Of String)
+        Ui.Answer(Sub(c As FrmCherchePiece)
+                      Ui.Answer(Sub(d As FrmChoixDArbo)
+                                    d.RdbChoix2.Checked = True
+                                    d.CmdVA0.PerformClick()
+                                End Sub, Sub() c.CmdFam.PerformClick())
+                      For r = 1 To c.C1FGPieces.Rows.Count - 1
+                          listees.Add(c.C1FGPieces(r, 0))
+                      Next
+                      c.CmdVA1.PerformClick()
+                  End Sub, Sub() f.CmdPiece.PerformClick())
+        Assert.Contains("B19", listees)
+        Assert.DoesNotContain("R19A", listees)
     End Sub
 
     ' Opens the stores form on a location (its tree node is store & location).
@@ -324,6 +339,12 @@ Public Class PiecesTests
         Ui.Answer(Sub(c As FrmCalCSeuil)
                       propose = c.C1FGSeuil(1, 11)
                       c._TlbPlan_Button1.PerformClick()
+                      ' A store chosen, then the part: the print is for the part.
+                      Ui.Answer(Sub(d) ChoisirAdresse(d, "M25", "A"), Sub() c.CmdFiltre.PerformClick())
+                      Ui.Answer(Sub(d As FrmCherchePiece)
+                                    d.C1FGPieces.Row = d.C1FGPieces.FindRow("S25", 1, 0, True, True, False)
+                                    d.CmdVA0.PerformClick()
+                                End Sub, Sub() c.CmdPiece.PerformClick())
                       c.C1FGSeuil.Row = 1
                       c._TlbPlan_Button3.PerformClick()
                       c._TlbPlan_Button5.PerformClick()
@@ -336,6 +357,7 @@ Public Class PiecesTests
         Dim ligne = Impressions()(avant)
         Assert.Contains("IdFonction=25" & vbTab, ligne)
         Assert.Contains(" and ({pieces.id_piece} = ""S25"")", ligne)
+        Assert.DoesNotContain("{stock.id_mag}", ligne)
     End Sub
 
     ' S21: the tab-separated file in the exchange folder is imported: a bare line and a full one (manufacturer, store and location created, opening stock).
