@@ -194,7 +194,7 @@ create table pieces (
   col32 numeric                      -- 32 unknown (insert writes 0)
 );
 -- unique, not a primary key: a part created with an opening stock and no default store gets a
--- row with a NULL store (FrmCreaPieces, FrmPieces.5).
+-- row with a NULL store (FrmCreaPieces, FrmPieces.EnregistrementEtStocks).
 create table stock (id_piece varchar(50), id_mag varchar(20), id_adr varchar(20), qte_stockee numeric,
                     unique (id_piece, id_mag, id_adr));
 create table lots (numlotp varchar(30), id_piece varchar(50), id_mag varchar(20), id_adr varchar(20),
