@@ -35,16 +35,16 @@ Friend Class FrmLireImportFichier
     End Sub
     '------------------------------------------------------------------------------
     Private Sub CmdVA0_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdVA0.Click
-        Dim NomFic As Object
-        Dim FicSalarie As Object
-        Dim NCICourant, NomPiece, Pays, Marque, Univers,  Fam As String
-        Dim SFam, Couleur, Photo, Freq, Periodicite, Unite, QuantiteStock As String
+        Dim Fso As Object
+        Dim FicImport As Object
+        Dim NCICourant, NomPiece, SecPiece, GrFamille, Famille,  Fabricant As String
+        Dim RefFab, Couleur, Photo, Freq, Commentaire, Unite, QuantiteStock As String
 
-        Dim NbLignes, TransacOK, StockMini, CoutUnit, PUVenteInit, Localisation As String
+        Dim NbLignes, TransacOK, PrixMoyen, TauxTVA, QteAchat, Localisation As String
 
-        Dim UnAd, IdStockageDefaut, TiersDefaut, PUAchatInit, SousLocalisation, Remises, Statut, StatutMP, NouvelID As String
+        Dim UnAd, IdStockageDefaut, TiersDefaut, Seuil, SousLocalisation, Criticite, Immo, StatutMP, CodeBarres As String
 
-        Dim MontantHT As Decimal
+        Dim QteDA As Decimal
         Dim Nb_Lignes_T, Rs As DataSet
         Dim T() As String
         Dim Ind As Short
@@ -53,16 +53,16 @@ Friend Class FrmLireImportFichier
         NbImportes = 0
 
         Try
-            NomFic = CreateObject("Scripting.FileSystemObject")
-            FicSalarie = NomFic.OpenTextFile(TxtFichier.Text, 1, 0)
+            Fso = CreateObject("Scripting.FileSystemObject")
+            FicImport = Fso.OpenTextFile(TxtFichier.Text, 1, 0)
         Catch
             Obj_Res_AdStocks.Message(848, "")
             Return
         End Try
 
-        While (Not FicSalarie.AtEndOfStream)
+        While (Not FicImport.AtEndOfStream)
 
-            T = Split(FicSalarie.ReadLine, vbTab)
+            T = Split(FicImport.ReadLine, vbTab)
             Ind = UBound(T)
 
             If Ind >= 1 Then
@@ -77,51 +77,51 @@ Friend Class FrmLireImportFichier
 
                         Nb_Lignes_T.Dispose()
                         NomPiece = FcStr(Mid(Trim(T(1)), 1, 150))
-                        Pays = "null"
-                        Marque = "null"
-                        Univers = "null"
-                        Fam = "null"
-                        SFam = "null"
+                        SecPiece = "null"
+                        GrFamille = "null"
+                        Famille = "null"
+                        Fabricant = "null"
+                        RefFab = "null"
                         Unite = "null"
                         QuantiteStock = "0"
                         Localisation = "null"
                         SousLocalisation = "null"
-                        StockMini = "0"
-                        CoutUnit = "0"
-                        PUAchatInit = "0"
-                        PUVenteInit = "0"
-                        Remises = "0"
-                        Statut = "1"
+                        PrixMoyen = "0"
+                        TauxTVA = "0"
+                        Seuil = "0"
+                        QteAchat = "0"
+                        Criticite = "0"
+                        Immo = "1"
                         Freq = "null"
-                        Periodicite = "null"
+                        Commentaire = "null"
 
                         Try
 
                             If Ind >= 2 Then
-                                Pays = FcStr(Mid(Trim(T(2)), 1, 50))
+                                SecPiece = FcStr(Mid(Trim(T(2)), 1, 50))
                                 If Ind >= 4 Then
 
-                                    Marque = FcStr(UCase(Trim(T(3))))
-                                    Univers = FcStr(UCase(Trim(T(4))))
+                                    GrFamille = FcStr(UCase(Trim(T(3))))
+                                    Famille = FcStr(UCase(Trim(T(4))))
 
                                     If Ind >= 5 Then
 
-                                        Fam = FcStr(UCase(Trim(T(5))))
+                                        Fabricant = FcStr(UCase(Trim(T(5))))
 
-                                        If Fam <> "null" Then
+                                        If Fabricant <> "null" Then
                                             ' on verifie si ce n existe pas deja
-                                            OuvrirDataSet("select id_tiers from tiers where id_tiers=" & Fam, Nb_Lignes_T)
+                                            OuvrirDataSet("select id_tiers from tiers where id_tiers=" & Fabricant, Nb_Lignes_T)
                                             If Nb_Lignes_T.Tables(0).Rows.Count = 0 Then
                                                 Try
-                                                    ExecuteSQL("insert into tiers values(" & Fam & ",'" & vgDevise & "'," & Fam & ",null,null,null,null,null,null,null,null,0,null,null,null,0,0,1," & FcStr(vgNoteInit) & ",0,1,0,null,null,null)")
+                                                    ExecuteSQL("insert into tiers values(" & Fabricant & ",'" & vgDevise & "'," & Fabricant & ",null,null,null,null,null,null,null,null,0,null,null,null,0,0,1," & FcStr(vgNoteInit) & ",0,1,0,null,null,null)")
                                                 Catch
-                                                    Fam = "null"
+                                                    Fabricant = "null"
                                                 End Try
                                             End If
                                         End If
 
                                         If Ind >= 6 Then
-                                            SFam = FcStr(Trim(T(6)))
+                                            RefFab = FcStr(Trim(T(6)))
                                             If Ind >= 7 Then
 
                                                 Unite = FcStr(UCase(Trim(T(7))))
@@ -175,40 +175,40 @@ Friend Class FrmLireImportFichier
 
                                                         If Ind >= 11 Then
 
-                                                            StockMini = FcNum(T(11))
+                                                            PrixMoyen = FcNum(T(11))
 
-                                                            If StockMini = "null" Then StockMini = "0"
+                                                            If PrixMoyen = "null" Then PrixMoyen = "0"
 
                                                             If Ind >= 12 Then
-                                                                CoutUnit = FcNum(T(12))
+                                                                TauxTVA = FcNum(T(12))
 
                                                                 If Ind >= 13 Then
                                                                     If IsNumeric(T(13)) = False Then
-                                                                        PUAchatInit = "0"
+                                                                        Seuil = "0"
                                                                     Else
                                                                         If CDec(T(13)) < 0 Then
-                                                                            PUAchatInit = "0"
+                                                                            Seuil = "0"
                                                                         Else
-                                                                            PUAchatInit = FcNum(T(13))
+                                                                            Seuil = FcNum(T(13))
                                                                         End If
                                                                     End If
 
                                                                     If Ind >= 14 Then
                                                                         If IsNumeric(T(14)) = False Then
-                                                                            PUVenteInit = "1"
+                                                                            QteAchat = "1"
                                                                         Else
                                                                             If CDec(T(14)) < 0 Then
-                                                                                PUVenteInit = "1"
+                                                                                QteAchat = "1"
                                                                             Else
-                                                                                PUVenteInit = FcNum(T(14))
+                                                                                QteAchat = FcNum(T(14))
                                                                             End If
                                                                         End If
 
                                                                         If Ind >= 15 Then
-                                                                            Remises = FcNum(T(15))
+                                                                            Criticite = FcNum(T(15))
                                                                             If Ind >= 16 Then
-                                                                                Statut = T(16)
-                                                                                If Statut <> "0" And Statut <> "1" Then Statut = "1"
+                                                                                Immo = T(16)
+                                                                                If Immo <> "0" And Immo <> "1" Then Immo = "1"
                                                                                 If Ind >= 17 Then
                                                                                     Freq = FcStr(UCase(Mid(Trim(T(17)), 1, 50)))
 
@@ -218,7 +218,7 @@ Friend Class FrmLireImportFichier
                                                                                         Freq = "null"
                                                                                     End If
 
-                                                                                    If Ind >= 18 Then Periodicite = FcStr(Trim(T(18)))
+                                                                                    If Ind >= 18 Then Commentaire = FcStr(Trim(T(18)))
 
                                                                                 End If
                                                                             End If
@@ -241,32 +241,32 @@ Friend Class FrmLireImportFichier
                             Nb_Lignes_T.Dispose()
 
                             If vgGestCB = 1 Then
-                                NouvelID = FcStr(ProchainCBPiece())
+                                CodeBarres = FcStr(ProchainCBPiece())
                             Else
-                                NouvelID = NCICourant
+                                CodeBarres = NCICourant
                             End If
                             ' On verifie si le CB généré n existe pas deja
-                            If CBExisteDeja(0, NouvelID) = True Then
+                            If CBExisteDeja(0, CodeBarres) = True Then
                                 Do
 
                                     ExecuteSQL("update configuration set ack_mail=ack_mail+1")
-                                    NouvelID = FcStr(ProchainCBPiece())
+                                    CodeBarres = FcStr(ProchainCBPiece())
 
-                                Loop While CBExisteDeja(0, NouvelID) = True
+                                Loop While CBExisteDeja(0, CodeBarres) = True
                             End If
 
-                            MontantHT = CDec(PUAchatInit) - CDec(QuantiteStock)
-                            If MontantHT < 0 Then MontantHT = 0
+                            QteDA = CDec(Seuil) - CDec(QuantiteStock)
+                            If QteDA < 0 Then QteDA = 0
 
                             vgTransaction = vgConnexion.BeginTransaction()
 
                             Try
 
-                                ExecuteSQL("insert into pieces values(" & NCICourant & "," & Freq & "," & Unite & "," & Marque &
-                                           "," & Univers & "," & Pays & "," & NomPiece & "," & NouvelID & "," & Periodicite & ",null," & Fam &
-                                           "," & SFam & "," & StockMini & "," & QuantiteStock & ",0,1,1," & PUAchatInit & "," & PUVenteInit &
-                                           "," & FcNum(MontantHT) & ",0,0," & FcDate(1, Today) & ",null," & Localisation & "," & SousLocalisation &
-                                           "," & Remises & "," & CoutUnit & " ,1," & Statut & ",null,0,0)")
+                                ExecuteSQL("insert into pieces values(" & NCICourant & "," & Freq & "," & Unite & "," & GrFamille &
+                                           "," & Famille & "," & SecPiece & "," & NomPiece & "," & CodeBarres & "," & Commentaire & ",null," & Fabricant &
+                                           "," & RefFab & "," & PrixMoyen & "," & QuantiteStock & ",0,1,1," & Seuil & "," & QteAchat &
+                                           "," & FcNum(QteDA) & ",0,0," & FcDate(1, Today) & ",null," & Localisation & "," & SousLocalisation &
+                                           "," & Criticite & "," & TauxTVA & " ,1," & Immo & ",null,0,0)")
 
                                 If QuantiteStock <> "0" Then
                                     ExecuteSQL("insert into stock values(" & NCICourant & "," & Localisation & "," & SousLocalisation & "," & QuantiteStock & ")")
@@ -294,7 +294,7 @@ Friend Class FrmLireImportFichier
 
         End While
 
-        FicSalarie.close()
+        FicImport.close()
 
         If NbImportes > 0 Then
             RetourValide = True
