@@ -535,8 +535,8 @@ L0:
         ' form in edit mode.
         vgTransaction = vgConnexion.BeginTransaction
 
-        Dim CboCompte, CboPrix, CboNumC As String
-        Dim Gest_stock, politique, Degre, CboImmo, chkC As Short
+        Dim ValFreq, ValFabricant, ValUnite As String
+        Dim Gest_stock, politique, Degre, ValImmo, ValLots As Short
         Dim QtA, QtD As Decimal
         Dim Dm, Da As String
         Try
@@ -544,9 +544,9 @@ L0:
             TxtPieces21.Text = Trim(TxtPieces21.Text)
             TxtPieces24.Text = Trim(TxtPieces24.Text)
             If Not TesterNumerique_TxtBox(TxtPieces22) Then TxtPieces22.Text = "0"
-            If CboDP0.SelectedIndex = 0 Then CboPrix = "Null" Else CboPrix = FcStr(CboDP0.Text)
-            If CboDP1.SelectedIndex = 0 Then CboCompte = "Null" Else CboCompte = FcStr(CboDP1.Text)
-            If CboDP2.SelectedIndex = 0 Then CboNumC = "Null" Else CboNumC = FcStr(CboDP2.Text)
+            If CboDP0.SelectedIndex = 0 Then ValFabricant = "Null" Else ValFabricant = FcStr(CboDP0.Text)
+            If CboDP1.SelectedIndex = 0 Then ValFreq = "Null" Else ValFreq = FcStr(CboDP1.Text)
+            If CboDP2.SelectedIndex = 0 Then ValUnite = "Null" Else ValUnite = FcStr(CboDP2.Text)
             If TxtPieces10.Text = "" Then TxtPieces10.Text = "0"
             If TxtPieces11.Text = "" Then TxtPieces11.Text = "0"
             If TxtPieces7.Text = "" Or Not TesterNumerique_TxtBox(TxtPieces7) Then TxtPieces7.Text = "0"
@@ -609,8 +609,8 @@ L0:
 
             ' The immo column is stored inverted: checked saves 0 and unchecked saves 1.
             ' AfficheDonnee reads it back the same way.
-            If chkImmo.Checked = True Then CboImmo = 0 Else CboImmo = 1
-            If chkLots.Checked = True Then chkC = 1 Else chkC = 0
+            If chkImmo.Checked = True Then ValImmo = 0 Else ValImmo = 1
+            If chkLots.Checked = True Then ValLots = 1 Else ValLots = 0
 
             ' The insert is positional, so its values must follow the column order of the pieces
             ' table. AfficheDonnee reads the same ordinals through "select *". Columns 14, 20, 21
@@ -618,8 +618,8 @@ L0:
             If NumActionEnCours = 0 Or NumActionEnCours = 4 Then
                 ' Création
                 ExecuteSQL("insert into pieces values(" & FcStr(TxtPieces0.Text) & "," _
-                           & CboCompte & "," _
-                           & CboNumC & "," _
+                           & ValFreq & "," _
+                           & ValUnite & "," _
                            & FcStr(TxtPieces3.Text) & "," _
                            & FcStr(TxtPieces4.Text) & "," _
                            & FcStr(TxtPieces21.Text) & "," _
@@ -627,7 +627,7 @@ L0:
                            & FcStr(TxtPieces16.Text) & "," _
                            & FcStr(TxtPieces2.Text) & "," _
                            & FcStr(TxtPieces17.Text) & "," _
-                           & CboPrix & "," _
+                           & ValFabricant & "," _
                            & FcStr(TxtPieces5.Text) & "," _
                            & FcNum(TxtPieces6.Text) & "," _
                            & FcNum(TxtPieces7.Text) _
@@ -645,9 +645,9 @@ L0:
                            & CStr(Degre) & "," _
                            & FcNum(TxtPieces22.Text) _
                            & ",1," _
-                           & CStr(CboImmo) & "," _
+                           & CStr(ValImmo) & "," _
                            & FcStr(TxtPieces24.Text) & "," _
-                           & CStr(chkC) & "," _
+                           & CStr(ValLots) & "," _
                            & "0)")
                 ' An opening stock row is written only for a positive quantity, using the default
                 ' store and address, which may be null.
@@ -672,8 +672,8 @@ L0:
                     ' The WHERE uses ValCle, the key captured when editing began, so the code
                     ' itself can be renamed. The stock quantity (column 13) is not updated here.
                     ExecuteSQL("update pieces set id_piece=" & FcStr(TxtPieces0.Text) _
-                               & ",id_freq=" & CboCompte _
-                               & ",id_unit=" & CboNumC _
+                               & ",id_freq=" & ValFreq _
+                               & ",id_unit=" & ValUnite _
                                & ",id_grfp=" & FcStr(TxtPieces3.Text) _
                                & ",id_fp=" & FcStr(TxtPieces4.Text) _
                                & ",id_secpiece=" & FcStr(TxtPieces21.Text) _
@@ -681,7 +681,7 @@ L0:
                                & ",cbarres=" & FcStr(TxtPieces16.Text) _
                                & ",comm=" & FcStr(TxtPieces2.Text) _
                                & ",champ_cb=" & FcStr(TxtPieces17.Text) _
-                               & ",nom_fab=" & CboPrix _
+                               & ",nom_fab=" & ValFabricant _
                                & ",ref_fab=" & FcStr(TxtPieces5.Text) _
                                & ",prix=" & FcNum(TxtPieces6.Text) _
                                & ",gest_stock=" & CStr(Gest_stock) _
@@ -695,9 +695,9 @@ L0:
                                & ",defadr=" & FcStr(TxtPieces19.Text) _
                                & ",deg_criti=" & CStr(Degre) _
                                & ",v_tva=" & FcNum(TxtPieces22.Text) _
-                               & ",immo=" & CStr(CboImmo) _
+                               & ",immo=" & CStr(ValImmo) _
                                & ",numcompta=" & FcStr(TxtPieces24.Text) _
-                               & ",aveclot=" & CStr(chkC) _
+                               & ",aveclot=" & CStr(ValLots) _
                                & " where id_piece=" & FcStr(ValCle))
                 End If
             End If
@@ -711,7 +711,7 @@ L0:
 
         ' The lot dialog receives its data through shared globals and opens whenever lot tracking
         ' is on and the quantity is positive.
-        If chkC = 1 And CDec(TxtPieces7.Text) > 0 Then
+        If ValLots = 1 And CDec(TxtPieces7.Text) > 0 Then
             vgIdPiece = TxtPieces0.Text
             vgDesignPiece = TxtPieces1.Text
             vgQteLots = CDec(TxtPieces7.Text)

@@ -8,7 +8,7 @@ Partial Friend Class FrmPieces
 	Inherits System.Windows.Forms.Form
 
 	Private Sub CmdVa0_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles CmdVA0.Click
-		Dim SQL, valFreq, ValUnite, ValPolitique, ValStock As String
+		Dim SQL, valFreq, ValUnite, ValFabricant, ValStock As String
 		Dim ValGestionStock As Short
 		Dim valPolitiq As Short
 		Dim ValQteAchat, ValQteDa As Decimal
@@ -65,9 +65,9 @@ Partial Friend Class FrmPieces
 
             If CboDP0.SelectedIndex = 0 Then
                 ' Index 0 means no choice and is written unquoted as SQL NULL.
-                ValPolitique = "Null"
+                ValFabricant = "Null"
             Else
-                ValPolitique = FcStr(CboDP0.Text)
+                ValFabricant = FcStr(CboDP0.Text)
             End If
 
             If CboDP1.SelectedIndex = 0 Then
@@ -170,7 +170,7 @@ Partial Friend Class FrmPieces
             If NumActionEnCours = 0 Or NumActionEnCours = 6 Then
 
                 'PVCOM/PARC2.0
-                ExecuteSQL("insert into pieces values(" & FcStr(TxtPieces0.Text) & "," & valFreq & "," & ValUnite & "," & FcStr(TxtPieces3.Text) & "," & FcStr(TxtPieces4.Text) & "," & FcStr(TxtPieces21.Text) & "," & FcStr(TxtPieces1.Text) & "," & FcStr(TxtPieces16.Text) & "," & FcStr(TxtPieces2.Text) & "," & FcStr(TxtPieces17.Text) & "," & ValPolitique & "," & FcStr(TxtPieces5.Text) & "," & FcNum(TxtPieces6.Text) & "," & FcNum(TxtPieces7.Text) & ",0," & ValGestionStock & "," & valPolitiq & "," & FcNum(TxtPieces11.Text) & "," & FcNum(ValQteAchat) & "," & FcNum(ValQteDa) & ",0,0," _
+                ExecuteSQL("insert into pieces values(" & FcStr(TxtPieces0.Text) & "," & valFreq & "," & ValUnite & "," & FcStr(TxtPieces3.Text) & "," & FcStr(TxtPieces4.Text) & "," & FcStr(TxtPieces21.Text) & "," & FcStr(TxtPieces1.Text) & "," & FcStr(TxtPieces16.Text) & "," & FcStr(TxtPieces2.Text) & "," & FcStr(TxtPieces17.Text) & "," & ValFabricant & "," & FcStr(TxtPieces5.Text) & "," & FcNum(TxtPieces6.Text) & "," & FcNum(TxtPieces7.Text) & ",0," & ValGestionStock & "," & valPolitiq & "," & FcNum(TxtPieces11.Text) & "," & FcNum(ValQteAchat) & "," & FcNum(ValQteDa) & ",0,0," _
                         & FcDate(1, TxtPieces14.Text) & "," & FcStr(TxtPieces15.Text) & "," & ValDefMag & "," & ValDefAdr & "," & ValCritique & "," & FcNum(TxtPieces22.Text) & ",1," & ValImmo & "," & FcStr(TxtPieces24.Text) & "," & ValLots & ",0)")    '7.2.0.25
 
                 '********/
@@ -202,7 +202,7 @@ Partial Friend Class FrmPieces
                 End If
 
                 'V653 6
-                ExecuteSQL("update pieces set id_piece=" & FcStr(TxtPieces0.Text) & ",id_freq=" & valFreq & ",id_unit=" & ValUnite & ",id_grfp=" & FcStr(TxtPieces3.Text) & ",id_fp=" & FcStr(TxtPieces4.Text) & ",id_secpiece=" & FcStr(TxtPieces21.Text) & ",des_piece=" & FcStr(TxtPieces1.Text) & ",cbarres=" & FcStr(TxtPieces16.Text) & ",comm=" & FcStr(TxtPieces2.Text) & ",champ_cb=" & FcStr(TxtPieces17.Text) & ",nom_fab=" & ValPolitique & ",ref_fab=" & FcStr(TxtPieces5.Text) & ",prix=" & FcNum(TxtPieces6.Text) & ",gest_stock=" & ValGestionStock & ",politique=" & valPolitiq & ",seuil=" & FcNum(TxtPieces11.Text) & ",qt_achat=" & FcNum(ValQteAchat) & ",qt_da=" & FcNum(ValQteDa) & ",ddinv =" & FcDate(1, TxtPieces14.Text) & ",f_image=" & FcStr(TxtPieces15.Text) & ",defmag=" & FcStr(TxtPieces18.Text) & ",defadr=" & FcStr(TxtPieces19.Text) & ",deg_criti=" & ValCritique & ",v_tva=" & FcNum(TxtPieces22.Text) & ",immo=" & ValImmo & ",numcompta=" & FcStr(TxtPieces24.Text) & ",aveclot=" & ValLots & " where id_piece=" & FcStr(ValCle)) '7.2.0.25
+                ExecuteSQL("update pieces set id_piece=" & FcStr(TxtPieces0.Text) & ",id_freq=" & valFreq & ",id_unit=" & ValUnite & ",id_grfp=" & FcStr(TxtPieces3.Text) & ",id_fp=" & FcStr(TxtPieces4.Text) & ",id_secpiece=" & FcStr(TxtPieces21.Text) & ",des_piece=" & FcStr(TxtPieces1.Text) & ",cbarres=" & FcStr(TxtPieces16.Text) & ",comm=" & FcStr(TxtPieces2.Text) & ",champ_cb=" & FcStr(TxtPieces17.Text) & ",nom_fab=" & ValFabricant & ",ref_fab=" & FcStr(TxtPieces5.Text) & ",prix=" & FcNum(TxtPieces6.Text) & ",gest_stock=" & ValGestionStock & ",politique=" & valPolitiq & ",seuil=" & FcNum(TxtPieces11.Text) & ",qt_achat=" & FcNum(ValQteAchat) & ",qt_da=" & FcNum(ValQteDa) & ",ddinv =" & FcDate(1, TxtPieces14.Text) & ",f_image=" & FcStr(TxtPieces15.Text) & ",defmag=" & FcStr(TxtPieces18.Text) & ",defadr=" & FcStr(TxtPieces19.Text) & ",deg_criti=" & ValCritique & ",v_tva=" & FcNum(TxtPieces22.Text) & ",immo=" & ValImmo & ",numcompta=" & FcStr(TxtPieces24.Text) & ",aveclot=" & ValLots & " where id_piece=" & FcStr(ValCle)) '7.2.0.25
 
             End If
 
