@@ -108,7 +108,7 @@ Friend Class FrmBudgets
     Private Sub LectureBudgets()
         Dim Condtemp, ChaineOrdre As String
         Dim oStyleBudget As CellStyle
-        Dim coolgreen As CellRange
+        Dim rg As CellRange
 
         oStyleBudget = C1FGBud.Styles.Item(CellStyleEnum.FirstCustomStyle)
         oStyleBudget.Name = "BudgetStyle"
@@ -170,8 +170,8 @@ Friend Class FrmBudgets
             ' planned (val_prev).
             If Not IsDBNull(oDataSetBudgets.Tables(0).Rows(Ligne).Item(4)) And Not IsDBNull(oDataSetBudgets.Tables(0).Rows(Ligne).Item(5)) Then
                 If oDataSetBudgets.Tables(0).Rows(Ligne).Item(5) > oDataSetBudgets.Tables(0).Rows(Ligne).Item(4) Then
-                    coolgreen = C1FGBud.GetCellRange(C1FGBud.Rows.Count - 1, 0, C1FGBud.Rows.Count - 1, 2)
-                    coolgreen.Style = oStyleBudget
+                    rg = C1FGBud.GetCellRange(C1FGBud.Rows.Count - 1, 0, C1FGBud.Rows.Count - 1, 2)
+                    rg.Style = oStyleBudget
                 End If
             End If
         Next

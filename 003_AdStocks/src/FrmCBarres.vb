@@ -229,39 +229,39 @@ Friend Class FrmCBarres
 
     Private Sub RemplirVsFDesti()
 
-        Dim StGoNet, SQLStgo As String
+        Dim StFiltre, StWhere As String
         Me.Cursor = Cursors.WaitCursor
-        StGoNet = FcStr(TxtFiltreCache.Text)
+        StFiltre = FcStr(TxtFiltreCache.Text)
 
         ' Types 0 and 1 filter on the text in TxtFiltreCache. Types 2 and 3 read the global group
         ' and family, and type 4 lists every element.
         Select Case vlTypeElem
             Case 0
-                SQLStgo = "where id_elem=" & StGoNet
+                StWhere = "where id_elem=" & StFiltre
             Case 1
-                SQLStgo = "where id_elem=" & StGoNet & " or pn1=" & StGoNet & " or pn2=" & StGoNet & " or pn3=" & StGoNet & " or pn4=" & StGoNet & " or pn5=" & StGoNet & " or pn6=" & StGoNet
+                StWhere = "where id_elem=" & StFiltre & " or pn1=" & StFiltre & " or pn2=" & StFiltre & " or pn3=" & StFiltre & " or pn4=" & StFiltre & " or pn5=" & StFiltre & " or pn6=" & StFiltre
             Case 2
-                SQLStgo = "where id_grpfam=" & FcStr(vgIdGroupeEquip)
+                StWhere = "where id_grpfam=" & FcStr(vgIdGroupeEquip)
             Case 3
-                SQLStgo = "where id_grpfam=" & FcStr(vgIdGroupeEquip) & " and id_felem=" & FcStr(vgIdFamilleEquip)
+                StWhere = "where id_grpfam=" & FcStr(vgIdGroupeEquip) & " and id_felem=" & FcStr(vgIdFamilleEquip)
             Case 4
         End Select
 
         'Réalisation du Data Set
-        Dim DSTaches As DataSet
-        OuvrirDataSet("select id_elem,id_second,des_elem from elements " & SQLStgo & " order by id_elem", DSTaches)
+        Dim DSElements As DataSet
+        OuvrirDataSet("select id_elem,id_second,des_elem from elements " & StWhere & " order by id_elem", DSElements)
 
         ' Keeping only the header row clears the previous lines before reloading.
         C1FGPieces.Rows.Count = 1
 
         Dim i As Integer
-        For i = 0 To DSTaches.Tables(0).Rows.Count - 1
+        For i = 0 To DSElements.Tables(0).Rows.Count - 1
             ' Each equipment line starts with 1 copy.
-            C1FGPieces.AddItem(DSTaches.Tables(0).Rows(i).Item(0) & vbTab & DSTaches.Tables(0).Rows(i).Item(1) _
-                            & vbTab & DSTaches.Tables(0).Rows(i).Item(2) & vbTab & "1")
+            C1FGPieces.AddItem(DSElements.Tables(0).Rows(i).Item(0) & vbTab & DSElements.Tables(0).Rows(i).Item(1) _
+                            & vbTab & DSElements.Tables(0).Rows(i).Item(2) & vbTab & "1")
         Next i
 
-        DSTaches.Dispose()
+        DSElements.Dispose()
 
         C1FGPieces.AutoSizeCols()
         Me.Cursor = Cursors.Default

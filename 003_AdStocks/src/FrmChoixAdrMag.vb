@@ -41,10 +41,10 @@ Friend Class FrmChoixAdrMag
         Dim rsMagasins As DataSet
         Dim NodeMag As System.Windows.Forms.TreeNode
         Dim NodeSL As System.Windows.Forms.TreeNode
-        Dim LibMag As String
+        Dim DerMag As String
         Dim WhereZMag As String
 
-        LibMag = ""
+        DerMag = ""
         Me.Cursor = Cursors.WaitCursor
         TRVMagasins.BeginUpdate
         TRVMagasins.Nodes.Clear
@@ -65,12 +65,12 @@ Friend Class FrmChoixAdrMag
 
         For II = 0 To rsMagasins.Tables(0).Rows.Count - 1
             ' Rows come sorted by store id, so a store node is added only once per run of equal
-            ' ids; LibMag holds the last store id, not its label.
-            If LibMag <> rsMagasins.Tables(0).Rows(II).Item(0) Then
+            ' ids; DerMag holds the last store id.
+            If DerMag <> rsMagasins.Tables(0).Rows(II).Item(0) Then
                 NodeMag = TRVMagasins.Nodes.Add(rsMagasins.Tables(0).Rows(II).Item(0), rsMagasins.Tables(0).Rows(II).Item(0) & " - " & rsMagasins.Tables(0).Rows(II).Item(1))
                 NodeMag.ImageIndex = 0
                 NodeMag.SelectedImageIndex = 0
-                LibMag = rsMagasins.Tables(0).Rows(II).Item(0)
+                DerMag = rsMagasins.Tables(0).Rows(II).Item(0)
             End If
             If Not IsDBNull(rsMagasins.Tables(0).Rows(II).Item(2)) Then
                 ' A location key is the store id followed by the location id (store "M1", location

@@ -37,7 +37,7 @@ Friend Class FrmCreaBS
     Private Sub CmdVa0_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles CmdVa0.Click
         Dim rsElem As DataSet
         Dim req As String
-        Dim errElem As String
+        Dim ValCCBS As String
         'on vérifie si l'element choisi est utilisable
         vgIdElem = Me.TxtMoDop2.Text
         'recupere l'id de l'element
@@ -52,14 +52,14 @@ Friend Class FrmCreaBS
                 VgDemandeur = strInterv
                 'envoie la valeur du demandeur
                 If Not TesterNumerique_TxtBox(TxtMoDop4) Then TxtMoDop4.Text = "0"
-                ' errElem becomes the SQL literal for id_ccbs: the bare word null when no CCBS is
+                ' ValCCBS becomes the SQL literal for id_ccbs: the bare word null when no CCBS is
                 ' chosen, otherwise the quoted code.
                 If strCCBS = "" Then
                     'garde la valeur nulle
-                    errElem = "null"
+                    ValCCBS = "null"
                 Else
                     'recupere le code à inserer
-                    errElem = FcStr(strCCBS)
+                    ValCCBS = FcStr(strCCBS)
                 End If
                 If vgActionBS <= 1 Then 'si on cree une BS
                     'composition du Num BS
@@ -71,9 +71,9 @@ Friend Class FrmCreaBS
                     ' From an element, column 11 gets 1 and column 12 gets null. From a DS, they
                     ' get 2 and the DS number.
                     If vgActionBS = 0 Then
-                        req = req & "1,null,0,0," & errElem & ")"
+                        req = req & "1,null,0,0," & ValCCBS & ")"
                     Else
-                        req = req & "2," & FcStr(vgNumDSChoisi) & ",0,0," & errElem & ")"
+                        req = req & "2," & FcStr(vgNumDSChoisi) & ",0,0," & ValCCBS & ")"
                     End If
 
                     'utilise un execute sql pour l'insertion
@@ -83,7 +83,7 @@ Friend Class FrmCreaBS
                 Else
                     ' The row is found by StrElemAvant, the element id as loaded, because id_elem
                     ' itself may be changed by this update.
-                    ExecuteSQL("update bs set id_elem=" & FcStr(vgIdElem) & ",n_ext_bs=" & FcStr(TxtMoDop1.Text) & ",objet=" & FcStr(TxtMoDop3.Text) & ",comm=" & FcStr(TxtMoDop5.Text) & ",dcrea_bs=" & FcDate(1, TxtMoDop6.Text) & ",dldem=" & FcDate(1, TxtMoDop7.Text) & ",priorite=" & FcNum(TxtMoDop4.Text) & ",demandeur=" & FcStr(VgDemandeur) & ",id_ccbs=" & errElem & " where num_bs=" & FcStr(vgNumBS) & " and id_elem=" & FcStr(StrElemAvant))
+                    ExecuteSQL("update bs set id_elem=" & FcStr(vgIdElem) & ",n_ext_bs=" & FcStr(TxtMoDop1.Text) & ",objet=" & FcStr(TxtMoDop3.Text) & ",comm=" & FcStr(TxtMoDop5.Text) & ",dcrea_bs=" & FcDate(1, TxtMoDop6.Text) & ",dldem=" & FcDate(1, TxtMoDop7.Text) & ",priorite=" & FcNum(TxtMoDop4.Text) & ",demandeur=" & FcStr(VgDemandeur) & ",id_ccbs=" & ValCCBS & " where num_bs=" & FcStr(vgNumBS) & " and id_elem=" & FcStr(StrElemAvant))
                 End If
                 'met la variable retour valide à vrai pour permettre l'affichage
                 RetourValide = True

@@ -4,16 +4,16 @@ Friend Class FrmEditNote
     Dim rg As C1.Win.C1FlexGrid.CellRange
     Private Sub CmdVa0_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles CmdVa0.Click
         Dim i As Short
-        Dim IsPackageOK As Boolean = True
+        Dim NotesNumeriques As Boolean = True
         Dim xnote, base, xnotemax, xpoidstotal As Decimal
         Dim rsnote As DataSet
 
         ' Every row must hold a numeric score in column 2 before anything is written; otherwise
         ' message 11 shows and the form stays open.
         For i = 1 To C1FGNote.Rows.Count - 1
-            If IsNumeric(C1FGNote.Item(i, 2)) = False Then IsPackageOK = False
+            If IsNumeric(C1FGNote.Item(i, 2)) = False Then NotesNumeriques = False
         Next i
-        If IsPackageOK Then
+        If NotesNumeriques Then
             ' Declining the confirmation closes the form with RetourValide False and writes
             ' nothing.
             If Obj_Res_AdStocks.Dialogue(805, 806, "", "", "", "") Then

@@ -11,7 +11,7 @@ Partial Friend Class FrmEnteteCde
         Dim FK3, FK4, DateOffre, DateFact As String
         Dim vol_cde, dispo_pcde As Decimal
         Dim Notation As DataSet
-        Dim DateCommande As String
+        Dim RefTiers As String
         Dim NomContact, Emetteur, CC As String
         Dim TiersCommande As DataSet
         Dim SQLChampComm As String
@@ -253,7 +253,7 @@ Partial Friend Class FrmEnteteCde
                                 DateSup = "null"
                             End If
 
-                            ' For piece lines, DateCommande carries the supplier's catalogue
+                            ' For piece lines, RefTiers carries the supplier's catalogue
                             ' reference, or an empty string when a new catalogue entry is created.
                             If Rs.Tables(0).Rows(o).Item(8) = 0 Then 'ref tiers renseigné et catalogue
                                 OuvrirDataSet("select ref_tiers from catalogues where id_piece=" & FcStr(Rs.Tables(0).Rows(o).Item(2)) & " and id_tiers=" & FcStr(strTiers), TiersCommande)
@@ -264,19 +264,19 @@ Partial Friend Class FrmEnteteCde
                                     ExecuteSQL("insert into catalogues values(" & FcStr(strTiers) & "," & FcStr(Rs.Tables(0).Rows(o).Item(2)) & "," & FcNum(Rs.Tables(0).Rows(o).Item(10)) & "," & FcNum(Rs.Tables(0).Rows(o).Item(11)) _
                                     & "," & FcStr(CboFK0.Text) & "," & Math.Abs(DateDiff(Microsoft.VisualBasic.DateInterval.Day, CDate(TxtCde2.Text), CDate(TxtCde1.Text))) & ",''," & FcStr(Rs.Tables(0).Rows(o).Item(3)) _
                                     & "," & FcNum(Rs.Tables(0).Rows(o).Item(17)) & "," & FcNum(Rs.Tables(0).Rows(o).Item(12)) & ",'',0)")
-                                    DateCommande = "''"
+                                    RefTiers = "''"
                                 Else
-                                    DateCommande = FcStr(TiersCommande.Tables(0).Rows(0).Item(0))
+                                    RefTiers = FcStr(TiersCommande.Tables(0).Rows(0).Item(0))
                                 End If
                                 TiersCommande.Dispose()
                             Else
-                                DateCommande = "''"
+                                RefTiers = "''"
                             End If
 
                             ExecuteSQL("insert into lignes values(" & FcStr(TxtCde0.Text) & "," & Rs.Tables(0).Rows(o).Item(1) & "," & FcStr(Rs.Tables(0).Rows(o).Item(2)) & "," & FcStr(Rs.Tables(0).Rows(o).Item(3)) & "," & CptImp _
                                 & "," & DateInf & "," & DateSup & "," & FcDate(1, TxtCde2.Text) & "," & Rs.Tables(0).Rows(o).Item(8) & "," & FcNum(Rs.Tables(0).Rows(o).Item(9)) _
                                 & "," & FcNum(Rs.Tables(0).Rows(o).Item(10)) & "," & FcNum(Rs.Tables(0).Rows(o).Item(11)) & "," & FcNum(Rs.Tables(0).Rows(o).Item(12)) & "," _
-                                & DateCommande & "," & FcStr(Rs.Tables(0).Rows(o).Item(14)) & ",0," & FcNum(Rs.Tables(0).Rows(o).Item(9)) & "," & FcNum(Rs.Tables(0).Rows(o).Item(17)) _
+                                & RefTiers & "," & FcStr(Rs.Tables(0).Rows(o).Item(14)) & ",0," & FcNum(Rs.Tables(0).Rows(o).Item(9)) & "," & FcNum(Rs.Tables(0).Rows(o).Item(17)) _
                                 & ",null,0," & FcStr(Rs.Tables(0).Rows(o).Item(20)) & "," & FcNum(Rs.Tables(0).Rows(o).Item(21)) & ",0,0,0)")
 
                             If Rs.Tables(0).Rows(o).Item(8) = 0 Then 'pièce commandable

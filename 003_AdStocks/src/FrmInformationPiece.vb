@@ -160,7 +160,7 @@ Partial Friend Class FrmInformationPiece
     ''' </summary>
     Private Sub LecturePiece() 'lecture des infos de la piece et remplissage des C1flexgrid
         Dim rs As DataSet
-        Dim vitre As String
+        Dim vTexte As String
         Dim j As Integer
         ' The window title shows the id of the part being displayed.
         Text = LireChaine(302) & " " & vgIdPiece_Info 'caption de la forme
@@ -264,13 +264,13 @@ Partial Friend Class FrmInformationPiece
                 ' Order states 1 to 5 are turned into readable text for the last column. The other
                 ' columns are formatted by hand instead of through RemplirC1FG_DS.
                 Select Case rs.Tables(0).Rows(j).Item(6)
-                    Case 1 : vitre = LireChaine(455)
-                    Case 2 : vitre = LireChaine(456)
-                    Case 3 : vitre = LireChaine(457)
-                    Case 4 : vitre = LireChaine(458)
-                    Case 5 : vitre = LireChaine(454)
+                    Case 1 : vTexte = LireChaine(455)
+                    Case 2 : vTexte = LireChaine(456)
+                    Case 3 : vTexte = LireChaine(457)
+                    Case 4 : vTexte = LireChaine(458)
+                    Case 5 : vTexte = LireChaine(454)
                 End Select
-                C1FGCdes.AddItem(rs.Tables(0).Rows(j).Item(0) & Chr(9) & rs.Tables(0).Rows(j).Item(1) & Chr(9) & rs.Tables(0).Rows(j).Item(2) & Chr(9) & AfficheNum(4, rs.Tables(0).Rows(j).Item(3)) & Chr(9) & AfficheNum(7, rs.Tables(0).Rows(j).Item(4)) & Chr(9) & AfficheNum(4, rs.Tables(0).Rows(j).Item(5)) & Chr(9) & vitre)
+                C1FGCdes.AddItem(rs.Tables(0).Rows(j).Item(0) & Chr(9) & rs.Tables(0).Rows(j).Item(1) & Chr(9) & rs.Tables(0).Rows(j).Item(2) & Chr(9) & AfficheNum(4, rs.Tables(0).Rows(j).Item(3)) & Chr(9) & AfficheNum(7, rs.Tables(0).Rows(j).Item(4)) & Chr(9) & AfficheNum(4, rs.Tables(0).Rows(j).Item(5)) & Chr(9) & vTexte)
             Next j
             rs.Dispose()
             'charger le C1flexgrid des demandes de prix
@@ -301,16 +301,16 @@ Partial Friend Class FrmInformationPiece
                     ' always shows numbs.
                     If Not IsDBNull(rs.Tables(0).Rows(j).Item(4)) Then
                         If rs.Tables(0).Rows(j).Item(1) < 0 Then
-                            vitre = AfficheStr(rs.Tables(0).Rows(j).Item(8))
+                            vTexte = AfficheStr(rs.Tables(0).Rows(j).Item(8))
                         Else
-                            vitre = AfficheStr(rs.Tables(0).Rows(j).Item(4) & " (" & rs.Tables(0).Rows(j).Item(9) & ")")
+                            vTexte = AfficheStr(rs.Tables(0).Rows(j).Item(4) & " (" & rs.Tables(0).Rows(j).Item(9) & ")")
                         End If
                     Else
-                        vitre = AfficheStr(rs.Tables(0).Rows(j).Item(8))
+                        vTexte = AfficheStr(rs.Tables(0).Rows(j).Item(8))
                     End If
                     ' Only the first 8 columns are filled here. The lot number and expiry date are
                     ' written afterwards, and only when the part is lot-managed.
-                    .AddItem(AfficheDate(1, rs.Tables(0).Rows(j).Item(0)) & Chr(9) & AfficheNum(4, rs.Tables(0).Rows(j).Item(1)) & Chr(9) & AfficheNum(4, rs.Tables(0).Rows(j).Item(2)) & Chr(9) & AfficheStr(rs.Tables(0).Rows(j).Item(3)) & Chr(9) & vitre & Chr(9) & AfficheStr(rs.Tables(0).Rows(j).Item(5)) & Chr(9) & AfficheStr(rs.Tables(0).Rows(j).Item(6)) & Chr(9) & AfficheStr(rs.Tables(0).Rows(j).Item(7)))
+                    .AddItem(AfficheDate(1, rs.Tables(0).Rows(j).Item(0)) & Chr(9) & AfficheNum(4, rs.Tables(0).Rows(j).Item(1)) & Chr(9) & AfficheNum(4, rs.Tables(0).Rows(j).Item(2)) & Chr(9) & AfficheStr(rs.Tables(0).Rows(j).Item(3)) & Chr(9) & vTexte & Chr(9) & AfficheStr(rs.Tables(0).Rows(j).Item(5)) & Chr(9) & AfficheStr(rs.Tables(0).Rows(j).Item(6)) & Chr(9) & AfficheStr(rs.Tables(0).Rows(j).Item(7)))
                     If chkLots.Checked Then
                         ' Grid row j + 1 matches dataset row j because row 0 is the header row
                         ' kept by Rows.Count = 1.

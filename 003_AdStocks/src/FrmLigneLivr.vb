@@ -121,7 +121,7 @@ Friend Class FrmLigneLivr
 	''' </summary>
 	Private Sub CmdVa0_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles CmdVA0.Click
 		Dim rs As DataSet
-		Dim comment As String
+		Dim strReqSup As String
 		Dim dcvalu, dctotr, dcqtls, dcpmps, dcmcns, dctenv, dcqtds, dcprps, dccump, dcmtac, dcqtad, dcqtsor As Decimal
 		Dim intAvecLot As Short
 		Dim BooMvtMCN As Boolean
@@ -193,15 +193,15 @@ Friend Class FrmLigneLivr
 					dctenv = rs.Tables(0).Rows(0).Item(3) - (rs.Tables(0).Rows(0).Item(1) + dcvalu) - (rs.Tables(0).Rows(0).Item(2) - dcqtad)
 					If dctenv < 0 Then dctenv = 0
 					If RdbPiece2.Checked Then
-						comment = ",qt_da=" & FcNum(dctenv)
+						strReqSup = ",qt_da=" & FcNum(dctenv)
 					Else
-						comment = ",qte_stock=qte_stock+" & FcNum(dcvalu) & ",qt_da=" & FcNum(dctenv)
+						strReqSup = ",qte_stock=qte_stock+" & FcNum(dcvalu) & ",qt_da=" & FcNum(dctenv)
 					End If
 					intAvecLot = rs.Tables(0).Rows(0).Item(5)
 				Else
 					intAvecLot = 0
 					BooMvtMCN = False
-					comment = ""
+					strReqSup = ""
 				End If
 				
 				rs.Dispose()
@@ -286,10 +286,10 @@ Friend Class FrmLigneLivr
 					' The chosen location becomes the part's default only for a manual choice with
 					' the box ticked.
 					If RdbPiece1.Checked And ChkEmplDef.CheckState = System.Windows.Forms.CheckState.Checked Then
-						comment = comment & ",defmag=" & FcStr(TxtMag0.Text) & ",defadr=" & FcStr(TxtMag1.Text)
+						strReqSup = strReqSup & ",defmag=" & FcStr(TxtMag0.Text) & ",defadr=" & FcStr(TxtMag1.Text)
 					End If
 
-                    ExecuteSQL("update pieces set prix=" & FcNum(dcpmps) & ",qt_cde=qt_cde-" & FcNum(dcqtad) & comment & " where id_piece=" & FcStr(vgIdPiece))
+                    ExecuteSQL("update pieces set prix=" & FcNum(dcpmps) & ",qt_cde=qt_cde-" & FcNum(dcqtad) & strReqSup & " where id_piece=" & FcStr(vgIdPiece))
 					ExecuteSQL("update dempieces set qte_recue=qte_recue+" & FcNum(dcvalu) & " where id_piece=" & FcStr(vgIdPiece) & " and numcde=" & FcStr(vgIdCde))
 					vgTransaction.Commit()
                     RetourValide = True
@@ -334,11 +334,11 @@ Friend Class FrmLigneLivr
 						BooMvtMCN = True
 						dctenv = rs.Tables(0).Rows(0).Item(3) - (rs.Tables(0).Rows(0).Item(1) + dcqtls) - (rs.Tables(0).Rows(0).Item(2) + dcqtad)
 						If dctenv < 0 Then dctenv = 0
-						comment = ",qte_stock=qte_stock+" & FcNum(dcvalu) & ",qt_da=" & FcNum(dctenv)
+						strReqSup = ",qte_stock=qte_stock+" & FcNum(dcvalu) & ",qt_da=" & FcNum(dctenv)
 					Else
 						intAvecLot = 0
 						BooMvtMCN = False
-						comment = ""
+						strReqSup = ""
 					End If
 					
 					rs.Dispose()
@@ -372,7 +372,7 @@ Friend Class FrmLigneLivr
 						If dctotr < 0 Then dctotr = 0
 						
 						ExecuteSQL("update lignes set qt_livr=qt_livr+" & FcNum(TxtPieces6.Text) & ",qt_alivrer=" & FcNum(dctotr) & ",qtefact=" & FcNum(TxtPieces8.Text) & ",mt_fact=" & FcNum(TxtPieces9.Text) & ",mt_actu=" & FcNum(dcmtac) & ",dd_livr=" & FcDate(1, TxtPieces7.Text) & " where n_cde=" & FcStr(vgIdCde) & " and id_ligne=" & CLng(TxtPieces0.Text))
-						ExecuteSQL("update pieces set prix=" & FcNum(dcpmps) & ",qt_cde=qt_cde+" & FcNum(dcqtad) & comment & " where id_piece=" & FcStr(vgIdPiece))
+						ExecuteSQL("update pieces set prix=" & FcNum(dcpmps) & ",qt_cde=qt_cde+" & FcNum(dcqtad) & strReqSup & " where id_piece=" & FcStr(vgIdPiece))
 						vgTransaction.Commit()
 						RetourValide = True
 					Catch

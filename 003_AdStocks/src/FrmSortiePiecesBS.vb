@@ -361,8 +361,8 @@ Friend Class FrmSortiePiecesBS
     Private Function RetournePiecesLigne(ByVal iLigne As Int16, ByVal strPiece As String) As Boolean
         Dim RsLigneMag, Rs As DataSet
         Dim strMag, strAdr, strCrit As String
-        Dim decQteRetour, decQteEnStock, decQtDA, decNouvQtDA As Decimal
-        Dim Qreap, vPrixPiece, decQteAjout As Decimal
+        Dim decQteRetour, decQteEnStock, decQtDA, decNouvPrix As Decimal
+        Dim decPrixRetour, decQteAvantRetour, decQteAjout As Decimal
 
         ' One adr_bs row per magasin/address the line was issued from. With rows, each quantity
         ' goes back to its own place inside one transaction; without, the whole line goes back to
@@ -381,9 +381,9 @@ Friend Class FrmSortiePiecesBS
                     strMag = FcStr(RsLigneMag.Tables(0).Rows(iLigne).Item(0))
                     strAdr = FcStr(RsLigneMag.Tables(0).Rows(iLigne).Item(1))
                     decQteRetour = RsLigneMag.Tables(0).Rows(iLigne).Item(2)
-                    ' Qreap is the adr_bs price of this location at issue time; it prices the
+                    ' decPrixRetour is the adr_bs price of this location at issue time; it prices the
                     ' returned quantity.
-                    Qreap = RsLigneMag.Tables(0).Rows(iLigne).Item(3)
+                    decPrixRetour = RsLigneMag.Tables(0).Rows(iLigne).Item(3)
                     strCrit = " id_mag=" & strMag & " and id_adr=" & strAdr
 
                     ' A missing magasin or ad_stockage row is created before stock is put back, so
@@ -421,26 +421,26 @@ Friend Class FrmSortiePiecesBS
                         decQtDA = 0
                     End If
                     'calcul du prix de la pièce
-                    vPrixPiece = Rs.Tables(0).Rows(0).Item(1)
+                    decQteAvantRetour = Rs.Tables(0).Rows(0).Item(1)
                     ' Weighted average: price 4 on 3 in stock plus 2 returned at 10 gives (4*3 +
                     ' 10*2) / 5 = 6.4. With no stock before the return, or 0 after it, the line
-                    ' price Qreap becomes the part price.
-                    If vPrixPiece > 0 Then
+                    ' price decPrixRetour becomes the part price.
+                    If decQteAvantRetour > 0 Then
                         'Si la piéce n'est pas en stock on prend le dernier prix connu
                         If decQteEnStock > 0 Then
                             'calcul du nouveau prix
-                            decNouvQtDA = ((Rs.Tables(0).Rows(0).Item(0) * vPrixPiece) + (Qreap * decQteRetour)) / decQteEnStock
+                            decNouvPrix = ((Rs.Tables(0).Rows(0).Item(0) * decQteAvantRetour) + (decPrixRetour * decQteRetour)) / decQteEnStock
                         Else
                             'si zero en stock on prend le cout de la demandeur
-                            decNouvQtDA = Qreap
+                            decNouvPrix = decPrixRetour
                         End If
                     Else
                         'si la pièce n'est pas en stock on prend le prix de la request
-                        decNouvQtDA = Qreap
+                        decNouvPrix = decPrixRetour
                     End If
                     Rs.Dispose()
                     ExecuteSQL("update pieces set qte_stock=" & FcNum(decQteEnStock) & ",qt_da=" & FcNum(decQtDA) & _
-                    ",prix=" & FcNum(decNouvQtDA) & _
+                    ",prix=" & FcNum(decNouvPrix) & _
                     " where id_piece=" & FcStr(strPiece))
 
                     'historique des mvts
@@ -448,7 +448,7 @@ Friend Class FrmSortiePiecesBS
                     FcStr(LireChaine(542)) & "," & _
                     FcDate(2, Now) & "," & _
                     FcNum(decQteRetour) & "," & FcNum(decQteEnStock) & "," & _
-                    FcNum(Qreap) & "," & _
+                    FcNum(decPrixRetour) & "," & _
                     FcStr(strLocalIdElem) & ",null,null," & _
                     strMag & "," & strAdr & "," & _
                     FcStr(vgNomUtil) & ",null," & FcStr(vgNumBS) & ",6,null,null,null)")
@@ -458,7 +458,7 @@ Friend Class FrmSortiePiecesBS
                         ' When the stock before the return was negative, only the resulting
                         ' positive total is added to the address: -1 in stock and 3 returned adds
                         ' 2, not 3.
-                        If vPrixPiece < 0 Then
+                        If decQteAvantRetour < 0 Then
                             decQteAjout = decQteEnStock
                         Else
                             decQteAjout = decQteRetour

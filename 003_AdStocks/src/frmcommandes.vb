@@ -943,7 +943,7 @@ pb:
 	Private Sub AfficheCommandes()
         Me.Cursor = Cursors.WaitCursor
         Dim strEtatCde As String
-		Dim strDateLivrCde As String
+		Dim strBudgetCde As String
 		Dim AdoCde As DataSet
 		Dim strReqCde As String
         strReqCde = "where commandes.id_tiers=tiers.id_tiers and dcde>=" & FcDate(1, TxtDate0.Text) & " and dcde<=" & FcDate(1, TxtDate1.Text)
@@ -1032,12 +1032,12 @@ pb:
                         strEtatCde = LireChaine(454)
                 End Select
                 If Not IsDBNull(AdoCde.Tables(0).Rows(i).Item(11)) Then
-                    strDateLivrCde = AdoCde.Tables(0).Rows(i).Item(11) & " : " & AfficheDate(0, AdoCde.Tables(0).Rows(i).Item(12)) & " - " & AfficheDate(0, AdoCde.Tables(0).Rows(i).Item(13))
+                    strBudgetCde = AdoCde.Tables(0).Rows(i).Item(11) & " : " & AfficheDate(0, AdoCde.Tables(0).Rows(i).Item(12)) & " - " & AfficheDate(0, AdoCde.Tables(0).Rows(i).Item(13))
                 Else
-                    strDateLivrCde = ""
+                    strBudgetCde = ""
                 End If
 
-                C1FGCdes.AddItem(AdoCde.Tables(0).Rows(i).Item(0) & Chr(9) & AdoCde.Tables(0).Rows(i).Item(1) & Chr(9) & AfficheDate(0, AdoCde.Tables(0).Rows(i).Item(2)) & Chr(9) & AfficheDate(0, AdoCde.Tables(0).Rows(i).Item(9)) & Chr(9) & AdoCde.Tables(0).Rows(i).Item(3) & " - " & AdoCde.Tables(0).Rows(i).Item(4) & Chr(9) & AdoCde.Tables(0).Rows(i).Item(5) & Chr(9) & strEtatCde & Chr(9) & AfficheStr(AdoCde.Tables(0).Rows(i).Item(10)) & Chr(9) & strDateLivrCde & Chr(9) & AfficheNum(5, AdoCde.Tables(0).Rows(i).Item(7)) & Chr(9) & AfficheNum(5, AdoCde.Tables(0).Rows(i).Item(16)) & Chr(9) & AfficheStr(AdoCde.Tables(0).Rows(i).Item(15)) & Chr(9) & AfficheDate(0, AdoCde.Tables(0).Rows(i).Item(14)) & Chr(9) & AdoCde.Tables(0).Rows(i).Item(8))
+                C1FGCdes.AddItem(AdoCde.Tables(0).Rows(i).Item(0) & Chr(9) & AdoCde.Tables(0).Rows(i).Item(1) & Chr(9) & AfficheDate(0, AdoCde.Tables(0).Rows(i).Item(2)) & Chr(9) & AfficheDate(0, AdoCde.Tables(0).Rows(i).Item(9)) & Chr(9) & AdoCde.Tables(0).Rows(i).Item(3) & " - " & AdoCde.Tables(0).Rows(i).Item(4) & Chr(9) & AdoCde.Tables(0).Rows(i).Item(5) & Chr(9) & strEtatCde & Chr(9) & AfficheStr(AdoCde.Tables(0).Rows(i).Item(10)) & Chr(9) & strBudgetCde & Chr(9) & AfficheNum(5, AdoCde.Tables(0).Rows(i).Item(7)) & Chr(9) & AfficheNum(5, AdoCde.Tables(0).Rows(i).Item(16)) & Chr(9) & AfficheStr(AdoCde.Tables(0).Rows(i).Item(15)) & Chr(9) & AfficheDate(0, AdoCde.Tables(0).Rows(i).Item(14)) & Chr(9) & AdoCde.Tables(0).Rows(i).Item(8))
                 ' Late means state 1 to 3 and a requested delivery date before today.
                 If AdoCde.Tables(0).Rows(i).Item(6) <> 0 And AdoCde.Tables(0).Rows(i).Item(6) < 4 Then
                     If AdoCde.Tables(0).Rows(i).Item(9) < Today Then
