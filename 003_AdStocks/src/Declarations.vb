@@ -1555,7 +1555,7 @@ Erreur:
 
         'renvoie l'objet du messages et le destinataire
         ISm = ObjImpression.StructMessagerie
-        ISm.SujetMessage = CStr(strNumCde)
+        ISm.SujetMessage = strNumCde
         ISm.EnvoiaMessage = strMail
         ObjImpression.StructMessagerie = ISm
     End Sub
@@ -1580,7 +1580,7 @@ Erreur:
 
         'renvoie l'objet du messages et le destinataire
         ISm = ObjImpression.StructMessagerie
-        ISm.SujetMessage = CStr(strNumBS)
+        ISm.SujetMessage = strNumBS
         ISm.EnvoiaMessage = strMail
         ObjImpression.StructMessagerie = ISm
     End Sub

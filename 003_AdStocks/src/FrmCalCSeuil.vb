@@ -429,18 +429,14 @@ L7:
 	'UPGRADE_NOTE: TxtDate.Change a été mis à niveau vers TxtDate_TextChanged. Cliquez ici pour plus d'informations : ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="A9E4979A-37FA-4718-9994-97DD76ED70A7"
 
 	Private Sub TxtDate_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles TxtDate1.TextChanged, TxtDate0.TextChanged
-		Dim eventSender2 As TextBox = eventSender
-		ChangeChampDate(eventSender2)
-		eventSender = eventSender2
+		ChangeChampDate(eventSender)
 	End Sub
 	Private Sub TxtDate_DoubleClick(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles TxtDate1.DoubleClick, TxtDate0.DoubleClick
 		DoubleClicPlageDate(TxtDate0, TxtDate1)
 		C1FGSeuil.Select()
 	End Sub
 	Private Sub TxtDate_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles TxtDate1.Leave, TxtDate0.Leave
-		Dim eventSender2 As TextBox = eventSender
-		QuitteChampDate(eventSender2)
-		eventSender = eventSender2
+		QuitteChampDate(eventSender)
 		' Leaving either date box rebuilds the grid.
 		CalcTableau(0)
 	End Sub

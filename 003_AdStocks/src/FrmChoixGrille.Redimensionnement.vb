@@ -175,12 +175,8 @@ Partial Friend Class FrmChoixGrille
 
         ' Blank or whitespace-only text skips the search and just refills the parts grid.
         If Trim(TxtPieceCh.Text) <> "" Then
-            Dim Lim As Short, ValCherche As Boolean, IndiceRech As Short
-            ' The search gets a local copy, so shIndiceRecherche itself is never changed by the
-            ' call.
-            IndiceRech = shIndiceRecherche
-            ValCherche = True
-            Lim = Fsh_AffichePieceCherchee(IndiceRech, ValCherche, TxtFam0, TxtFam1, TxtPieceCh)
+            Dim Lim As Short
+            Lim = Fsh_AffichePieceCherchee(shIndiceRecherche, True, TxtFam0, TxtFam1, TxtPieceCh)
             ' -1 beeps, 1 scrolls in the grid as it is, and 2 refills the grid before scrolling.
             ' Any other result does nothing.
             Select Case Lim

@@ -71,7 +71,7 @@ Dim rs As DataSet
 
     OuvrirDataSet("select nom,prenom from utilisateurs order by nom", rs)
 
-    RemplirLstV(LstvUtil, rs, 2, New Short() {0, 1}, New Char() {CType("T", Char), CType("T", Char)})
+    RemplirLstV(LstvUtil, rs, 2, New Short() {0, 1}, New Char() {"T"c, "T"c})
 
     rs.Dispose()
 

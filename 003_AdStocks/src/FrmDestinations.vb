@@ -132,7 +132,7 @@ GestErr:
         C1FGDesti.Tree.LineColor = System.Drawing.Color.DarkOliveGreen
         C1FGDesti.Tree.LineStyle = System.Drawing.Drawing2D.DashStyle.Solid
         ' The same style marks every unusable row, here and in CmdVA0.
-        inutileStyle = C1FGDesti.Styles(CType(20, CellStyleEnum))
+        inutileStyle = C1FGDesti.Styles(CellStyleEnum.FirstCustomStyle)
         inutileStyle.Name = "inutileStyle"
         inutileStyle.ForeColor = System.Drawing.Color.Tomato
         inutileStyle.BackColor = System.Drawing.Color.LightYellow

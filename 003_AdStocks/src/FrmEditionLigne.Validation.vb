@@ -10,9 +10,7 @@ Partial Friend Class FrmEditionLigne
 	Private Sub CmdVa0_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles CmdVA0.Click
 		Select Case vgTypeChoixG
 			Case 1
-				Dim legacyParam As TextBox = TxtTaches0
-				Dim dr As Boolean = TesterNumerique_TxtBox(legacyParam)
-				TxtTaches0 = legacyParam
+				Dim dr As Boolean = TesterNumerique_TxtBox(TxtTaches0)
 				If (Not dr) Or (Not TesterNumerique_TxtBox(TxtTaches2)) Then
 					Obj_Res_AdStocks.Message(26)
                     Exit Sub
@@ -88,21 +86,11 @@ Partial Friend Class FrmEditionLigne
                 End If
 				
 			Case 5, 14
-				Dim legacyParam As TextBox = TxtTaches16
-				Dim dr16 As Boolean = TesterNumerique_TxtBox(legacyParam)
-				TxtTaches16 = legacyParam
-				Dim legacyParam1 As TextBox = TxtTaches17
-				Dim dr17 As Boolean = TesterNumerique_TxtBox(legacyParam1)
-				TxtTaches17 = legacyParam1
-				Dim legacyParam2 As TextBox = TxtTaches18
-				Dim dr18 As Boolean = TesterNumerique_TxtBox(legacyParam2)
-				TxtTaches18 = legacyParam2
-				Dim legacyParam3 As TextBox = TxtTaches20
-				Dim dr20 As Boolean = TesterNumerique_TxtBox(legacyParam3)
-				TxtTaches20 = legacyParam3
-				Dim legacyParam4 As TextBox = TxtTaches21
-				Dim dr21 As Boolean = TesterNumerique_TxtBox(legacyParam4)
-				TxtTaches21 = legacyParam4
+				Dim dr16 As Boolean = TesterNumerique_TxtBox(TxtTaches16)
+				Dim dr17 As Boolean = TesterNumerique_TxtBox(TxtTaches17)
+				Dim dr18 As Boolean = TesterNumerique_TxtBox(TxtTaches18)
+				Dim dr20 As Boolean = TesterNumerique_TxtBox(TxtTaches20)
+				Dim dr21 As Boolean = TesterNumerique_TxtBox(TxtTaches21)
 				If (Not dr16) Or (Not dr17) Or (Not dr18) Or (Not dr20) Or (Not dr21) Then
 					Obj_Res_AdStocks.Message(26)
                     Exit Sub
@@ -155,9 +143,7 @@ Partial Friend Class FrmEditionLigne
                 End If
 				
 			Case 8, 9
-				Dim legacyParam As TextBox = TxtTaches29
-				Dim dr As Boolean = TesterNumerique_TxtBox(legacyParam)
-				TxtTaches29 = legacyParam
+				Dim dr As Boolean = TesterNumerique_TxtBox(TxtTaches29)
 				If (Not dr) Or (TxtTaches26.Text = "") Then
 					Obj_Res_AdStocks.Message(26)
                     Exit Sub

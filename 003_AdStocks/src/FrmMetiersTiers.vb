@@ -28,10 +28,10 @@ L0:
         Me.LstvChoisi.Columns(0).Text = Me.LstvMetiers.Columns(0).Text
         Me.LstvChoisi.Columns(1).Text = Me.LstvMetiers.Columns(1).Text
         Call OuvrirDataSet("select * from metiers_tiers where id_mt not in (select metiers_de.id_mt from metiers_de where metiers_de.id_tiers=" & Me.strTiersF & ") order by id_mt", mrs)
-        Call RemplirLstV(Me.LstvMetiers, mrs, 2, New Short() {0, 1}, New Char() {CType("T", Char), CType("T", Char)})
+        Call RemplirLstV(Me.LstvMetiers, mrs, 2, New Short() {0, 1}, New Char() {"T"c, "T"c})
         mrs.Dispose()
         Call OuvrirDataSet("select metiers_de.id_mt,lib_mt from metiers_de,metiers_tiers where metiers_de.id_mt=metiers_tiers.id_mt and metiers_de.id_tiers=" & Me.strTiersF & " order by metiers_de.id_mt", mrs)
-        Call RemplirLstV(Me.LstvChoisi, mrs, 2, New Short() {0, 1}, New Char() {CType("T", Char), CType("T", Char)})
+        Call RemplirLstV(Me.LstvChoisi, mrs, 2, New Short() {0, 1}, New Char() {"T"c, "T"c})
         mrs.Dispose()
     End Sub
     Private Sub LstvChoisi_DoubleClick(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles LstvChoisi.DoubleClick

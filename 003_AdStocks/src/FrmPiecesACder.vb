@@ -78,7 +78,7 @@ Friend Class FrmPiecesACder
 
         ' The seven selected columns fill grid columns 0 to 6 in order. Column 2 holds qt_da, qte
         ' or qte_mvt depending on the filter.
-        RemplirC1FG_DS(C1FGLignes, Set_VsFPieces, 1, 0, 7, New Short() {0, 1, 2, 3, 4, 5, 6}, New Char() {CType("T", Char), CType("T", Char), CType("N", Char), CType("S", Char), CType("S", Char), CType("S", Char), CType("S", Char)}, True)
+        RemplirC1FG_DS(C1FGLignes, Set_VsFPieces, 1, 0, 7, New Short() {0, 1, 2, 3, 4, 5, 6}, New Char() {"T"c, "T"c, "N"c, "S"c, "S"c, "S"c, "S"c}, True)
 
         Set_VsFPieces.Dispose()
 

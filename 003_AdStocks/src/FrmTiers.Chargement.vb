@@ -237,7 +237,7 @@ Partial Friend Class FrmTiers
 
         ' The style is taken from the grid's own Styles collection and then renamed and
         ' recoloured, so the grid uses these settings wherever it applies that style.
-        inutileStyle = Me.C1FGTiers.Styles.Item(CType(20, C1.Win.C1FlexGrid.CellStyleEnum))
+        inutileStyle = Me.C1FGTiers.Styles.Item(C1.Win.C1FlexGrid.CellStyleEnum.FirstCustomStyle)
         inutileStyle.Name = "inutileStyle"
         inutileStyle.ForeColor = System.Drawing.Color.Tomato
         inutileStyle.BackColor = System.Drawing.Color.LightYellow

@@ -360,12 +360,12 @@ Friend Class FrmGestionInventaire
         C1FGInv.ExtendLastCol = False
         C1FGInv.AllowEditing = True
 
-        PersoStyle = Me.C1FGInv.Styles.Item(CType(20, C1.Win.C1FlexGrid.CellStyleEnum))
+        PersoStyle = Me.C1FGInv.Styles.Item(C1.Win.C1FlexGrid.CellStyleEnum.FirstCustomStyle)
         PersoStyle.Name = "PersoStyle"
         PersoStyle.ForeColor = System.Drawing.Color.Red
         PersoStyle.BackColor = System.Drawing.Color.LightYellow
 
-        Style = Me.C1FGInv.Styles.Item(CType(5, C1.Win.C1FlexGrid.CellStyleEnum))
+        Style = Me.C1FGInv.Styles.Item(C1.Win.C1FlexGrid.CellStyleEnum.Editor)
         Style.Name = "EditionStyle"
         Style.ForeColor = System.Drawing.Color.DarkRed
         Style.BackColor = System.Drawing.Color.LightYellow

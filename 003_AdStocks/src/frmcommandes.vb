@@ -196,7 +196,7 @@ Friend Class FrmCommandes
 			End If
 			
 			' The style must exist before AfficheCommandes below, which applies it to late rows.
-			RetardStyle = C1FGCdes.Styles(CType(20, CellStyleEnum))
+			RetardStyle = C1FGCdes.Styles(CellStyleEnum.FirstCustomStyle)
 			RetardStyle.Name = "RetardStyle"
 			RetardStyle.ForeColor = System.Drawing.Color.Red
 			RetardStyle.BackColor = System.Drawing.Color.LightYellow

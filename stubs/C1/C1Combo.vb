@@ -291,7 +291,7 @@ Namespace C1.Win.C1List
         ''' <summary>Text of column col of row row ("" past the row's columns).</summary>
         Public Overloads Function GetItemText(row As Integer, col As Integer) As String
             Dim r As ComboRow = TryCast(Items(row), ComboRow)
-            If r Is Nothing Then Return If(col = 0, CStr(Items(row).ToString()), "")
+            If r Is Nothing Then Return If(col = 0, Items(row).ToString(), "")
             Return If(col >= 0 AndAlso col < r.Cells.Length, r.Cells(col), "")
         End Function
 
