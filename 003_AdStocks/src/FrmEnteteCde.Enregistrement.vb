@@ -21,8 +21,8 @@ Partial Friend Class FrmEnteteCde
             If strTiers <> "" Then
 
                 ' After this point, any runtime error jumps to L0 and shows message 26. The form
-                ' stays open and RetourValide is not set. SQL statements that already ran before
-                ' the error stay applied.
+                ' stays open and RetourValide is not set. The writes run in one transaction, which
+                ' L0 rolls back, so saving again starts from the stored state.
                 On Error GoTo L0 '26
                 ' A zero or negative exchange rate is replaced by 1.
                 If Not CDec(TxtCde4.Text) > 0 Then TxtCde4.Text = "1"
@@ -99,6 +99,7 @@ Partial Friend Class FrmEnteteCde
                     End If
                     Notation.Dispose()
                 End If
+                vgTransaction = vgConnexion.BeginTransaction
                 If vgActionCde = 1 Then 'modif
                     ' When RdbEtat0 is disabled, the stored etat_cde is left unchanged.
                     If RdbEtat0.Enabled Then SQLChampComm = ",etat_cde=" & NvEtatCde Else SQLChampComm = ""
@@ -311,6 +312,7 @@ Partial Friend Class FrmEnteteCde
                     End If
                     'fin màj pièces
                 End If
+                vgTransaction.Commit()
                 ' These globals are set only after every write has succeeded. vgDateCreaCde is
                 ' later used to stamp request rows.
                 RetourValide = True
@@ -328,6 +330,7 @@ Partial Friend Class FrmEnteteCde
             Me.Close()
             Exit Sub
 L0:
+            If Not IsNothing(vgTransaction) AndAlso Not IsNothing(vgTransaction.Connection) Then vgTransaction.Rollback()
             Obj_Res_AdStocks.Message(26)
         Else
             Obj_Res_AdStocks.Message(26)
