@@ -303,7 +303,7 @@ Public Class AchatsTests
     <Fact>
     Public Sub S42_ReceiveOntoSlipWhileStockNegative()
         Base.Commande("C42B", 2, 2)
-        Base.Valeur("update pieces set qte_stock=@p0 where id_piece=@p1", -3, "PC42B")
+        Base.Valeur("update pieces set qte_stock=@p0, seuil=@p2 where id_piece=@p1", -3, "PC42B", 10)
         Base.Valeur("insert into elements (id_elem,des_elem,niv,utilisable) values (@p0,@p1,@p2,@p3)", "E42", "Presse", 0, 1)
         Base.Valeur("insert into bs (id_elem,num_bs,etat) values (@p0,@p1,@p2)", "E42", "BS42", 0)
         Base.Valeur("insert into lignes_bs (id_elem,num_bs,nl_bs,id_piece,qte_bs,qs_bs,etat,cout) values (@p0,@p1,@p2,@p3,@p4,@p5,@p5,@p5)", "E42", "BS42", 1, "PC42B", 2, 0)
@@ -325,6 +325,8 @@ Public Class AchatsTests
                       End Sub)
             Assert.Empty(Textes)
             Assert.Equal(2D, Base.Nombre("select qs_bs from lignes_bs where num_bs=@p0", "BS42"))
+            ' Stock stays at -3 and nothing is left on order: 10 - (-3) - 0 to request.
+            Assert.Equal(13D, Base.Nombre("select qt_da from pieces where id_piece=@p0", "PC42B"))
         Finally
             Fermer(p, cdes)
         End Try
@@ -385,6 +387,7 @@ Public Class AchatsTests
     <Fact>
     Public Sub S41_ReceiveTickedLinesOntoNewBS()
         Base.Commande("C41", 2, 3)
+        Base.Valeur("update pieces set seuil=@p0 where id_piece=@p1", 10, "PC41")
         Base.Valeur("insert into elements (id_elem,des_elem,niv,utilisable) values (@p0,@p1,@p2,@p3)", "E41", "Pompe", 0, 1)
         Dim p As FrmPrincipale = Nothing
         Dim cdes = OuvrirCommandes(p)
@@ -412,6 +415,7 @@ Public Class AchatsTests
             Assert.Equal(3D, Base.Nombre("select qt_livr from lignes where n_cde=@p0", "C41"))
             Assert.Equal(0D, Base.Nombre("select qte_stock from pieces where id_piece=@p0", "PC41"))
             Assert.Equal(0D, Base.Nombre("select qt_cde from pieces where id_piece=@p0", "PC41"))
+            Assert.Equal(10D, Base.Nombre("select qt_da from pieces where id_piece=@p0", "PC41"))
             ' Only the delivery note ticks "all delivered": validated without it, the order is in state 3.
             Assert.Equal(3D, Base.Nombre("select etat_cde from commandes where n_cde=@p0", "C41"))
         Finally
@@ -679,6 +683,29 @@ Public Class AchatsTests
             Assert.Equal("CP0", Base.Valeur("select numcde from dempieces where id_piece=@p0", "PCP0"))
             Assert.Equal(4D, Base.Nombre("select qt_cde from dempieces where id_piece=@p0", "PCP0"))
             Assert.Equal(Today.AddDays(-2), Base.Valeur("select dcde from dempieces where id_piece=@p0", "PCP0"))
+        Finally
+            Fermer(p, cdes)
+        End Try
+    End Sub
+
+    ' The same change failing on its second line (its part was deleted) shows message 26 and writes
+    ' nothing: the order stays in preparation and the first line's part keeps its planned quantity.
+    <Fact>
+    Public Sub PreparedOrderIssueFailingOnALineWritesNothing()
+        Base.Commande("CP2", 0, 4)
+        Base.Valeur("insert into lignes (n_cde,id_ligne,id_piece,type_ligne,vol_cde,prix,v_remise,v_tva,qt_livr,qt_alivrer) values (@p0,@p1,@p2,@p3,@p1,@p4,@p3,@p3,@p3,@p1)", "CP2", 2, "SUPPRIMEE", 0, 10)
+        Dim p As FrmPrincipale = Nothing
+        Dim cdes = OuvrirCommandes(p)
+        Try
+            Selectionner(cdes, "CP2")
+            Ui.Answer(Sub(e As FrmEnteteCde)
+                          e.RdbEtat1.Checked = True
+                          Etapes(e, Sub() e.CmdVA0.PerformClick(), Sub() e.CmdVA1.PerformClick())
+                      End Sub, Sub() cdes.TlbCdes.Items(2).PerformClick(), Ui.Reply("CmdOK", Textes))
+            Assert.Equal({LireChaine(26)}, Textes.ToArray())
+            Assert.Equal(0D, Base.Nombre("select etat_cde from commandes where n_cde=@p0", "CP2"))
+            Assert.Equal(4D, Base.Nombre("select qt_pcde from pieces where id_piece=@p0", "PCP2"))
+            Assert.Equal(0D, Base.Nombre("select qt_cde from pieces where id_piece=@p0", "PCP2"))
         Finally
             Fermer(p, cdes)
         End Try

@@ -189,8 +189,10 @@ Friend Class FrmLigneLivr
 				If rs.Tables(0).Rows(0).Item(0) = 1 Then
 					BooMvtMCN = True
 					' Reorder quantity: threshold minus new stock minus what stays on order,
-					' floored at zero. 30 - 20 - (15 - 12) = 7.
+					' floored at zero. 30 - 20 - (15 - 12) = 7. A receipt onto a slip leaves the
+					' stock as it was.
 					dctenv = rs.Tables(0).Rows(0).Item(3) - (rs.Tables(0).Rows(0).Item(1) + dcvalu) - (rs.Tables(0).Rows(0).Item(2) - dcqtad)
+					If RdbPiece2.Checked Then dctenv = dctenv + dcvalu
 					If dctenv < 0 Then dctenv = 0
 					If RdbPiece2.Checked Then
 						strReqSup = ",qt_da=" & FcNum(dctenv)

@@ -269,10 +269,10 @@ Class FrmReceptMult
         If Rst.Tables(0).Rows(0).Item(5) = 0 Then
             If Rst.Tables(0).Rows(0).Item(0) = 1 Then
                 decPriRes = Rst.Tables(0).Rows(0).Item(1) + decQteAff
-                ' Quantity still to request: threshold minus stock after receipt minus what stays
-                ' on order, floored at 0. For example, threshold 50, stock 10, received 30,
-                ' ordered 40 gives 50 - 40 - 10 = 0.
-                Dim decQteDA As Decimal = Rst.Tables(0).Rows(0).Item(3) - (Rst.Tables(0).Rows(0).Item(1) + decQteAff) - (Rst.Tables(0).Rows(0).Item(2) - decQteAff)
+                ' Quantity still to request: threshold minus stock, which the receipt leaves
+                ' unchanged, minus what stays on order, floored at 0. For example, threshold 50,
+                ' stock 10, received 30, ordered 40 gives 50 - 10 - 10 = 30.
+                Dim decQteDA As Decimal = Rst.Tables(0).Rows(0).Item(3) - Rst.Tables(0).Rows(0).Item(1) - (Rst.Tables(0).Rows(0).Item(2) - decQteAff)
                 If decQteDA < 0 Then decQteDA = 0
                 strReqSup = ",qt_da=" & FcNum(decQteDA)
                 ' A negative stock is treated as a restart from zero, so the average price becomes
