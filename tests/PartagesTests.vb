@@ -505,6 +505,8 @@ Public Class PartagesTests
     ' S71: the BS grid's right-click menu shows the slip's sheet: header, state, lines and movements.
     <Fact>
     Public Sub FicheBS_EnteteLignesEtMouvements()
+        ' A slip of the same number for another equipment: its movement is not this slip's.
+        Base.Valeur("insert into mvts_pieces values (@p0, @p1, now() - @p2::interval, @p3, @p4, @p5, @p6, null, null, @p7, @p8, @p9, null, @p10, @p11, null, null, null)", "P-100", "Sortie BS", "3 days", -5, 9, 12.5D, "E2", "M1", "A1", "ADS", "BS-1", 2)
         Dim p As FrmPrincipale = Nothing
         Dim f = OuvrirBS(p)
         Try
@@ -513,12 +515,12 @@ Public Class PartagesTests
             Ui.Answer(Sub(fb As FrmInfoBS)
                           entete = fb.TxtModop0.Text & "|" & fb.TxtModop1.Text & "|" & fb.TxtModop2.Text & "|" & fb.TxtModop3.Text & "|" & fb.TxtModop4.Text & "|" & fb.TxtModop10.Text
                           ligne = fb.C1FGLignes(1, 1) & " " & fb.C1FGLignes(1, 2) & " " & fb.C1FGLignes(1, 3) & " " & fb.C1FGLignes(1, 4)
-                          histo = fb.C1FGHisto(1, 1) & " " & fb.C1FGHisto(1, 2)
+                          histo = fb.C1FGHisto(1, 1) & " " & fb.C1FGHisto(1, 2) & " " & fb.C1FGHisto.Rows.Count
                           fb.TlbBS.Items(0).PerformClick()
                       End Sub, Sub() Menu(f, p.MnuBSF3))
             Assert.Equal("BS-1|E1|EXT-9|Remplacement roulement|DUPONT|" & LireChaine(171), entete)
             Assert.Equal("P-100 Roulement 6204 2 1", ligne)
-            Assert.Equal("P-100 -1", histo)
+            Assert.Equal("P-100 -1 2", histo)
         Finally
             Fermer(p, f)
         End Try

@@ -90,7 +90,7 @@ Friend Class FrmInfoBS
         rsBS.Dispose()
 		
 		'Affichage de l'historique
-		OuvrirDataSet("select date_ev,id_piece,qte,vstock_res,idmag,idadr,objet from mvts_pieces where numbs =" & FcStr(vgBS_Info) & " order by date_ev desc", rsBS)
+		OuvrirDataSet("select date_ev,id_piece,qte,vstock_res,idmag,idadr,objet from mvts_pieces where numbs =" & FcStr(vgBS_Info) & " and element =" & FcStr(vgIdElem_Info) & " order by date_ev desc", rsBS)
         ' The query returns movements newest first.
         RemplirC1FG_DS(C1FGHisto, rsBS, 1, 0, 7, (New Short() {0, 1, 2, 3, 4, 5, 6}), (New Char() {"D"c, "T"c, "S"c, "S"c, "T"c, "T"c, "T"c}), True)
 
