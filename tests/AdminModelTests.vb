@@ -466,7 +466,7 @@ Public Class AdminModelTests
     End Sub
 
     ' The label follows the model: Code 39 gives five bars a character (start and stop included); with the
-    ' bars unticked only the texts are drawn.
+    ' bars unticked only the texts are drawn, each once.
     <Fact>
     Public Sub PreviewLabel_Code39BarsOrNoBars_AsTheModelSays()
         Modele("C39", 0, 1, 0, 7, 2, 80D, 33.9D)
@@ -480,7 +480,23 @@ Public Class AdminModelTests
         etiq = Apercu(0, messages, titre, taille)
         Assert.True(TraitVertical(etiq) < 20)
         Assert.True(Barres(etiq) > 0)
+        Assert.Equal(2, LignesEncrees(etiq))
     End Sub
+
+    ''' <summary>How many bands of rows holding dark pixels bmp has: one a line of text.</summary>
+    Private Shared Function LignesEncrees(bmp As Bitmap) As Integer
+        Dim n = 0, avant = False
+        For y = 0 To bmp.Height - 1
+            Dim encre = False
+            For x = 0 To bmp.Width - 1
+                Dim c = bmp.GetPixel(x, y)
+                If c.R < 100 And c.G < 100 And c.B < 100 Then encre = True
+            Next
+            If encre And Not avant Then n += 1
+            avant = encre
+        Next
+        Return n
+    End Function
 
     ' ===================== rules: print templates =====================
 

@@ -202,13 +202,13 @@
 
     ''' <summary>
     ''' Joins with line feeds the fields positioned after the bars, up to position 7, and counts
-    ''' their lines in NbLignesTexteEnDessous. With bars hidden it starts at position 1.
+    ''' their lines in NbLignesTexteEnDessous. With bars hidden it takes position 7 alone.
     ''' </summary>
     Private Function RetourneTexteInf() As String
         Dim i, j As Short
         RetourneTexteInf = ""
         If iVoirBarres = 0 Then
-            j = 1
+            j = 7
         Else
             j = iVoirBarres + 1
         End If
@@ -272,8 +272,7 @@
 
     ''' <summary>
     ''' Collects fields positioned before the bars into the caption above, counted in
-    ''' NbLignesTexteAuDessus. With bars hidden it scans 1 to 6, positions RetourneTexteInf also
-    ''' collects.
+    ''' NbLignesTexteAuDessus. With bars hidden it scans 1 to 6, and RetourneTexteInf takes 7.
     ''' </summary>
     Private Function RetourneTexteSup() As String
         Dim i, j As Short

@@ -319,7 +319,7 @@ Public Class ctlCB_AdStocks
     Private Function RetourneTexteInf() As String
         Dim iCompt2 As Short, iPosDebut As Short, strTexte As String = ""
         If iVoirBarres = 0 Then
-            iPosDebut = 1
+            iPosDebut = 7
         Else
             ' Slots run from 1 to 7, and a field goes below when its slot is greater than
             ' iVoirBarres. With iVoirBarres = 2, slots 3 to 7 go below, slot 1 goes above, and a
@@ -390,7 +390,7 @@ Public Class ctlCB_AdStocks
             iPosFin = 6
         Else
             ' A field goes above when its slot is below iVoirBarres. With iVoirBarres = 0, slots 1
-            ' to 6 are taken here, while RetourneTexteInf takes slots 1 to 7.
+            ' to 6 are taken here, while RetourneTexteInf takes slot 7.
             iPosFin = iVoirBarres - 1
         End If
         NbLignesTexteAuDessus = 0
