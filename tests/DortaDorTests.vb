@@ -136,6 +136,11 @@ Public Class DortaDorTests
         Assert.True(ok)
         Assert.Equal(#5/6/2026#, montre.Date)
         Assert.Equal(#5/6/2026#, dates.Date1.Date)
+        ' A fresh instance given an empty range opens the picker all the same.
+        Dim neuves = NouvellesDates()
+        ok = False
+        Ui.Answer(Sub(f) Ui.Click(f, "cmdVA"), Sub() ok = neuves.LirePlage("", ""))
+        Assert.True(ok)
     End Sub
 
     ' Cancelling returns False and keeps Date1, Heure and Date2 as they were.

@@ -100,6 +100,8 @@ Option Explicit On
     ''' </summary>
     Public Function LirePlage(ByVal vPremDate As String, ByVal vDeuxDate As String) As Boolean
         Dim FrmDate As New FrmSaisieDate, vTemp As Date
+        ' As in LireDate, a value a picker refuses leaves that picker unchanged.
+        On Error Resume Next
         If IsDate(vPremDate) Then
             vTemp = vPremDate
         Else
